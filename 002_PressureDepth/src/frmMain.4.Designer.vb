@@ -1,0 +1,60 @@
+Partial Class frmMain
+    Inherits C1.Win.C1Ribbon.C1RibbonForm
+
+    Private WithEvents c1Ribbon1 As C1.Win.C1Ribbon.C1Ribbon
+    Friend WithEvents RibbonConfigToolBar1 As C1.Win.C1Ribbon.RibbonConfigToolBar
+    Friend WithEvents NewDocumentButton As C1.Win.C1Ribbon.RibbonButton
+    Friend WithEvents OpenDocumentButton As C1.Win.C1Ribbon.RibbonButton
+    Friend WithEvents SaveDocumentButton As C1.Win.C1Ribbon.RibbonButton
+    Friend WithEvents ExitButton As C1.Win.C1Ribbon.RibbonButton
+    Friend WithEvents F1HelpButton As C1.Win.C1Ribbon.RibbonButton
+    Friend WithEvents C1StatusBar1 As C1.Win.C1Ribbon.C1StatusBar
+    Friend WithEvents MainNavPane As DevComponents.DotNetBar.NavigationPane
+    Friend WithEvents TabControlMain As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanel1 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents ButtonItem2 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents cboPVTChart As DevComponents.DotNetBar.ComboBoxItem
+    Friend WithEvents clrpckrPVTMarker As DevComponents.DotNetBar.ColorPickerDropDown
+    Friend WithEvents cboPVTMarkerStyle As DevComponents.DotNetBar.ComboBoxItem
+    Friend WithEvents cboPVTMarkerSize As DevComponents.DotNetBar.ComboBoxItem
+    Friend WithEvents clrpckrPVTSeries As DevComponents.DotNetBar.ColorPickerDropDown
+    Friend WithEvents btnCopyPVTChart As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnSavePVTChart As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents TabMainChart As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel2 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabExcessChart As DevComponents.DotNetBar.TabItem
+    Friend WithEvents RibbonGroup1 As C1.Win.C1Ribbon.RibbonGroup
+    Friend WithEvents SaveDocumentAsButton As C1.Win.C1Ribbon.RibbonButton
+    Friend WithEvents NavigationPanePanel3 As DevComponents.DotNetBar.NavigationPanePanel
+    Friend WithEvents ButtonItem4 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents AboutButton As C1.Win.C1Ribbon.RibbonButton
+    Friend WithEvents groupAppearWells As C1.Win.C1Ribbon.RibbonGroup
+    Friend WithEvents groupAppearLayers As C1.Win.C1Ribbon.RibbonGroup
+    Friend WithEvents groupAppearGradients As C1.Win.C1Ribbon.RibbonGroup
+    Friend WithEvents groupAppearLogs As C1.Win.C1Ribbon.RibbonGroup
+    Friend WithEvents groupAppearIntersections As C1.Win.C1Ribbon.RibbonGroup
+    Friend WithEvents cboWellAppear As C1.Win.C1Ribbon.RibbonComboBox
+    Friend WithEvents RibbonToolBar2 As C1.Win.C1Ribbon.RibbonToolBar
+    Friend WithEvents clrWellAppear As C1.Win.C1Ribbon.RibbonColorPicker
+    Friend WithEvents RibbonSeparator1 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents cboWellStyle As C1.Win.C1Ribbon.RibbonComboBox
+    Friend WithEvents RibbonSeparator2 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents udWellAppear As C1.Win.C1Ribbon.RibbonNumericBox
+    Friend WithEvents cboLayerAppear As C1.Win.C1Ribbon.RibbonComboBox
+    Friend WithEvents RibbonToolBar1 As C1.Win.C1Ribbon.RibbonToolBar
+    Friend WithEvents clrLayerAppear As C1.Win.C1Ribbon.RibbonColorPicker
+    Friend WithEvents RibbonSeparator3 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents cboLayerStyle As C1.Win.C1Ribbon.RibbonComboBox
+    Friend WithEvents RibbonSeparator4 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents udLayerAppear As C1.Win.C1Ribbon.RibbonNumericBox
+    Friend WithEvents cboGradientAppear As C1.Win.C1Ribbon.RibbonComboBox
+    Friend WithEvents RibbonToolBar3 As C1.Win.C1Ribbon.RibbonToolBar
+    Friend WithEvents clrGradientAppear As C1.Win.C1Ribbon.RibbonColorPicker
+    Friend WithEvents RibbonSeparator5 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents cboGradientStyle As C1.Win.C1Ribbon.RibbonComboBox
+    Friend WithEvents RibbonSeparator6 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents udGradientAppear As C1.Win.C1Ribbon.RibbonNumericBox
+    Friend WithEvents cboLogAppear As C1.Win.C1Ribbon.RibbonComboBox
+    Friend WithEvents RibbonToolBar4 As C1.Win.C1Ribbon.RibbonToolBar
+
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmMain
+    Inherits C1.Win.C1Ribbon.C1RibbonForm
+
+    Friend WithEvents clrLogAppear As C1.Win.C1Ribbon.RibbonColorPicker
+    Friend WithEvents RibbonSeparator7 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents cboLogStyle As C1.Win.C1Ribbon.RibbonComboBox
+    Friend WithEvents RibbonSeparator8 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents udLogAppear As C1.Win.C1Ribbon.RibbonNumericBox
+    Friend WithEvents cboIntersectAppear As C1.Win.C1Ribbon.RibbonComboBox
+    Friend WithEvents RibbonToolBar5 As C1.Win.C1Ribbon.RibbonToolBar
+    Friend WithEvents clrIntersectAppear As C1.Win.C1Ribbon.RibbonColorPicker
+    Friend WithEvents RibbonSeparator9 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents cboIntersectStyle As C1.Win.C1Ribbon.RibbonComboBox
+    Friend WithEvents RibbonSeparator10 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents udIntersectAppear As C1.Win.C1Ribbon.RibbonNumericBox
+    Friend WithEvents TabControlPanel3 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabMobilityChart As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel5 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabWellData As DevComponents.DotNetBar.TabItem
+    Friend WithEvents btnAddWell As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnDelWell As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents lstWellName As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents lblWellName As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lblWellDate As DevComponents.DotNetBar.LabelX
+    Friend WithEvents dtWellDate As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents TabInputData As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabPanelPressure As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabPagePressure As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabPanelLayer As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabPageLayer As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabPanelGradients As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabPageGradients As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabPanelLogs As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabPageLogs As DevComponents.DotNetBar.TabItem
+    Friend WithEvents gridPressureDepth As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents btnImportCSV1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnClearAll1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnDelLayer As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnAddLayer As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents gridLayers As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents btnImportCSV2 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnClearAll2 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents grpPVTInput As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents btnDelFluid As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnAddFluid As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents lblPVTName As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lstPVTName As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents txtDepthPVT As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblPVTDepth As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtPressurePVT As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblPVTPressure As DevComponents.DotNetBar.LabelX
+    Friend WithEvents GroupPanel1 As DevComponents.DotNetBar.Controls.GroupPanel
+End Class

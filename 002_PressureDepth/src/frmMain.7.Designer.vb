@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits C1.Win.C1Ribbon.C1RibbonForm
+
+    Friend WithEvents txtSalinityPVT As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblSalinityPVT As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtResTPVT As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblResTPVT As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtWaterGradient As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtWDensRC As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtHydrostaticGradient As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblHydrostaticGradient As DevComponents.DotNetBar.LabelX
+    Friend WithEvents btnDelLog As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnAddLog As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents lblLogName As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lstLogName As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents gridLogs As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents grpboxClipLogs As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents btnImportCSV3 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents txtMinLayerDepth As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblMinLayerDepth As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtMaxLogDepth As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblMaxLogDepth As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtMinLogDepth As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblMinLogDepth As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtMaxLayerDepth As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblMaxLayerDepth As DevComponents.DotNetBar.LabelX
+    Friend WithEvents RibbonToolBar7 As C1.Win.C1Ribbon.RibbonToolBar
+    Friend WithEvents RibbonToolBar6 As C1.Win.C1Ribbon.RibbonToolBar
+    Friend WithEvents udMinMarker As C1.Win.C1Ribbon.RibbonNumericBox
+    Friend WithEvents udMaxMarker As C1.Win.C1Ribbon.RibbonNumericBox
+    Friend WithEvents udPDMarkerSize As C1.Win.C1Ribbon.RibbonNumericBox
+    Friend WithEvents chkDDMobility As C1.Win.C1Ribbon.RibbonCheckBox
+    Friend WithEvents RibbonToolBar8 As C1.Win.C1Ribbon.RibbonToolBar
+    Friend WithEvents chkLayerDisplay As C1.Win.C1Ribbon.RibbonCheckBox
+    Friend WithEvents cboLayersPosition As C1.Win.C1Ribbon.RibbonComboBox
+    Friend WithEvents RibbonToolBar9 As C1.Win.C1Ribbon.RibbonToolBar
+    Friend WithEvents udLayerWidth As C1.Win.C1Ribbon.RibbonNumericBox
+    Friend WithEvents btnLayersFont As C1.Win.C1Ribbon.RibbonButton
+    Friend WithEvents RibbonToolBar10 As C1.Win.C1Ribbon.RibbonToolBar
+    Friend WithEvents chkGradientsDisplay As C1.Win.C1Ribbon.RibbonCheckBox
+    Friend WithEvents chkGradientsLabels As C1.Win.C1Ribbon.RibbonCheckBox
+    Friend WithEvents RibbonToolBar91 As C1.Win.C1Ribbon.RibbonToolBar
+    Friend WithEvents udGradientsWidth As C1.Win.C1Ribbon.RibbonNumericBox
+    Friend WithEvents btnGradientsFont As C1.Win.C1Ribbon.RibbonButton
+    Friend WithEvents RibbonSeparator13 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents RibbonSeparator12 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents RibbonSeparator11 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents RibbonToolBar101 As C1.Win.C1Ribbon.RibbonToolBar
+    Friend WithEvents chkIntersectionsDisplay As C1.Win.C1Ribbon.RibbonCheckBox
+    Friend WithEvents RibbonSeparator111 As C1.Win.C1Ribbon.RibbonSeparator
+    Friend WithEvents chkIntersectionsLabels As C1.Win.C1Ribbon.RibbonCheckBox
+    Friend WithEvents udIntersectionsMarkerSize As C1.Win.C1Ribbon.RibbonNumericBox
+    Friend WithEvents btnIntersectionsFont As C1.Win.C1Ribbon.RibbonButton
+    Friend WithEvents RibbonToolBar102 As C1.Win.C1Ribbon.RibbonToolBar
+    Friend WithEvents chkLogDisplay As C1.Win.C1Ribbon.RibbonCheckBox
+    Friend WithEvents RibbonSeparator112 As C1.Win.C1Ribbon.RibbonSeparator
+End Class

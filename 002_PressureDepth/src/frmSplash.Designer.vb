@@ -1,0 +1,198 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmSplash
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents txtNoTrials As System.Windows.Forms.TextBox
+    Friend WithEvents lblNoTrials As System.Windows.Forms.Label
+    Friend WithEvents txtNoDays As System.Windows.Forms.TextBox
+    Friend WithEvents lblNoDays As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents btnOK As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents LinkLabel3 As System.Windows.Forms.LinkLabel
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmSplash))
+        Me.txtNoTrials = New System.Windows.Forms.TextBox
+        Me.lblNoTrials = New System.Windows.Forms.Label
+        Me.txtNoDays = New System.Windows.Forms.TextBox
+        Me.lblNoDays = New System.Windows.Forms.Label
+        Me.LinkLabel1 = New System.Windows.Forms.LinkLabel
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.LinkLabel3 = New System.Windows.Forms.LinkLabel
+        Me.PanelEx1 = New DevComponents.DotNetBar.PanelEx
+        Me.btnOK = New DevComponents.DotNetBar.ButtonX
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelEx1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'txtNoTrials
+        '
+        Me.txtNoTrials.Enabled = False
+        Me.txtNoTrials.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.txtNoTrials.Location = New System.Drawing.Point(175, 21)
+        Me.txtNoTrials.Name = "txtNoTrials"
+        Me.txtNoTrials.Size = New System.Drawing.Size(90, 21)
+        Me.txtNoTrials.TabIndex = 6
+        '
+        'lblNoTrials
+        '
+        Me.lblNoTrials.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblNoTrials.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.lblNoTrials.Location = New System.Drawing.Point(20, 21)
+        Me.lblNoTrials.Name = "lblNoTrials"
+        Me.lblNoTrials.Size = New System.Drawing.Size(150, 20)
+        Me.lblNoTrials.TabIndex = 5
+        Me.lblNoTrials.Text = "Number of trials left"
+        Me.lblNoTrials.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'txtNoDays
+        '
+        Me.txtNoDays.Enabled = False
+        Me.txtNoDays.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.txtNoDays.Location = New System.Drawing.Point(430, 21)
+        Me.txtNoDays.Name = "txtNoDays"
+        Me.txtNoDays.Size = New System.Drawing.Size(90, 21)
+        Me.txtNoDays.TabIndex = 8
+        '
+        'lblNoDays
+        '
+        Me.lblNoDays.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblNoDays.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.lblNoDays.Location = New System.Drawing.Point(275, 21)
+        Me.lblNoDays.Name = "lblNoDays"
+        Me.lblNoDays.Size = New System.Drawing.Size(150, 20)
+        Me.lblNoDays.TabIndex = 7
+        Me.lblNoDays.Text = "Number of days left"
+        Me.lblNoDays.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'LinkLabel1
+        '
+        Me.LinkLabel1.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LinkLabel1.Location = New System.Drawing.Point(285, 176)
+        Me.LinkLabel1.Name = "LinkLabel1"
+        Me.LinkLabel1.Size = New System.Drawing.Size(190, 23)
+        Me.LinkLabel1.TabIndex = 41
+        Me.LinkLabel1.TabStop = True
+        Me.LinkLabel1.Tag = "1"
+        Me.LinkLabel1.Text = "www.plotvendor.example"
+        Me.LinkLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(75, 56)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(400, 108)
+        Me.PictureBox1.TabIndex = 66
+        Me.PictureBox1.TabStop = False
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Location = New System.Drawing.Point(20, 241)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(515, 8)
+        Me.GroupBox3.TabIndex = 67
+        Me.GroupBox3.TabStop = False
+        '
+        'Label6
+        '
+        Me.Label6.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label6.Location = New System.Drawing.Point(75, 191)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(205, 23)
+        Me.Label6.TabIndex = 68
+        Me.Label6.Text = "For a full license please contact : "
+        Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'LinkLabel3
+        '
+        Me.LinkLabel3.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LinkLabel3.Location = New System.Drawing.Point(285, 206)
+        Me.LinkLabel3.Name = "LinkLabel3"
+        Me.LinkLabel3.Size = New System.Drawing.Size(190, 23)
+        Me.LinkLabel3.TabIndex = 70
+        Me.LinkLabel3.TabStop = True
+        Me.LinkLabel3.Tag = "3"
+        Me.LinkLabel3.Text = "info@plotvendor.example"
+        Me.LinkLabel3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'PanelEx1
+        '
+        Me.PanelEx1.CanvasColor = System.Drawing.SystemColors.Control
+        Me.PanelEx1.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.PanelEx1.Controls.Add(Me.btnOK)
+        Me.PanelEx1.Controls.Add(Me.lblNoTrials)
+        Me.PanelEx1.Controls.Add(Me.LinkLabel3)
+        Me.PanelEx1.Controls.Add(Me.lblNoDays)
+        Me.PanelEx1.Controls.Add(Me.txtNoDays)
+        Me.PanelEx1.Controls.Add(Me.Label6)
+        Me.PanelEx1.Controls.Add(Me.txtNoTrials)
+        Me.PanelEx1.Controls.Add(Me.GroupBox3)
+        Me.PanelEx1.Controls.Add(Me.LinkLabel1)
+        Me.PanelEx1.Controls.Add(Me.PictureBox1)
+        Me.PanelEx1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelEx1.Location = New System.Drawing.Point(0, 0)
+        Me.PanelEx1.Name = "PanelEx1"
+        Me.PanelEx1.Size = New System.Drawing.Size(557, 305)
+        Me.PanelEx1.Style.Alignment = System.Drawing.StringAlignment.Center
+        Me.PanelEx1.Style.BackColor1.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
+        Me.PanelEx1.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
+        Me.PanelEx1.Style.BorderColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBorder
+        Me.PanelEx1.Style.ForeColor.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelText
+        Me.PanelEx1.Style.GradientAngle = 90
+        Me.PanelEx1.TabIndex = 71
+        '
+        'btnOK
+        '
+        Me.btnOK.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnOK.ColorTable = DevComponents.DotNetBar.eButtonColor.Orange
+        Me.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.btnOK.Location = New System.Drawing.Point(430, 260)
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Size = New System.Drawing.Size(88, 30)
+        Me.btnOK.Style = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.btnOK.TabIndex = 91
+        Me.btnOK.Text = "OK"
+        '
+        'frmSplash
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.ClientSize = New System.Drawing.Size(557, 305)
+        Me.Controls.Add(Me.PanelEx1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmSplash"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Number of Trials or Days Left !!"
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelEx1.ResumeLayout(False)
+        Me.PanelEx1.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

@@ -1,0 +1,6 @@
+Imports DevComponents.DotNetBar
+
+Partial Public Class frmPVT
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmLayeredFracFlow
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dtSEndDate As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents dtSStartDate As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents lstFrequency As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Public WithEvents lblFrequency As DevComponents.DotNetBar.LabelX
+    Public WithEvents lblEndDate As DevComponents.DotNetBar.LabelX
+    Public WithEvents lblStartDate As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lstPredictFrom As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Public WithEvents txtPredictionSTOOIP As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblPredictFrom As DevComponents.DotNetBar.LabelX
+    Friend WithEvents grpConstraints As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents gridFacCon As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents lstPEaMethod As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents btnCalcPrediction As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents lblPMethod As DevComponents.DotNetBar.LabelX
+    Friend WithEvents chkPArealSweep As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents TabItem12 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel13 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabItem13 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel14 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabItem14 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel15 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents gridWelgePrediction As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents TabItem15 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabItem5 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents btnClose As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents C1StatusBar1 As C1.Win.C1Ribbon.C1StatusBar
+    Friend WithEvents StatusBarPanel1 As C1.Win.C1Ribbon.RibbonLabel
+    Friend WithEvents StatusBarPanel2 As C1.Win.C1Ribbon.RibbonLabel
+    Friend WithEvents ProgressBar1 As C1.Win.C1Ribbon.RibbonProgressBar
+    Private WithEvents _c1pdf As C1.C1Pdf.C1PdfDocument
+    Friend WithEvents ContextMenuBar1 As DevComponents.DotNetBar.ContextMenuBar
+    Friend WithEvents ctmnuTable As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopyFFlowCalc As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopyWelgeCalc As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopyPLTCalc As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopyHistCalc As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopyPredCalc As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents barChartFFlow As DevComponents.DotNetBar.Bar
+    Friend WithEvents btnMarkerSizeFFlow As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopyChartFFlow As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnSaveChartFFlow As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents barChartPLT As DevComponents.DotNetBar.Bar
+    Friend WithEvents cboPseudoPLT As DevComponents.DotNetBar.ComboBoxItem
+    Friend WithEvents btnMarkerSizePLT As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopyChartPLT As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnSaveChartPLT As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents barChartWelge As DevComponents.DotNetBar.Bar
+    Friend WithEvents btnMarkerSizeWelge As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopyChartWelge As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnSaveChartWelge As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents barChartHistFw As DevComponents.DotNetBar.Bar
+    Friend WithEvents btnMarkerSizeHistFw As DevComponents.DotNetBar.ButtonItem
+End Class

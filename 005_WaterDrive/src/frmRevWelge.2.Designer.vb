@@ -1,0 +1,56 @@
+Partial Class frmRevWelge
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnPLiquidRate As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents odlgTextFile As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents btnPOilRate As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnPWatercut As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnRPrediction As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnHOilRate As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnHWatercut As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnRWPrediction As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnWOilRate As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnWLiquidRate As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnWWatercut As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnHLiquidRate As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents TabControlPanel8 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents Bar1 As DevComponents.DotNetBar.Bar
+    Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Friend WithEvents btnWMarkerSize As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnAddPoints As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnSelectPoints As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnEndSelection As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopyChartMain As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnSaveChartMain As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents TabItem8 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabItem7 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel7 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents barChartTime As DevComponents.DotNetBar.Bar
+    Friend WithEvents btnRMarkerSize As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnRHistory As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopyChartRates As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnSaveChartRates As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopyPredCalc As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopyHistoryCalc As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCopyWelgeCalc As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ctmnuTable As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents TabControl1 As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanel1 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents ContextMenuBar1 As DevComponents.DotNetBar.ContextMenuBar
+    Friend WithEvents TabControl2 As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanel5 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents btnImportCSVH As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents GridHistory As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents TabItem5 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel6 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents GridPrediction As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents btnImportCSVP As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents TabItem6 As DevComponents.DotNetBar.TabItem
+    Public WithEvents txtSTOOIP As DevComponents.DotNetBar.Controls.TextBoxX
+    Public WithEvents lblSTOOIP As DevComponents.DotNetBar.LabelX
+    Public WithEvents lblSwc As DevComponents.DotNetBar.LabelX
+    Public WithEvents lblBw As DevComponents.DotNetBar.LabelX
+    Public WithEvents txtBoi As DevComponents.DotNetBar.Controls.TextBoxX
+    Public WithEvents lblSor As DevComponents.DotNetBar.LabelX
+    Public WithEvents txtBw As DevComponents.DotNetBar.Controls.TextBoxX
+End Class
