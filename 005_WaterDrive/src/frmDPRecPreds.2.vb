@@ -146,7 +146,7 @@ Partial Friend Class frmDPRecPreds : Inherits System.Windows.Forms.Form
         End With
 
         Setup_ChartSeriesOptions()
-        Setup_DPCoeffs()
+        frmVertSweep.Setup_DPCoeffs(RSw, Mratio, WOR1, WOR5, WOR25, WOR100)
         InitChartSettings(chartSWORRecovery)
         InitChartSettings(chartEWORRecovery)
         InitChartSettings(chartSimpleProfile)

@@ -15,7 +15,7 @@ Partial Class frmDPRecPreds
 #End Region
 
 #Region "Load and Save Data"
-    Private Sub LoadData(ByVal file_name As String) Implements DocumentInterface.LoadData
+    Private Sub LoadData(ByVal file_name As String)
         ' Display the document title in the form's caption.
         Me.Text = "Dykstra–Parsons Recovery Performance Methods [" & FileTitle(file_name) & "]"
 
@@ -266,7 +266,7 @@ Partial Class frmDPRecPreds
     End Sub
 
     ' Save the document's data.
-    Private Sub SaveData(ByVal file_name As String) Implements DocumentInterface.SaveData
+    Private Sub SaveData(ByVal file_name As String)
         ' Display the document title in the form's caption.
         Me.Text = "Dykstra–Parsons Recovery Performance Methods [" & FileTitle(file_name) & "]"
 

@@ -80,7 +80,7 @@ Partial Friend Class frmHConing
 	'**************               Report Methods               *************
 	'***********************************************************************
 
-	Friend Function GetPageRect() As RectangleF Implements DocumentInterface.GetPageRect
+	Friend Function GetPageRect() As RectangleF
 		' Returns the page rectangle deflated by 1 inch on all sides.
 		Dim rcPage As RectangleF = Me._c1pdf.PageRectangle
 		' PDF units are points (72 per inch), so this trims one inch from every side. A 612 x 792
@@ -91,7 +91,7 @@ Partial Friend Class frmHConing
 
 	End Function
 
-	Friend Function RenderParagraph(ByVal text As String, ByVal font As System.Drawing.Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF, ByVal outline As Boolean, ByVal linkTarget As Boolean) As RectangleF Implements DocumentInterface.RenderParagraph
+	Friend Function RenderParagraph(ByVal text As String, ByVal font As System.Drawing.Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF, ByVal outline As Boolean, ByVal linkTarget As Boolean) As RectangleF
 		' Renders a paragraph of text, returns the next vertical position.
 		Dim sz As SizeF = Me._c1pdf.MeasureString(text, font, rc.Width)
 		rc.Height = sz.Height
@@ -127,7 +127,7 @@ Partial Friend Class frmHConing
 	''' <summary>
 	''' Same as the full overload, with no link target.
 	''' </summary>
-	Friend Function RenderParagraph(ByVal text As String, ByVal font As System.Drawing.Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF, ByVal outline As Boolean) As RectangleF Implements DocumentInterface.RenderParagraph
+	Friend Function RenderParagraph(ByVal text As String, ByVal font As System.Drawing.Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF, ByVal outline As Boolean) As RectangleF
 		'RenderParagraph Method Overload
 		Return RenderParagraph(text, font, rcPage, rc, outline, False)
 
@@ -136,7 +136,7 @@ Partial Friend Class frmHConing
 	''' <summary>
 	''' Plain paragraph with no outline rule and no link target.
 	''' </summary>
-	Friend Function RenderParagraph(ByVal text As String, ByVal font As System.Drawing.Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF) As RectangleF Implements DocumentInterface.RenderParagraph
+	Friend Function RenderParagraph(ByVal text As String, ByVal font As System.Drawing.Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF) As RectangleF
 		'RenderParagraph Method Overload
 		Return RenderParagraph(text, font, rcPage, rc, False, False)
 	End Function

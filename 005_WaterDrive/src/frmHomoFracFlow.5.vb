@@ -5,8 +5,7 @@ Partial Friend Class frmHomoFracFlow
     Inherits System.Windows.Forms.Form
     Implements DocumentInterface
 
-    Dim ResThickness, ResWidth, ResLength, Dip, Swc, Sor, Boi, Bo, Bw, Qwi, STOOIP, _
-        Mobility, GravNo, Porosity As Double
+    Dim ResThickness As Double
 
     Private Sub Segregated()
 

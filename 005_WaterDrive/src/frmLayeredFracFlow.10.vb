@@ -35,7 +35,7 @@ Partial Friend Class frmLayeredFracFlow
     ''' <summary>
     ''' Saves every input as a child element of one MultiLayer_Data element.
     ''' </summary>
-    Private Sub SaveData(ByVal file_name As String) Implements DocumentInterface.SaveData
+    Private Sub SaveData(ByVal file_name As String)
         Me.Text = "Layered Fractional Flow Model [" & FileTitle(file_name) & "]"
         Dim writer As XmlTextWriter = Nothing
         ' The writer is created before the Try, so a path that cannot be opened is raised to the

@@ -428,12 +428,5 @@ Partial Friend Class frmLayeredFracFlow
 
 #End Region
 
-#Region "Document Interface Events"
-
-    ' Only required for the PROJECT FORM Document count
-    Private Event DocumentCountDecrease As DocumentInterface.DocumentCountDecreaseEventHandler Implements DocumentInterface.DocumentCountDecrease
-    Private Event DocumentCountIncrease As DocumentInterface.DocumentCountIncreaseEventHandler Implements DocumentInterface.DocumentCountIncrease
-
-#End Region
 
 End Class

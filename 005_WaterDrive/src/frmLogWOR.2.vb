@@ -13,11 +13,6 @@ Partial Class frmLogWOR
 
     Private WithEvents m_MruList As MruList
 
-    Private SelectMID As Boolean
-    Private SelectHIGH As Boolean
-
-    Private Calc_MID As Boolean
-    Private Calc_HIGH As Boolean
 
     Public Function FilePathAndOrName(ByVal pFilePathAndOrName As DocumentInterface.FilePathAndOrNameEnum) As String Implements DocumentInterface.FilePathAndOrName
 

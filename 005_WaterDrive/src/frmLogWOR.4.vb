@@ -1,7 +1,5 @@
 Option Explicit On
 
-Imports WaterDrive.DocumentInterface
-
 Imports System.Windows.Forms
 Imports DevComponents.DotNetBar
 Imports C1.Win.C1Command
@@ -13,13 +11,6 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Friend Class frmLogWOR
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Parallel 1-based arrays, where index i is history row i and index 0 is unused.
-    ''' </summary>
-    Private HistMonth() As Date, HistOilVolume() As Double, HistWaterVolume() As Double, _
-        HistCumOilVolume() As Double, HistCumWaterVolume() As Double, HistCumLiquidVolume() As Double, _
-        HistOilRate() As Double, HistWaterRate() As Double, HistLiquidRate() As Double, _
-        HistWatercut() As Double, HistWOR() As Double, NpN() As Double
 
 
 #Region "Routines"

@@ -13,8 +13,6 @@ Partial Friend Class frmLogWOR
     Inherits System.Windows.Forms.Form
     Implements DocumentInterface
 
-    Private Property odlgTextFile As OpenFileDialog
-    Private Property sdlgTextFile As SaveFileDialog
 
 
     Private Sub btnImportCSVH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -363,11 +363,11 @@ Partial Friend Class frmRevWelge
     Private LS_Solution(2) As Double
 
     ''' <summary>
-    ''' These are declared Private but implement DocumentInterface members. Handlers can subscribe
-    ''' only through a DocumentInterface reference, not through a frmRevWelge reference.
+    ''' These implement DocumentInterface's events; frmMain subscribes to them through a frmRevWelge
+    ''' reference when it opens the form.
     ''' </summary>
-    Private Event DocumentCountDecrease As DocumentInterface.DocumentCountDecreaseEventHandler Implements DocumentInterface.DocumentCountDecrease
-    Private Event DocumentCountIncrease As DocumentInterface.DocumentCountIncreaseEventHandler Implements DocumentInterface.DocumentCountIncrease
+    Public Event DocumentCountDecrease As DocumentInterface.DocumentCountDecreaseEventHandler Implements DocumentInterface.DocumentCountDecrease
+    Public Event DocumentCountIncrease As DocumentInterface.DocumentCountIncreaseEventHandler Implements DocumentInterface.DocumentCountIncrease
 
     ''' <summary>
     ''' InitializeComponent must run before anything else here. Every WithEvents control field above

@@ -4,7 +4,7 @@ Partial Class frmVertSweep
 
 #Region "Routines"
     ''' <summary>
-    ''' Fills this form's lookup tables with fixed constants. RSw gets 11 saturation steps and
+    ''' Fills the lookup tables it is given with fixed constants. RSw gets 11 saturation steps and
     ''' Mratio gets 61 injected-volume ratios. The sweep tables are WOR1 with 9 rows, WOR5 with 10,
     ''' and WOR25 and WOR100 with 11 each; all four have 61 columns. Every statement assigns a
     ''' literal, so the order of the lines carries no meaning, and a second run rewrites the same
@@ -13,7 +13,7 @@ Partial Class frmVertSweep
     ''' 61) and WOR100(11, 61), or the first out-of-range write throws. Code that reads these tables
     ''' before this runs sees none of these values.
     ''' </summary>
-    Private Sub Setup_DPCoeffs()
+    Friend Shared Sub Setup_DPCoeffs(ByVal RSw() As Double, ByVal Mratio() As Double, ByVal WOR1(,) As Double, ByVal WOR5(,) As Double, ByVal WOR25(,) As Double, ByVal WOR100(,) As Double)
         ' RSw ascends. From RSw(2) on, the steps are 0.05 apart: RSw(r) = 0.05 × (r − 1), e.g.
         ' RSw(6) = 0.25 and RSw(11) = 0.5. RSw(1) is 0.01 rather than 0. Keep the list ascending
         ' if it is edited, since bracketing a saturation between neighbours needs that order. A

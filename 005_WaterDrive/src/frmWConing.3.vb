@@ -2,7 +2,7 @@ Option Explicit On
 
 Imports System.IO
 
-Partial Public Class frmWConing
+Partial Friend Class frmWConing
     Inherits System.Windows.Forms.Form
     Implements DocumentInterface
 
