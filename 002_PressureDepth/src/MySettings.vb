@@ -2,6 +2,8 @@ Option Strict On
 Option Explicit On
 
 
+Namespace My
+
 <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(), _
  Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "10.0.0.0"), _
  Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
@@ -1089,3 +1091,17 @@ Partial Friend NotInheritable Class MySettings
         End Set
     End Property
 End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()> _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+        Friend ReadOnly Property Settings() As Global.PressureDepth.My.MySettings
+            Get
+                Return Global.PressureDepth.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace
