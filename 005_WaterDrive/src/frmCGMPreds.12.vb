@@ -127,7 +127,7 @@ Partial Friend Class frmCGMPreds
     '============================================================================
     'Event Handler_RelPermGrid
     '============================================================================
-    Private Sub gridRelPerms_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub gridRelPerms_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridRelPerms.Leave
         Leave_RelPermGrid()
     End Sub
     '============================================================================
@@ -242,7 +242,7 @@ Partial Friend Class frmCGMPreds
     '============================================================================
     'Event Handler_gridLayerInput
     '============================================================================
-    Private Sub gridLayerInput_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub gridLayerInput_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridLayerInput.Leave
         Leave_gridLayerInput()
     End Sub
 #End Region

@@ -116,7 +116,7 @@ Partial Friend Class frmCGMPreds
     ''' on the right, for report entries 1 to NoPoints. The names tested are case-sensitive, and an
     ''' unknown name still gets empty series.
     ''' </summary>
-    Private Sub chartSimpleProfile_AddXY(ByVal SeriesName As String, ByVal NoPoints As Integer)
+    Private Sub chartSimpleProfile_AddXY(ByVal SeriesName As String, ByVal NoPoints As Integer) Handles chartSimpleProfile.AddXY
 
         Dim I As Integer
 
@@ -288,7 +288,7 @@ Partial Friend Class frmCGMPreds
 #End Region
 
 #Region "Miscellaneous"
-    Private Sub btnScreen_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnScreen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnScreen.Click
         'capture the active form and put it on the clipboard
 
         Dim bmp As Bitmap = captureForm(Me, area.clientRectangle)
@@ -309,7 +309,7 @@ Partial Friend Class frmCGMPreds
 #End Region
 
 #Region "File"
-    Private Sub btnNew_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNew.Click
         FileNew()
     End Sub
     ''' <summary>

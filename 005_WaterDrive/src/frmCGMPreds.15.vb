@@ -20,7 +20,7 @@ Partial Friend Class frmCGMPreds
     ''' saves the report and opens it. Nothing is recalculated here, so the results must already be
     ''' in the controls.
     ''' </summary>
-    Private Sub btnPDF_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnPDF_Click(sender As System.Object, e As System.EventArgs) Handles btnPDF.Click
 
         ' The wait cursor stays on while the report is built and is set back just before the save
         ' dialog opens.

@@ -19,7 +19,7 @@ Partial Friend Class frmCGMPreds
     ''' Builds a three-sheet workbook of inputs, base-layer results and composite results, saves it
     ''' as .xls, and reports any failure in one message box.
     ''' </summary>
-    Private Sub btnExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExcel.Click
 
         'Rev 1.7.1, Replace thousands separator
         Dim na As IFormatProvider = Globalization.CultureInfo.CreateSpecificCulture("en-US")
@@ -334,7 +334,7 @@ Partial Friend Class frmCGMPreds
     ''' Converts the area text from the previous unit (OldcboArea) to the newly selected one. For
     ''' example, 2 acres becomes 2 * 43560 = 87120 sq ft.
     ''' </summary>
-    Private Sub cboArea_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboArea_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboArea.SelectedIndexChanged
         If cboArea.SelectedIndex = 0 Then 'Acres
             If OldcboArea = 0 Then 'Acres
                 'Do nothing
@@ -371,7 +371,7 @@ Partial Friend Class frmCGMPreds
     ''' <summary>
     ''' Row 0 is the header and row 1 the base layer, so n layers need n + 1 rows.
     ''' </summary>
-    Private Sub udNumLayers_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub udNumLayers_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles udNumLayers.ValueChanged
         gridLayerInput.Rows.Count = udNumLayers.Value + 1
         If udNumLayers.Value > 0 Then
             ' Row 1 is kept in step with the base-layer text boxes by their TextChanged handlers.
@@ -403,15 +403,15 @@ Partial Friend Class frmCGMPreds
     ''' <summary>
     ''' This parses on every keystroke, so a blank or partly typed value such as "-" throws.
     ''' </summary>
-    Private Sub txtThickness_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtThickness_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtThickness.TextChanged
         gridLayerInput(1, 1) = Double.Parse(txtThickness.Text, styles, curC)
     End Sub
 
-    Private Sub txtPermeability_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPermeability_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPermeability.TextChanged
         gridLayerInput(1, 2) = Double.Parse(txtPermeability.Text, styles, curC)
     End Sub
 
-    Private Sub txtPorosity_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPorosity_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPorosity.TextChanged
         gridLayerInput(1, 3) = Double.Parse(txtPorosity.Text, styles, curC)
     End Sub
 
@@ -419,7 +419,7 @@ Partial Friend Class frmCGMPreds
     ''' The main and "C" button pairs always end in the same state, and YAxisType holds the choice
     ''' as the text "Log" or "Linear".
     ''' </summary>
-    Private Sub btnYAxisLinear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnYAxisLinear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYAxisLinear.Click
         If btnYAxisLinear.Checked Then
             btnYAxisLinear.Checked = False
             btnYAxisLinearC.Checked = False
@@ -441,7 +441,7 @@ Partial Friend Class frmCGMPreds
     ''' Mirror of btnYAxisLinear_Click. Both handlers must keep the four buttons and YAxisType in
     ''' agreement.
     ''' </summary>
-    Private Sub btnYAxisLinearC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnYAxisLinearC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYAxisLinearC.Click
         If btnYAxisLinearC.Checked Then
             btnYAxisLinearC.Checked = False
             btnYAxisLinear.Checked = False

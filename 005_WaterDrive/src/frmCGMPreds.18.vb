@@ -36,7 +36,7 @@ Partial Friend Class frmCGMPreds
     End Sub
     Private Const APP_NAME As String = "Craig–Geffen–Morse Recovery Performance Method"
    
-    Private Sub rdoRelPerm1_CheckedChanged(sender As Object, e As System.EventArgs)
+    Private Sub rdoRelPerm1_CheckedChanged(sender As Object, e As System.EventArgs) Handles rdoRelPerm1.CheckedChanged
         ' RelPermInput is 1 for the Corey tab and 2 for the table tab. If rdoRelPerm1 is cleared
         ' while rdoRelPerm2 is not checked, the mode and tabs stay as they were.
         Select Case rdoRelPerm1.Checked
@@ -433,10 +433,10 @@ Partial Friend Class frmCGMPreds
         CopyChart(chartBaseWORRecovery)
     End Sub
 
-    Private Sub btnCopyChartCRates_Click(sender As Object, e As System.EventArgs)
+    Private Sub btnCopyChartCRates_Click(sender As Object, e As System.EventArgs) Handles btnCopyChartCRates.Click
         CopyChart(chartSimpleProfile)
     End Sub
-    Private Sub btnCopyChartCWOR_Click(sender As Object, e As System.EventArgs)
+    Private Sub btnCopyChartCWOR_Click(sender As Object, e As System.EventArgs) Handles btnCopyChartCWOR.Click
         CopyChart(chartWORRecovery)
     End Sub
 
@@ -447,10 +447,10 @@ Partial Friend Class frmCGMPreds
         SaveChart(chartBaseWORRecovery)
     End Sub
 
-    Private Sub btnSaveChartCRates_Click(sender As Object, e As System.EventArgs)
+    Private Sub btnSaveChartCRates_Click(sender As Object, e As System.EventArgs) Handles btnSaveChartCRates.Click
         SaveChart(chartSimpleProfile)
     End Sub
-    Private Sub btnSaveChartCWOR_Click(sender As Object, e As System.EventArgs)
+    Private Sub btnSaveChartCWOR_Click(sender As Object, e As System.EventArgs) Handles btnSaveChartCWOR.Click
         SaveChart(chartWORRecovery)
     End Sub
 
@@ -458,7 +458,7 @@ Partial Friend Class frmCGMPreds
     ''' Builds tab-separated text with one CRLF-ended line per grid row, which pastes into a
     ''' spreadsheet as cells.
     ''' </summary>
-    Private Sub btnCopyStartTable_Click(sender As Object, e As EventArgs)
+    Private Sub btnCopyStartTable_Click(sender As Object, e As EventArgs) Handles btnCopyStartTable.Click
         Dim row As Integer, col As Integer
         Dim str As String = ""
         Try
@@ -494,7 +494,7 @@ Partial Friend Class frmCGMPreds
     ''' <summary>
     ''' Same tab-separated copy as btnCopyStartTable_Click, applied to gridBreakthrough.
     ''' </summary>
-    Private Sub btnCopyFillupTable_Click(sender As Object, e As EventArgs)
+    Private Sub btnCopyFillupTable_Click(sender As Object, e As EventArgs) Handles btnCopyFillupTable.Click
         Dim row As Integer, col As Integer
         Dim str As String = ""
         Try

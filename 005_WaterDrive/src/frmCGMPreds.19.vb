@@ -8,7 +8,7 @@ Partial Friend Class frmCGMPreds
     ''' Copies the post-breakthrough grid to the clipboard as tab-separated text. Row 0 becomes a
     ''' one-line header, and each later row becomes one line with one field per column.
     ''' </summary>
-    Private Sub btnCopyPostBreakTable_Click(sender As Object, e As EventArgs)
+    Private Sub btnCopyPostBreakTable_Click(sender As Object, e As EventArgs) Handles btnCopyPostBreakTable.Click
         Dim i As Integer, j As Integer
         Dim sText As String = ""
 
@@ -48,7 +48,7 @@ Partial Friend Class frmCGMPreds
     ''' Uses the same layout and header flattening as the post-breakthrough copy, reading the
     ''' combined base results grid.
     ''' </summary>
-    Private Sub btnCopyBaseCombinedTable_Click(sender As Object, e As EventArgs)
+    Private Sub btnCopyBaseCombinedTable_Click(sender As Object, e As EventArgs) Handles btnCopyBaseCombinedTable.Click
         Dim i As Integer, j As Integer
         Dim sText As String = ""
 
@@ -81,7 +81,7 @@ Partial Friend Class frmCGMPreds
     ''' Uses the same layout and header flattening as the post-breakthrough copy, reading the
     ''' combined layer results grid.
     ''' </summary>
-    Private Sub btnCopyCombinedTable_Click(sender As Object, e As EventArgs)
+    Private Sub btnCopyCombinedTable_Click(sender As Object, e As EventArgs) Handles btnCopyCombinedTable.Click
         Dim i As Integer, j As Integer
         Dim sText As String = ""
 

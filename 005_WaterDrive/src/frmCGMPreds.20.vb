@@ -478,7 +478,7 @@ Partial Friend Class frmCGMPreds
     ''' stops the chart's own processing of that click. A chart area named "ChartArea1" must exist,
     ''' or the lookup by name fails.
     ''' </summary>
-    Private Sub chartBaseWORRecovery_AxisScrollBarClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs)
+    Private Sub chartBaseWORRecovery_AxisScrollBarClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs) Handles chartBaseWORRecovery.AxisScrollBarClicked
 
         'This method is called when the user clicks on an axis scrollbar button.
 

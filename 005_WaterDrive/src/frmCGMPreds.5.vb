@@ -166,7 +166,7 @@ Partial Class frmCGMPreds
     ''' <summary>
     ''' Saves the chosen system in settings and converts the displayed values to it.
     ''' </summary>
-    Private Sub cboAppUnits_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboAppUnits_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboAppUnits.SelectedIndexChanged
         ' The comparison with AppUnits stops reselecting the current system from converting the
         ' text boxes and layer thicknesses a second time. Index 0 is oilfield and index 1 is
         ' metric.

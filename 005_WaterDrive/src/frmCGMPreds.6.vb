@@ -156,7 +156,7 @@ Partial Friend Class frmCGMPreds
 #End Region
 
 #Region "FILE OPERATION SUBROUTINES"
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         With sdlgTextFile
             .Title = "Save Craig–Geffen–Morse Recovery Performance File As ..."
@@ -186,7 +186,7 @@ Partial Friend Class frmCGMPreds
 
 
     End Sub
-    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
 
         With odlgTextFile
             .CheckFileExists = True

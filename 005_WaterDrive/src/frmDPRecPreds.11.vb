@@ -16,7 +16,7 @@ Partial Friend Class frmDPRecPreds
     ''' both dated on X. The extended profile routine below repeats this logic, so a change here
     ''' must be mirrored there.
     ''' </summary>
-    Private Sub chartSimpleProfile_AddXY(ByVal SeriesName As String, ByVal NoPoints As Integer)
+    Private Sub chartSimpleProfile_AddXY(ByVal SeriesName As String, ByVal NoPoints As Integer) Handles chartSimpleProfile.AddXY
         'Purpose: Adds data series to the simple profile chart
         If NoPoints <= 0 Then
             Exit Sub
@@ -221,7 +221,7 @@ Partial Friend Class frmDPRecPreds
     ''' Same as the simple profile routine, but it draws on chartExtendedProfile; the two must be
     ''' kept in step.
     ''' </summary>
-    Private Sub chartExtendedProfile_AddXY(ByVal SeriesName As String, ByVal NoPoints As Integer)
+    Private Sub chartExtendedProfile_AddXY(ByVal SeriesName As String, ByVal NoPoints As Integer) Handles chartExtendedProfile.AddXY
         'Purpose: Adds data series to the extended profile chart
         If NoPoints <= 0 Then
             Exit Sub
@@ -448,7 +448,7 @@ Partial Friend Class frmDPRecPreds
         End If
     End Sub
 
-    Private Sub btnScreen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnScreen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnScreen.Click
         Dim FormBitmap As Bitmap
         ' Copies the form's client area as a bitmap.
         FormBitmap = captureForm(Me, area.clientRectangle)

@@ -55,7 +55,7 @@ Partial Friend Class frmDPRecPreds
 
     End Sub
 
-    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         Call FileNew()
     End Sub
 

@@ -18,7 +18,7 @@ Partial Friend Class frmDPRecPreds
     ''' three-sheet workbook. Any exception before Save is reported by the Catch, and no file is
     ''' written.
     ''' </summary>
-    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel.Click
         Dim k As Integer
         Dim CurCulture As IFormatProvider
         CurCulture = CultureInfo.CreateSpecificCulture("en-US")
@@ -304,7 +304,7 @@ Partial Friend Class frmDPRecPreds
     ''' RelPermInput is 1 for Corey input and 2 for table input. If neither button is checked, the
     ''' mode and tab visibility are left as they were.
     ''' </summary>
-    Private Sub rdoRelPerm1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rdoRelPerm1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoRelPerm1.CheckedChanged
         If rdoRelPerm1.Checked Then
             RelPermInput = 1
             TabRelPermCorey.Visible = True

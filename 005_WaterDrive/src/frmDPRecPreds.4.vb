@@ -18,7 +18,7 @@ Partial Friend Class frmDPRecPreds
 #Region " APPLICATION UNITS "
 
     ' Implements Application Units
-    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboAppUnits.SelectedIndexChanged
         ' The check against the current AppUnits means values are converted only when the system
         ' really changes. Reselecting the active entry would otherwise scale the numbers a second
         ' time.
@@ -578,7 +578,7 @@ TryAgain:
 
 #Region " SAVE DP DATA "
 
-    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
         ' Saves the current data to a DPR File 
         With Me.sdlgTextFile
             .Title = "Save Dykstra–Parsons Recovery Performance File As ..."
@@ -607,7 +607,7 @@ TryAgain:
 
 #Region " OPEN DP DATA "
 
-    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
         ' Loads a DPR File to be evaluated by the program 
         With Me.odlgTextFile
             .CheckFileExists = True

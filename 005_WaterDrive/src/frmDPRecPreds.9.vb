@@ -503,7 +503,7 @@ Partial Class frmDPRecPreds
             End If
         Next i
     End Sub
-    Private Sub gridRelPerms_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub gridRelPerms_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridRelPerms.Leave
         Leave_RelPermGrid()
     End Sub
     Private Sub Leave_RelPermGrid()
@@ -569,7 +569,7 @@ Partial Class frmDPRecPreds
 
 #End Region
 
-    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.Close()
     End Sub
 

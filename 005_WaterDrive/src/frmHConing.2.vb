@@ -289,7 +289,7 @@ Partial Friend Class frmHConing
 
 #End Region
 
-    Private Sub btnShowWell_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnShowWell_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowWell.Click
 
         ' A new schematic form is made on every call, so it keeps no state between openings.
         Dim nForm As frmWellSchematic = New frmWellSchematic

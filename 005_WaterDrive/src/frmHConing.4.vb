@@ -183,11 +183,11 @@ Partial Friend Class frmHConing
 
     End Sub
 
-    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         NewFile()
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         With sdlgTextFile
             .Title = "Save Horizontal Well Water Coning File As ..."
@@ -221,7 +221,7 @@ Partial Friend Class frmHConing
     End Sub
 
 
-    Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOpen.Click
 
         With odlgTextFile
             .CheckFileExists = True
@@ -255,7 +255,7 @@ Partial Friend Class frmHConing
         End With
     End Sub
 
-    Private Sub m_MruList_OpenFile(ByVal file_name As String)
+    Private Sub m_MruList_OpenFile(ByVal file_name As String) Handles m_MruList.OpenFile
         Me.Cursor = Cursors.WaitCursor
 
         ' Same reset-then-load order as the Open button, for files chosen from the recent-files

@@ -134,7 +134,7 @@ Partial Friend Class frmHConing
     ''' <summary>
     ''' Keeps the vertical permeability box and the kv/kh ratio in step with the spinner.
     ''' </summary>
-    Private Sub updnkv_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub updnkv_ValueChanged(sender As Object, e As EventArgs) Handles updnkv.ValueChanged
 
         Me.txtVertPerm.Text = updnkv.Value
 
@@ -653,11 +653,11 @@ Partial Friend Class frmHConing
         z_val(4, 41) = 2.393373429
     End Sub
 
-    Private Sub btnExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnExit.Click
         Me.Close()
     End Sub
 
-    Private Sub btnScreen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnScreen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnScreen.Click
         Dim screenCapture As System.Drawing.Bitmap = captureForm(Me, area.clientRectangle)
         ' Passing True keeps the image on the clipboard after the application exits.
         Clipboard.SetDataObject(screenCapture, True)

@@ -15,7 +15,7 @@ Partial Friend Class frmHConing
     ''' Builds the whole report in _c1pdf first and only then asks where to save it. A cancelled
     ''' dialog leaves nothing on disk.
     ''' </summary>
-    Private Sub btnPDF_Click(sender As Object, e As EventArgs)
+    Private Sub btnPDF_Click(sender As Object, e As EventArgs) Handles btnPDF.Click
 
 
         Me.Cursor = Cursors.WaitCursor

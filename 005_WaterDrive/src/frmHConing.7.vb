@@ -22,7 +22,7 @@ Partial Friend Class frmHConing
     '===================
     'Export to MS Excel
     '===================
-    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel.Click
 
         ' Writes the inputs, the critical-rate, breakthrough-time and optimum-height values and a
         ' picture of the chart to the first sheet of a three-sheet workbook.
@@ -250,7 +250,7 @@ Partial Friend Class frmHConing
     '========================
     'Open Raw ASCII File
     '========================
-    Private Sub btnImportCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnImportCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportCSV.Click
         ' Loads time and water-cut pairs from a text file into ActTime and ActWatercut, then
         ' refreshes the chart and the history grid.
         Dim FileName As String
@@ -437,7 +437,7 @@ Partial Friend Class frmHConing
     ''' <summary>
     ''' Leaving the grid is the point where the edits are copied back into the arrays.
     ''' </summary>
-    Private Sub C1FlexHistory_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub C1FlexHistory_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles C1FlexHistory.Leave
 
         TabChange_TimeFw()
 

@@ -55,7 +55,7 @@ Partial Friend Class frmHConing
 		End With
 	End Sub
 
-	Private Sub btnCalcActual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnCalcActual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalcActual.Click
 
 		' The calculation runs first so that fwcalc is filled before fwcalc(4) is read as the
 		' target value.
@@ -374,7 +374,7 @@ Partial Friend Class frmHConing
 		End Try
 	End Sub
 
-	Private Sub btnMarkerSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnMarkerSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMarkerSize.Click
 		' The saved size serves as the default shown in the prompt.
 		MarkerSize = My.Settings.MarkerSize
 		Dim SizeItem As String = InputBox("Please input Marker Size", "Change Series Marker Size", MarkerSize)
@@ -401,7 +401,7 @@ Partial Friend Class frmHConing
 
 	End Sub
 
-	Private Sub btnDispOR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnDispOR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDispOR.Click
 		' Toggles the check state and saves the choice in the user settings, so it persists
 		' between runs.
 		If Not btnDispOR.Checked Then
@@ -423,7 +423,7 @@ Partial Friend Class frmHConing
 
 	End Sub
 
-	Private Sub btnDispPA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnDispPA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDispPA.Click
 		If Not btnDispPA.Checked Then
 			btnDispPA.Checked = True
 			DispPa = True
@@ -442,17 +442,17 @@ Partial Friend Class frmHConing
 
 	End Sub
 
-	Private Sub btnCopyChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnCopyChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyChart.Click
 		Me.CopyChart(chartMain)
 	End Sub
 
-	Private Sub btnSaveChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnSaveChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveChart.Click
 		Me.SaveChart(chartMain)
 	End Sub
 
 #End Region
 
-	Private Sub btnExample_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnExample_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExample.Click
 		' With Example of course
 
 		AppUnits = "Oilfield"

@@ -275,15 +275,15 @@ Partial Friend Class frmHeterogeneity
 
 #End Region
 
-  Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
     Me.Close()
   End Sub
 
-  Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
     Me.Close()
   End Sub
 
-  Private Sub chartLorenz_AxisScrollBarClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs)
+  Private Sub chartLorenz_AxisScrollBarClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs) Handles chartLorenz.AxisScrollBarClicked
     ' Either axis's reset button resets both axes, so the whole view returns to full scale at
     ' once. IsHandled stops the chart's own handling of the click.
     If ((e.ButtonType = System.Windows.Forms.DataVisualization.Charting.ScrollBarButtonType.ZoomReset)) Then
@@ -293,7 +293,7 @@ Partial Friend Class frmHeterogeneity
     End If
   End Sub
 
-  Private Sub chartDykstra_AxisScrollBarClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs)
+  Private Sub chartDykstra_AxisScrollBarClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs) Handles chartDykstra.AxisScrollBarClicked
     If ((e.ButtonType = System.Windows.Forms.DataVisualization.Charting.ScrollBarButtonType.ZoomReset)) Then
       e.IsHandled = True
       chartDykstra.ChartAreas("ChartArea1").AxisX.ScaleView.ZoomReset()
@@ -301,7 +301,7 @@ Partial Friend Class frmHeterogeneity
     End If
   End Sub
 
-  Private Sub chartInput_AxisScrollBarClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs)
+  Private Sub chartInput_AxisScrollBarClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs) Handles chartInput.AxisScrollBarClicked
     If ((e.ButtonType = System.Windows.Forms.DataVisualization.Charting.ScrollBarButtonType.ZoomReset)) Then
       ' All four axes are reset so the two tracks stay aligned in depth.
       e.IsHandled = True
@@ -312,7 +312,7 @@ Partial Friend Class frmHeterogeneity
     End If
   End Sub
 
-  Private Sub chartDykstra_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs)
+  Private Sub chartDykstra_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles chartDykstra.GetToolTipText
     Dim iFoundIt As Integer
     Dim htr As HitTestResult
     Select Case e.HitTestResult.ChartElementType
@@ -333,7 +333,7 @@ Partial Friend Class frmHeterogeneity
     End Select
   End Sub
 
-  Private Sub chartLorenz_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs)
+  Private Sub chartLorenz_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles chartLorenz.GetToolTipText
     Dim iFoundIt As Integer
     Dim htr As HitTestResult
     Select Case e.HitTestResult.ChartElementType
@@ -350,7 +350,7 @@ Partial Friend Class frmHeterogeneity
     End Select
   End Sub
 
-  Private Sub chartInput_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs)
+  Private Sub chartInput_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles chartInput.GetToolTipText
     Dim iFoundIt As Integer
     Dim htr As HitTestResult
     Select Case e.HitTestResult.ChartElementType
@@ -415,11 +415,11 @@ Partial Friend Class frmHeterogeneity
     Next
   End Sub
 
-  Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
     FileNew()
   End Sub
 
-  Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
     With sdlgTextFile
       .Title = "Save Heterogeneity Coefficients File As ..."
       .AddExtension = True
@@ -443,7 +443,7 @@ Partial Friend Class frmHeterogeneity
     End With
   End Sub
 
-  Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
     With odlgTextFile
       .CheckFileExists = True
       .CheckPathExists = True
@@ -472,7 +472,7 @@ Partial Friend Class frmHeterogeneity
     End With
   End Sub
 
-  Private Sub m_MruList_OpenFile(ByVal file_name As String)
+  Private Sub m_MruList_OpenFile(ByVal file_name As String) Handles m_MruList.OpenFile
     Cursor = Cursors.WaitCursor
     FileNew()
     HeteroFileName = file_name

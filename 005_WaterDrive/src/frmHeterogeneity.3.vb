@@ -92,7 +92,7 @@ Partial Friend Class frmHeterogeneity
     End Sub
 
 
-    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboAppUnits.SelectedIndexChanged
         ' An index other than 0 or 1 leaves AppUnits at its previous value.
         If cboAppUnits.SelectedIndex = 0 Then
             AppUnits = "Oilfield"
@@ -115,7 +115,7 @@ Partial Friend Class frmHeterogeneity
 
 #Region " Process Form "
 
-    Private Sub btnPDF_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPDF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPDF.Click
         Cursor = Cursors.WaitCursor
         ' The same document object is reused on every click, so it is cleared to stop earlier
         ' reports' pages from accumulating.
@@ -382,7 +382,7 @@ Partial Friend Class frmHeterogeneity
         Finally
         End Try
     End Sub
-    Private Sub btnExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExcel.Click
         Dim ics As IFormatProvider = CultureInfo.CreateSpecificCulture("en-US")
         Dim sty As New System.Globalization.NumberStyles
         sty = NumberStyles.AllowLeadingWhite Or NumberStyles.AllowTrailingWhite Or NumberStyles.AllowLeadingSign Or NumberStyles.AllowTrailingSign Or NumberStyles.AllowDecimalPoint Or NumberStyles.AllowThousands Or NumberStyles.AllowExponent
@@ -547,11 +547,11 @@ Partial Friend Class frmHeterogeneity
         If sbcProgressBar IsNot Nothing Then sbcProgressBar.Resize()
     End Sub
 
-    Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
         Calculate(Me.NoPoints)
     End Sub
 
-    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         Dim bmp As Bitmap
         bmp = captureForm(Me, area.clientRectangle)
 
@@ -561,7 +561,7 @@ Partial Friend Class frmHeterogeneity
 
     End Sub
 
-    Private Sub gridImport_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub gridImport_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gridImport.Leave
         TabChange_gridImport()
     End Sub
 

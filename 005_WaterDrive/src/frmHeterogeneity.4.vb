@@ -305,7 +305,7 @@ Partial Class frmHeterogeneity
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnMarkerSizeInput_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnMarkerSizeInput_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMarkerSizeInput.Click
         ' The saved setting is read first so the prompt shows the current size as its default.
         MarkerSize = My.Settings.MarkerSize
         Dim SizeOfMarker As String
@@ -339,7 +339,7 @@ Partial Class frmHeterogeneity
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnYAxisLinear_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnYAxisLinear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnYAxisLinear.Click
         ' The Linear and Log buttons act as a pair, and each click flips both buttons and the
         ' axis. A logarithmic axis cannot plot zero or negative values.
         If btnYAxisLinear.Checked Then
@@ -361,7 +361,7 @@ Partial Class frmHeterogeneity
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnCopyChartInput_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCopyChartInput_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCopyChartInput.Click
         Call CopyChart(chartInput)
     End Sub
     ''' <summary>
@@ -370,7 +370,7 @@ Partial Class frmHeterogeneity
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnSaveChartInput_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveChartInput_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveChartInput.Click
         Call SaveChart(chartInput)
     End Sub
     ''' <summary>
@@ -379,7 +379,7 @@ Partial Class frmHeterogeneity
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnCopyChartLorenz_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCopyChartLorenz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCopyChartLorenz.Click
         Call CopyChart(chartLorenz)
     End Sub
     ''' <summary>
@@ -388,7 +388,7 @@ Partial Class frmHeterogeneity
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnSaveChartLorenz_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveChartLorenz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveChartLorenz.Click
         Call SaveChart(chartLorenz)
     End Sub
     ''' <summary>
@@ -397,7 +397,7 @@ Partial Class frmHeterogeneity
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnCopyChartDykstra_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCopyChartDykstra_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCopyChartDykstra.Click
         Call CopyChart(chartDykstra)
     End Sub
     ''' <summary>
@@ -406,7 +406,7 @@ Partial Class frmHeterogeneity
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnSaveChartDykstra_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveChartDykstra_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveChartDykstra.Click
         Call SaveChart(chartDykstra)
     End Sub
     ''' <summary>
@@ -415,7 +415,7 @@ Partial Class frmHeterogeneity
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnCopyStatsTable_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCopyStatsTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCopyStatsTable.Click
         Dim r, c As Integer
         Dim s As String = ""
         Try
@@ -456,7 +456,7 @@ Partial Class frmHeterogeneity
 #End Region
 
 #Region "Example data"
-    Private Sub btnExample_Click(sender As Object, e As EventArgs)
+    Private Sub btnExample_Click(sender As Object, e As EventArgs) Handles btnExample.Click
         AppUnits = "Oilfield"
         cboAppUnits.SelectedIndex = 0
 

@@ -260,11 +260,11 @@ Partial Friend Class frmHomoFracFlow
         End With
 
     End Sub
-    Private Sub btnExit_Activate(ByVal sender As System.Object, e As System.EventArgs)
+    Private Sub btnExit_Activate(ByVal sender As System.Object, e As System.EventArgs) Handles btnExit.Click
         Close()
     End Sub
     Private Sub chartDiffuseWelge_AxisScrollBarClicked(ByVal sender As Object, _
-        ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs)
+        ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs) Handles chartDiffuseWelge.AxisScrollBarClicked
 
         ' Setting IsHandled stops the chart's own zoom-reset handling. Both the X and Y views are
         ' then reset here explicitly, so one click restores both axes.
@@ -276,7 +276,7 @@ Partial Friend Class frmHomoFracFlow
         End If
     End Sub
     Private Sub chartProductionProfile_AxisScrollBarClicked(ByVal sender As Object, _
-        ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs)
+        ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs) Handles chartProductionProfile.AxisScrollBarClicked
 
         If e.ButtonType = DataVisualization.Charting.ScrollBarButtonType.ZoomReset Then
             ' Disabled auto zooming, so cancel the zoom reset event
@@ -287,7 +287,7 @@ Partial Friend Class frmHomoFracFlow
     End Sub
 
 
-    Private Sub btnImportCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnImportCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportCSV.Click
 
         Dim objReader As IO.StreamReader
         Dim i As Integer
@@ -376,7 +376,7 @@ Partial Friend Class frmHomoFracFlow
 
 
 
-    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         Dim bmp As Bitmap = captureForm(Me, area.clientRectangle)
         ' Passing True keeps the image on the clipboard after the application exits.
         Clipboard.SetDataObject(bmp, True)

@@ -5,7 +5,7 @@ Imports System.Drawing.Printing
 Partial Friend Class frmHomoFracFlow
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnPDF_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPDF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPDF.Click
         Try
             With sdlgTextFile
                 .Title = "Save Adobe PDF Report As ..."

@@ -20,7 +20,7 @@ Partial Class frmHomoFracFlow
 #Region "Initialisation"
 #End Region
 
-    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         Me.FileNew()
     End Sub
 

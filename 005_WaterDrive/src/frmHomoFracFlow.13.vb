@@ -15,7 +15,7 @@ Partial Friend Class frmHomoFracFlow
     ''' it to the chosen file. Any failure in parsing, imaging or saving ends in the Catch, and the
     ''' user sees the message. Nothing is written to disk until the Save call at the end.
     ''' </summary>
-    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel.Click
         ' PURPOSE: This procedure is run when the file is to be saved into an excel format
 
         Dim NumList As IFormatProvider

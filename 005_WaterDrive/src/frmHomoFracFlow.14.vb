@@ -15,7 +15,7 @@ Partial Friend Class frmHomoFracFlow
     Implements DocumentInterface
 
 #Region "Rel Perm"
-    Private Sub rdoRelPerm1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rdoRelPerm1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoRelPerm1.CheckedChanged
         ' RelPermInput 1 means curve (Corey) input and 2 means table input. Only the matching tab
         ' is shown, and if neither box is checked nothing changes.
         If rdoRelPerm1.Checked Then
@@ -238,7 +238,7 @@ Partial Friend Class frmHomoFracFlow
 
 #Region "Help Menu Icons"
 
-    Private Sub btnMarkerSizeWelge_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnMarkerSizeWelge_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnMarkerSizeWelge.Click
         ' The stored setting is shown as the default value in the input box.
         _Shared.MarkerSize = My.Settings.MarkerSize
         Dim m As String = InputBox("Please input Marker Size", "Change Series Marker Size", _Shared.MarkerSize)
@@ -338,22 +338,22 @@ Partial Friend Class frmHomoFracFlow
     End Sub
 
 
-    Private Sub btnCopyChartRates_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnCopyChartRates_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCopyChartRates.Click
         CopyChart(Me.chartProductionProfile)
     End Sub
-    Private Sub btnCopyChartWelge_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnCopyChartWelge_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCopyChartWelge.Click
         CopyChart(Me.chartDiffuseWelge)
     End Sub
 
-    Private Sub btnSaveChartRates_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnSaveChartRates_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSaveChartRates.Click
         SaveChart(Me.chartProductionProfile)
     End Sub
-    Private Sub btnSaveChartWelge_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnSaveChartWelge_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSaveChartWelge.Click
         SaveChart(chartDiffuseWelge)
     End Sub
 
 
-    Private Sub btnCopyDiffResultsTable_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnCopyDiffResultsTable_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCopyDiffResultsTable.Click
         Dim CopiedStr As String = ""
         Try
             For j As Integer = 0 To Me.gridDiffuseWelge.Cols.Count - 1
@@ -390,7 +390,7 @@ Partial Friend Class frmHomoFracFlow
         Finally
         End Try
     End Sub
-    Private Sub btnCopySegResultsTable_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnCopySegResultsTable_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCopySegResultsTable.Click
         Dim CopiedStr As String = ""
         Try
             For j As Integer = 0 To Me.gridSegregatedResults.Cols.Count - 1
@@ -422,7 +422,7 @@ Partial Friend Class frmHomoFracFlow
         End Try
     End Sub
 
-    Private Sub btnCopyDiffuseTable_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnCopyDiffuseTable_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCopyDiffuseTable.Click
         Dim CopiedStr As String = ""
         Try
             For j As Integer = 0 To Me.gridDiffuseProfile.Cols.Count - 1

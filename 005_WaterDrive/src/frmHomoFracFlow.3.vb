@@ -13,7 +13,7 @@ Partial Class frmHomoFracFlow
     ''' Each required box is checked in turn. The first empty one prompts and ends the run, so
     ''' nothing is calculated until every value is present.
     ''' </summary>
-    Private Sub btnCalculate_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnCalculate_Click(sender As System.Object, e As System.EventArgs) Handles btnCalculate.Click
         Dim Msg As String
         Dim MSGStyle As MsgBoxStyle = MsgBoxStyle.Critical
         Dim Title As String = "Please input a value"
@@ -415,7 +415,7 @@ Partial Class frmHomoFracFlow
     ''' settings. btnCalculate_Click sets AppUnits from the same index without saving or calling
     ''' HomoFracUnits.
     ''' </summary>
-    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboAppUnits.SelectedIndexChanged
         If cboAppUnits.SelectedIndex = 0 And AppUnits <> "Oilfield" Then
             AppUnits = "Oilfield"
             My.Settings.AppUnits = AppUnits

@@ -92,7 +92,7 @@ Partial Friend Class frmHomoFracFlow
     ''' one. Each pair of indices has its own direct factor and does not go through a common base
     ''' unit.
     ''' </summary>
-    Private Sub cboOilDensityRC_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cboOilDensityRC_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboOilDensityRC.SelectedIndexChanged
         ' An empty box or an unchanged index leaves the text alone. Non-empty text that is not a
         ' number makes Double.Parse throw before the index is stored.
         If txtOilDens.Text <> "" And OLDOilDensity <> cboOilDensityRC.SelectedIndex Then
@@ -167,7 +167,7 @@ Partial Friend Class frmHomoFracFlow
     ''' Water counterpart of the oil density handler, with the same factors and the same rules for
     ''' empty text and index tracking. Changes to one table need the same changes in the other.
     ''' </summary>
-    Private Sub cboWatDensityRC_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cboWatDensityRC_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboWatDensityRC.SelectedIndexChanged
         If txtWatDens.Text <> "" And OLDWatDensity <> cboWatDensityRC.SelectedIndex Then
 
             If cboWatDensityRC.SelectedIndex = 0 Then

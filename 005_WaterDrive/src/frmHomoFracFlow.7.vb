@@ -195,7 +195,7 @@ Partial Friend Class frmHomoFracFlow
         Next b
 
     End Sub
-    Private Sub gridRelPerms_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub gridRelPerms_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gridRelPerms.Leave
 
         Call Leave_RelPermGrid()
 
@@ -256,7 +256,7 @@ Partial Friend Class frmHomoFracFlow
 
     End Sub
     '================================================================
-    Private Sub btnSave_Activate(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Activate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         With sdlgTextFile
 
@@ -288,7 +288,7 @@ Partial Friend Class frmHomoFracFlow
 
     End Sub
     '================================================================
-    Private Sub btnOpen_Activate(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnOpen_Activate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
 
         With Me.odlgTextFile
 
@@ -323,7 +323,7 @@ Partial Friend Class frmHomoFracFlow
 
     End Sub
     '================================================================
-    Private Sub m_MruList_OpenFile(ByVal file_name As String)
+    Private Sub m_MruList_OpenFile(ByVal file_name As String) Handles m_MruList.OpenFile
 
         Me.Cursor = Cursors.WaitCursor
 

@@ -128,7 +128,7 @@ Partial Friend Class frmLayerAssist
 
   End Sub
 
-  Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
 
     Me.Close()
 

@@ -215,11 +215,11 @@ Partial Friend Class frmLayerAssist
     End Sub
 
 
-    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         Call FileNew()
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         Dim l_SaveFileDialog As SaveFileDialog = sdlgTextFile
 
@@ -247,7 +247,7 @@ Partial Friend Class frmLayerAssist
     End Sub
 
 
-    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
 
         Dim l_OpenFileDialog As OpenFileDialog = odlgTextFile
 
@@ -510,7 +510,7 @@ Partial Friend Class frmLayerAssist
     End Sub
 
 
-    Private Sub btnImportCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnImportCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportCSV.Click
         Dim strmread As StreamReader
         ' Import always writes from slot 1, replacing earlier readings rather than appending to
         ' them.

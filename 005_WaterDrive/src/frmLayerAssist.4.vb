@@ -159,7 +159,7 @@ Partial Class frmLayerAssist
 
 #Region "App Units"
 
-    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboAppUnits.SelectedIndexChanged
         ' Comparing against the current AppUnits stops a reselect of the same unit from converting
         ' the depths a second time.
         If cboAppUnits.SelectedIndex = 0 And AppUnits <> "Oilfield" Then
@@ -206,24 +206,24 @@ Partial Class frmLayerAssist
 
 #Region "Input Check"
 
-    Private Sub chkGR_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkGR_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGR.CheckedChanged
         ' The flag is read by Init_Input and TabChange_Input. Redrawing from the arrays lets a
         ' re-checked column show its earlier values.
         GRCheck = chkGR.Checked
         MoveGrid_Input()
     End Sub
 
-    Private Sub chkPoro_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkPoro_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPoro.CheckedChanged
         PoroCheck = chkPoro.Checked
         MoveGrid_Input()
     End Sub
 
-    Private Sub chkPerm_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkPerm_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPerm.CheckedChanged
         PermCheck = chkPerm.Checked
         MoveGrid_Input()
     End Sub
 
-    Private Sub chkSw_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkSw_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSw.CheckedChanged
         SwCheck = chkSw.Checked
         MoveGrid_Input()
     End Sub

@@ -37,7 +37,7 @@ Partial Friend Class frmLayerAssist
     ''' Rebuilds the summary chart for the property chosen in cboLayerProperty. The parameters
     ''' shadow the fields of the same names, so callers decide how many points are drawn.
     ''' </summary>
-    Private Sub chartSummaryLayers_AddXY(ByVal ImpPoints As Integer, ByVal CalcLayers As Integer)
+    Private Sub chartSummaryLayers_AddXY(ByVal ImpPoints As Integer, ByVal CalcLayers As Integer) Handles chartSummaryLayers.AddXY
         ' Any unit setting other than "Oilfield", including an unset one, labels depth in metres.
         If AppUnits = "Oilfield" Then
             chartSummaryLayers.ChartAreas("ChartArea1").AxisY.Title = "Depth [ft]"
@@ -133,7 +133,7 @@ Partial Friend Class frmLayerAssist
     ''' Same as the summary chart, but the property comes from cboChartLog and the X axis title is
     ''' set to match.
     ''' </summary>
-    Private Sub chartLayers_AddXY(ByVal ImpPoints As Integer, ByVal CalcLayers As Integer)
+    Private Sub chartLayers_AddXY(ByVal ImpPoints As Integer, ByVal CalcLayers As Integer) Handles chartLayers.AddXY
 
         If AppUnits = "Oilfield" Then
             chartLayers.ChartAreas("ChartArea1").AxisY.Title = "Depth [ft]"
@@ -228,7 +228,7 @@ Partial Friend Class frmLayerAssist
         btnCalculate_Click(btnCalculate, New System.EventArgs())
     End Sub
 
-    Private Sub cboChartLog_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboChartLog_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboChartLog.SelectedIndexChanged
         ' The chart is redrawn only once both imported and layered data exist; otherwise it is
         ' left as it is.
         If ImpPoints > 0 And CalcLayers > 0 Then
@@ -284,13 +284,13 @@ Partial Friend Class frmLayerAssist
         MsgBox("Chart copied to clipboard successfully", MsgBoxStyle.OkOnly, "Copy Chart to Clipboard")
     End Sub
 
-    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         Dim img As Bitmap = captureForm(Me, area.clientRectangle)
         Clipboard.SetDataObject(img, True)
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
     End Sub
 
-    Private Sub btnExcel_Click(sender As Object, e As EventArgs)
+    Private Sub btnExcel_Click(sender As Object, e As EventArgs) Handles btnExcel.Click
         Dim i As Integer
         Dim InvC As IFormatProvider = CultureInfo.CreateSpecificCulture("en-US")
         ' These styles accept a sign at either end, thousands separators and exponents, so values

@@ -20,7 +20,7 @@ Partial Friend Class frmLayerAssist
 
     Private WithEvents _c1pdf As C1.C1Pdf.C1PdfDocument
 
-    Private Sub btnPDF_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnPDF_Click(sender As System.Object, e As System.EventArgs) Handles btnPDF.Click
         Try
             With sdlgTextFile
                 .Title = "Save Adobe PDF Report As ..."

@@ -20,7 +20,7 @@ Partial Friend Class frmLayerAssist
     Private WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
 
 #Region "Menu Bars"
-    Private Sub btnLayerColour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLayerColour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLayerColour.Click
         ' The field is reloaded from settings first, so a cancelled dialog leaves it at the saved
         ' colour, not an unsaved one.
         LayerColour = My.Settings.ColorLayer
@@ -44,7 +44,7 @@ Partial Friend Class frmLayerAssist
         End If
     End Sub
 
-    Private Sub btnLogColour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLogColour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogColour.Click
         LogColour = My.Settings.ColorLog
 
         With ColorDialog1
@@ -65,23 +65,23 @@ Partial Friend Class frmLayerAssist
     End Sub
 
 
-    Private Sub btnCopyChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCopyChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyChart.Click
         CopyChart(chartLayers)
     End Sub
 
-    Private Sub btnSaveChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveChart.Click
         SaveChart(chartLayers)
     End Sub
 
-    Private Sub btnCopyChartL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCopyChartL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyChartL.Click
         CopyChart(chartSummaryLayers)
     End Sub
 
-    Private Sub btnSaveChartL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveChartL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveChartL.Click
         SaveChart(chartSummaryLayers)
     End Sub
 
-    Private Sub btnMarkerSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnMarkerSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMarkerSize.Click
         ' Starts from the saved size, so an entry of zero or less reapplies the saved size to the
         ' series below.
         MarkerSize = My.Settings.MarkerSize
@@ -113,7 +113,7 @@ Partial Friend Class frmLayerAssist
         End With
     End Sub
 
-    Private Sub btnCopyLayeringTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCopyLayeringTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyLayeringTable.Click
         Dim I As Integer
         Dim J As Integer
         Dim s As String = ""
@@ -158,7 +158,7 @@ Partial Friend Class frmLayerAssist
 #End Region
 
 #Region "Average Selection"
-    Private Sub btnPermArithmetic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)    'DevComponents.DotNetBar.ButtonItem
+    Private Sub btnPermArithmetic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)    'DevComponents.DotNetBar.ButtonItem Handles btnPermArithmetic.Click
 
         ' Clicking an already checked item does nothing, so exactly one permeability method stays
         ' checked. PermAvg codes: 1 arithmetic, 2 geometric, 3 harmonic.
@@ -170,7 +170,7 @@ Partial Friend Class frmLayerAssist
         End If
     End Sub
 
-    Private Sub btnPermGeometric_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 'DevComponents.DotNetBar.ButtonItem
+    Private Sub btnPermGeometric_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 'DevComponents.DotNetBar.ButtonItem Handles btnPermGeometric.Click
         If Not (btnPermGeometric.Checked) Then
             PermAvg = 2
             btnPermGeometric.Checked = True

@@ -253,7 +253,7 @@ Partial Friend Class frmLayeredFracFlow
     ''' permeability, Swc, Sor, kroep, krwep. Rows fill layers 1, 2, 3 and so on in file order. The
     ''' layer arrays must already be large enough, because nothing here resizes them.
     ''' </summary>
-    Private Sub btnImportLayersCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnImportLayersCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportLayersCSV.Click
 
         Dim readerCSV As StreamReader
         Dim layno As Integer = 1

@@ -17,7 +17,7 @@ Partial Class frmLayeredFracFlow
 
 #Region "Result View Tabs Control"
 
-  Private Sub btnBestFit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btnBestFit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBestFit.Click
     Dim info As Integer
     Dim x(,) As Double
     Dim y() As Double
@@ -182,7 +182,7 @@ Partial Class frmLayeredFracFlow
 
 #Region "Curve Fitting Sub Functions"
 
-  Private Sub chartRelPerm_AxisScrollBarClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs)
+  Private Sub chartRelPerm_AxisScrollBarClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs) Handles chartRelPerm.AxisScrollBarClicked
     If (e.ButtonType = System.Windows.Forms.DataVisualization.Charting.ScrollBarButtonType.ZoomReset) Then
       ' Marking the event handled suppresses the chart's own reset, and both axes are then reset
       ' together.
@@ -192,7 +192,7 @@ Partial Class frmLayeredFracFlow
     End If
   End Sub
 
-  Private Sub chartWelge_AxisScrollBarClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs)
+  Private Sub chartWelge_AxisScrollBarClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs) Handles chartWelge.AxisScrollBarClicked
     If (e.ButtonType = System.Windows.Forms.DataVisualization.Charting.ScrollBarButtonType.ZoomReset) Then
       e.IsHandled = True
       chartWelge.ChartAreas("ChartArea1").AxisX.ScaleView.ZoomReset()
@@ -215,7 +215,7 @@ Partial Class frmLayeredFracFlow
 
 #Region "Form Events"
 
-  Private Sub btnScreen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub btnScreen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnScreen.Click
     Dim mapImage As Bitmap = captureForm(Me, area.clientRectangle)
     Clipboard.SetDataObject(mapImage, True)
     MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -364,7 +364,7 @@ Partial Class frmLayeredFracFlow
 
   End Sub
 
-  Private Sub GridHistory_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub GridHistory_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridHistory.Leave
     Call TabChange_GridHistory()
   End Sub
 

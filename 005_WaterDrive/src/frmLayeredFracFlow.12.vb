@@ -351,7 +351,7 @@ Partial Friend Class frmLayeredFracFlow
         Next
     End Sub
 
-    Private Sub btnImportCSVH_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnImportCSVH_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnImportCSVH.Click
         Dim sFileName As IO.StreamReader = Nothing
         Dim nCount As Integer = 1
         Dim sLine As String
@@ -454,7 +454,7 @@ Partial Friend Class frmLayeredFracFlow
         Return Ea
     End Function
 
-    Private Sub txtSTOOIPInter_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtSTOOIPInter_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSTOOIPInter.TextChanged
         Dim style As MsgBoxStyle = MsgBoxStyle.Critical
         Dim title As String
 
@@ -473,7 +473,7 @@ Partial Friend Class frmLayeredFracFlow
         End If
     End Sub
 
-    Private Sub udIterate_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub udIterate_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles udIterate.MouseDown
         Dim style As MsgBoxStyle = MsgBoxStyle.Critical
         Dim title As String
 
@@ -490,7 +490,7 @@ Partial Friend Class frmLayeredFracFlow
     End Sub
 
 
-    Private Sub chkHArealSweep_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkHArealSweep_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHArealSweep.CheckedChanged
         If chkHArealSweep.Checked = True Then
             lblHMethod.Enabled = True
             lstHEaMethod.Enabled = True

@@ -25,7 +25,7 @@ Partial Class frmLayeredFracFlow
         End Select
     End Sub
 
-    Private Sub lstHEaMethod_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub lstHEaMethod_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstHEaMethod.SelectedIndexChanged
         ' Copying by index assumes both method lists hold the same entries in the same order.
         lstPEaMethod.SelectedIndex = lstHEaMethod.SelectedIndex
         ' Runs the recalculation that follows the in-place STOOIP text change.
@@ -34,7 +34,7 @@ Partial Class frmLayeredFracFlow
 
 #End Region
 
-    Private Sub chkPredfromHist_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkPredfromHist_CheckedChanged(sender As Object, e As EventArgs) Handles chkPredfromHist.CheckedChanged
         Select Case chkPredfromHist.Checked
             Case True
                 lblPredictFrom.Enabled = True

@@ -13,7 +13,7 @@ Partial Friend Class frmLayeredFracFlow
     Implements DocumentInterface
 
     'Zoom reset of the prediction chart
-    Private Sub ChartPrediction_AxisScrollBarClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs)
+    Private Sub ChartPrediction_AxisScrollBarClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs) Handles ChartPrediction.AxisScrollBarClicked
         If e.ButtonType = ScrollBarButtonType.ZoomReset Then
             ' Marking the click as handled replaces the chart's own zoom reset, so both the X and
             ' Y views reset together.

@@ -81,7 +81,7 @@ Partial Friend Class frmLayeredFracFlow
         End With
 
     End Sub
-    Private Sub cboPredictionChart_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPredictionChart_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPredictionChart.SelectedIndexChanged
         ' Nothing is drawn until a prediction has produced periods.
         If NumCalcPeriods > 0 Then
             ' The selected index is compared with eChartTypeEnum, so the combo items must keep the

@@ -20,7 +20,7 @@ Partial Friend Class frmLayeredFracFlow
     ''' confirms the save dialog. Any exception (a bad number, a missing chart item, a locked
     ''' file) ends up in the Catch below, and then no file is written.
     ''' </summary>
-    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel.Click
 
         Dim Counter As Integer
 

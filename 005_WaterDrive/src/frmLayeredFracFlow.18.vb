@@ -14,7 +14,7 @@ Partial Friend Class frmLayeredFracFlow
     ' ============== PREDICTION CHART 2 ===============
     ' =================================================
 
-    Private Sub cboPredictionChart2_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboPredictionChart2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboPredictionChart2.SelectedIndexChanged
         ' Redraws using the layer, history and period counts held at the moment of selection, so
         ' the chart follows any change made since.
         chartPredWelge_AddXY(NoLayers, NoHistoryPoints, NumCalcPeriods, cboPredictionChart2.SelectedIndex)

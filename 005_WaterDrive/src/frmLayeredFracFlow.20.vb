@@ -157,7 +157,7 @@ Partial Friend Class frmLayeredFracFlow
     ''' </summary>
     ''' <param name="sender">Object sending event</param>
     ''' <param name="e">Event arguments</param>
-    Private Sub btnCopyChartHistFw_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCopyChartHistFw_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCopyChartHistFw.Click
         CopyChart(chartHistFw)
     End Sub
 
@@ -166,14 +166,14 @@ Partial Friend Class frmLayeredFracFlow
     ''' </summary>
     ''' <param name="sender">Object sending event</param>
     ''' <param name="e">Event arguments</param>
-    Private Sub btnSaveChartHistFw_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveChartHistFw_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveChartHistFw.Click
         SaveChart(chartHistFw)
     End Sub
 
     ''' <summary>
     ''' Toggles the history display. DispHRate always mirrors the button's checked state.
     ''' </summary>
-    Private Sub btnDispHistory_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnDispHistory_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDispHistory.Click
         If btnDispHistory.Checked Then
             btnDispHistory.Checked = False
             DispHRate = False
@@ -192,7 +192,7 @@ Partial Friend Class frmLayeredFracFlow
     ''' </summary>
     ''' <param name="sender">Object sending event</param>
     ''' <param name="e">Event arguments</param>
-    Private Sub btnCopyChartRates_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCopyChartRates_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCopyChartRates.Click
         CopyChart(ChartPrediction)
     End Sub
 
@@ -201,7 +201,7 @@ Partial Friend Class frmLayeredFracFlow
     ''' </summary>
     ''' <param name="sender">Object sending event</param>
     ''' <param name="e">Event arguments</param>
-    Private Sub btnSaveChartRates_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveChartRates_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveChartRates.Click
         SaveChart(ChartPrediction)
 
     End Sub
@@ -211,7 +211,7 @@ Partial Friend Class frmLayeredFracFlow
     ''' </summary>
     ''' <param name="sender">Object sending event</param>
     ''' <param name="e">Event arguments</param>
-    Private Sub btnCopyChartPWelge_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCopyChartPWelge_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCopyChartPWelge.Click
         CopyChart(chartPredNpN)
     End Sub
 
@@ -220,7 +220,7 @@ Partial Friend Class frmLayeredFracFlow
     ''' </summary>
     ''' <param name="sender">Object sending event</param>
     ''' <param name="e">Event arguments</param>
-    Private Sub btnSaveChartPWelge_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveChartPWelge_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveChartPWelge.Click
         SaveChart(chartPredNpN)
     End Sub
 

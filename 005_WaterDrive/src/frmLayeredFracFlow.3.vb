@@ -11,7 +11,7 @@ Partial Friend Class frmLayeredFracFlow
     Public WithEvents txtWatDens As DevComponents.DotNetBar.Controls.TextBoxX
     Public WithEvents txtOilDens As DevComponents.DotNetBar.Controls.TextBoxX
 
-    Private Sub cboOilDensityRC_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboOilDensityRC_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboOilDensityRC.SelectedIndexChanged
         ' Converts the text from the unit at index OLDOilDensity to the unit now selected. Empty
         ' text or an unchanged index skips conversion. Example: 1000 at index 1, switched to index
         ' 0, becomes 62.428.
@@ -73,7 +73,7 @@ Partial Friend Class frmLayeredFracFlow
         ' unchanged.
         OLDOilDensity = cboOilDensityRC.SelectedIndex
     End Sub
-    Private Sub cboWatDensityRC_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboWatDensityRC_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboWatDensityRC.SelectedIndexChanged
         ' Uses the same index-to-index factors as the oil density handler.
         If txtWatDens.Text <> "" And OLDWatDensity <> cboWatDensityRC.SelectedIndex Then
             If cboWatDensityRC.SelectedIndex = 0 Then

@@ -344,7 +344,7 @@ Partial Friend Class frmLayeredFracFlow
             End With
         End If
     End Sub
-    Private Sub btnCalcFracFlow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCalcFracFlow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalcFracFlow.Click
         ' The wait cursor is reset on both the success and the failure path.
         Me.Cursor = Cursors.WaitCursor
         Calc_RelPerm()
@@ -363,7 +363,7 @@ Partial Friend Class frmLayeredFracFlow
     ''' This reruns only the Welge stage on the relative permeability arrays already in memory. It
     ''' does not call Calc_RelPerm first.
     ''' </summary>
-    Private Sub btnCalcWelgeDisp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCalcWelgeDisp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalcWelgeDisp.Click
         Me.Cursor = Cursors.WaitCursor
         WelgeLayers(NoLayers)
         Grid_Welge(NoLayers)
@@ -465,7 +465,7 @@ Partial Friend Class frmLayeredFracFlow
         btnExcel.Enabled = False
 
     End Sub
-    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         FileNew()
     End Sub
 

@@ -11,7 +11,7 @@ Partial Class frmLayeredFracFlow
     '----------------------------------------------------------------
     ' File menu ... Save As
     '----------------------------------------------------------------
-    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
         With sdlgTextFile
             .Title = "Save Layered Fractional Flow Model File As ..."
 
@@ -45,7 +45,7 @@ Partial Class frmLayeredFracFlow
     '----------------------------------------------------------------
     ' File menu ... Open
     '----------------------------------------------------------------
-    Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOpen.Click
         With odlgTextFile
             .CheckFileExists = True
             .CheckPathExists = True
@@ -81,7 +81,7 @@ Partial Class frmLayeredFracFlow
     '----------------------------------------------------------------
     ' Most Recently Used file was selected...
     '----------------------------------------------------------------
-    Private Sub m_MruList_OpenFile(ByVal file_name As String)
+    Private Sub m_MruList_OpenFile(ByVal file_name As String) Handles m_MruList.OpenFile
         ' A load failure shows an error here instead of ending the handler with an exception.
         Try
             Me.Cursor = Cursors.WaitCursor

@@ -480,7 +480,7 @@ Partial Friend Class frmLayeredFracFlow
     ''' Leaving the grid copies its contents back into the layer arrays, so they match what is
     ''' shown.
     ''' </summary>
-    Private Sub gridLayerProps_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub gridLayerProps_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridLayerProps.Leave
         TabChange_Layers()
     End Sub
 
@@ -488,7 +488,7 @@ Partial Friend Class frmLayeredFracFlow
         Close()
     End Sub
 
-    Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Close()
     End Sub
 End Class

@@ -233,7 +233,7 @@ Partial Friend Class frmLogWOR
     ' cboAppUnits_SelectedIndexChanged
     ' This subroutine changes the application unit and recalculates
     '================================================================================
-    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboAppUnits.SelectedIndexChanged
         ' With no history points the selection change is ignored: AppUnits, the forecast and the
         ' saved setting stay as they were.
         If NoHistoryPoints > 0 Then

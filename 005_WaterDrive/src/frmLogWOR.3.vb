@@ -51,7 +51,7 @@ Partial Class frmLogWOR
 
 #Region "Export Data to Excel"
 
-    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel.Click
         '------------------------------------------------------------------------------------------
         '  Build the default excel file name from the title in the window
         '------------------------------------------------------------------------------------------
@@ -562,7 +562,7 @@ Partial Class frmLogWOR
 
 #Region "Capture screen to clipboard"
 
-    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         'captures the form  
         Dim bmp As Bitmap = captureForm(Me, area.clientRectangle)
         ' Passing True keeps the image on the clipboard after the application exits.

@@ -274,7 +274,7 @@ Partial Friend Class frmLogWOR
     ''' Reads the grid back into the arrays when focus leaves it, so edits count before any sort or
     ''' calculation.
     ''' </summary>
-    Private Sub GridHistory_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GridHistory_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridHistory.Leave
 
         TabChange_GridHistory()
 
@@ -306,7 +306,7 @@ Partial Friend Class frmLogWOR
 
     End Sub
 
-    Private Sub btnClose_Click(sender As Object, e As EventArgs)
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
 
         Me.Close()
 

@@ -15,7 +15,7 @@ Partial Friend Class frmLogWOR
 
 
 
-    Private Sub btnImportCSVH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnImportCSVH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportCSVH.Click
         Dim objReader As StreamReader = Nothing
         ' Rows are stored from index 1, so slot 0 of the history arrays stays unused. The arrays
         ' must already be allocated with room for every accepted row. Otherwise the write throws,
@@ -99,7 +99,7 @@ Partial Friend Class frmLogWOR
         End Try
     End Sub
 
-    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         NewFile()
     End Sub
 
@@ -171,7 +171,7 @@ Partial Friend Class frmLogWOR
 
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         ' Set SaveFileDialog Settings and Show Dialog
         With sdlgTextFile
 
@@ -198,7 +198,7 @@ Partial Friend Class frmLogWOR
 
     End Sub
 
-    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
 
         With odlgTextFile
             .CheckFileExists = True

@@ -21,7 +21,7 @@ Partial Public Class frmMain
 
     Private WithEvents cli As MdiClient
 
-    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ItsThere = File.Exists(myLicenseFile)
         If ItsThere = True Then
         End If
@@ -175,7 +175,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub cli_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub cli_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles cli.Paint
         ' This handler draws the logo only on every other Paint event. After a draw the counter is
         ' 1, so the next Paint lowers it to 0 and invalidates the whole client. The Paint after
         ' that then draws the logo over a fully repainted background instead of a partly clipped
@@ -193,14 +193,14 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub cli_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cli_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles cli.Resize
 
         ' Refresh invalidates the whole client and repaints it at once, so the logo is redrawn at
         ' the new bottom-right corner after a resize.
         cli.Refresh()
     End Sub
 
-    Private Sub navbtnVerticalConing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnVerticalConing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnVerticalConing.Click
         ' Every tool button follows the same order. Create the child, attach the count handlers,
         ' set MdiParent, then show and focus it. The handlers are attached before Show so that a
         ' count event raised while the child loads is not missed.
@@ -212,7 +212,7 @@ Partial Public Class frmMain
         ChildForm.Focus()
     End Sub
 
-    Private Sub navbtnHorizontalConing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnHorizontalConing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnHorizontalConing.Click
         Dim ChildForm As New frmHConing
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -221,7 +221,7 @@ Partial Public Class frmMain
         ChildForm.Focus()
     End Sub
 
-    Private Sub navbtnHomogen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnHomogen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnHomogen.Click
         ' The wait cursor spans both the construction and the first Show of this tool, and is
         ' reset once Show returns.
         Me.Cursor = Cursors.WaitCursor
@@ -234,7 +234,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub navbtnfwWOR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnfwWOR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnfwWOR.Click
         Dim ChildForm As New frmFwWOR
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -243,7 +243,7 @@ Partial Public Class frmMain
         ChildForm.Focus()
     End Sub
 
-    Private Sub navbtnRFs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnRFs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnRFs.Click
         Dim ChildForm As New frmRFs
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -251,7 +251,7 @@ Partial Public Class frmMain
         ChildForm.Show()
         ChildForm.Focus()
     End Sub
-    Private Sub navbtnMobility_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnMobility_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnMobility.Click
         Dim ChildForm As New frmMobility
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -260,7 +260,7 @@ Partial Public Class frmMain
         ChildForm.Focus()
     End Sub
 
-    Public Sub navbtnArealSweep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub navbtnArealSweep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnArealSweep.Click
         Dim ChildForm As New frmArealSweep
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -269,7 +269,7 @@ Partial Public Class frmMain
         ChildForm.Focus()
     End Sub
 
-    Private Sub navbtnDysktraLorenz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnDysktraLorenz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnDysktraLorenz.Click
         Dim ChildForm As New frmDykstraLor
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -278,7 +278,7 @@ Partial Public Class frmMain
         ChildForm.Focus()
     End Sub
 
-    Private Sub navbtnWDRFs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnWDRFs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnWDRFs.Click
         Dim ChildForm As New frmRF
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -287,7 +287,7 @@ Partial Public Class frmMain
         ChildForm.Focus()
     End Sub
 
-    Private Sub navbtnRevWelge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnRevWelge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnRevWelge.Click
         Me.Cursor = Cursors.WaitCursor
         Dim ChildForm As New frmRevWelge
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
@@ -298,7 +298,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub navbtnEfficiency_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnEfficiency_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnEfficiency.Click
         Dim ChildForm As New frmDispEfficiency
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -308,7 +308,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub navbtnLayered_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnLayered_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnLayered.Click
         Me.Cursor = Cursors.WaitCursor
         Dim ChildForm As New frmLayeredFracFlow
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
@@ -319,7 +319,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub navbtnHeterogeneity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnHeterogeneity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnHeterogeneity.Click
         Dim ChildForm As New frmHeterogeneity
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -328,7 +328,7 @@ Partial Public Class frmMain
         ChildForm.Focus()
     End Sub
 
-    Private Sub navbtnUnits_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnUnits_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnUnits.Click
         Dim ChildForm As New frmConvert
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -337,7 +337,7 @@ Partial Public Class frmMain
         ChildForm.Focus()
     End Sub
 
-    Private Sub navbtnVertSweep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnVertSweep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnVertSweep.Click
         Dim ChildForm As New frmVertSweep
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -346,7 +346,7 @@ Partial Public Class frmMain
         ChildForm.Focus()
     End Sub
 
-    Private Sub navbtnDPRecoveryPred_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnDPRecoveryPred_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnDPRecoveryPred.Click
         Dim ChildForm As New frmDPRecPreds
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -355,7 +355,7 @@ Partial Public Class frmMain
         ChildForm.Focus()
     End Sub
 
-    Private Sub navbtnSgt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnSgt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnSgt.Click
         Dim ChildForm As New frmDeltaSor
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -364,7 +364,7 @@ Partial Public Class frmMain
         ChildForm.Focus()
     End Sub
 
-    Private Sub navbtnCGM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnCGM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnCGM.Click
         Dim ChildForm As New frmCGMPreds
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -374,7 +374,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub navbtnFitCorey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnFitCorey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnFitCorey.Click
         Dim ChildForm As New frmFitCorey
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -384,7 +384,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub navbtnCraigLayers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnCraigLayers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnCraigLayers.Click
         Dim ChildForm As New frmCraigLayers
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
         AddHandler ChildForm.DocumentCountDecrease, AddressOf DocumentCountDecrease
@@ -393,7 +393,7 @@ Partial Public Class frmMain
         ChildForm.Focus()
     End Sub
 
-    Private Sub navbtnLayerAssist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnLayerAssist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnLayerAssist.Click
         Me.Cursor = Cursors.WaitCursor
         Dim ChildForm As New frmLayerAssist
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
@@ -404,7 +404,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub navbtnLogWORDecline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub navbtnLogWORDecline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navbtnLogWORDecline.Click
         Me.Cursor = Cursors.WaitCursor
         Dim ChildForm As New frmLogWOR
         AddHandler ChildForm.DocumentCountIncrease, AddressOf DocumentCountIncrease
@@ -415,13 +415,13 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub AboutButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutButton.Click
         Dim frmAbout As New frmAbout
         frmAbout.ShowDialog(Me)
         ' ShowDialog does not dispose the form when it closes, so it is disposed here.
         frmAbout.Dispose()
     End Sub
-    Private Sub F1HelpButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub F1HelpButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles F1HelpButton.Click
         ' The help executable is expected next to the application. Its presence is checked first
         ' so that a missing file shows a message instead of a failed help call. This reuses the
         ' ItsThere field.

@@ -145,22 +145,22 @@ Partial Public Class frmMain
         My.Settings.BackGradientType = _Shared.ChartBackGradientType
     End Sub
 
-    Private Sub btnTileHorizontal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTileHorizontal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTileHorizontal.Click
         Me.LayoutMdi(MdiLayout.TileHorizontal)
 
 
     End Sub
 
-    Private Sub btnTileVertical_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTileVertical_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTileVertical.Click
         Me.LayoutMdi(MdiLayout.TileVertical)
 
     End Sub
 
-    Private Sub btnCascade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCascade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCascade.Click
         Me.LayoutMdi(MdiLayout.Cascade)
     End Sub
 
-    Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
         Me.Close()
 
     End Sub
@@ -212,7 +212,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnScreenCapture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnScreenCapture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreenCapture.Click
         Dim bmp As System.Drawing.Bitmap
         ' Only the form's client rectangle is captured.
         bmp = _Shared.captureForm(Me, _Shared.area.clientRectangle)

@@ -28,7 +28,7 @@ Partial Class frmRevWelge
     ''' facility caps, derives pattern values, then rolls the months into the chosen report
     ''' frequency and refreshes the charts and grid.
     ''' </summary>
-    Private Sub btnCalcPred_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnCalcPred_Click(sender As System.Object, e As System.EventArgs) Handles btnCalcPred.Click
         'CalcPred - button Calculate
         'New general Calculation that creates the calculated solution for the revised Welge Model
         Dim Message As String

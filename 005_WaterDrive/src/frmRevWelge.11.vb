@@ -35,7 +35,7 @@ Partial Friend Class frmRevWelge
     ''' Exports the input data, history, prediction, Welge report tables and chart images to a
     ''' six-sheet Excel workbook. Nothing happens unless the user confirms the save dialog.
     ''' </summary>
-    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel.Click
         'this is to save the facies data to a Excel Workbook
         Dim i As Integer
         Dim uiCulture As System.IFormatProvider = System.Globalization.CultureInfo.CreateSpecificCulture("en-US")

@@ -18,7 +18,7 @@ Partial Class frmRevWelge
     ''' then the Sw and constraint tables, the data tables, and six chart pages. It then asks where
     ''' to save the file.
     ''' </summary>
-    Private Sub btnPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPDF.Click
         Cursor = Cursors.WaitCursor
         With _c1pdf
             .Clear()
@@ -537,7 +537,7 @@ Partial Class frmRevWelge
 
     End Sub
 
-    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         Dim bmpScreen As Bitmap = captureForm(Me, area.clientRectangle)
         ' Passing True keeps the image on the clipboard after the application exits.
         Clipboard.SetDataObject(bmpScreen, True)
@@ -545,7 +545,7 @@ Partial Class frmRevWelge
 
     End Sub
 
-    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboAppUnits.SelectedIndexChanged
 
 
         ' Index 0 means Oilfield and index 1 means Metric. The AppUnits check skips the conversion

@@ -177,10 +177,10 @@ Partial Friend Class frmRevWelge
       End Get
    End Property
 
-   Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
       Me.Close()
    End Sub
-   Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
       Dim strMsgBoxPrompt As String
       Dim msgbtnStyle As MsgBoxStyle = MsgBoxStyle.Critical
       Dim MsgBoxTitle As String = "Please input a value"

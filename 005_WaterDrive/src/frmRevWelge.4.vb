@@ -457,7 +457,7 @@ Partial Class frmRevWelge
             End With
         End If
     End Sub
-    Private Sub ChartMain_AxisScrollBarClicked(ByVal sender As Object, ByVal e As DataVisualization.Charting.ScrollBarEventArgs)
+    Private Sub ChartMain_AxisScrollBarClicked(ByVal sender As Object, ByVal e As DataVisualization.Charting.ScrollBarEventArgs) Handles chartMain.AxisScrollBarClicked
         'Reset zoom when ZoomReset button of the scrollbar is clicked
 
         If e.ButtonType = DataVisualization.Charting.ScrollBarButtonType.ZoomReset Then
@@ -471,7 +471,7 @@ Partial Class frmRevWelge
             chartMain.ChartAreas("ChartArea1").AxisY.ScaleView.ZoomReset()
         End If
     End Sub
-    Private Sub ChartRates_AxisScrollBarClicked(ByVal sender As Object, ByVal e As DataVisualization.Charting.ScrollBarEventArgs)
+    Private Sub ChartRates_AxisScrollBarClicked(ByVal sender As Object, ByVal e As DataVisualization.Charting.ScrollBarEventArgs) Handles chartRates.AxisScrollBarClicked
         'Reset zoom when ZoomReset button of the scrollbar is clicked
 
         If e.ButtonType = DataVisualization.Charting.ScrollBarButtonType.ZoomReset Then
@@ -485,7 +485,7 @@ Partial Class frmRevWelge
             chartRates.ChartAreas("ChartArea1").AxisY2.ScaleView.ZoomReset()
         End If
     End Sub
-    Private Sub ChartPrediction_AxisScrollBarClicked(ByVal sender As Object, ByVal e As DataVisualization.Charting.ScrollBarEventArgs)
+    Private Sub ChartPrediction_AxisScrollBarClicked(ByVal sender As Object, ByVal e As DataVisualization.Charting.ScrollBarEventArgs) Handles ChartPrediction.AxisScrollBarClicked
         'Reset zoom when ZoomReset button of the scrollbar is clicked
 
         If e.ButtonType = DataVisualization.Charting.ScrollBarButtonType.ZoomReset Then

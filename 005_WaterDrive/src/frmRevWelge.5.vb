@@ -225,7 +225,7 @@ Partial Friend Class frmRevWelge
 
 	End Sub
 
-    Private Sub btnNew_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNew.Click
         NewFile()
     End Sub
 
@@ -424,7 +424,7 @@ Partial Friend Class frmRevWelge
 
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
         With sdlgTextFile
             .Title = "Save Reverse Welge File As ..."
             .AddExtension = True
@@ -452,7 +452,7 @@ Partial Friend Class frmRevWelge
     End Sub
 
 
-    Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOpen.Click
         With odlgTextFile
             .CheckFileExists = True
             .CheckPathExists = True
@@ -482,7 +482,7 @@ Partial Friend Class frmRevWelge
 
     End Sub
 
-    Private Sub m_MruList_OpenFile(ByVal file_name As String)
+    Private Sub m_MruList_OpenFile(ByVal file_name As String) Handles m_MruList.OpenFile
         ' Open the selected file.
         Me.Cursor = Cursors.WaitCursor
         ' Same reset-then-load order as Open, but the path is not added to the recent list again

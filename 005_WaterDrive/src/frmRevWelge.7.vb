@@ -231,7 +231,7 @@ Partial Friend Class frmRevWelge
     ''' Records any data point under the cursor. In point-picking mode it also turns the click into
     ''' an (Sw, fw) pair.
     ''' </summary>
-    Private Sub ChartMain_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ChartMain_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chartMain.MouseDown
         Dim hitr As DataVisualization.Charting.HitTestResult = chartMain.HitTest(e.X, e.Y)
         ' This is cleared on every press so MouseUp acts only on a point hit by this press.
         selectedDataPoint = Nothing
@@ -394,7 +394,7 @@ Partial Friend Class frmRevWelge
     ''' <summary>
     ''' Turns off the label on the point hit by the last press and forgets that point.
     ''' </summary>
-    Private Sub ChartMain_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ChartMain_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chartMain.MouseUp
         If selectedDataPoint IsNot Nothing Then
             selectedDataPoint.IsValueShownAsLabel = False
             selectedDataPoint = Nothing

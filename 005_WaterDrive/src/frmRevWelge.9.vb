@@ -50,7 +50,7 @@ Partial Friend Class frmRevWelge
 
         End With
     End Sub
-    Private Sub gridFacCon_Leave(sender As Object, e As EventArgs)
+    Private Sub gridFacCon_Leave(sender As Object, e As EventArgs) Handles gridFacCon.Leave
         TabChange_FacCon()
     End Sub
     Private Function ValidDateInput(ByVal textBox As TextBox, ByVal label As Label, ByRef errorMessage As String) As Boolean

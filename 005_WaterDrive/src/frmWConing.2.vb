@@ -211,7 +211,7 @@ Partial Friend Class frmWConing
 
     End Sub
 
-    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Close()
     End Sub
 
@@ -225,7 +225,7 @@ Partial Friend Class frmWConing
         End Get
     End Property
 
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Close()
     End Sub
 

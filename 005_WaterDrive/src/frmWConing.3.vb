@@ -213,7 +213,7 @@ Partial Friend Class frmWConing
         qcD_5 = 10 ^ (c0 + c1 * log_rDVal + c2 * log_rDVal ^ 2 + c3 * log_rDVal ^ 3 + c4 * log_rDVal ^ 4)
     End Function
 #Region "Control event handlers"
-    Private Sub btnImportCSV_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnImportCSV_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnImportCSV.Click
         'conversion function for csv to flex-grid
 
         Dim sr As StreamReader
@@ -276,7 +276,7 @@ Partial Friend Class frmWConing
             End If
         End Try
     End Sub
-    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboAppUnits.SelectedIndexChanged
         ' Comparing with the current unit skips reconversion when the same unit is picked again.
         ' The choice is saved to settings before the values are converted.
         If cboAppUnits.SelectedIndex = 0 And AppUnits <> "Oilfield" Then

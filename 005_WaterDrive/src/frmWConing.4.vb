@@ -400,7 +400,7 @@ Partial Friend Class frmWConing
     ''' The default zoom reset is replaced by resetting X and Y together. A user selection can zoom
     ''' both axes, and resetting only one would leave the view half zoomed.
     ''' </summary>
-    Private Sub ChartMain_AxisScrollBarClicked(sender As Object, e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs)
+    Private Sub ChartMain_AxisScrollBarClicked(sender As Object, e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs) Handles chartMain.AxisScrollBarClicked
         If e.ButtonType = DataVisualization.Charting.ScrollBarButtonType.ZoomReset Then
             ' Setting this to True stops the chart from also running its own reset for the clicked
             ' axis.
@@ -417,7 +417,7 @@ Partial Friend Class frmWConing
     ''' water viscosity and oil rate are not used. They are disabled but not cleared, so their
     ''' values return when the option is unchecked.
     ''' </summary>
-    Private Sub optCalculate0_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub optCalculate0_CheckedChanged(sender As Object, e As EventArgs) Handles optCalculate0.CheckedChanged
         If optCalculate0.Checked Then
             lblPoro.Enabled = False
             txtPoro.Enabled = False

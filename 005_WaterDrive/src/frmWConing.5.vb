@@ -97,11 +97,11 @@ Partial Friend Class frmWConing
 
     End Sub
 
-    Private Sub btnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNew.Click
         Call NewFile()
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         Dim dlg As SaveFileDialog
 
@@ -140,7 +140,7 @@ Partial Friend Class frmWConing
 
     End Sub
 
-    Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOpen.Click
 
         Dim dlg As OpenFileDialog
 
@@ -178,7 +178,7 @@ Partial Friend Class frmWConing
         End If
     End Sub
 
-    Private Sub m_MruList_OpenFile(ByVal file_name As String)
+    Private Sub m_MruList_OpenFile(ByVal file_name As String) Handles m_MruList.OpenFile
 
         Cursor = Cursors.WaitCursor
         NewFile()

@@ -72,13 +72,13 @@ Partial Friend Class frmWConing
     ''' <summary>
     ''' Leaving the grid copies the edited cells back into the arrays.
     ''' </summary>
-    Private Sub C1FlexHistory_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub C1FlexHistory_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles C1FlexHistory.Leave
 
         TabChange_TimeFw()
 
     End Sub
 
-    Private Sub btnCalcActual_Click(sender As Object, e As EventArgs)
+    Private Sub btnCalcActual_Click(sender As Object, e As EventArgs) Handles btnCalcActual.Click
         'calculate breakthrough point
         Dim I As Integer, fbp As Double
         ' This is set before the calculation is run so that run sees it checked.
@@ -92,7 +92,7 @@ Partial Friend Class frmWConing
 
     End Sub
 
-    Private Sub cboOilDensityRC_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboOilDensityRC_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboOilDensityRC.SelectedIndexChanged
 
         ' Convert only when there is a value and the unit really changed. Otherwise the text is
         ' left as it is.
@@ -159,7 +159,7 @@ Partial Friend Class frmWConing
     ''' <summary>
     ''' This mirrors the oil density conversion table above, applied to water density.
     ''' </summary>
-    Private Sub cboWatDensityRC_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboWatDensityRC_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboWatDensityRC.SelectedIndexChanged
 
         If txtWatDens.Text <> "" And OLDWatDensity <> cboWatDensityRC.SelectedIndex Then
             Select Case cboWatDensityRC.SelectedIndex
@@ -218,7 +218,7 @@ Partial Friend Class frmWConing
         OLDWatDensity = cboWatDensityRC.SelectedIndex
     End Sub
 
-    Private Sub updnkv_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub updnkv_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles updnkv.ValueChanged
         txtVertPerm.Text = updnkv.Value
         ' For example, kv 10 and kh 100 give 0.100000. The ratio is only recomputed when both
         ' values are present.

@@ -34,7 +34,7 @@ Partial Friend Class frmWConing
 	''' chart on page 2 and the data table on page 3. The save dialog opens only after the whole
 	''' document is laid out.
 	''' </summary>
-	Private Sub btnPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPDF.Click
 		Me.Cursor = Cursors.WaitCursor
 
 		Dim bmp As Bitmap

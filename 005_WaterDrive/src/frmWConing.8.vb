@@ -10,7 +10,7 @@ Partial Friend Class frmWConing
 #Region " EVENT - CLICK "
 
     'BUTTON - Create Excel Report
-    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel.Click
         Dim i, j As Integer
         Dim picStream As New MemoryStream
         Dim nfi As IFormatProvider = Globalization.CultureInfo.CreateSpecificCulture("en-US")
@@ -173,7 +173,7 @@ Partial Friend Class frmWConing
     End Sub
 
     'BUTTON - Copy Grid to Clipboard
-    Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
         Dim ctr As Integer
         Dim strData As String = ""
         Try
@@ -199,7 +199,7 @@ Partial Friend Class frmWConing
     End Sub
 
     'BUTTON - Copy Active Screen to Clipboard
-    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         Dim bmp As Bitmap = _Shared.captureForm(Me, _Shared.area.clientRectangle)
         Clipboard.SetDataObject(bmp, True)
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -11,7 +11,7 @@ Partial Friend Class frmWConing
     ''' Asks for a new marker size, saves it only if positive, and applies the current size to
     ''' whichever of the three series exist.
     ''' </summary>
-    Private Sub btnMarkerSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnMarkerSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMarkerSize.Click
         ' Starts from the saved setting so a rejected entry reapplies the last saved size rather
         ' than leaving a stale value.
         MarkerSize = My.Settings.MarkerSize
@@ -32,11 +32,11 @@ Partial Friend Class frmWConing
         If chartMain.Series.IndexOf("Actual") > -1 Then chartMain.Series("Actual").MarkerSize = MarkerSize
     End Sub
 
-    Private Sub btnCopyChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCopyChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyChart.Click
         CopyChart(chartMain)
     End Sub
 
-    Private Sub btnSaveChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveChart.Click
         SaveChart(chartMain)
     End Sub
 
@@ -44,7 +44,7 @@ Partial Friend Class frmWConing
     ''' Flips the button's checked state by hand and keeps the field and saved setting in step with
     ''' it.
     ''' </summary>
-    Private Sub btnDispBJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDispBJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDispBJ.Click
         If btnDispBJ.Checked = False Then
             btnDispBJ.Checked = True
             DispBJ = True
@@ -61,7 +61,7 @@ Partial Friend Class frmWConing
         chartMain.ResetAutoValues()
     End Sub
 
-    Private Sub btnDispSC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDispSC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDispSC.Click
         If btnDispSC.Checked = False Then
             btnDispSC.Checked = True
             DispSC = True
@@ -78,7 +78,7 @@ Partial Friend Class frmWConing
     ''' <summary>
     ''' Loads a sample case into the fields and text boxes.
     ''' </summary>
-    Private Sub btnExample_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExample_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExample.Click
         AppUnits = "Oilfield"
         cboAppUnits.SelectedIndex = 0
 
