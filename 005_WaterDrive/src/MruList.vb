@@ -13,6 +13,7 @@ Public Class MruList
     Private ReadOnly m_Button As ButtonItem
     Private ReadOnly m_MaxEntries As Integer
     Private ReadOnly m_Files As New List(Of String)
+    Private ReadOnly m_ItemFiles As New Dictionary(Of ButtonItem, String)
 
     Public Sub New(ByVal appName As String, ByVal btnRecentFile As ButtonItem, ByVal maxEntries As Integer)
         m_AppName = appName
@@ -72,10 +73,11 @@ Public Class MruList
     Private Sub ShowFiles()
         If m_Button Is Nothing Then Return
         m_Button.SubItems.Clear()
+        m_ItemFiles.Clear()
         For i As Integer = 0 To m_Files.Count - 1
             Dim item As New ButtonItem()
             item.Text = "&" & (i + 1) & " " & m_Files(i)
-            item.Tag = m_Files(i)
+            m_ItemFiles(item) = m_Files(i)
             AddHandler item.Click, AddressOf File_Click
             m_Button.SubItems.Add(item)
         Next
@@ -83,7 +85,7 @@ Public Class MruList
     End Sub
 
     Private Sub File_Click(ByVal sender As Object, ByVal e As EventArgs)
-        RaiseEvent OpenFile(CStr(DirectCast(sender, ButtonItem).Tag))
+        RaiseEvent OpenFile(m_ItemFiles(DirectCast(sender, ButtonItem)))
     End Sub
 
 End Class

@@ -116,7 +116,7 @@ Partial Friend Class frmCGMPreds
     ''' on the right, for report entries 1 to NoPoints. The names tested are case-sensitive, and an
     ''' unknown name still gets empty series.
     ''' </summary>
-    Private Sub chartSimpleProfile_AddXY(ByVal SeriesName As String, ByVal NoPoints As Integer) Handles chartSimpleProfile.AddXY
+    Private Sub chartSimpleProfile_AddXY(ByVal SeriesName As String, ByVal NoPoints As Integer)
 
         Dim I As Integer
 
@@ -153,10 +153,10 @@ Partial Friend Class frmCGMPreds
                 .Series("Cumulative").ShadowOffset = SeriesShadowOffset
 
                 If SeriesName = "Oil" Then
-                    .Series("Rate").Color = SelectColorOilRate()
-                    .Series("Cumulative").Color = SelectColorOilCum()
-                    .Series("Rate").MarkerStyle = SelectMarkerOilRate()
-                    .Series("Cumulative").MarkerStyle = SelectMarkerOilCum()
+                    .Series("Rate").Color = SelectColorOilRate
+                    .Series("Cumulative").Color = SelectColorOilCum
+                    .Series("Rate").MarkerStyle = SelectMarkerOilRate
+                    .Series("Cumulative").MarkerStyle = SelectMarkerOilCum
 
                     If AppUnits = "Oilfield" Then
                         .ChartAreas("ChartArea1").AxisY.Title = "Oil Production Rate [bbl/d]" 'For the left side Y - axis
@@ -167,10 +167,10 @@ Partial Friend Class frmCGMPreds
                     End If
 
                 ElseIf SeriesName = "Water" Then
-                    .Series("Rate").Color = SelectColorWaterRate()
-                    .Series("Cumulative").Color = SelectColorWaterCum()
-                    .Series("Rate").MarkerStyle = SelectMarkerWaterRate()
-                    .Series("Cumulative").MarkerStyle = SelectMarkerWaterCum()
+                    .Series("Rate").Color = SelectColorWaterRate
+                    .Series("Cumulative").Color = SelectColorWaterCum
+                    .Series("Rate").MarkerStyle = SelectMarkerWaterRate
+                    .Series("Cumulative").MarkerStyle = SelectMarkerWaterCum
 
                     If AppUnits = "Oilfield" Then
                         .ChartAreas("ChartArea1").AxisY.Title = "Water Production Rate [bbl/d]" 'For the left side Y - axis
@@ -181,10 +181,10 @@ Partial Friend Class frmCGMPreds
                     End If
 
                 ElseIf SeriesName = "Liquid" Then
-                    .Series("Rate").Color = SelectColorLiquidRate()
-                    .Series("Cumulative").Color = SelectColorLiquidCum()
-                    .Series("Rate").MarkerStyle = SelectMarkerLiquidRate()
-                    .Series("Cumulative").MarkerStyle = SelectMarkerLiquidCum()
+                    .Series("Rate").Color = SelectColorLiquidRate
+                    .Series("Cumulative").Color = SelectColorLiquidCum
+                    .Series("Rate").MarkerStyle = SelectMarkerLiquidRate
+                    .Series("Cumulative").MarkerStyle = SelectMarkerLiquidCum
 
                     If AppUnits = "Oilfield" Then
                         .ChartAreas("ChartArea1").AxisY.Title = "Liquid Production Rate [bbl/d]" 'For the left side Y - axis
@@ -195,10 +195,10 @@ Partial Friend Class frmCGMPreds
                     End If
 
                 ElseIf SeriesName = "WaterInjection" Then
-                    .Series("Rate").Color = SelectColorWatInjRate()
-                    .Series("Cumulative").Color = SelectColorWatInjCum()
-                    .Series("Rate").MarkerStyle = SelectMarkerWatInjRate()
-                    .Series("Cumulative").MarkerStyle = SelectMarkerWatInjCum()
+                    .Series("Rate").Color = SelectColorWatInjRate
+                    .Series("Cumulative").Color = SelectColorWatInjCum
+                    .Series("Rate").MarkerStyle = SelectMarkerWatInjRate
+                    .Series("Cumulative").MarkerStyle = SelectMarkerWatInjCum
 
                     If AppUnits = "Oilfield" Then
                         .ChartAreas("ChartArea1").AxisY.Title = "Water Injection Rate [bbl/d]" 'For the left side Y - axis
@@ -210,10 +210,10 @@ Partial Friend Class frmCGMPreds
 
                 ElseIf SeriesName = "Watercut" Then
                     ' Watercut reuses the water colours and markers.
-                    .Series("Rate").Color = SelectColorWaterRate()
-                    .Series("Cumulative").Color = SelectColorWaterCum()
-                    .Series("Rate").MarkerStyle = SelectMarkerWaterRate()
-                    .Series("Cumulative").MarkerStyle = SelectMarkerWaterCum()
+                    .Series("Rate").Color = SelectColorWaterRate
+                    .Series("Cumulative").Color = SelectColorWaterCum
+                    .Series("Rate").MarkerStyle = SelectMarkerWaterRate
+                    .Series("Cumulative").MarkerStyle = SelectMarkerWaterCum
                     .ChartAreas("ChartArea1").AxisY.Title = "Watercut [fraction]" 'For the left side Y - axis
                     ' A single space keeps the right axis title blank; the Cumulative series gets
                     ' no points for watercut.

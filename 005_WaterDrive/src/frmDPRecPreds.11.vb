@@ -16,7 +16,7 @@ Partial Friend Class frmDPRecPreds
     ''' both dated on X. The extended profile routine below repeats this logic, so a change here
     ''' must be mirrored there.
     ''' </summary>
-    Private Sub chartSimpleProfile_AddXY(ByVal SeriesName As String, ByVal NoPoints As Integer) Handles chartSimpleProfile.AddXY
+    Private Sub chartSimpleProfile_AddXY(ByVal SeriesName As String, ByVal NoPoints As Integer)
         'Purpose: Adds data series to the simple profile chart
         If NoPoints <= 0 Then
             Exit Sub
@@ -221,7 +221,7 @@ Partial Friend Class frmDPRecPreds
     ''' Same as the simple profile routine, but it draws on chartExtendedProfile; the two must be
     ''' kept in step.
     ''' </summary>
-    Private Sub chartExtendedProfile_AddXY(ByVal SeriesName As String, ByVal NoPoints As Integer) Handles chartExtendedProfile.AddXY
+    Private Sub chartExtendedProfile_AddXY(ByVal SeriesName As String, ByVal NoPoints As Integer)
         'Purpose: Adds data series to the extended profile chart
         If NoPoints <= 0 Then
             Exit Sub

@@ -37,7 +37,7 @@ Partial Friend Class frmLayerAssist
     ''' Rebuilds the summary chart for the property chosen in cboLayerProperty. The parameters
     ''' shadow the fields of the same names, so callers decide how many points are drawn.
     ''' </summary>
-    Private Sub chartSummaryLayers_AddXY(ByVal ImpPoints As Integer, ByVal CalcLayers As Integer) Handles chartSummaryLayers.AddXY
+    Private Sub chartSummaryLayers_AddXY(ByVal ImpPoints As Integer, ByVal CalcLayers As Integer)
         ' Any unit setting other than "Oilfield", including an unset one, labels depth in metres.
         If AppUnits = "Oilfield" Then
             chartSummaryLayers.ChartAreas("ChartArea1").AxisY.Title = "Depth [ft]"
@@ -133,7 +133,7 @@ Partial Friend Class frmLayerAssist
     ''' Same as the summary chart, but the property comes from cboChartLog and the X axis title is
     ''' set to match.
     ''' </summary>
-    Private Sub chartLayers_AddXY(ByVal ImpPoints As Integer, ByVal CalcLayers As Integer) Handles chartLayers.AddXY
+    Private Sub chartLayers_AddXY(ByVal ImpPoints As Integer, ByVal CalcLayers As Integer)
 
         If AppUnits = "Oilfield" Then
             chartLayers.ChartAreas("ChartArea1").AxisY.Title = "Depth [ft]"

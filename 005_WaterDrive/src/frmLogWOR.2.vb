@@ -2,7 +2,6 @@ Imports System.Math
 Imports System.Data.OleDb
 Imports System.ComponentModel
 Imports C1.Win.C1FlexGrid
-Imports C1.Win.C1Command
 Imports WaterDrive.Classes
 Imports DevComponents.DotNetBar
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement

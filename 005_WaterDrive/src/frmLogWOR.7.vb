@@ -22,7 +22,7 @@ Partial Class frmLogWOR
     ''' the selected rate. The parameters shadow the form fields of the same names, so the counts
     ''' passed in decide how far the arrays are read.
     ''' </summary>
-    Private Sub chartPrediction_AddXY(ByVal NoHistoryPoints As Integer, ByVal NumCalcPeriods As Integer) Handles ChartPrediction.AddXY
+    Private Sub chartPrediction_AddXY(ByVal NoHistoryPoints As Integer, ByVal NumCalcPeriods As Integer)
         Dim i As Integer
 
         'First, remove the series from the chart

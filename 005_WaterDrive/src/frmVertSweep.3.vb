@@ -77,24 +77,24 @@ Partial Class frmVertSweep
         For t As Integer = 0 To 3
             Dim tb(,) As Double = tables(t)
             Dim Vr(rows(t)) As Double
-            For r As Integer = 1 To rows(t)
-                Vr(r) = tb(r, k) + frac * (tb(r, k + 1) - tb(r, k))
+            For i As Integer = 1 To rows(t)
+                Vr(i) = tb(i, k) + frac * (tb(i, k + 1) - tb(i, k))
             Next
             ' V falls as R(1 - Sw) rises down the rows.
-            Dim R As Double
+            Dim Rec As Double
             If V >= Vr(1) Then
-                R = RSw(1)
+                Rec = RSw(1)
             ElseIf V <= Vr(rows(t)) Then
-                R = RSw(rows(t))
+                Rec = RSw(rows(t))
             Else
-                For r As Integer = 1 To rows(t) - 1
-                    If V <= Vr(r) AndAlso V >= Vr(r + 1) Then
-                        R = RSw(r) + (Vr(r) - V) / (Vr(r) - Vr(r + 1)) * (RSw(r + 1) - RSw(r))
+                For i As Integer = 1 To rows(t) - 1
+                    If V <= Vr(i) AndAlso V >= Vr(i + 1) Then
+                        Rec = RSw(i) + (Vr(i) - V) / (Vr(i) - Vr(i + 1)) * (RSw(i + 1) - RSw(i))
                         Exit For
                     End If
                 Next
             End If
-            Ev(t) = R / (1 - swcFactor(t) * Swc)
+            Ev(t) = Rec / (1 - swcFactor(t) * Swc)
         Next
         If WORvalue <= wors(0) Then Return Ev(0)
         If WORvalue >= wors(3) Then Return Ev(3)
