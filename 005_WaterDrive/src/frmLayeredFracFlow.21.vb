@@ -1,19 +1,19 @@
+' Report frequency as lstFrequency lists it (layered fractional flow, reverse Welge).
+Friend Enum eReportFrequencyEnum
+    Monthly = 0
+    SemiAnnual = 1
+    Yearly = 2
+End Enum
+
+' Prediction charts as cboPredictionChart lists them.
+Friend Enum eChartTypeEnum
+    OilRateCapacity = 0
+    WaterRateCapacity = 1
+    LiquidRateCapacity = 2
+    WaterInjection = 3
+End Enum
+
 Partial Friend Class frmLayeredFracFlow
-
-    ' Report frequency as lstFrequency lists it.
-    Friend Enum eReportFrequencyEnum
-        Monthly = 0
-        SemiAnnual = 1
-        Yearly = 2
-    End Enum
-
-    ' Prediction charts as cboPredictionChart lists them.
-    Friend Enum eChartTypeEnum
-        OilRateCapacity = 0
-        WaterRateCapacity = 1
-        LiquidRateCapacity = 2
-        WaterInjection = 3
-    End Enum
 
     ' Load: recent files, units, the lists of the combos, the charts and an empty case.
     Private Sub frmLayeredFracFlow_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
