@@ -263,6 +263,7 @@ Namespace DevComponents.DotNetBar.Controls
     ''' <summary>A track bar with a text label on its left: Value, Minimum, Maximum and ValueChanged.</summary>
     Public Class Slider
         Inherits Control
+        Implements ISupportInitialize
 
         Private ReadOnly _label As New Label With {.Dock = DockStyle.Left, .TextAlign = ContentAlignment.MiddleLeft, .AutoSize = False, .Width = 60}
         Private ReadOnly _track As New TrackBar With {.Dock = DockStyle.Fill, .TickStyle = TickStyle.None, .AutoSize = False}
@@ -337,6 +338,12 @@ Namespace DevComponents.DotNetBar.Controls
 
         Protected Overridable Sub OnValueChanged(e As EventArgs)
             RaiseEvent ValueChanged(Me, e)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 
