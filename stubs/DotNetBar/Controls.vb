@@ -188,7 +188,7 @@ Namespace DevComponents.DotNetBar.Controls
     Public Class GroupPanel
         Inherits Panel
 
-        Private Const WM_NCCALCSIZE As Integer = &H83
+        Private _created As Boolean
 
         Public Sub New()
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.SupportsTransparentBackColor, True)
@@ -232,6 +232,24 @@ Namespace DevComponents.DotNetBar.Controls
                 Return New Rectangle(r.X, r.Y + t, r.Width, Math.Max(0, r.Height - t))
             End Get
         End Property
+
+        ''' <summary>The children's locations count from the top of the area under the title (docked children
+        ''' keep to DisplayRectangle): when the panel is first made, the others move down by the title.</summary>
+        Protected Overrides Sub OnCreateControl()
+            Dim t = TitleHeight
+            If t > 0 Then
+                For Each c As Control In Controls
+                    If c.Dock = DockStyle.None Then c.Top += t
+                Next
+            End If
+            _created = True
+            MyBase.OnCreateControl()
+        End Sub
+
+        Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            If _created AndAlso e.Control.Dock = DockStyle.None Then e.Control.Top += TitleHeight
+        End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)

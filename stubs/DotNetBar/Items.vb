@@ -520,7 +520,8 @@ Namespace DevComponents.DotNetBar
 
         Private ReadOnly _combo As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
         Private ReadOnly _caption As New Label With {.AutoSize = True, .Dock = DockStyle.Left, .TextAlign = ContentAlignment.MiddleLeft, .Visible = False}
-        Private ReadOnly _host As New Panel With {.Height = 22}
+        Private ReadOnly _host As New FixedPanel With {.Height = 22}
+        Private _comboWidth As Integer = 100
 
         Public Event SelectedIndexChanged As EventHandler
 
@@ -528,7 +529,7 @@ Namespace DevComponents.DotNetBar
             _combo.Dock = DockStyle.Fill
             _host.Controls.Add(_combo)
             _host.Controls.Add(_caption)
-            _host.Width = _combo.Width
+            SizeHost()
             AddHandler _combo.SelectedIndexChanged, Sub(s, e) RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
             AddHandler _combo.Click, Sub(s, e) RaiseClick()
         End Sub
@@ -583,10 +584,10 @@ Namespace DevComponents.DotNetBar
 
         Public Property ComboWidth As Integer
             Get
-                Return _combo.Width
+                Return _comboWidth
             End Get
             Set(value As Integer)
-                _combo.Width = value
+                _comboWidth = value
                 SizeHost()
             End Set
         End Property
@@ -618,9 +619,19 @@ Namespace DevComponents.DotNetBar
             End Set
         End Property
 
+        ''' <summary>A panel that keeps the size it is given when a tool strip lays it out.</summary>
+        Private Class FixedPanel
+            Inherits Panel
+            Public Overrides Function GetPreferredSize(proposedSize As Size) As Size
+                Return Size
+            End Function
+        End Class
+
         Private Sub SizeHost()
-            Dim comboW = Math.Max(_combo.Width, 40)
-            _host.Width = comboW + If(_caption.Visible, _caption.PreferredWidth + 4, 0)
+            _host.Width = Math.Max(_comboWidth, 40) + If(_caption.Visible, _caption.PreferredWidth + 4, 0)
+            For Each v In Views
+                v.Size = _host.Size
+            Next
         End Sub
 
         Protected Overrides Function NewView(inMenu As Boolean) As ToolStripItem
