@@ -19,6 +19,7 @@ Namespace DevComponents.DotNetBar
         Private _initializing As Boolean
 
         Public Sub New()
+            Strip.Font = Font
             Controls.Add(Strip)
             AddHandler Container.ItemsChanged, Sub(s, e) Rebuild()
         End Sub
@@ -130,6 +131,7 @@ Namespace DevComponents.DotNetBar
         Private _expanded As SideBarPanelItem
 
         Public Sub New()
+            _strip.Font = Font
             Controls.Add(_strip)
             AddHandler Container.ItemsChanged, Sub(s, e) Rebuild()
         End Sub
@@ -183,6 +185,7 @@ Namespace DevComponents.DotNetBar
                     For Each it In p.SubItems
                         Dim v = it.CreateView(False)
                         v.Margin = New Padding(12, 1, 0, 2)
+                        v.TextAlign = ContentAlignment.MiddleLeft
                         _strip.Items.Add(v)
                     Next
                 End If
@@ -201,6 +204,7 @@ Namespace DevComponents.DotNetBar
         Public Sub New()
             _TitlePanel = New PanelEx With {.Dock = DockStyle.Top, .Height = 24}
             _TitlePanel.Style.Alignment = StringAlignment.Near
+            _buttons.Font = Font
             Controls.Add(_buttons)
             Controls.Add(_TitlePanel)
             AddHandler Container.ItemsChanged, Sub(s, e) Rebuild()
@@ -232,6 +236,11 @@ Namespace DevComponents.DotNetBar
                 _buttons.ImageList = value
             End Set
         End Property
+
+        Protected Overrides Sub OnFontChanged(e As EventArgs)
+            MyBase.OnFontChanged(e)
+            _buttons.Font = Font
+        End Sub
 
         ''' <summary>The button whose panel is shown.</summary>
         Public ReadOnly Property CheckedButton As ButtonItem

@@ -257,12 +257,13 @@ Namespace DevComponents.Editors.DateTimeAdv
         Public Property TodayButtonVisible As Boolean
     End Class
 
-    ''' <summary>A date picker that can also be empty (IsEmpty): then its Text is "" and its Value is Date.MinValue.</summary>
+    ''' <summary>A date picker that can also be empty (IsEmpty): then its Text is "" and its Value is Date.MinValue.
+    ''' It starts empty, as the forms expect (they put in today's date when its Text is "").</summary>
     Public Class DateTimeInput
         Inherits DateTimePicker
         Implements ISupportInitialize
 
-        Private _isEmpty As Boolean
+        Private _isEmpty As Boolean = True
         Private _format As eDateTimePickerFormat = eDateTimePickerFormat.Short
         Private _customFormat As String
 
