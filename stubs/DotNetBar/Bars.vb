@@ -113,12 +113,6 @@ Namespace DevComponents.DotNetBar
             End If
             control.ContextMenuStrip = menu
         End Sub
-
-        Public Function GetContextMenuEx(control As Control) As BaseItem
-            Dim item As BaseItem = Nothing
-            _targets.TryGetValue(control, item)
-            Return item
-        End Function
     End Class
 
     ''' <summary>A side bar: a stack of panels (SideBarPanelItem); the expanded panel lists its buttons.</summary>
@@ -243,7 +237,7 @@ Namespace DevComponents.DotNetBar
         End Sub
 
         ''' <summary>The button whose panel is shown.</summary>
-        Public ReadOnly Property CheckedButton As ButtonItem
+        Private ReadOnly Property CheckedButton As ButtonItem
             Get
                 Dim b = Items.OfType(Of ButtonItem)().FirstOrDefault(Function(i) i.Checked)
                 Return If(b, Items.OfType(Of ButtonItem)().FirstOrDefault())

@@ -21,15 +21,15 @@ Namespace DevComponents.DotNetBar
             Me.Color = color
         End Sub
 
-        Public Property HeaderText As String = ""
-        Public Property FooterText As String = ""
-        Public Property BodyText As String = ""
-        Public Property BodyImage As Image
-        Public Property FooterImage As Image
-        Public Property Color As eTooltipColor
+        Friend Property HeaderText As String = ""
+        Friend Property FooterText As String = ""
+        Friend Property BodyText As String = ""
+        Friend Property BodyImage As Image
+        Friend Property FooterImage As Image
+        Friend Property Color As eTooltipColor
 
         ''' <summary>The text shown: the header, then the body, then the footer, each on its own lines.</summary>
-        Public Function DisplayText() As String
+        Friend Function DisplayText() As String
             Dim parts = {HeaderText, BodyText, FooterText}.Where(Function(t) Not String.IsNullOrEmpty(t))
             Return String.Join(Environment.NewLine & Environment.NewLine, parts)
         End Function
@@ -40,7 +40,6 @@ Namespace DevComponents.DotNetBar
         Inherits Component
 
         Private ReadOnly _tip As New ToolTip With {.ShowAlways = True, .AutoPopDelay = 20000}
-        Private ReadOnly _infos As New Dictionary(Of Object, SuperTooltipInfo)
 
         Public Sub New()
         End Sub
@@ -62,19 +61,12 @@ Namespace DevComponents.DotNetBar
 
         Public Sub SetSuperTooltip(target As Object, info As SuperTooltipInfo)
             If target Is Nothing Then Return
-            If info Is Nothing Then _infos.Remove(target) Else _infos(target) = info
             Dim text = If(info Is Nothing, "", info.DisplayText())
             Dim c = TryCast(target, Control)
             If c IsNot Nothing Then _tip.SetToolTip(c, text)
             Dim it = TryCast(target, BaseItem)
             If it IsNot Nothing Then it.Tooltip = text
         End Sub
-
-        Public Function GetSuperTooltip(target As Object) As SuperTooltipInfo
-            Dim info As SuperTooltipInfo = Nothing
-            _infos.TryGetValue(target, info)
-            Return info
-        End Function
 
         Protected Overrides Sub Dispose(disposing As Boolean)
             If disposing Then _tip.Dispose()
@@ -88,8 +80,6 @@ Namespace DevComponents.DotNetBar
 
         Private Shared _style As eStyle = eStyle.Office2007Blue
 
-        Public Shared Event StyleChanged As EventHandler
-
         Public Sub New()
         End Sub
 
@@ -102,9 +92,7 @@ Namespace DevComponents.DotNetBar
                 Return _style
             End Get
             Set(value As eStyle)
-                If _style = value Then Return
                 _style = value
-                RaiseEvent StyleChanged(Nothing, EventArgs.Empty)
             End Set
         End Property
 
@@ -196,11 +184,6 @@ Namespace DevComponents.DotNetBar.Validator
         Public Sub SetHighlightOnFocus(control As Control, highlight As Boolean)
             If control IsNot Nothing Then _onFocus(control) = highlight
         End Sub
-
-        Public Function GetHighlightOnFocus(control As Control) As Boolean
-            Dim v As Boolean
-            Return control IsNot Nothing AndAlso _onFocus.TryGetValue(control, v) AndAlso v
-        End Function
     End Class
 
 End Namespace
@@ -215,12 +198,7 @@ Namespace DevComponents.Editors
         Public Sub New()
         End Sub
 
-        Public Sub New(text As String)
-            Me.Text = text
-        End Sub
-
         Public Property Text As String = ""
-        Public Property Value As Object
 
         Public Overrides Function ToString() As String
             Return Text

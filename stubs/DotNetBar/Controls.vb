@@ -104,8 +104,8 @@ Namespace DevComponents.DotNetBar.Controls
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property BackgroundStyle As New ElementStyle
         Public Property Style As eDotNetBarStyle
-        Public Property CheckValueChecked As Object = "Y"
-        Public Property CheckValueUnchecked As Object = "N"
+        Private ReadOnly CheckValueChecked As Object = "Y"
+        Private ReadOnly CheckValueUnchecked As Object = "N"
 
         Public Property CheckBoxStyle As eCheckBoxStyle
             Get

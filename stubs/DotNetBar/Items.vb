@@ -31,7 +31,7 @@ Namespace DevComponents.DotNetBar
         Public Property Style As eDotNetBarStyle
 
         ''' <summary>The item whose SubItems hold this one.</summary>
-        Public Property Parent As BaseItem
+        Friend Property Parent As BaseItem
 
         Public ReadOnly Property SubItems As SubItemsCollection
 
@@ -86,7 +86,7 @@ Namespace DevComponents.DotNetBar
         End Property
 
         ''' <summary>Raises Click, as a click on the item on screen does.</summary>
-        Public Overridable Sub RaiseClick()
+        Friend Overridable Sub RaiseClick()
             OnClick(EventArgs.Empty)
         End Sub
 
@@ -207,7 +207,6 @@ Namespace DevComponents.DotNetBar
         Inherits System.Collections.ObjectModel.Collection(Of BaseItem)
 
         Private ReadOnly _owner As BaseItem
-        Friend Event Changed As EventHandler
 
         Public Sub New(owner As BaseItem)
             _owner = owner
@@ -220,29 +219,6 @@ Namespace DevComponents.DotNetBar
             Next
             OnChanged()
         End Sub
-
-        Public Overloads Sub Add(item As BaseItem, index As Integer)
-            Insert(index, item)
-        End Sub
-
-        Public Overloads Sub Remove(index As Integer)
-            RemoveAt(index)
-        End Sub
-
-        Public Overloads Sub Remove(name As String)
-            Dim it = Me(name)
-            If it IsNot Nothing Then MyBase.Remove(it)
-        End Sub
-
-        Default Public Overloads ReadOnly Property Item(name As String) As BaseItem
-            Get
-                Return Me.FirstOrDefault(Function(i) i.Name = name)
-            End Get
-        End Property
-
-        Public Overloads Function Contains(name As String) As Boolean
-            Return Me(name) IsNot Nothing
-        End Function
 
         Protected Overrides Sub InsertItem(index As Integer, item As BaseItem)
             MyBase.InsertItem(index, item)
@@ -273,7 +249,6 @@ Namespace DevComponents.DotNetBar
 
         Private Sub OnChanged()
             If _owner IsNot Nothing Then _owner.OnSubItemsChanged()
-            RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
     End Class
 
@@ -288,18 +263,6 @@ Namespace DevComponents.DotNetBar
         Private _imageIndex As Integer = -1
         Private _buttonStyle As eButtonStyle
         Private _imagePosition As eImagePosition
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(name As String)
-            Me.Name = name
-        End Sub
-
-        Public Sub New(name As String, text As String)
-            Me.Name = name
-            Me.Text = text
-        End Sub
 
         Public Property AutoExpandOnClick As Boolean
         Public Property OptionGroup As String = ""

@@ -77,7 +77,7 @@ Namespace DevComponents.DotNetBar
                 End Select
                 If Style.WordWrap Then flags = flags Or TextFormatFlags.WordBreak
                 Dim fore = If(Style.ForeColor.Color.IsEmpty, ForeColor, Style.ForeColor.Color)
-                Dim r As New Rectangle(Style.MarginLeft + 2, 0, Width - Style.MarginLeft - Style.MarginRight - 4, Height)
+                Dim r As New Rectangle(Style.MarginLeft + 2, 0, Width - Style.MarginLeft - 4, Height)
                 TextRenderer.DrawText(e.Graphics, Text, Font, r, fore, flags)
             End If
         End Sub
@@ -150,8 +150,6 @@ Namespace DevComponents.DotNetBar
         Private _visible As Boolean = True
         Private _attached As Control
 
-        Public Event Click As EventHandler
-
         Public Sub New()
         End Sub
 
@@ -160,7 +158,7 @@ Namespace DevComponents.DotNetBar
         End Sub
 
         ''' <summary>The TabControl whose Tabs hold this item.</summary>
-        Public Property Parent As TabControl
+        Friend Property Parent As TabControl
 
         Public Property Name As String = ""
         Public Property Tooltip As String = ""
@@ -203,10 +201,6 @@ Namespace DevComponents.DotNetBar
                 Return Parent IsNot Nothing AndAlso Parent.SelectedTab Is Me
             End Get
         End Property
-
-        Friend Sub PerformClick()
-            RaiseEvent Click(Me, EventArgs.Empty)
-        End Sub
 
         Private Sub Changed()
             If Parent IsNot Nothing Then Parent.UpdateTabs()
@@ -252,12 +246,6 @@ Namespace DevComponents.DotNetBar
             MyBase.ClearItems()
             _owner.OnTabsChanged()
         End Sub
-
-        Public Sub AddRange(items As TabItem())
-            For Each t In items
-                Add(t)
-            Next
-        End Sub
     End Class
 
     ''' <summary>A row of tabs across the top; the panel of the selected tab fills the rest.</summary>
@@ -269,8 +257,6 @@ Namespace DevComponents.DotNetBar
         Private _selectedFont As Font
         Private _tabRects As New List(Of KeyValuePair(Of TabItem, Rectangle))
         Private _pendingIndex As Integer = -1
-
-        Public Event SelectedTabChanged As EventHandler
 
         Public Sub New()
             _Tabs = New TabsCollection(Me)
@@ -306,7 +292,6 @@ Namespace DevComponents.DotNetBar
                 If _selected Is value Then Return
                 _selected = value
                 UpdateTabs()
-                OnSelectedTabChanged(EventArgs.Empty)
             End Set
         End Property
 
@@ -321,7 +306,7 @@ Namespace DevComponents.DotNetBar
             End Set
         End Property
 
-        Public ReadOnly Property TabStripHeight As Integer
+        Private ReadOnly Property TabStripHeight As Integer
             Get
                 Return Math.Max(Font.Height, SelectedTabFont.Height) + 9
             End Get
@@ -333,10 +318,6 @@ Namespace DevComponents.DotNetBar
                 Return New Rectangle(0, h, ClientSize.Width, Math.Max(0, ClientSize.Height - h))
             End Get
         End Property
-
-        Protected Overridable Sub OnSelectedTabChanged(e As EventArgs)
-            RaiseEvent SelectedTabChanged(Me, e)
-        End Sub
 
         Friend Sub OnTabsChanged()
             If _selected IsNot Nothing AndAlso Not Tabs.Contains(_selected) Then _selected = Nothing
@@ -424,7 +405,6 @@ Namespace DevComponents.DotNetBar
             For Each kv In _tabRects
                 If kv.Value.Contains(e.Location) Then
                     SelectedTab = kv.Key
-                    kv.Key.PerformClick()
                     Exit For
                 End If
             Next

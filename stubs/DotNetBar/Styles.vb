@@ -25,15 +25,12 @@ Namespace DevComponents.DotNetBar
         Public Property BorderRightWidth As Integer
         Public Property BorderTopWidth As Integer
         Public Property BorderBottomWidth As Integer
-        Public Property BorderColor As Color = Color.Empty
         Public Property BorderColorSchemePart As eColorSchemePart
         Public Property BorderTopColorSchemePart As eColorSchemePart
         Public Property BackColor As Color = Color.Empty
-        Public Property BackColor2 As Color = Color.Empty
         Public Property BackColorSchemePart As eColorSchemePart
         Public Property BackColor2SchemePart As eColorSchemePart
         Public Property BackColorGradientAngle As Integer
-        Public Property TextColor As Color = Color.Empty
         Public Property TextColorSchemePart As eColorSchemePart
         Public Property TextAlignment As eStyleTextAlignment
         Public Property TextLineAlignment As eStyleTextAlignment
@@ -44,7 +41,6 @@ Namespace DevComponents.DotNetBar
     Public Class StyleColor
         Public Property Color As Color = Color.Empty
         Public Property ColorSchemePart As eColorSchemePart
-        Public Property Alpha As Integer = 255
     End Class
 
     ''' <summary>Style of a panel (PanelEx, TabControlPanel, NavigationPanePanel): colours, border, gradient, text.</summary>
@@ -59,16 +55,12 @@ Namespace DevComponents.DotNetBar
         Public Property BorderWidth As Integer = 1
         Public Property GradientAngle As Integer
         Public Property Alignment As StringAlignment = StringAlignment.Near
-        Public Property LineAlignment As StringAlignment = StringAlignment.Center
         Public Property MarginLeft As Integer
-        Public Property MarginRight As Integer
         Public Property WordWrap As Boolean
     End Class
 
     ''' <summary>One stop of a gradient: a colour at a position (0 to 1).</summary>
     Public Class BackgroundColorBlend
-        Public Sub New()
-        End Sub
         Public Sub New(color As Color, position As Single)
             Me.Color = color
             Me.Position = position
@@ -90,10 +82,6 @@ Namespace DevComponents.DotNetBar
     <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class TabColorScheme
         Public Property TabBackground As Color = Color.Empty
-        Public Property TabBackground2 As Color = Color.Empty
-        Public Property TabItemText As Color = Color.Empty
-        Public Property TabItemSelectedText As Color = Color.Empty
-        Public Property TabBorder As Color = Color.Empty
         Public ReadOnly Property TabItemBackgroundColorBlend As New BackgroundColorBlendCollection
         Public ReadOnly Property TabItemHotBackgroundColorBlend As New BackgroundColorBlendCollection
         Public ReadOnly Property TabItemSelectedBackgroundColorBlend As New BackgroundColorBlendCollection
@@ -109,8 +97,8 @@ Namespace DevComponents.DotNetBar.Metro.ColorTables
             Me.CanvasColor = canvasColor
             Me.BaseColor = baseColor
         End Sub
-        Public Property CanvasColor As Color
-        Public Property BaseColor As Color
+        Friend ReadOnly Property CanvasColor As Color
+        Friend ReadOnly Property BaseColor As Color
     End Class
 
 End Namespace
