@@ -237,7 +237,7 @@ Namespace DevComponents.DotNetBar.Controls
         ''' keep to DisplayRectangle): when the panel is first made, the others move down by the title.</summary>
         Protected Overrides Sub OnCreateControl()
             Dim t = TitleHeight
-            If t > 0 Then
+            If t > 0 AndAlso Not _created Then
                 For Each c As Control In Controls
                     If c.Dock = DockStyle.None Then c.Top += t
                 Next
