@@ -1,0 +1,699 @@
+' Stand-in for the outside library C1.Win.C1FlexGrid (a grid control that cannot be had here).
+' Written from this project's callers only, with the members that they use. The grid holds its own
+' table of cells (row 0 is the fixed caption row when Rows.Fixed = 1, column 0 the fixed row-header
+' column when Cols.Fixed = 1) and shows it through a DataGridView in virtual mode.
+'
+' ColumnInfo format (inline in a designer, or a string in the form's .resx read by resources.GetString):
+'
+'   <column count>,<fixed column count>,<ignored>,...,Columns:<entry><TAB><entry><TAB>...
+'
+' The fields before "Columns:" are separated by commas; only the first two are read. Each entry is
+'   <column index>{Key:value;Key:"value";...}
+' and may be left out for a column that needs nothing. Keys read:
+'   Name:"..."         the name that Cols("...") finds
+'   Caption:"..."      the text of the column's fixed-row cell
+'   Width:<pixels>     Visible:False     AllowEditing:False
+'   Style:"..."        the data cells: DataType:System.Double;TextAlign:RightCenter;Format:0.00;ComboList:a|b;
+'   StyleFixed:"..."   the fixed cells: TextAlign:CenterCenter;
+' Other keys are skipped. Example, two columns with none fixed, the first named and captioned:
+'   2,0,0,0,0,85,Columns:0{Name:"Year";Caption:"Year";Style:"DataType:System.Double;TextAlign:RightCenter;";}<TAB>1{Width:80;}<TAB>
+'
+' Other settings that only change the look or the mouse handling are kept and not acted on.
+
+Imports System.ComponentModel
+Imports System.Globalization
+Imports System.Text
+
+Namespace C1.Win.C1FlexGrid
+
+    Public Class C1FlexGrid
+        Inherits DataGridView
+        Implements ISupportInitialize
+
+        Friend Const DefaultColumnWidth As Integer = 75
+
+        Private ReadOnly _rows As RowCollection
+        Private ReadOnly _cols As ColumnCollection
+        Private ReadOnly _styles As CellStyleCollection
+        Private ReadOnly _cellStyles As New Dictionary(Of Long, CellStyle)
+        Private _initDepth As Integer
+        Private _syncing As Boolean
+        Private _columnInfo As String = ""
+        Private _editRow As Integer = -1
+        Private _editCol As Integer = -1
+        Private WithEvents _combo As ComboBox
+        Private _comboRow, _comboCol As Integer
+
+        ''' <summary>Raised after the user changes a cell's value.</summary>
+        Public Event AfterEdit As RowColEventHandler
+        ''' <summary>Raised when the cursor leaves a cell (after any edit in it is stored).</summary>
+        Public Event LeaveCell As EventHandler
+
+        Public Sub New()
+            _rows = New RowCollection(Me)
+            _cols = New ColumnCollection(Me)
+            _styles = New CellStyleCollection(Me)
+            MyBase.VirtualMode = True
+            MyBase.AllowUserToAddRows = False
+            MyBase.AllowUserToDeleteRows = False
+            MyBase.AllowUserToResizeRows = False
+            MyBase.RowHeadersVisible = False
+            MyBase.ColumnHeadersVisible = False
+            MyBase.SelectionMode = DataGridViewSelectionMode.CellSelect
+            MyBase.BackgroundColor = SystemColors.Window
+            MyBase.RowTemplate.MinimumHeight = 2
+            MyBase.RowTemplate.Height = _rows.DefaultSize
+            _initDepth = 1
+            _cols.Count = 10
+            _rows.Count = 50
+            _initDepth = 0
+            SyncLayout()
+        End Sub
+
+#Region "Cells"
+
+        ''' <summary>The value of a cell; row 0 holds the captions when Rows.Fixed = 1.</summary>
+        Default Public Shadows Property Item(row As Integer, col As Integer) As Object
+            Get
+                Return _rows(row).Cells(col)
+            End Get
+            Set(value As Object)
+                If row >= _rows.Fixed AndAlso col < _cols.Count Then value = Coerce(value, _cols(col).DataType, False)
+                _rows(row).Cells(col) = value
+                RefreshCell(row, col)
+            End Set
+        End Property
+
+        Public Function GetData(row As Integer, col As Integer) As Object
+            Return Me(row, col)
+        End Function
+
+        Public Function SetData(row As Integer, col As Integer, value As Object) As Boolean
+            Me(row, col) = value
+            Return True
+        End Function
+
+        Public Shadows ReadOnly Property Rows As RowCollection
+            Get
+                Return _rows
+            End Get
+        End Property
+
+        Public ReadOnly Property Cols As ColumnCollection
+            Get
+                Return _cols
+            End Get
+        End Property
+
+        Public ReadOnly Property Styles As CellStyleCollection
+            Get
+                Return _styles
+            End Get
+        End Property
+
+        Public Function GetCellRange(row As Integer, col As Integer) As CellRange
+            Return New CellRange(Me, row, col, row, col)
+        End Function
+
+        Public Function GetCellRange(row1 As Integer, col1 As Integer, row2 As Integer, col2 As Integer) As CellRange
+            Return New CellRange(Me, row1, col1, row2, col2)
+        End Function
+
+        Friend Function GetCellStyle(row As Integer, col As Integer) As CellStyle
+            Dim s As CellStyle = Nothing
+            _cellStyles.TryGetValue(CellKey(row, col), s)
+            Return s
+        End Function
+
+        Friend Sub SetCellStyle(row As Integer, col As Integer, style As CellStyle)
+            If style Is Nothing Then
+                _cellStyles.Remove(CellKey(row, col))
+            Else
+                _cellStyles(CellKey(row, col)) = style
+            End If
+        End Sub
+
+        Private Shared Function CellKey(row As Integer, col As Integer) As Long
+            Return (CLng(row) << 32) Or CLng(col And &H7FFFFFFF)
+        End Function
+
+        ''' <summary>Empties the cells (Content), drops the cell styles (Style), or both (All, Everything, no argument).</summary>
+        Public Sub Clear()
+            Clear(ClearFlags.All)
+        End Sub
+
+        Public Sub Clear(flags As ClearFlags)
+            If (flags And ClearFlags.Content) <> 0 Then
+                For i As Integer = 0 To _rows.Count - 1
+                    Array.Clear(_rows(i).Cells, 0, _rows(i).Cells.Length)
+                Next
+            End If
+            If (flags And ClearFlags.Style) <> 0 Then _cellStyles.Clear()
+            Invalidate()
+        End Sub
+
+        ''' <summary>Widens or narrows each visible column to its longest text, plus extraSpace pixels.</summary>
+        Public Sub AutoSizeCols()
+            AutoSizeCols(0)
+        End Sub
+
+        Public Sub AutoSizeCols(extraSpace As Integer)
+            Dim f As Font = Me.Font
+            For c As Integer = 0 To _cols.Count - 1
+                If Not _cols(c).Visible Then Continue For
+                Dim widest As Integer = 0
+                For r As Integer = 0 To _rows.Count - 1
+                    Dim text As String = DisplayText(r, c)
+                    If text.Length = 0 Then Continue For
+                    For Each line As String In text.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
+                        widest = Math.Max(widest, TextRenderer.MeasureText(line, f).Width)
+                    Next
+                Next
+                If widest > 0 Then _cols(c).Width = widest + 4 + extraSpace
+            Next
+        End Sub
+
+        ''' <summary>Turns a value into the column's type; Nothing for blank text. A value that does not convert
+        ''' is kept as given (from code) or refused (from the user: the cell keeps its value).</summary>
+        Friend Shared Function Coerce(value As Object, type As Type, strict As Boolean) As Object
+            If type Is Nothing OrElse value Is Nothing OrElse TypeOf value Is DBNull Then Return value
+            If type.IsInstanceOfType(value) Then Return value
+            Dim s As String = TryCast(value, String)
+            If s IsNot Nothing AndAlso s.Trim().Length = 0 Then Return Nothing
+            Try
+                If type Is GetType(String) Then Return value.ToString()
+                If type Is GetType(Boolean) AndAlso s IsNot Nothing Then Return CBool(s.Trim())
+                Return Convert.ChangeType(value, type, CultureInfo.CurrentCulture)
+            Catch ex As Exception
+                If strict Then Throw
+                Return value
+            End Try
+        End Function
+
+        Private Function IsFixed(row As Integer, col As Integer) As Boolean
+            Return row < _rows.Fixed OrElse col < _cols.Fixed
+        End Function
+
+        Private Function IsBooleanCell(row As Integer, col As Integer) As Boolean
+            Return Not IsFixed(row, col) AndAlso _cols(col).DataType Is GetType(Boolean)
+        End Function
+
+        Private Function CanEdit(row As Integer, col As Integer) As Boolean
+            Return row >= 0 AndAlso col >= 0 AndAlso row < _rows.Count AndAlso col < _cols.Count AndAlso
+                Not IsFixed(row, col) AndAlso _cols(col).AllowEditing AndAlso Not MyBase.ReadOnly
+        End Function
+
+        ''' <summary>The text a cell shows: the value through the column's Format.</summary>
+        Private Function DisplayText(row As Integer, col As Integer) As String
+            Dim v As Object = _rows(row).Cells(col)
+            If v Is Nothing OrElse TypeOf v Is DBNull Then Return ""
+            If Not IsFixed(row, col) Then
+                Dim fmt As String = _cols(col).Format
+                Dim f As IFormattable = TryCast(v, IFormattable)
+                If fmt.Length > 0 AndAlso f IsNot Nothing Then
+                    Try
+                        Return f.ToString(fmt, CultureInfo.CurrentCulture)
+                    Catch ex As FormatException
+                    End Try
+                End If
+            End If
+            Return Convert.ToString(v, CultureInfo.CurrentCulture)
+        End Function
+
+        ''' <summary>Stores a value the user gave and raises AfterEdit; False when the column refuses it.</summary>
+        Private Function StoreUserValue(row As Integer, col As Integer, value As Object) As Boolean
+            Try
+                _rows(row).Cells(col) = Coerce(value, _cols(col).DataType, True)
+            Catch ex As Exception
+                Return False
+            End Try
+            RefreshCell(row, col)
+            RaiseEvent AfterEdit(Me, New RowColEventArgs(row, col))
+            Return True
+        End Function
+
+        Private Sub RefreshCell(row As Integer, col As Integer)
+            If _initDepth = 0 AndAlso row < MyBase.RowCount AndAlso col < MyBase.ColumnCount Then MyBase.InvalidateCell(col, row)
+        End Sub
+
+#End Region
+
+#Region "Layout"
+
+        Friend Sub SyncLayout()
+            If _initDepth > 0 OrElse _syncing Then Return
+            _syncing = True
+            Try
+                Dim nc As Integer = _cols.Count
+                Dim nr As Integer = If(nc = 0, 0, _rows.Count)
+                If MyBase.RowCount > nr Then MyBase.RowCount = nr
+                If MyBase.ColumnCount <> nc Then
+                    Dim first As Integer = Math.Min(MyBase.ColumnCount, nc)
+                    MyBase.ColumnCount = nc
+                    For c As Integer = first To nc - 1
+                        MyBase.Columns(c).SortMode = DataGridViewColumnSortMode.NotSortable
+                        MyBase.Columns(c).ValueType = GetType(Object)
+                    Next
+                End If
+                For c As Integer = 0 To nc - 1
+                    ApplyColumn(_cols(c))
+                Next
+                MyBase.RowTemplate.Height = _rows.DefaultSize
+                If MyBase.RowCount < nr Then
+                    Dim first As Integer = MyBase.RowCount
+                    MyBase.RowCount = nr
+                    For r As Integer = first To nr - 1
+                        If _rows(r).CustomHeight >= 0 Then ApplyRowHeight(_rows(r))
+                    Next
+                End If
+                For r As Integer = 0 To Math.Min(nr, _rows.Fixed + 1) - 1
+                    Dim fixedNow As Boolean = r < _rows.Fixed
+                    If MyBase.Rows(r).Frozen <> fixedNow Then MyBase.Rows(r).Frozen = fixedNow
+                Next
+            Finally
+                _syncing = False
+            End Try
+            Invalidate()
+        End Sub
+
+        ''' <summary>Rebuilds the shown rows after Rows.DefaultSize changes, keeping rows that have their own height.</summary>
+        Friend Sub ResetRowHeights()
+            If _initDepth > 0 Then Return
+            MyBase.RowCount = 0
+            SyncLayout()
+        End Sub
+
+        Friend Sub ApplyRowHeight(r As Row)
+            If _initDepth > 0 OrElse r.Index >= MyBase.RowCount Then Return
+            MyBase.Rows(r.Index).Height = Math.Max(2, r.Height)
+        End Sub
+
+        Friend Sub ApplyColumn(c As Column)
+            If _initDepth > 0 OrElse c.Index >= MyBase.ColumnCount Then Return
+            Dim gc As DataGridViewColumn = MyBase.Columns(c.Index)
+            gc.Width = Math.Max(2, c.Width)
+            gc.Visible = c.Visible
+            gc.Frozen = c.Index < _cols.Fixed
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _initDepth += 1
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            If _initDepth > 0 Then _initDepth -= 1
+            If _initDepth = 0 Then SyncLayout()
+        End Sub
+
+#End Region
+
+#Region "Designer settings"
+
+        ''' <summary>Column count, fixed columns and per-column settings (format at the top of this file).</summary>
+        Public Property ColumnInfo As String
+            Get
+                Return _columnInfo
+            End Get
+            Set(value As String)
+                If String.IsNullOrEmpty(value) Then Return
+                _columnInfo = value
+                ApplyColumnInfo(value)
+            End Set
+        End Property
+
+        Private Sub ApplyColumnInfo(info As String)
+            Dim at As Integer = info.IndexOf("Columns:", StringComparison.Ordinal)
+            Dim head As String = If(at >= 0, info.Substring(0, at), info)
+            Dim fields As String() = head.Split(","c)
+            Dim n As Integer
+            If fields.Length > 0 AndAlso Integer.TryParse(fields(0).Trim(), n) Then _cols.Count = n
+            If fields.Length > 1 AndAlso Integer.TryParse(fields(1).Trim(), n) Then _cols.Fixed = n
+            If at < 0 Then Return
+            For Each entry As String In info.Substring(at + "Columns:".Length).Split(ControlChars.Tab)
+                Dim brace As Integer = entry.IndexOf("{"c)
+                If brace <= 0 OrElse Not Integer.TryParse(entry.Substring(0, brace).Trim(), n) Then Continue For
+                If n < 0 OrElse n >= _cols.Count Then Continue For
+                Dim body As String = entry.Substring(brace + 1)
+                If body.EndsWith("}") Then body = body.Substring(0, body.Length - 1)
+                Dim col As Column = _cols(n)
+                For Each kv As KeyValuePair(Of String, String) In ParsePairs(body)
+                    Select Case kv.Key
+                        Case "Name" : col.Name = kv.Value
+                        Case "Caption" : col.Caption = kv.Value
+                        Case "Width" : If Integer.TryParse(kv.Value, n) Then col.Width = n
+                        Case "Visible" : col.Visible = Not String.Equals(kv.Value, "False", StringComparison.OrdinalIgnoreCase)
+                        Case "AllowEditing" : col.AllowEditing = Not String.Equals(kv.Value, "False", StringComparison.OrdinalIgnoreCase)
+                        Case "Style" : ApplyStyleText(col, kv.Value, False)
+                        Case "StyleFixed" : ApplyStyleText(col, kv.Value, True)
+                    End Select
+                Next
+            Next
+        End Sub
+
+        Private Shared Sub ApplyStyleText(col As Column, text As String, isFixed As Boolean)
+            For Each kv As KeyValuePair(Of String, String) In ParsePairs(text)
+                Dim align As TextAlignEnum
+                Select Case kv.Key
+                    Case "TextAlign"
+                        If [Enum].TryParse(kv.Value, align) Then
+                            If isFixed Then col.TextAlignFixed = align Else col.TextAlign = align
+                        End If
+                    Case "DataType"
+                        If Not isFixed Then
+                            Dim t As Type = Type.GetType(kv.Value, False)
+                            If t IsNot Nothing Then col.DataType = t
+                        End If
+                    Case "Format" : If Not isFixed Then col.Format = kv.Value
+                    Case "ComboList" : If Not isFixed Then col.ComboList = kv.Value
+                End Select
+            Next
+        End Sub
+
+        ''' <summary>Reads Key:value;Key:"value";... pairs (a quoted value may hold ; and :).</summary>
+        Private Shared Function ParsePairs(text As String) As List(Of KeyValuePair(Of String, String))
+            Dim result As New List(Of KeyValuePair(Of String, String))
+            Dim i As Integer = 0
+            While i < text.Length
+                Dim colon As Integer = text.IndexOf(":"c, i)
+                If colon < 0 Then Exit While
+                Dim key As String = text.Substring(i, colon - i).Trim()
+                Dim value As String
+                Dim j As Integer = colon + 1
+                If j < text.Length AndAlso text(j) = """"c Then
+                    Dim close As Integer = text.IndexOf(""""c, j + 1)
+                    If close < 0 Then close = text.Length
+                    value = text.Substring(j + 1, close - j - 1)
+                    j = close + 1
+                    Dim semi As Integer = text.IndexOf(";"c, Math.Min(j, text.Length))
+                    i = If(semi < 0, text.Length, semi + 1)
+                Else
+                    Dim semi As Integer = text.IndexOf(";"c, j)
+                    If semi < 0 Then semi = text.Length
+                    value = text.Substring(j, semi - j).Trim()
+                    i = semi + 1
+                End If
+                If key.Length > 0 Then result.Add(New KeyValuePair(Of String, String)(key, value))
+            End While
+            Return result
+        End Function
+
+        ''' <summary>Copy and paste with Ctrl+C, Ctrl+X, Ctrl+V, and Delete to empty the selected cells.</summary>
+        Public Property AutoClipboard As Boolean
+        Public Property StyleInfo As String
+        Public Property VisualStyle As VisualStyle = VisualStyle.Office2010Blue
+        Public Property AllowSorting As AllowSortingEnum
+        Public Property AllowDragging As AllowDraggingEnum
+        Public Property DragMode As DragModeEnum
+        Public Property DropMode As DropModeEnum
+        Public Property ShowSortPosition As ShowSortPositionEnum
+        Public Property ShowSort As Boolean
+        Public Property AllowDelete As Boolean
+        Public Shadows Property ClipboardCopyMode As ClipboardCopyModeEnum
+        Public Property KeyActionEnter As KeyActionEnum = KeyActionEnum.MoveDown
+        Public Property KeyActionTab As KeyActionEnum = KeyActionEnum.MoveAcross
+
+#End Region
+
+#Region "Showing the cells"
+
+        Protected Overrides Sub OnCellValueNeeded(e As DataGridViewCellValueEventArgs)
+            If e.RowIndex < _rows.Count AndAlso e.ColumnIndex < _cols.Count Then e.Value = _rows(e.RowIndex).Cells(e.ColumnIndex)
+            MyBase.OnCellValueNeeded(e)
+        End Sub
+
+        Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
+            Dim r As Integer = e.RowIndex, c As Integer = e.ColumnIndex
+            If r < 0 OrElse c < 0 OrElse r >= _rows.Count OrElse c >= _cols.Count Then
+                MyBase.OnCellFormatting(e)
+                Return
+            End If
+            Dim v As Object = _rows(r).Cells(c)
+            If r = _editRow AndAlso c = _editCol Then
+                e.Value = If(v Is Nothing, "", Convert.ToString(v, CultureInfo.CurrentCulture))
+            ElseIf IsBooleanCell(r, c) Then
+                e.Value = ""
+            Else
+                e.Value = DisplayText(r, c)
+            End If
+            e.FormattingApplied = True
+            Dim fixedCell As Boolean = IsFixed(r, c)
+            Dim align As TextAlignEnum = If(fixedCell, _cols(c).TextAlignFixed, _cols(c).TextAlign)
+            e.CellStyle.Alignment = ToContentAlignment(align, v)
+            If fixedCell Then
+                e.CellStyle.BackColor = SystemColors.Control
+                e.CellStyle.SelectionBackColor = SystemColors.Control
+                e.CellStyle.SelectionForeColor = SystemColors.ControlText
+                e.CellStyle.WrapMode = DataGridViewTriState.True
+            Else
+                Dim s As CellStyle = GetCellStyle(r, c)
+                If s IsNot Nothing AndAlso Not s.BackColor.IsEmpty Then e.CellStyle.BackColor = s.BackColor
+            End If
+            MyBase.OnCellFormatting(e)
+        End Sub
+
+        Private Shared Function ToContentAlignment(a As TextAlignEnum, value As Object) As DataGridViewContentAlignment
+            Select Case a
+                Case TextAlignEnum.LeftTop : Return DataGridViewContentAlignment.TopLeft
+                Case TextAlignEnum.LeftCenter : Return DataGridViewContentAlignment.MiddleLeft
+                Case TextAlignEnum.LeftBottom : Return DataGridViewContentAlignment.BottomLeft
+                Case TextAlignEnum.CenterTop : Return DataGridViewContentAlignment.TopCenter
+                Case TextAlignEnum.CenterCenter : Return DataGridViewContentAlignment.MiddleCenter
+                Case TextAlignEnum.CenterBottom : Return DataGridViewContentAlignment.BottomCenter
+                Case TextAlignEnum.RightTop : Return DataGridViewContentAlignment.TopRight
+                Case TextAlignEnum.RightCenter : Return DataGridViewContentAlignment.MiddleRight
+                Case TextAlignEnum.RightBottom : Return DataGridViewContentAlignment.BottomRight
+            End Select
+            Dim numeric As Boolean = value IsNot Nothing AndAlso Not TypeOf value Is String AndAlso
+                (TypeOf value Is IConvertible AndAlso Not TypeOf value Is Boolean AndAlso Not TypeOf value Is Char)
+            Select Case a
+                Case TextAlignEnum.GeneralTop : Return If(numeric, DataGridViewContentAlignment.TopRight, DataGridViewContentAlignment.TopLeft)
+                Case TextAlignEnum.GeneralBottom : Return If(numeric, DataGridViewContentAlignment.BottomRight, DataGridViewContentAlignment.BottomLeft)
+                Case Else : Return If(numeric, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.MiddleLeft)
+            End Select
+        End Function
+
+        ''' <summary>Boolean cells are drawn as check boxes.</summary>
+        Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
+            MyBase.OnCellPainting(e)
+            If e.Handled OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            If e.RowIndex >= _rows.Count OrElse e.ColumnIndex >= _cols.Count Then Return
+            If Not IsBooleanCell(e.RowIndex, e.ColumnIndex) Then Return
+            e.PaintBackground(e.ClipBounds, (e.State And DataGridViewElementStates.Selected) <> 0)
+            Dim v As Object = _rows(e.RowIndex).Cells(e.ColumnIndex)
+            Dim isChecked As Boolean = TypeOf v Is Boolean AndAlso CBool(v)
+            Dim size As Integer = Math.Min(13, Math.Min(e.CellBounds.Width, e.CellBounds.Height) - 2)
+            If size > 4 Then
+                Dim box As New Rectangle(e.CellBounds.X + (e.CellBounds.Width - size) \ 2,
+                                         e.CellBounds.Y + (e.CellBounds.Height - size) \ 2, size, size)
+                ControlPaint.DrawCheckBox(e.Graphics, box, If(isChecked, ButtonState.Checked Or ButtonState.Flat, ButtonState.Flat))
+            End If
+            e.Handled = True
+        End Sub
+
+#End Region
+
+#Region "Editing"
+
+        Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
+            Dim r As Integer = e.RowIndex, c As Integer = e.ColumnIndex
+            If Not CanEdit(r, c) OrElse IsBooleanCell(r, c) Then
+                e.Cancel = True
+                Return
+            End If
+            If _cols(c).ComboList.Length > 0 Then
+                e.Cancel = True
+                ShowCombo(r, c)
+                Return
+            End If
+            _editRow = r : _editCol = c
+            MyBase.OnCellBeginEdit(e)
+        End Sub
+
+        Protected Overrides Sub OnCellParsing(e As DataGridViewCellParsingEventArgs)
+            e.ParsingApplied = True
+            MyBase.OnCellParsing(e)
+        End Sub
+
+        Protected Overrides Sub OnCellValuePushed(e As DataGridViewCellValueEventArgs)
+            MyBase.OnCellValuePushed(e)
+            If e.RowIndex < _rows.Count AndAlso e.ColumnIndex < _cols.Count Then StoreUserValue(e.RowIndex, e.ColumnIndex, e.Value)
+        End Sub
+
+        Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
+            _editRow = -1 : _editCol = -1
+            MyBase.OnCellEndEdit(e)
+            RefreshCell(e.RowIndex, e.ColumnIndex)
+        End Sub
+
+        Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
+            e.ThrowException = False
+            MyBase.OnDataError(False, e)
+        End Sub
+
+        ''' <summary>An edit in progress is stored before LeaveCell and Leave handlers read the grid.</summary>
+        Protected Overrides Sub OnCellLeave(e As DataGridViewCellEventArgs)
+            If MyBase.IsCurrentCellInEditMode Then MyBase.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            CloseCombo(True)
+            MyBase.OnCellLeave(e)
+            RaiseEvent LeaveCell(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            If MyBase.IsCurrentCellInEditMode Then MyBase.EndEdit()
+            If _combo IsNot Nothing AndAlso Not _combo.Focused Then CloseCombo(True)
+            MyBase.OnLeave(e)
+        End Sub
+
+        Protected Overrides Sub OnCellMouseClick(e As DataGridViewCellMouseEventArgs)
+            MyBase.OnCellMouseClick(e)
+            If e.Button = MouseButtons.Left AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then ToggleCheck(e.RowIndex, e.ColumnIndex)
+        End Sub
+
+        Private Sub ToggleCheck(row As Integer, col As Integer)
+            If Not CanEdit(row, col) OrElse Not IsBooleanCell(row, col) Then Return
+            Dim v As Object = _rows(row).Cells(col)
+            StoreUserValue(row, col, Not (TypeOf v Is Boolean AndAlso CBool(v)))
+        End Sub
+
+        Private Sub ShowCombo(row As Integer, col As Integer)
+            CloseCombo(False)
+            If _combo Is Nothing Then
+                _combo = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDown, .Visible = False}
+                Controls.Add(_combo)
+            End If
+            _combo.Items.Clear()
+            For Each item As String In _cols(col).ComboList.Split("|"c)
+                If item.Length > 0 Then _combo.Items.Add(item)
+            Next
+            Dim v As Object = _rows(row).Cells(col)
+            _combo.Text = If(v Is Nothing, "", Convert.ToString(v, CultureInfo.CurrentCulture))
+            Dim rect As Rectangle = MyBase.GetCellDisplayRectangle(col, row, False)
+            _combo.SetBounds(rect.X, rect.Y, Math.Max(rect.Width, 60), rect.Height)
+            _comboRow = row : _comboCol = col
+            _combo.Visible = True
+            _combo.BringToFront()
+            _combo.Focus()
+        End Sub
+
+        Private Sub CloseCombo(store As Boolean)
+            If _combo Is Nothing OrElse Not _combo.Visible Then Return
+            _combo.Visible = False
+            If store AndAlso _comboRow < _rows.Count AndAlso _comboCol < _cols.Count Then
+                Dim old As Object = _rows(_comboRow).Cells(_comboCol)
+                Dim text As String = _combo.Text
+                If Not String.Equals(If(old Is Nothing, "", Convert.ToString(old, CultureInfo.CurrentCulture)), text) Then
+                    StoreUserValue(_comboRow, _comboCol, text)
+                End If
+            End If
+        End Sub
+
+        Private Sub Combo_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles _combo.SelectionChangeCommitted
+            If _combo.SelectedItem IsNot Nothing Then _combo.Text = _combo.SelectedItem.ToString()
+            CloseCombo(True)
+            Focus()
+        End Sub
+
+        Private Sub Combo_KeyDown(sender As Object, e As KeyEventArgs) Handles _combo.KeyDown
+            If e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Escape Then
+                CloseCombo(e.KeyCode = Keys.Enter)
+                e.Handled = True
+                Focus()
+            End If
+        End Sub
+
+        Private Sub Combo_Leave(sender As Object, e As EventArgs) Handles _combo.Leave
+            CloseCombo(True)
+        End Sub
+
+        Protected Overrides Sub OnScroll(e As ScrollEventArgs)
+            CloseCombo(True)
+            MyBase.OnScroll(e)
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            If AutoClipboard AndAlso e.Control AndAlso (e.KeyCode = Keys.C OrElse e.KeyCode = Keys.X OrElse e.KeyCode = Keys.V) Then
+                If e.KeyCode = Keys.V Then
+                    PasteText(If(Clipboard.ContainsText(), Clipboard.GetText(), ""))
+                Else
+                    Dim text As String = SelectionText()
+                    If text.Length > 0 Then Clipboard.SetText(text)
+                    If e.KeyCode = Keys.X Then ClearSelectedCells()
+                End If
+                e.Handled = True
+                Return
+            End If
+            If AutoClipboard AndAlso e.KeyCode = Keys.Delete Then
+                ClearSelectedCells()
+                e.Handled = True
+                Return
+            End If
+            If e.KeyCode = Keys.Space AndAlso MyBase.CurrentCell IsNot Nothing Then
+                Dim r As Integer = MyBase.CurrentCell.RowIndex, c As Integer = MyBase.CurrentCell.ColumnIndex
+                If IsBooleanCell(r, c) Then
+                    ToggleCheck(r, c)
+                    e.Handled = True
+                    Return
+                End If
+            End If
+            MyBase.OnKeyDown(e)
+        End Sub
+
+        ''' <summary>The selected cells' bounding block as tab- and line-separated text.</summary>
+        Private Function SelectionText() As String
+            Dim r1, c1, r2, c2 As Integer
+            If Not SelectionBounds(r1, c1, r2, c2) Then Return ""
+            Dim sb As New StringBuilder()
+            For r As Integer = r1 To r2
+                For c As Integer = c1 To c2
+                    If c > c1 Then sb.Append(ControlChars.Tab)
+                    sb.Append(DisplayText(r, c))
+                Next
+                sb.Append(vbCrLf)
+            Next
+            Return sb.ToString()
+        End Function
+
+        Private Function SelectionBounds(ByRef r1 As Integer, ByRef c1 As Integer, ByRef r2 As Integer, ByRef c2 As Integer) As Boolean
+            Dim cells As DataGridViewSelectedCellCollection = MyBase.SelectedCells
+            If cells.Count = 0 Then Return False
+            r1 = Integer.MaxValue : c1 = Integer.MaxValue : r2 = -1 : c2 = -1
+            For Each cell As DataGridViewCell In cells
+                r1 = Math.Min(r1, cell.RowIndex) : r2 = Math.Max(r2, cell.RowIndex)
+                c1 = Math.Min(c1, cell.ColumnIndex) : c2 = Math.Max(c2, cell.ColumnIndex)
+            Next
+            Return True
+        End Function
+
+        Private Sub ClearSelectedCells()
+            Dim r1, c1, r2, c2 As Integer
+            If Not SelectionBounds(r1, c1, r2, c2) Then Return
+            For r As Integer = r1 To r2
+                For c As Integer = c1 To c2
+                    If CanEdit(r, c) AndAlso _rows(r).Cells(c) IsNot Nothing Then
+                        StoreUserValue(r, c, Nothing)
+                    End If
+                Next
+            Next
+            Invalidate()
+        End Sub
+
+        ''' <summary>Puts tab- and line-separated text into the cells from the current cell on (cells past the grid's end are dropped).</summary>
+        Private Sub PasteText(text As String)
+            If text.Length = 0 OrElse MyBase.CurrentCell Is Nothing Then Return
+            Dim r0 As Integer = MyBase.CurrentCell.RowIndex, c0 As Integer = MyBase.CurrentCell.ColumnIndex
+            Dim lines As String() = text.Replace(vbCrLf, vbLf).TrimEnd(ControlChars.Lf).Split(ControlChars.Lf)
+            For i As Integer = 0 To lines.Length - 1
+                Dim parts As String() = lines(i).Split(ControlChars.Tab)
+                For j As Integer = 0 To parts.Length - 1
+                    Dim r As Integer = r0 + i, c As Integer = c0 + j
+                    If r < _rows.Count AndAlso c < _cols.Count AndAlso CanEdit(r, c) Then StoreUserValue(r, c, parts(j))
+                Next
+            Next
+            Invalidate()
+        End Sub
+
+#End Region
+
+    End Class
+
+End Namespace
