@@ -328,6 +328,34 @@ Namespace C1.Win.C1Ribbon
     Public Class C1RibbonForm
         Inherits Form
 
+        Private _visualStyle As VisualStyle = VisualStyle.Office2007Blue
+
+        ''' <summary>The form's colour scheme, passed on to its ribbons and status bars.</summary>
+        Public Property VisualStyle As VisualStyle
+            Get
+                Return _visualStyle
+            End Get
+            Set(ByVal value As VisualStyle)
+                _visualStyle = value
+                For Each ribbon As C1Ribbon In Controls.OfType(Of C1Ribbon)()
+                    ribbon.VisualStyle = value
+                Next
+                For Each bar As C1StatusBar In Controls.OfType(Of C1StatusBar)()
+                    bar.VisualStyle = value
+                Next
+            End Set
+        End Property
+
+        ''' <summary>The scheme the designer stores for the form: the same as VisualStyle.</summary>
+        Public Property VisualStyleHolder As VisualStyle
+            Get
+                Return VisualStyle
+            End Get
+            Set(ByVal value As VisualStyle)
+                VisualStyle = value
+            End Set
+        End Property
+
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
             For Each ribbon As C1Ribbon In Controls.OfType(Of C1Ribbon)()
                 If ribbon.ProcessShortcut(keyData) Then Return True
