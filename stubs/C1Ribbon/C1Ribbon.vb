@@ -42,7 +42,7 @@ Namespace C1.Win.C1Ribbon
     Friend Class GroupPanel
         Inherits Panel
 
-        Friend Const RowsHeight As Integer = 78
+        Friend Const RowsHeight As Integer = 86
         Private Const CaptionHeight As Integer = 18
 
         Friend Sub New(ByVal caption As String)
@@ -55,6 +55,12 @@ Namespace C1.Win.C1Ribbon
             Dim x As Integer = 3, y As Integer = 3, columnWidth As Integer = 0
             For Each row As ToolStrip In rows
                 Dim size As Size = row.GetPreferredSize(Size.Empty)
+                Dim items As IEnumerable(Of ToolStripItem) = row.Items.Cast(Of ToolStripItem)()
+                If items.Any() Then
+                    size = New Size(Math.Max(size.Width, items.Sum(Function(i) i.Width + i.Margin.Horizontal) + 4),
+                                    Math.Max(size.Height, items.Max(Function(i) i.Height + i.Margin.Vertical) + 2))
+                End If
+                row.MinimumSize = size
                 If y > 3 AndAlso y + size.Height > RowsHeight Then
                     x += columnWidth + 4
                     y = 3

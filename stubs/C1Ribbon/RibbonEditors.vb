@@ -16,7 +16,7 @@ Namespace C1.Win.C1Ribbon
             If label <> "" Then
                 Dim caption As New Label With {.Text = label, .AutoSize = True, .TextAlign = ContentAlignment.MiddleLeft}
                 panel.Controls.Add(caption)
-                Dim w As Integer = If(labelWidth > 0, labelWidth, caption.PreferredWidth + 2)
+                Dim w As Integer = If(labelWidth > 0, labelWidth, TextRenderer.MeasureText(label, caption.Font).Width + 4)
                 caption.AutoSize = False
                 caption.SetBounds(0, 0, w, editor.Height)
                 x = w + 2
@@ -220,7 +220,8 @@ Namespace C1.Win.C1Ribbon
             Set(ByVal value As Decimal)
                 _minimum = value
                 If _maximum < value Then _maximum = value
-                Me.Value = _value
+                _value = Math.Max(_minimum, Math.Min(_maximum, _value))
+                UpdateViews()
             End Set
         End Property
 
@@ -231,7 +232,8 @@ Namespace C1.Win.C1Ribbon
             Set(ByVal value As Decimal)
                 _maximum = value
                 If _minimum > value Then _minimum = value
-                Me.Value = _value
+                _value = Math.Max(_minimum, Math.Min(_maximum, _value))
+                UpdateViews()
             End Set
         End Property
 

@@ -198,6 +198,9 @@ Namespace C1.Win.C1Ribbon
                 image = _largeImage
                 view.TextImageRelation = TextImageRelation.ImageAboveText
                 view.ImageScaling = ToolStripItemImageScaling.None
+                Dim textSize As Size = TextRenderer.MeasureText(_text, view.Font)
+                view.AutoSize = False
+                view.Size = New Size(Math.Max(image.Width, textSize.Width) + 8, image.Height + textSize.Height + 8)
             End If
             view.Image = image
             Dim caption As String = _text
