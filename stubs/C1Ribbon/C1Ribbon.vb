@@ -47,7 +47,6 @@ Namespace C1.Win.C1Ribbon
 
         Friend Sub New(ByVal caption As String)
             Text = caption
-            DoubleBuffered = True
         End Sub
 
         ''' <summary>Places the rows top-down, starting a new column when one is full.</summary>
@@ -206,7 +205,7 @@ Namespace C1.Win.C1Ribbon
             _rebuildPosted = True
             BeginInvoke(New MethodInvoker(Sub()
                                               _rebuildPosted = False
-                                              If _dirty Then Rebuild()
+                                              If _dirty AndAlso Not IsDisposed Then Rebuild()
                                           End Sub))
         End Sub
 

@@ -14,15 +14,19 @@ Namespace C1.Win.C1Ribbon
             Next
         End Sub
 
-        ''' <summary>Detaches every view in the list (and its drop-downs) from its item, then empties the list.</summary>
+        ''' <summary>Detaches every view in the list (and its drop-downs) from its item, empties the list and disposes the views.</summary>
         Friend Sub ReleaseViews(ByVal target As ToolStripItemCollection)
-            For Each view As ToolStripItem In target.Cast(Of ToolStripItem)().ToArray()
+            Dim views As ToolStripItem() = target.Cast(Of ToolStripItem)().ToArray()
+            For Each view As ToolStripItem In views
                 Dim info As ViewInfo = TryCast(view.Tag, ViewInfo)
                 If info IsNot Nothing Then info.Owner.ReleaseView(view)
                 Dim dropDown As ToolStripDropDownItem = TryCast(view, ToolStripDropDownItem)
                 If dropDown IsNot Nothing Then ReleaseViews(dropDown.DropDownItems)
             Next
             target.Clear()
+            For Each view As ToolStripItem In views
+                view.Dispose()
+            Next
         End Sub
 
         ''' <summary>Fills a drop-down each time it opens, so it shows the items as they are now.</summary>

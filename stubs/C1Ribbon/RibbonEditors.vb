@@ -73,6 +73,7 @@ Namespace C1.Win.C1Ribbon
                 If value = _selectedIndex Then Return
                 _selectedIndex = value
                 If value >= 0 Then MyBase.Text = _items(value).Text
+                UpdateViews()
                 RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
             End Set
         End Property
