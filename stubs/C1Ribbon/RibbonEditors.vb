@@ -35,10 +35,16 @@ Namespace C1.Win.C1Ribbon
         End Function
     End Module
 
+    ''' <summary>Whether a ribbon combo box's text can be typed in or only chosen from the list.</summary>
+    Public Enum RibbonComboBoxStyle
+        DropDown
+        DropDownList
+    End Enum
+
     ''' <summary>
-    ''' A drop-down list with an editable text part. Choosing an entry sets SelectedIndex and Text
-    ''' and raises SelectedIndexChanged, ChangeCommitted and the entry's Click; typing and Enter
-    ''' (or leaving) raise ChangeCommitted.
+    ''' A drop-down list with an editable text part (or a fixed list, by DropDownStyle). Choosing
+    ''' an entry sets SelectedIndex and Text and raises SelectedIndexChanged, ChangeCommitted and
+    ''' the entry's Click; typing and Enter (or leaving) raise ChangeCommitted.
     ''' </summary>
     Public Class RibbonComboBox
         Inherits RibbonItem
@@ -55,6 +61,7 @@ Namespace C1.Win.C1Ribbon
         Public Property TextAreaWidth As Integer
         Public Property MaxDropDownItems As Integer = 8
         Public Property GripHandleVisible As Boolean
+        Public Property DropDownStyle As RibbonComboBoxStyle = RibbonComboBoxStyle.DropDown
 
         Public ReadOnly Property Items As RibbonItemCollection
             Get
@@ -90,7 +97,8 @@ Namespace C1.Win.C1Ribbon
         End Sub
 
         Friend Overrides Function NewView(ByVal place As ViewPlace) As ToolStripItem
-            Dim combo As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDown, .Width = 100}
+            Dim combo As New ComboBox With {.Width = 100,
+                .DropDownStyle = If(DropDownStyle = RibbonComboBoxStyle.DropDownList, ComboBoxStyle.DropDownList, ComboBoxStyle.DropDown)}
             Dim view As ToolStripControlHost = Host(Label, LabelWidth, combo, TextAreaWidth)
             AddHandler combo.SelectedIndexChanged,
                 Sub(s, e)

@@ -234,13 +234,33 @@ Namespace C1.Win.C1Ribbon
         End Sub
     End Class
 
-    ''' <summary>A button that stays pressed or released; each change raises PressedButtonChanged.</summary>
+    ''' <summary>
+    ''' A button that stays pressed or released; each change raises PressedButtonChanged. Buttons
+    ''' that share a ToggleGroupName act as one choice: pressing one releases the others.
+    ''' </summary>
     Public Class RibbonToggleButton
         Inherits RibbonItem
 
+        Private Shared ReadOnly Groups As New Dictionary(Of String, List(Of WeakReference))
         Private _pressed As Boolean
+        Private _toggleGroupName As String = ""
 
         Public Event PressedButtonChanged As EventHandler
+
+        Public Property ToggleGroupName As String
+            Get
+                Return _toggleGroupName
+            End Get
+            Set(ByVal value As String)
+                SyncLock Groups
+                    If _toggleGroupName <> "" Then Groups(_toggleGroupName).RemoveAll(Function(w) w.Target Is Me OrElse Not w.IsAlive)
+                    _toggleGroupName = If(value, "")
+                    If _toggleGroupName = "" Then Return
+                    If Not Groups.ContainsKey(_toggleGroupName) Then Groups(_toggleGroupName) = New List(Of WeakReference)
+                    Groups(_toggleGroupName).Add(New WeakReference(Me))
+                End SyncLock
+            End Set
+        End Property
 
         Public Property Pressed As Boolean
             Get
@@ -250,12 +270,22 @@ Namespace C1.Win.C1Ribbon
                 If value = _pressed Then Return
                 _pressed = value
                 UpdateViews()
+                If value AndAlso _toggleGroupName <> "" Then
+                    Dim others As RibbonToggleButton()
+                    SyncLock Groups
+                        others = Groups(_toggleGroupName).Select(Function(w) TryCast(w.Target, RibbonToggleButton)).Where(Function(b) b IsNot Nothing AndAlso b IsNot Me).ToArray()
+                    End SyncLock
+                    For Each other As RibbonToggleButton In others
+                        other.Pressed = False
+                    Next
+                End If
                 RaiseEvent PressedButtonChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
         Protected Overrides Sub OnClick(ByVal e As EventArgs)
-            Pressed = Not Pressed
+            ' In a group the pressed button stays pressed; a lone button toggles.
+            Pressed = If(_toggleGroupName = "", Not Pressed, True)
             MyBase.OnClick(e)
         End Sub
 
