@@ -573,6 +573,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Friend PixelEnd As Single = 100
         Friend IsShown As Boolean
         Friend IsDateScale As Boolean
+        Friend DateStepMonths As Integer
 
         Public Sub New()
             LabelStyle = New LabelStyle()
