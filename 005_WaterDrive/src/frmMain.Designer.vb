@@ -716,6 +716,7 @@ Partial Class frmMain
         '
         Me.SideBarPanelItem1.FontBold = True
         Me.SideBarPanelItem1.Name = "SideBarPanelItem1"
+        Me.SideBarPanelItem1.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.navbtnHomogen, Me.navbtnLayered, Me.navbtnRevWelge, Me.navbtnLayerAssist, Me.navbtnFitCorey})
         Me.SideBarPanelItem1.Text = "Fractional Flow"
         Me.SideBarPanelItem1.ThemeAware = True
         '
@@ -723,6 +724,7 @@ Partial Class frmMain
         '
         Me.SideBarPanelItem4.FontBold = True
         Me.SideBarPanelItem4.Name = "SideBarPanelItem4"
+        Me.SideBarPanelItem4.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.navbtnCGM, Me.navbtnCraigLayers, Me.navbtnDPRecoveryPred, Me.navbtnLogWORDecline})
         Me.SideBarPanelItem4.Text = "Waterflood Prediction"
         Me.SideBarPanelItem4.ThemeAware = True
         '
@@ -730,6 +732,7 @@ Partial Class frmMain
         '
         Me.SideBarPanelItem2.FontBold = True
         Me.SideBarPanelItem2.Name = "SideBarPanelItem2"
+        Me.SideBarPanelItem2.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.navbtnHeterogeneity, Me.navbtnDysktraLorenz, Me.navbtnVertSweep, Me.navbtnArealSweep, Me.navbtnMobility})
         Me.SideBarPanelItem2.Text = "Heterogeneity and Sweep"
         Me.SideBarPanelItem2.ThemeAware = True
         '
@@ -737,6 +740,7 @@ Partial Class frmMain
         '
         Me.SideBarPanelItem3.FontBold = True
         Me.SideBarPanelItem3.Name = "SideBarPanelItem3"
+        Me.SideBarPanelItem3.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.navbtnEfficiency, Me.navbtnRFs, Me.navbtnWDRFs, Me.navbtnSgt})
         Me.SideBarPanelItem3.Text = "Recovery Factors"
         Me.SideBarPanelItem3.ThemeAware = True
         '
@@ -744,6 +748,7 @@ Partial Class frmMain
         '
         Me.SideBarPanelItem5.FontBold = True
         Me.SideBarPanelItem5.Name = "SideBarPanelItem5"
+        Me.SideBarPanelItem5.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.navbtnVerticalConing, Me.navbtnHorizontalConing})
         Me.SideBarPanelItem5.Text = "Water Coning"
         Me.SideBarPanelItem5.ThemeAware = True
         '
@@ -751,6 +756,7 @@ Partial Class frmMain
         '
         Me.SideBarPanelItem6.FontBold = True
         Me.SideBarPanelItem6.Name = "SideBarPanelItem6"
+        Me.SideBarPanelItem6.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.navbtnfwWOR, Me.navbtnUnits})
         Me.SideBarPanelItem6.Text = "Utilities"
         Me.SideBarPanelItem6.ThemeAware = True
         '
