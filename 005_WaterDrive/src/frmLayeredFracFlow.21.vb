@@ -21,8 +21,8 @@ Partial Friend Class frmLayeredFracFlow
         FillList(cboLayerMethod, "Heterogeneous", "Homogeneous", "Stiles", "Dykstra-Parsons")
         FillList(lstFrequency, "Monthly", "Semi-Annual", "Annual")
         Dim Ea() As String = {"Vertical fracture, radial flow (Honarpour et al.)", "Perpendicular bisector (Habermann)", "Line drive (Koederitz and Harmon)"}
-        FillList(lstHEaMethod, Ea)
         FillList(lstPEaMethod, Ea)
+        FillList(lstHEaMethod, Ea)
         FillList(cboBestFit, "Polynomial, 1st order", "Polynomial, 2nd order")
         Dim Density() As String = {"lb/ft³", "kg/m³", "g/cm³", "lbm/in³", "psi/ft"}
         FillList(cboOilDensityRC, Density)

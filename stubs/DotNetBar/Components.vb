@@ -306,7 +306,15 @@ Namespace DevComponents.Editors.DateTimeAdv
 
         Public Overrides Property Text As String
             Get
-                Return If(_isEmpty, "", MyBase.Text)
+                ' Mono's DateTimePicker gives no text until its window exists (a box on a tab not
+                ' yet shown), so the text is made here from the value and the chosen format.
+                If _isEmpty Then Return ""
+                Select Case _format
+                    Case eDateTimePickerFormat.Long : Return MyBase.Value.ToLongDateString()
+                    Case eDateTimePickerFormat.Time : Return MyBase.Value.ToLongTimeString()
+                    Case eDateTimePickerFormat.Custom : Return MyBase.Value.ToString(_customFormat)
+                    Case Else : Return MyBase.Value.ToShortDateString()
+                End Select
             End Get
             Set(value As String)
                 If String.IsNullOrEmpty(value) Then
