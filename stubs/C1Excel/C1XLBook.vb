@@ -1,8 +1,8 @@
 ' Stand-in for ComponentOne C1Excel (C1.C1Excel), which cannot be had here. Written from this
 ' project's Excel exports (003_Profile frmProfile and frmPVT, and the Excel button of each
 ' 005_WaterDrive tool form): a book starts with one sheet, sheets are added and taken by index,
-' named, and filled cell by cell with values, styles and chart pictures; column widths and row
-' heights are in twips. Save writes an Excel 97-2003 .xls file through NPOI (HSSF).
+' named, and filled cell by cell with values, styles and chart pictures; column widths are in
+' twips. Save writes an Excel 97-2003 .xls file through NPOI (HSSF).
 
 Imports System.IO
 Imports NPOI.HSSF.UserModel
@@ -89,12 +89,6 @@ Namespace C1.C1Excel
             End Get
         End Property
 
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return Items.Count
-            End Get
-        End Property
-
     End Class
 
     ''' <summary>A sheet: its name, its cells by (row, column) from 0, its columns and rows.</summary>
@@ -102,7 +96,6 @@ Namespace C1.C1Excel
 
         Private ReadOnly _cells As New Dictionary(Of Long, XLCell)
         Private ReadOnly _columns As New XLColumnCollection()
-        Private ReadOnly _rows As New XLRowCollection()
 
         Public Property Name() As String
 
@@ -121,12 +114,6 @@ Namespace C1.C1Excel
         Public ReadOnly Property Columns() As XLColumnCollection
             Get
                 Return _columns
-            End Get
-        End Property
-
-        Public ReadOnly Property Rows() As XLRowCollection
-            Get
-                Return _rows
             End Get
         End Property
 
@@ -178,12 +165,6 @@ Namespace C1.C1Excel
                 End If
             Next
 
-            For Each rw In _rows.Items
-                If rw.Value.Height > 0 Then
-                    Dim r As IRow = If(sh.GetRow(rw.Key), sh.CreateRow(rw.Key))
-                    r.Height = CShort(Math.Min(Short.MaxValue, rw.Value.Height))
-                End If
-            Next
         End Sub
 
     End Class
@@ -208,11 +189,6 @@ Namespace C1.C1Excel
         Public Property Width() As Integer
     End Class
 
-    Public Class XLRow
-        ''' <summary>Height in twips; 0 leaves Excel's default.</summary>
-        Public Property Height() As Integer
-    End Class
-
     Public Class XLColumnCollection
         Friend ReadOnly Items As New SortedDictionary(Of Integer, XLColumn)
         Default Public ReadOnly Property Item(ByVal index As Integer) As XLColumn
@@ -227,21 +203,7 @@ Namespace C1.C1Excel
         End Property
     End Class
 
-    Public Class XLRowCollection
-        Friend ReadOnly Items As New SortedDictionary(Of Integer, XLRow)
-        Default Public ReadOnly Property Item(ByVal index As Integer) As XLRow
-            Get
-                Dim r As XLRow = Nothing
-                If Not Items.TryGetValue(index, r) Then
-                    r = New XLRow()
-                    Items(index) = r
-                End If
-                Return r
-            End Get
-        End Property
-    End Class
-
-    ''' <summary>A cell style of a book: alignment, number format, colours, font, wrapping, borders.</summary>
+    ''' <summary>A cell style of a book: alignment, number format, wrapping, top and bottom borders.</summary>
     Public Class XLStyle
 
         Friend Shared ReadOnly DateStyle As New XLStyle(Nothing) With {.Format = "yyyy-mm-dd"}
@@ -251,14 +213,9 @@ Namespace C1.C1Excel
 
         Public Property AlignHorz() As XLAlignHorzEnum = XLAlignHorzEnum.General
         Public Property Format() As String
-        Public Property BackColor() As Color = Color.Empty
-        Public Property ForeColor() As Color = Color.Empty
-        Public Property Font() As Font
         Public Property WordWrap() As Boolean
         Public Property BorderTop() As XLLineStyleEnum
         Public Property BorderBottom() As XLLineStyleEnum
-        Public Property BorderLeft() As XLLineStyleEnum
-        Public Property BorderRight() As XLLineStyleEnum
 
         Friend Function Make(ByVal wb As HSSFWorkbook) As ICellStyle
             Dim cs As ICellStyle = wb.CreateCellStyle()
@@ -271,24 +228,6 @@ Namespace C1.C1Excel
             cs.WrapText = WordWrap
             cs.BorderTop = Line(BorderTop)
             cs.BorderBottom = Line(BorderBottom)
-            cs.BorderLeft = Line(BorderLeft)
-            cs.BorderRight = Line(BorderRight)
-            If Not BackColor.IsEmpty Then
-                cs.FillForegroundColor = PaletteIndex(wb, BackColor)
-                cs.FillPattern = FillPattern.SolidForeground
-            End If
-            If Font IsNot Nothing OrElse Not ForeColor.IsEmpty Then
-                Dim f As IFont = wb.CreateFont()
-                If Font IsNot Nothing Then
-                    f.FontName = Font.Name
-                    f.FontHeightInPoints = CShort(Math.Round(Font.SizeInPoints))
-                    f.IsBold = Font.Bold
-                    f.IsItalic = Font.Italic
-                    If Font.Underline Then f.Underline = FontUnderlineType.Single
-                End If
-                If Not ForeColor.IsEmpty Then f.Color = PaletteIndex(wb, ForeColor)
-                cs.SetFont(f)
-            End If
             Return cs
         End Function
 
@@ -312,12 +251,6 @@ Namespace C1.C1Excel
                 End If
             End If
             Return f
-        End Function
-
-        ' The nearest colour of the .xls palette.
-        Private Shared Function PaletteIndex(ByVal wb As HSSFWorkbook, ByVal c As Color) As Short
-            Dim found = wb.GetCustomPalette().FindSimilarColor(c.R, c.G, c.B)
-            Return If(found Is Nothing, NPOI.HSSF.Util.HSSFColor.Automatic.Index, found.Indexed)
         End Function
 
     End Class

@@ -16,8 +16,6 @@ Imports PdfSharp.Pdf
 Namespace C1.C1Pdf
 
     Public Enum ImageSizeModeEnum
-        Clip
-        Stretch
         Scale
     End Enum
 
@@ -144,16 +142,14 @@ Namespace C1.C1Pdf
             DrawText(If(text, ""), ToXFont(font, font.Style), ToXBrush(brush), rc, format)
         End Sub
 
-        ''' <summary>Draws the text of an HTML fragment: its tags are dropped, b, i and u make the whole
-        ''' text bold, italic or underlined, br and p break lines, and entities are decoded.</summary>
+        ''' <summary>Draws the text of an HTML fragment: its tags are dropped, b and u make the whole
+        ''' text bold or underlined, and entities are decoded.</summary>
         Public Sub DrawStringHtml(ByVal html As String, ByVal font As Font, ByVal brush As Brush, ByVal rc As RectangleF)
             html = If(html, "")
             Dim style As FontStyle = font.Style
             If Regex.IsMatch(html, "<b\b", RegexOptions.IgnoreCase) Then style = style Or FontStyle.Bold
-            If Regex.IsMatch(html, "<i\b", RegexOptions.IgnoreCase) Then style = style Or FontStyle.Italic
             If Regex.IsMatch(html, "<u\b", RegexOptions.IgnoreCase) Then style = style Or FontStyle.Underline
-            Dim text As String = Regex.Replace(html, "<\s*(br|/p)\s*/?\s*>", vbLf, RegexOptions.IgnoreCase)
-            text = Regex.Replace(text, "<[^>]*>", "")
+            Dim text As String = Regex.Replace(html, "<[^>]*>", "")
             text = System.Net.WebUtility.HtmlDecode(text)
             DrawText(text, ToXFont(font, style), ToXBrush(brush), rc, Nothing)
         End Sub
@@ -179,15 +175,10 @@ Namespace C1.C1Pdf
             ' Natural size in points.
             Dim w As Single = img.Width * 72.0F / If(img.HorizontalResolution > 0, img.HorizontalResolution, 96.0F)
             Dim h As Single = img.Height * 72.0F / If(img.VerticalResolution > 0, img.VerticalResolution, 96.0F)
-            Select Case mode
-                Case ImageSizeModeEnum.Stretch
-                    w = rc.Width
-                    h = rc.Height
-                Case ImageSizeModeEnum.Scale
-                    Dim k As Single = Math.Min(rc.Width / w, rc.Height / h)
-                    w *= k
-                    h *= k
-            End Select
+            ' Scale: as large as fits the rectangle, keeping its proportions.
+            Dim k As Single = Math.Min(rc.Width / w, rc.Height / h)
+            w *= k
+            h *= k
             Dim x As Single = rc.X
             Dim y As Single = rc.Y
             Select Case align
@@ -202,14 +193,10 @@ Namespace C1.C1Pdf
                 Case ContentAlignment.BottomLeft, ContentAlignment.BottomCenter, ContentAlignment.BottomRight
                     y += rc.Height - h
             End Select
-            Dim clip As Boolean = (mode = ImageSizeModeEnum.Clip)
             Page.Drawing.Add(Sub(g, p)
-                                 Dim state = g.Save()
-                                 If clip Then g.IntersectClip(New XRect(rc.X, rc.Y, rc.Width, rc.Height))
                                  Using ms As New MemoryStream(png)
                                      g.DrawImage(XImage.FromStream(ms), x, y, w, h)
                                  End Using
-                                 g.Restore(state)
                              End Sub)
         End Sub
 
@@ -244,8 +231,7 @@ Namespace C1.C1Pdf
             _targets(TargetKey(name)) = Tuple.Create(page, rc)
         End Sub
 
-        ''' <summary>Makes an area of the current page a link: "#name" goes to a target, anything else
-        ''' is opened as an address.</summary>
+        ''' <summary>Makes an area of the current page a link to the target "#name".</summary>
         Public Sub AddLink(ByVal target As String, ByVal rc As RectangleF)
             _links.Add(Tuple.Create(target, _current, rc))
         End Sub
@@ -280,9 +266,8 @@ Namespace C1.C1Pdf
                 Dim level As Integer = Math.Max(0, Math.Min(bm.Item2, parents.Count))
                 Dim owner As PdfOutlineCollection = If(level = 0, doc.Outlines, parents(level - 1).Outlines)
                 Dim ol As PdfOutline = owner.Add(bm.Item1, p, True)
-                ol.PageDestinationType = PdfPageDestinationType.Xyz
-                ol.Left = 0
                 ol.Top = p.Height.Point - bm.Item4
+                ol.Zoom = Double.NaN
                 If parents.Count > level Then parents.RemoveRange(level, parents.Count - level)
                 parents.Add(ol)
             Next
@@ -290,13 +275,9 @@ Namespace C1.C1Pdf
             For Each lk In _links
                 Dim p As PdfPage = doc.Pages(lk.Item2)
                 Dim area As New PdfRectangle(New XRect(lk.Item3.X, p.Height.Point - lk.Item3.Bottom, lk.Item3.Width, lk.Item3.Height))
-                If lk.Item1 IsNot Nothing AndAlso lk.Item1.StartsWith("#") Then
-                    Dim t As Tuple(Of Integer, RectangleF) = Nothing
-                    If _targets.TryGetValue(TargetKey(lk.Item1), t) AndAlso t.Item1 >= 0 AndAlso t.Item1 < doc.PageCount Then
-                        p.AddDocumentLink(area, t.Item1 + 1)
-                    End If
-                ElseIf Not String.IsNullOrEmpty(lk.Item1) Then
-                    p.AddWebLink(area, lk.Item1)
+                Dim t As Tuple(Of Integer, RectangleF) = Nothing
+                If _targets.TryGetValue(TargetKey(lk.Item1), t) AndAlso t.Item1 >= 0 AndAlso t.Item1 < doc.PageCount Then
+                    p.AddDocumentLink(area, t.Item1 + 1)
                 End If
             Next
 
@@ -305,10 +286,8 @@ Namespace C1.C1Pdf
 
         ' ---- text layout ----
         Private Sub DrawText(ByVal text As String, ByVal xf As XFont, ByVal xb As XBrush, ByVal rc As RectangleF, ByVal format As StringFormat)
-            Dim vertical As Boolean = format IsNot Nothing AndAlso (format.FormatFlags And StringFormatFlags.DirectionVertical) <> 0
-            ' Vertical text runs down the page, turned a quarter clockwise; the box is laid out turned.
-            Dim boxW As Single = If(vertical, rc.Height, rc.Width)
-            Dim boxH As Single = If(vertical, rc.Width, rc.Height)
+            Dim boxW As Single = rc.Width
+            Dim boxH As Single = rc.Height
             Dim lines As List(Of String) = WrapLines(text, xf, boxW)
             Dim lineH As Double = xf.GetHeight()
             Dim total As Double = lines.Count * lineH
@@ -324,16 +303,12 @@ Namespace C1.C1Pdf
             Dim halign As StringAlignment = If(format Is Nothing, StringAlignment.Near, format.Alignment)
 
             Page.Drawing.Add(Sub(g, p)
-                                 Dim state = g.Save()
-                                 g.TranslateTransform(If(vertical, rc.Right, rc.X), rc.Y)
-                                 If vertical Then g.RotateTransform(90)
                                  For i As Integer = 0 To lines.Count - 1
                                      Dim x As Double = 0
                                      If halign = StringAlignment.Center Then x = (boxW - widths(i)) / 2
                                      If halign = StringAlignment.Far Then x = boxW - widths(i)
-                                     g.DrawString(lines(i), xf, xb, x, top + i * lineH, XStringFormats.TopLeft)
+                                     g.DrawString(lines(i), xf, xb, rc.X + x, rc.Y + top + i * lineH, XStringFormats.TopLeft)
                                  Next
-                                 g.Restore(state)
                              End Sub)
         End Sub
 

@@ -131,7 +131,7 @@ Public Class XAlglib
         Dim result = minimizer.FindMinimum(model, start, lower, upper, scales, fixedAt)
 
         state.C = result.MinimizingPoint.ToArray()
-        state.Iterations = result.Iterations
+        state.Iterations = Math.Max(0, result.Iterations)
         Select Case result.ReasonForExit
             Case ExitCondition.Converged : state.Info = 1
             Case ExitCondition.RelativePoints : state.Info = 2
