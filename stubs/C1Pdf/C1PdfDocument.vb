@@ -39,7 +39,7 @@ Namespace C1.C1Pdf
     ' One page: its size and what is drawn on it, in order.
     Friend Class PageRecord
         Public Landscape As Boolean
-        Public ReadOnly Drawing As New List(Of Action(Of XGraphics, PdfPage))
+        Public ReadOnly Drawing As New List(Of Action(Of XGraphics))
         Public ReadOnly Property Size() As SizeF
             Get
                 Return If(Landscape, New SizeF(792, 612), New SizeF(612, 792))
@@ -87,7 +87,6 @@ Namespace C1.C1Pdf
                 Return _current
             End Get
             Set(ByVal value As Integer)
-                If value < 0 OrElse value >= _pages.Count Then Throw New ArgumentOutOfRangeException("CurrentPage")
                 _current = value
             End Set
         End Property
@@ -116,15 +115,15 @@ Namespace C1.C1Pdf
             End Get
         End Property
 
-        ''' <summary>Drops every page, bookmark, target and link, leaving one empty page.</summary>
+        ''' <summary>Drops every page, bookmark, target and link, leaving one empty page in the
+        ''' orientation last set.</summary>
         Public Sub Clear()
             _pages.Items.Clear()
             _bookmarks.Clear()
             _targets.Clear()
             _links.Clear()
             _info = New PdfDocumentInfo()
-            _landscape = False
-            _pages.Items.Add(New PageRecord())
+            _pages.Items.Add(New PageRecord() With {.Landscape = _landscape})
             _current = 0
         End Sub
 
@@ -193,7 +192,7 @@ Namespace C1.C1Pdf
                 Case ContentAlignment.BottomLeft, ContentAlignment.BottomCenter, ContentAlignment.BottomRight
                     y += rc.Height - h
             End Select
-            Page.Drawing.Add(Sub(g, p)
+            Page.Drawing.Add(Sub(g)
                                  Using ms As New MemoryStream(png)
                                      g.DrawImage(XImage.FromStream(ms), x, y, w, h)
                                  End Using
@@ -202,17 +201,17 @@ Namespace C1.C1Pdf
 
         Public Sub DrawLine(ByVal pen As Pen, ByVal x1 As Single, ByVal y1 As Single, ByVal x2 As Single, ByVal y2 As Single)
             Dim xp As XPen = ToXPen(pen)
-            Page.Drawing.Add(Sub(g, p) g.DrawLine(xp, x1, y1, x2, y2))
+            Page.Drawing.Add(Sub(g) g.DrawLine(xp, x1, y1, x2, y2))
         End Sub
 
         Public Sub DrawRectangle(ByVal pen As Pen, ByVal rc As RectangleF)
             Dim xp As XPen = ToXPen(pen)
-            Page.Drawing.Add(Sub(g, p) g.DrawRectangle(xp, rc.X, rc.Y, rc.Width, rc.Height))
+            Page.Drawing.Add(Sub(g) g.DrawRectangle(xp, rc.X, rc.Y, rc.Width, rc.Height))
         End Sub
 
         Public Sub FillRectangle(ByVal brush As Brush, ByVal rc As RectangleF)
             Dim xb As XBrush = ToXBrush(brush)
-            Page.Drawing.Add(Sub(g, p) g.DrawRectangle(xb, rc.X, rc.Y, rc.Width, rc.Height))
+            Page.Drawing.Add(Sub(g) g.DrawRectangle(xb, rc.X, rc.Y, rc.Width, rc.Height))
         End Sub
 
         ' ---- outline and links ----
@@ -255,7 +254,7 @@ Namespace C1.C1Pdf
                 p.Height = XUnit.FromPoint(rec.Size.Height)
                 Using g As XGraphics = XGraphics.FromPdfPage(p)
                     For Each draw In rec.Drawing
-                        draw(g, p)
+                        draw(g)
                     Next
                 End Using
             Next
@@ -302,7 +301,7 @@ Namespace C1.C1Pdf
             Next
             Dim halign As StringAlignment = If(format Is Nothing, StringAlignment.Near, format.Alignment)
 
-            Page.Drawing.Add(Sub(g, p)
+            Page.Drawing.Add(Sub(g)
                                  For i As Integer = 0 To lines.Count - 1
                                      Dim x As Double = 0
                                      If halign = StringAlignment.Center Then x = (boxW - widths(i)) / 2
