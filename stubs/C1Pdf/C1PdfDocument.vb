@@ -311,7 +311,8 @@ Namespace C1.C1Pdf
                              End Sub)
         End Sub
 
-        ' Breaks the text at its line breaks, then between words to fit width (0 or less: no wrapping).
+        ' Breaks the text at its line breaks, then between words to fit width, and a word wider than
+        ' width between its characters (0 or less: no wrapping).
         Private Shared Function WrapLines(ByVal text As String, ByVal xf As XFont, ByVal width As Single) As List(Of String)
             Dim result As New List(Of String)
             For Each para As String In text.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf).Split(ChrW(10))
@@ -322,12 +323,20 @@ Namespace C1.C1Pdf
                 Dim line As String = ""
                 For Each word As String In para.Split(" "c)
                     Dim attempt As String = If(line.Length = 0, word, line & " " & word)
-                    If line.Length > 0 AndAlso Measure.MeasureString(attempt, xf).Width > width Then
-                        result.Add(line)
-                        line = word
-                    Else
+                    If Measure.MeasureString(attempt, xf).Width <= width Then
                         line = attempt
+                        Continue For
                     End If
+                    If line.Length > 0 Then result.Add(line)
+                    line = word
+                    While line.Length > 1 AndAlso Measure.MeasureString(line, xf).Width > width
+                        Dim fit As Integer = 1
+                        While fit < line.Length - 1 AndAlso Measure.MeasureString(line.Substring(0, fit + 1), xf).Width <= width
+                            fit += 1
+                        End While
+                        result.Add(line.Substring(0, fit))
+                        line = line.Substring(fit)
+                    End While
                 Next
                 result.Add(line)
             Next
