@@ -127,14 +127,16 @@ Namespace C1.C1Excel
             Next
 
             For Each cell As XLCell In _cells.Values
-                Dim r As IRow = If(sh.GetRow(cell.Row), sh.CreateRow(cell.Row))
-                Dim c As ICell = r.CreateCell(cell.Col)
                 Dim v As Object = cell.Value
-
                 If TypeOf v Is XLPictureShape Then
                     If patriarch Is Nothing Then patriarch = sh.CreateDrawingPatriarch()
                     CType(v, XLPictureShape).PlaceAt(wb, patriarch, cell.Row, cell.Col)
-                ElseIf v Is Nothing OrElse TypeOf v Is DBNull Then
+                    Continue For
+                End If
+
+                Dim r As IRow = If(sh.GetRow(cell.Row), sh.CreateRow(cell.Row))
+                Dim c As ICell = r.CreateCell(cell.Col)
+                If v Is Nothing OrElse TypeOf v Is DBNull Then
                     ' Blank cell, kept for its style.
                 ElseIf TypeOf v Is Boolean Then
                     c.SetCellValue(CBool(v))
