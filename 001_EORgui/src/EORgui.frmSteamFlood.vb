@@ -1,6 +1,12 @@
 Partial Friend Class frmSteamFlood
     Inherits System.Windows.Forms.Form
     Implements DocumentInterface
+    Public Function FilePathAndOrName(ByVal pFilePathAndOrName As DocumentInterface.FilePathAndOrNameEnum) As String Implements DocumentInterface.FilePathAndOrName
+    End Function
+    Public ReadOnly Property IsDocumentSaved() As Boolean Implements DocumentInterface.IsDocumentSaved
+        Get
+        End Get
+    End Property
 
 
 #Region " Windows Form Designer generated code "

@@ -1,6 +1,6 @@
 Imports System.Math
 Imports System.IO
-Partial Public Class frmCO2Flood
+Partial Friend Class frmCO2Flood
     Inherits System.Windows.Forms.Form
     Implements DocumentInterface
 

@@ -608,46 +608,6 @@ Partial Friend Class frmChemicalFlood
     Private CIPL As Double
     Private CIPM As Double
     Private CIPH As Double
-    Private eOVOL() As Double
-    Private eGVOL() As Double
-    Private eWVOL() As Double
-    Private eSURFVOL() As Double
-    Private ePOLYVOL() As Double
-    Private eORATE() As Double
-    Private eGRATE() As Double
-    Private eWRATE() As Double
-    Private eSURFRATE() As Double
-    Private ePOLYRATE() As Double
-    Private eOSOLD() As Double
-    Private eGSOLD() As Double
-    Private eOPRICE() As Double
-    Private eGPRICE() As Double
-    Private eOSALES() As Double
-    Private eGSALES() As Double
-    Private eTSALES() As Double
-    Private eROY() As Double
-    Private ENETSALES() As Double
-    Private eSEVT() As Double
-    Private eFOC() As Double
-    Private eVOC() As Double
-    Private eCHEMPUR() As Double
-    Private eCHEMHC() As Double
-    Private eWWOC() As Double
-    Private ePWTC() As Double
-    Private eOVHD() As Double
-    Private eTOC() As Double
-    Private eNOI() As Double
-    Private eCNOI() As Double
-    Private eWC() As Double
-    Private eTC() As Double
-    Private eIC() As Double
-    Private eCCFBT() As Double
-    Private eSTIT() As Double
-    Private eIDEP() As Double
-    Private eNTI() As Double
-    Private eFIT() As Double
-    Private eAATCF() As Double
-    Private eCCFAT() As Double
 
     ''' <summary>
     ''' Nothing until a ReDim sizes it. Its length is not linked to the five PATI string fields

@@ -29,8 +29,6 @@ Partial Friend Class frmCombustion
 
 #Region " DocumentInterface "
 
-    Public Event DocumentCountDecrease As EORgui.DocumentInterface.DocumentCountDecreaseEventHandler Implements EORgui.DocumentInterface.DocumentCountDecrease
-    Public Event DocumentCountIncrease As EORgui.DocumentInterface.DocumentCountIncreaseEventHandler Implements EORgui.DocumentInterface.DocumentCountIncrease
 
     Public Function FilePathAndOrName(ByVal pFilePathAndOrName As EORgui.DocumentInterface.FilePathAndOrNameEnum) As String Implements EORgui.DocumentInterface.FilePathAndOrName
 

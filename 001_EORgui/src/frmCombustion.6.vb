@@ -361,4 +361,11 @@ Partial Friend Class frmCombustion
 
 #End Region
 
+    ' The units of cboArea, in the order of its list: acres, square feet and square metres (the names are the code's).
+    Private Enum AreaType
+        Acres = 0
+        Hectares = 1
+        Section = 2
+    End Enum
+
 End Class

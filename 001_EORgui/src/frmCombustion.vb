@@ -245,89 +245,53 @@ Partial Friend Class frmCombustion
     ' Development & Pattern Cost in High case, $/Acre/yr.
     Private CIPH As Double
     ' OVOL(IYCS ) Cumulative Oil Production, Bbl
-    Private eOVOL() As Double
     ' GVOL(IYCS ) Cumulative Waste Gas Product Prod., Mcf
-    Private eGVOL() As Double
     ' WVOL(IYCS ) Cumulative Water Production, Bbl
-    Private eWVOL() As Double
     ' AIRVOL(IYCS ) Cumulative Air Injection, Mcf
-    Private eAIRVOL() As Double
     ' IYCS=1,NYTP1
     ' -----------------------------------------------------------------------
     ' Annual Production and Sales Data
     ' -----------------------------------------------------------------------
     ' ORATE(IYCS ) Oil Production Rate, Bbl/yr
-    Private eORATE() As Double
     ' GRATE(IYCS ) Waste Gas Product Produced, Mcf/yr
-    Private eGRATE() As Double
     ' WRATE(IYCS ) Water Production Rate, Bbl/yr
-    Private eWRATE() As Double
     ' AIRRATE(IYCS ) Air Injection Rate, Mcf/yr
-    Private eAIRRATE() As Double
     ' OSOLD(IYCS ) Oil Sold, Bbl/yr
-    Private eOSOLD() As Double
     ' OPRICE(IYCS ) Sales Price, $/Bbl
-    Private eOPRICE() As Double
     ' OSALES(IYCS ) Oil Sales, $M/yr
-    Private eOSALES() As Double
     ' ROY(IYCS ) Royalties, $M/yr
-    Private eROY() As Double
     ' NETSALES(IYCS ) Net Sales, $M/yr
-    Private ENETSALES() As Double
     ' SEVT(IYCS ) Severance Taxes, $M/yr
-    Private eSEVT() As Double
     ' IYCS=1,NYTP1
     ' -----------------------------------------------------------------------
     ' Annual Operating Costs
     ' -----------------------------------------------------------------------
     ' FOC(IYCS ) Fixed Operating Cost, $M/yr
-    Private eFOC() As Double
     ' VOC(IYCS ) Variable Operating Costs, $M/yr
-    Private eVOC() As Double
     ' EDOPEX(IYCS ) Existing Depreciable Operating Expenses, $M/yr
-    Private eEDOPEX() As Double
     ' CMLBR(IYCS ) Capitalized Monthly Lease Burden Rental Costs, $M/yr
-    Private eCMLBR() As Double
     ' TINC(IYCS ) Total Income, $M/yr
-    Private eTINC() As Double
     ' WWOC(IYCS ) Water Disposal Cost, $M/yr
-    Private eWWOC() As Double
     ' PWTC(IYCS ) Water Treatment Cost, $M/yr
-    Private ePWTC() As Double
     ' PWDC(IYCS ) Water Disposal Cost, $M/yr
-    Private ePWDC() As Double
     ' OVHD(IYCS ) Company Overhead Expense, $M/yr
-    Private eOVHD() As Double
     ' TOC(IYCS ) Total Operating Costs, $M/yr
-    Private eTOC() As Double
     ' NOI(IYCS ) Net Operating Income, $M/yr
-    Private eNOI() As Double
     ' CNOI(IYCS ) Cumulative Net Operating Income, $M/yr
-    Private eCNOI() As Double
     ' IYCS=1,NYTP1
     ' -----------------------------------------------------------------------
     ' Annual Capital Expenditures
     ' -----------------------------------------------------------------------
     ' WC(IYCS ) Working Capital, $M/yr
-    Private eWC() As Double
     ' TC(IYCS ) Total Capital Expenditure, $M/yr
-    Private eTC() As Double
     ' IC(IYCS ) Incremental Capital Expenditure, $M/yr
-    Private eIC() As Double
     ' CCFBT(IYCS ) Cash Flow Before Taxes, $M/yr
-    Private eCCFBT() As Double
     ' STIT(IYCS ) State Income Tax, $M/yr
-    Private eSTIT() As Double
     ' IDEP(IYCS ) Income Depreciation, $M/yr
-    Private eIDEP() As Double
     ' NTI(IYCS ) Net Taxable Income, $M/yr
-    Private eNTI() As Double
     ' FIT(IYCS ) Federal Taxes, $M/yr
-    Private eFIT() As Double
     ' AATCF(IYCS ) After Tax Net Cashflow, $M/yr
-    Private eAATCF() As Double
     ' CCFAT(IYCS ) Cumulative Cash Flow, $M/yr
-    Private eCCFAT() As Double
     ' Annual Pattern Injection Rates, BPD
 
     ''' <summary>

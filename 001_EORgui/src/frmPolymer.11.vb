@@ -1,6 +1,12 @@
 Partial Class frmPolymer
   Inherits System.Windows.Forms.Form
   Implements DocumentInterface
+    Public Function FilePathAndOrName(ByVal pFilePathAndOrName As DocumentInterface.FilePathAndOrNameEnum) As String Implements DocumentInterface.FilePathAndOrName
+    End Function
+    Public ReadOnly Property IsDocumentSaved() As Boolean Implements DocumentInterface.IsDocumentSaved
+        Get
+        End Get
+    End Property
 
 #Region "Declarations"
 

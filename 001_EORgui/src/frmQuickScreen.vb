@@ -9,6 +9,12 @@ Imports DevComponents.DotNetBar
 Partial Friend Class frmQuickScreen
     Inherits System.Windows.Forms.Form
     Implements DocumentInterface
+    Public Function FilePathAndOrName(ByVal pFilePathAndOrName As DocumentInterface.FilePathAndOrNameEnum) As String Implements DocumentInterface.FilePathAndOrName
+    End Function
+    Public ReadOnly Property IsDocumentSaved() As Boolean Implements DocumentInterface.IsDocumentSaved
+        Get
+        End Get
+    End Property
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer

@@ -15,10 +15,11 @@ Partial Class frmSteamFlood
 
 #Region " varibles dimentions at the module level "
     'input varibles
-    Dim TIAB(), UMUTB(), UMUTL(), PTAB(), TTAB(), SLTAB(), SGTAB(), ENTBL(), ENTBG(), ZENTRL(), ZENTRG(), _
-        TGRG() As Double
     Dim DEPTH, PFORM, TFORM, TGROSS, TNET, PERM, POROS, RHORK, HCAPR, ALPHA, _
         ACRES, PIINI, EHTI, FTAVG, DIP As Double
+    ' NOW: VB binds an unqualified name to a class member before a module member, so Now written
+    ' anywhere in this class means this Double field, not DateAndTime.Now. Use DateTime.Now when
+    ' the clock is wanted. Renaming this field changes which one every such reference binds to.
     Dim SOI, SGI, SWI, SST, RS, API, SGW, SGG, RHO1, RHO4, _
         HCAPO, HCAPW, VIS1, VISA, KRWROI, KRWROT, KROCWI, KROCWT, KRGROI, _
         KRGROT, NWI, NWP, NOW, NOG, NG As Double

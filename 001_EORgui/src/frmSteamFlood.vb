@@ -231,49 +231,6 @@ Partial Friend Class frmSteamFlood
     Dim IECON As Integer
     Dim NVT As Integer
     Dim NST As Integer
-    Dim PFORM As Double
-    Dim TFORM As Double
-    Dim TGROSS As Double
-    Dim TNET As Double
-    Dim PERM As Double
-    Dim POROS As Double
-    Dim RHORK As Double
-    Dim HCAPR As Double
-    Dim ALPHA As Double
-    Dim ACRES As Double
-    Dim PIINI As Double
-    Dim EHTI As Double
-    Dim FTAVG As Double
-    Dim DIP As Double
-    Dim SGI As Double
-    Dim SWI As Double
-    Dim SST As Double
-    Dim RS As Double
-    Dim API As Double
-    Dim SGW As Double
-    Dim SGG As Double
-    Dim RHO1 As Double
-    Dim RHO4 As Double
-    Dim HCAPO As Double
-    Dim HCAPW As Double
-    Dim VIS1 As Double
-    Dim VISA As Double
-    Dim KRWROI As Double
-    Dim KRWROT As Double
-    Dim KROCWI As Double
-    Dim KROCWT As Double
-    Dim KRGROI As Double
-    Dim KRGROT As Double
-    Dim NWI As Double
-    Dim NWP As Double
-    ''' <summary>
-    ''' VB binds an unqualified name to a class member before a module member, so Now written
-    ''' anywhere in this class means this Double field, not DateAndTime.Now. Use DateTime.Now when
-    ''' the clock is wanted. Renaming this field changes which one every such reference binds to.
-    ''' </summary>
-    Dim NOW As Double
-    Dim NOG As Double
-    Dim NG As Double
     ''' <summary>
     ''' NWELL, IUTYP, NSURF, ITYPE and IPSUR are Double, while IDHT through NST above are Integer.
     ''' Converting one of these to Integer, or using it as an array index, rounds half to even: 2.5
@@ -284,50 +241,7 @@ Partial Friend Class frmSteamFlood
     Dim NSURF As Double
     Dim ITYPE As Double
     Dim IPSUR As Double
-    Dim AKE As Double
-    Dim AKHA As Double
-    Dim AKINS As Double
-    Dim XCOEF As Double
-    Dim EPSTO As Double
-    Dim EPSCI As Double
-    Dim UTOL As Double
-    Dim RH As Double
-    Dim RCO As Double
-    Dim RCI As Double
-    Dim RINS As Double
-    Dim RTO As Double
-    Dim RTI As Double
-    Dim EPSR As Double
-    Dim RHOAN As Double
-    Dim UMUAN As Double
-    Dim CAN As Double
-    Dim TEANN As Double
-    Dim GGRAD As Double
-    Dim RSURI As Double
-    Dim EPSC As Double
-    Dim USURF As Double
-    Dim BEAND As Double
-    Dim DELPC As Double
-    Dim HTPR As Double
-    Dim E11 As Double
-    Dim TIMAX As Double
-    Dim ECO As Double
-    Dim OVERI As Double
-    Dim NTS As Double
-    Dim TIMINC As Double
-    Dim WI As Double
-    Dim PGENS As Double
-    Dim XQUAL As Double
-    Dim STOOIP As Double
     Dim ImportRows() As String
-    Dim OilRate As Double()
-    Dim GasRate As Double()
-    Dim WaterRate As Double()
-    Dim SteamRate As Double()
-    Dim CumOil As Double()
-    Dim CumGas As Double()
-    Dim CumWater As Double()
-    Dim CumSteam As Double()
     Dim cTimeYRS As Double()
     Dim cOilRate As Double()
     Dim cGasRate As Double()
