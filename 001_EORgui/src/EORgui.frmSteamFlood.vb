@@ -50,7 +50,7 @@ Partial Friend Class frmSteamFlood
     ''' The grid is rebuilt before the inputs are toggled, so it always matches the newly chosen
     ''' count.
     ''' </summary>
-    Private Sub cboNWELL_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboNWELL_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboNWELL.SelectedIndexChanged
         Call Init_gridWellbore()
         Call GridFill_gridWellbore()
 
@@ -103,7 +103,7 @@ Partial Friend Class frmSteamFlood
         End If
     End Sub
 
-    Private Sub cboNSURF_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboNSURF_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboNSURF.SelectedIndexChanged
         Init_gridSurface()
         Call GridFill_gridSurface()
 
@@ -131,7 +131,7 @@ Partial Friend Class frmSteamFlood
         End If
     End Sub
 
-    Private Sub cboArea_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboArea_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboArea.SelectedIndexChanged
         ' Nothing is converted when the box is empty or the unit is unchanged; a non-numeric entry
         ' makes Double.Parse throw.
         If (txtArea.Text <> "") And (OldArea <> cboArea.SelectedIndex) Then

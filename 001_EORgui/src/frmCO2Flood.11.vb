@@ -126,7 +126,7 @@ Partial Friend Class frmCO2Flood
     ''' This builds the hover text for a data point from the form's result arrays. It re-runs the
     ''' hit test at the mouse position to get the series and point index.
     ''' </summary>
-    Private Sub chartPrediction_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs)
+    Private Sub chartPrediction_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles chartPrediction.GetToolTipText
         Dim I As Integer
         Dim r As DataVisualization.Charting.HitTestResult
         Dim strTemp As String

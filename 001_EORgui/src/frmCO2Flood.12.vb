@@ -55,7 +55,7 @@ Partial Friend Class frmCO2Flood
         Next
     End Sub
 
-    Private Sub cboPredictionChart_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboPredictionChart_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPredictionChart.SelectedIndexChanged
         ' Below 3 the chart depends on ReportPoints, otherwise on NoCalcPoints. Combo positions 0
         ' to 5 map to the series names passed on.
         If CalcFrequency < 3 Then
@@ -93,7 +93,7 @@ Partial Friend Class frmCO2Flood
         End If
     End Sub
 
-    Private Sub ctmnuCopyProfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyProfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuCopyProfile.Click
         Dim oData As String = ""
         Dim nRowNo As Integer
         Dim nColNo As Integer
@@ -118,11 +118,11 @@ Partial Friend Class frmCO2Flood
         End Try
     End Sub
 
-    Private Sub ctmnuCopyChartPrediction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyChartPrediction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuCopyChartPrediction.Click
         CopyChart(ChartPrediction)
     End Sub
 
-    Private Sub ctmnuSaveChartPrediction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuSaveChartPrediction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuSaveChartPrediction.Click
         SaveChart(ChartPrediction)
     End Sub
 

@@ -17,7 +17,7 @@ Partial Friend Class frmCO2Flood
     '                  PHASE II EOR MODEL
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 
-    Private Sub btnExample_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExample_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExample.Click
 
         ' Loads a fixed sample case: each field is set first, then copied into its control, so the
         ' stored value and the screen show the same figures.

@@ -166,7 +166,7 @@ Partial Friend Class frmCO2Flood
 
 #Region "cboEconomics Event"
 
-    Private Sub cboEconomics_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboEconomics_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboIECON.SelectedIndexChanged
 
         ' Any index other than 0 or 1 leaves the tabs as they are.
         If cboIECON.SelectedIndex = 0 Then
@@ -185,7 +185,7 @@ Partial Friend Class frmCO2Flood
 #End Region
 
 #Region "Debt Selection"
-    Private Sub cboDebt_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboDebt_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboIDEBT.SelectedIndexChanged
         If cboIDEBT.SelectedIndex = 0 Then
             grpDebt.Enabled = False
         ElseIf cboIDEBT.SelectedIndex = 1 Then
@@ -195,7 +195,7 @@ Partial Friend Class frmCO2Flood
 #End Region
 
 #Region "Number of Wells Per Year Grid Fill"
-    Private Sub txtM_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtM_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtM.Leave
 
         ' Assigning Val to an Integer rounds half to even: "7.5" gives 8 and "6.5" gives 6.
         MYears = Val(txtM.Text)
@@ -210,7 +210,7 @@ Partial Friend Class frmCO2Flood
         gridfill_gridPatternsPerYear(MYears)
 
     End Sub
-    Private Sub txtM_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtM_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtM.LostFocus
 
         ' Same steps as txtM_Leave, so the table is resized however the box loses focus.
         MYears = Val(txtM.Text)
@@ -225,7 +225,7 @@ Partial Friend Class frmCO2Flood
     End Sub
 #End Region
 
-    Private Sub cboEcoChart_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboEcoChart_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboEcoChart.SelectedIndexChanged
         ' No chart is drawn until a year count has been entered.
         If MYears > 0 Then
             ' Combo index 0 maps to argument 1 for chartEconomics_AddXY.
@@ -236,7 +236,7 @@ Partial Friend Class frmCO2Flood
 
 #Region "toolstrip"
 
-    Private Sub ctmnuCopyEconomics1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyEconomics1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuCopyEconomics1.Click
         Dim row As Integer
         Dim col As Integer
         Dim sCopy As String = ""
@@ -269,7 +269,7 @@ Partial Friend Class frmCO2Flood
 
         End Try
     End Sub
-    Private Sub ctmnuCopyEconomics2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyEconomics2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuCopyEconomics2.Click
         Dim row As Integer
         Dim col As Integer
         Dim sCopy As String = ""
@@ -297,10 +297,10 @@ Partial Friend Class frmCO2Flood
 
         End Try
     End Sub
-    Private Sub ctmnuCopyChartEconomics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyChartEconomics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuCopyChartEconomics.Click
         CopyChart(chartEconomics)
     End Sub
-    Private Sub ctmnuSaveChartEconomics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuSaveChartEconomics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuSaveChartEconomics.Click
         SaveChart(chartEconomics)
     End Sub
 

@@ -207,10 +207,10 @@ Partial Friend Class frmCO2Flood
 #Region "New"
     'Create New Document 
     '---------------------------------------------------------------------------
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
-    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         'New blank file 
         Call NewFile()
     End Sub
@@ -287,7 +287,7 @@ Partial Friend Class frmCO2Flood
 #Region "Save"
     'Save the Document 
     '---------------------------------------------------------------------------
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         With sdlgTextFile
             .Title = "Save CO2 Miscible Flood Predictive Model File As ..."
             .AddExtension = True
@@ -317,7 +317,7 @@ Partial Friend Class frmCO2Flood
 #Region "Load"
     'Loads the Document 
     '---------------------------------------------------------------------------
-    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
 
         With odlgTextFile
             .CheckFileExists = True

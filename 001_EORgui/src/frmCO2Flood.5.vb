@@ -529,10 +529,10 @@ Partial Friend Class frmCO2Flood
 
     End Sub
 
-    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.Close()
     End Sub
-    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreen.Click
 
         ' Passing True asks the clipboard to keep the image after this application exits.
         Clipboard.SetDataObject(ScreenCapture.GrabWindow(Handle.ToInt32), True)

@@ -18,7 +18,7 @@ Partial Class frmCO2Flood
     ''' runs the simulator and loads its results. The first blank required field stops the routine
     ''' before the simulator runs.
     ''' </summary>
-    Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
 
 
         Dim strMess As String

@@ -122,7 +122,7 @@ Partial Friend Class frmChemicalFlood
         Next
     End Sub
 
-    Private Sub cboEconomics_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboEconomics_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboIECON.SelectedIndexChanged
         ' Only the first two choices are handled. Any other index leaves the tabs as they are.
         If Me.cboIECON.SelectedIndex = 0 Then
             Me.TabEconomicSetup.Visible = False
@@ -134,7 +134,7 @@ Partial Friend Class frmChemicalFlood
 
     End Sub
 
-    Private Sub txtM_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtM_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtM.Leave
         ' The text is converted to Integer implicitly, so text that is not a number throws here.
         MYears = Me.txtM.Text
         ' The project life is capped at fifty years. The capped value is written back so the box
@@ -152,7 +152,7 @@ Partial Friend Class frmChemicalFlood
     ''' Same steps as txtM_Leave. When both events fire, the work is simply repeated with the same
     ''' result.
     ''' </summary>
-    Private Sub txtM_LostFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtM_LostFocus(sender As Object, e As System.EventArgs) Handles txtM.LostFocus
         MYears = Me.txtM.Text
         If MYears > 50 Then
             MYears = 50
@@ -162,7 +162,7 @@ Partial Friend Class frmChemicalFlood
         Call gridfill_gridPatternsPerYear(MYears)
     End Sub
 
-    Private Sub cboEcoChart_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboEcoChart_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboEcoChart.SelectedIndexChanged
 
         Dim i As Integer
         'Called when user changes the Y-axis variable selection
@@ -201,7 +201,7 @@ Partial Friend Class frmChemicalFlood
         End Try
     End Sub
 
-    Private Sub ctmnuCopyEconomics2_Click(sender As Object, e As EventArgs)
+    Private Sub ctmnuCopyEconomics2_Click(sender As Object, e As EventArgs) Handles ctmnuCopyEconomics2.Click
         Dim i As Integer
         Dim j As Integer
         Dim myCopiedText As String = ""
@@ -225,11 +225,11 @@ Partial Friend Class frmChemicalFlood
         End Try
     End Sub
 
-    Private Sub ctmnuCopyChartEconomics_Click(sender As Object, e As EventArgs)
+    Private Sub ctmnuCopyChartEconomics_Click(sender As Object, e As EventArgs) Handles ctmnuCopyChartEconomics.Click
         CopyChart(Me.chartEconomics)
     End Sub
 
-    Private Sub ctmnuSaveChartEconomics_Click(sender As Object, e As EventArgs)
+    Private Sub ctmnuSaveChartEconomics_Click(sender As Object, e As EventArgs) Handles ctmnuSaveChartEconomics.Click
         SaveChart(Me.chartEconomics)
     End Sub
 

@@ -6,7 +6,7 @@ Partial Friend Class frmChemicalFlood
     ''' into its control, so earlier field values and entered text are overwritten. The form stays
     ''' open for editing afterwards.
     ''' </summary>
-    Private Sub btnExample_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnExample_Click(sender As System.Object, e As System.EventArgs) Handles btnExample.Click
         TITLE = "DOE BASE CASE CFPM"
         txtTitle.Text = TITLE
 

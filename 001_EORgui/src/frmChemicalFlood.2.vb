@@ -21,11 +21,11 @@ Partial Friend Class frmChemicalFlood
         End Get
     End Property
 
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 
-    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         Call NewFile()
     End Sub
 
@@ -98,7 +98,7 @@ Partial Friend Class frmChemicalFlood
         chartEconomics.Visible = False
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
         With sdlgTextFile
             .Title = "Save Chemical Flood Predictive Model File As ..."
             ' With AddExtension and DefaultExt, a name typed without an extension gets ".CML"
@@ -132,7 +132,7 @@ Partial Friend Class frmChemicalFlood
         sdlgTextFile.Title = "Save As ..."
     End Sub
 
-    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
         With odlgTextFile
             .CheckFileExists = True
             .CheckPathExists = True

@@ -331,11 +331,11 @@ Partial Friend Class frmChemicalFlood
 		End Try
 	End Sub
 
-	Private Sub btnExit_Click(sender As System.Object, e As System.EventArgs)
+	Private Sub btnExit_Click(sender As System.Object, e As System.EventArgs) Handles btnExit.Click
 		Me.Close()
 	End Sub
 
-	Private Sub btnScreen_Click(sender As System.Object, e As System.EventArgs)
+	Private Sub btnScreen_Click(sender As System.Object, e As System.EventArgs) Handles btnScreen.Click
 		Dim mydata As Object = ScreenCapture.GrabWindow(Me.Handle.ToInt32)
 
 		' Passing True keeps the captured image on the clipboard after the application exits.

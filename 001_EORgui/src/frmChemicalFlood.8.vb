@@ -136,7 +136,7 @@ Partial Friend Class frmChemicalFlood
     ''' Builds the hover text for a point on the Rate series. Other series and chart elements get no
     ''' tooltip.
     ''' </summary>
-    Private Sub chartPrediction_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs)
+    Private Sub chartPrediction_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles chartPrediction.GetToolTipText
         ' Purpose: toolbar for the results chart
         Dim k As Integer
         Dim tmpHitTestResult As HitTestResult
@@ -199,7 +199,7 @@ Partial Friend Class frmChemicalFlood
         End Select
     End Sub
 
-    Private Sub cboPredictionChart_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPredictionChart_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPredictionChart.SelectedIndexChanged
         ' Purpose: load prediction chart
         If CalcFrequency < 3 Then
             If ReportPoints > 0 Then
@@ -235,7 +235,7 @@ Partial Friend Class frmChemicalFlood
         End If
     End Sub
 
-    Private Sub ctmnuCopyProfile_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyProfile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmnuCopyProfile.Click
         ' copy profile to clipboard
         Dim sCopyString As String, k As Integer
 
@@ -275,11 +275,11 @@ Partial Friend Class frmChemicalFlood
         End Try
     End Sub
 
-    Private Sub ctmnuCopyChartPrediction_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyChartPrediction_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmnuCopyChartPrediction.Click
         CopyChart(ChartPrediction)
     End Sub
 
-    Private Sub ctmnuSaveChartPrediction_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuSaveChartPrediction_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmnuSaveChartPrediction.Click
         SaveChart(ChartPrediction)
     End Sub
 

@@ -113,7 +113,7 @@ Partial Friend Class frmCombustion
 
     End Sub
 
-    Private Sub cboEconomics_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cboEconomics_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboIECON.SelectedIndexChanged
         ' Index 0 hides both economics tabs and index 1 shows them. Any other index, such as -1
         ' when nothing is selected, leaves them as they are.
         If cboIECON.SelectedIndex = 0 Then
@@ -126,7 +126,7 @@ Partial Friend Class frmCombustion
 
     End Sub
 
-    Private Sub txtM_Leave(sender As System.Object, e As System.EventArgs)
+    Private Sub txtM_Leave(sender As System.Object, e As System.EventArgs) Handles txtM.Leave
         ' CInt throws on empty or non-numeric text, and it rounds fractions to the nearest even
         ' number, so "12.5" gives 12. Values above 50 are capped at 50 and written back to the
         ' box, so the grids never get more than 51 rows.
@@ -144,7 +144,7 @@ Partial Friend Class frmCombustion
     ''' Does the same as txtM_Leave. When both events fire, the second pass repeats the same steps
     ''' and ends in the same state.
     ''' </summary>
-    Private Sub txtM_LostFocus(sender As System.Object, e As System.EventArgs)
+    Private Sub txtM_LostFocus(sender As System.Object, e As System.EventArgs) Handles txtM.LostFocus
         MYears = CInt(txtM.Text)
         If MYears > 50 Then
             MYears = 50
@@ -154,7 +154,7 @@ Partial Friend Class frmCombustion
         gridfill_gridPatternsPerYear(MYears)
     End Sub
 
-    Private Sub cboEcoChart_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cboEcoChart_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboEcoChart.SelectedIndexChanged
         ' ADD AND FORMAT CHART
         Dim i As Integer
         ' No chart is drawn until a year count is known.
@@ -166,7 +166,7 @@ Partial Friend Class frmCombustion
         End If
     End Sub
 
-    Private Sub ctmnuCopyEconomics1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyEconomics1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmnuCopyEconomics1.Click
         ' COPY CONTENTS OF THE RESULTS GRID TO THE CLIPBOARD
         Dim iRow As Integer
         Dim iCol As Integer
@@ -193,7 +193,7 @@ Partial Friend Class frmCombustion
         End Try
     End Sub
 
-    Private Sub ctmnuCopyEconomics2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyEconomics2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmnuCopyEconomics2.Click
         ' COPY CONTENTS OF THE SUMMARY GRID TO THE CLIPBOARD
         Dim iRow As Integer
         Dim iCol As Integer
@@ -221,11 +221,11 @@ Partial Friend Class frmCombustion
         End Try
     End Sub
 
-    Private Sub ctmnuCopyChartEconomics_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyChartEconomics_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmnuCopyChartEconomics.Click
         CopyChart(chartEconomics)
     End Sub
 
-    Private Sub ctmnuSaveChartEconomics_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuSaveChartEconomics_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmnuSaveChartEconomics.Click
         SaveChart(chartEconomics)
     End Sub
 
@@ -235,7 +235,7 @@ Partial Friend Class frmCombustion
     ''' DTIM-style zero values, that means the variable becomes 0 while the box keeps whatever it
     ''' showed before. DTIM, TNET, SOI and SWI are written unconditionally.
     ''' </summary>
-    Private Sub btnExample_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnExample_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExample.Click
         Dim i As Integer
         TITLE = "US DOE Example - BASE CASE MODEL"
         If TITLE <> ("") Then txtTitle.Text = TITLE

@@ -43,12 +43,12 @@ Partial Friend Class frmCombustion
 #End Region
 
 
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 
 
-    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         NewFile()
     End Sub
 
@@ -83,7 +83,7 @@ Partial Friend Class frmCombustion
 
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         'First Excute an SaveAs
         With sdlgTextFile
             .Title = "Save Insitu Combustion Predictive Model File As ..."
@@ -113,7 +113,7 @@ Partial Friend Class frmCombustion
 
     End Sub
 
-    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
         With odlgTextFile
             .CheckFileExists = True
             .CheckPathExists = True

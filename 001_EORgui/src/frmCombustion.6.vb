@@ -138,7 +138,7 @@ Partial Friend Class frmCombustion
 
     End Sub
 
-    Private Sub chartPrediction_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs)
+    Private Sub chartPrediction_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles chartPrediction.GetToolTipText
 
         Dim DataIndex As Integer
 
@@ -323,7 +323,7 @@ Partial Friend Class frmCombustion
     End Sub
 
 
-    Private Sub cboArea_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboArea_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboArea.SelectedIndexChanged
 
         ' A conversion runs only when the box has text and the unit really changed. With an empty
         ' box OldArea keeps the earlier unit, so the next conversion is made from that unit.

@@ -30,7 +30,7 @@ Partial Friend Class frmCombustion
     ''' ones. It then runs the simulator and loads text, grid and chart results. The first empty
     ''' required field shows a message, takes focus and ends the click before anything is written.
     ''' </summary>
-    Private Sub btnCalculate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnCalculate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnCalculate.Click
         Const ERMSGBSTR As String = "Please input a value"
         Dim ERMSGB As Object
         Dim MsgStyle As MsgBoxStyle

@@ -484,7 +484,7 @@ Partial Friend Class frmCombustion
         End If
     End Sub
 
-    Private Sub btnClearAll1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClearAll1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearAll1.Click
 
         For Each o As Object In grpOptResData.Controls
             ' Only direct children of the group panel that are TextBox controls are cleared;
@@ -497,7 +497,7 @@ Partial Friend Class frmCombustion
 
     End Sub
 
-    Private Sub btnResetDefaults1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnResetDefaults1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnResetDefaults1.Click
 
         Dim Msg As String
         Dim Title As String

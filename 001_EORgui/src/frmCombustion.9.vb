@@ -15,7 +15,7 @@ Partial Friend Class frmCombustion
     ''' Builds tab-separated text, one line per grid row including fixed rows, so it pastes into a
     ''' spreadsheet as cells.
     ''' </summary>
-    Private Sub ctmnuCopyProfile_Click(sender As Object, e As EventArgs)
+    Private Sub ctmnuCopyProfile_Click(sender As Object, e As EventArgs) Handles ctmnuCopyProfile.Click
         Dim i As Integer
         Dim j As Integer
         Dim strCopyString As String = ""
@@ -45,7 +45,7 @@ Partial Friend Class frmCombustion
     ''' six names follow the order of the combo box entries, and an index outside 0 to 5 draws
     ''' nothing.
     ''' </summary>
-    Private Sub cboPredictionChart_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPredictionChart_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPredictionChart.SelectedIndexChanged
         If CalcFrequency < 3 Then
             If ReportPoints > 0 Then
                 If cboPredictionChart.SelectedIndex = 0 Then
@@ -81,11 +81,11 @@ Partial Friend Class frmCombustion
         End If
     End Sub
 
-    Private Sub ctmnuCopyChartPrediction_Click(sender As Object, e As EventArgs)
+    Private Sub ctmnuCopyChartPrediction_Click(sender As Object, e As EventArgs) Handles ctmnuCopyChartPrediction.Click
         CopyChart(ChartPrediction)
     End Sub
 
-    Private Sub ctmnuSaveChartPrediction_Click(sender As Object, e As EventArgs)
+    Private Sub ctmnuSaveChartPrediction_Click(sender As Object, e As EventArgs) Handles ctmnuSaveChartPrediction.Click
         SaveChart(ChartPrediction)
     End Sub
 

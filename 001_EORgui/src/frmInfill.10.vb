@@ -12,7 +12,7 @@ Partial Friend Class frmInfill
 	
 	
 
-    Private Sub cboPredictionChart_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboPredictionChart_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPredictionChart.SelectedIndexChanged
 
         ' A CalcFrequency below 3 draws from the report points, and any higher value draws from
         ' the calculated points. Nothing is drawn when the matching count is zero.
@@ -67,7 +67,7 @@ Partial Friend Class frmInfill
 
     End Sub
 
-    Private Sub ctmnuCopyChartPrediction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyChartPrediction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuCopyChartPrediction.Click
         CopyChart(ChartPrediction)
     End Sub
 

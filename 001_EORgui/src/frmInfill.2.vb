@@ -151,11 +151,11 @@ Partial Friend Class frmInfill
         End Get
     End Property
 
-    Private Sub btnClose_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnClose_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 	
-   Private Sub btnNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+   Private Sub btnNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnNew.Click
 	  NewFile
    End Sub
 
@@ -200,7 +200,7 @@ Partial Friend Class frmInfill
         ChartPrediction.Visible = False
     End Sub
 
-    Private Sub btnSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnSave.Click
         With sdlgTextFile
             .Title = "Save Infill Predictive Model File As ..."
             .AddExtension = True
@@ -227,7 +227,7 @@ Partial Friend Class frmInfill
         End With
     End Sub
 
-    Private Sub btnOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOpen.Click
         With odlgTextFile
             .CheckFileExists = True
             .CheckPathExists = True

@@ -222,11 +222,11 @@ Partial Class frmInfill
 
     End Sub
 
-    Private Sub btnExit_Click(sender As Object, e As EventArgs)
+    Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
         Me.Close()
     End Sub
 
-    Private Sub btnScreen_Click(sender As Object, e As EventArgs)
+    Private Sub btnScreen_Click(sender As Object, e As EventArgs) Handles btnScreen.Click
         ' Passing True keeps the captured image on the clipboard after the application exits.
         Clipboard.SetDataObject(ScreenCapture.GrabWindow(Me.Handle.ToInt32), True)
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)

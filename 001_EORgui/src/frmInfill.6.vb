@@ -124,16 +124,16 @@ Partial Class frmInfill
 
 #End Region
 
-    Private Sub gridLayers_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub gridLayers_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridLayers.Leave
         TabChange_gridLayers()
     End Sub
 
-    Private Sub cboLayers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboLayers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLayers.SelectedIndexChanged
         Init_gridLayers()
         GridFill_gridLayers()
     End Sub
 
-    Private Sub cboLayerCalc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboLayerCalc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLayerCalc.SelectedIndexChanged
         If cboLayerCalc.SelectedIndex = 0 Or cboLayerCalc.SelectedIndex = 1 Then
             lblDYKST.Enabled = True
             txtDYKST.Enabled = True
@@ -148,7 +148,7 @@ Partial Class frmInfill
 
     End Sub
 
-    Private Sub cboArea_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboArea_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboArea.SelectedIndexChanged
         If txtArea.Text <> "" And OldArea <> cboArea.SelectedIndex Then
             If cboArea.SelectedIndex = 0 Then
                 If OldArea = 1 Then

@@ -12,7 +12,7 @@ Partial Friend Class frmInfill
     ''' Double.Parse on non-numeric text throws before the Try below, so nothing here catches
     ''' it.
     ''' </summary>
-    Private Sub btnCalculate_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnCalculate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCalculate.Click
 
         Dim SCREEN As String
         Dim ERRTYP As MsgBoxStyle = MsgBoxStyle.Critical

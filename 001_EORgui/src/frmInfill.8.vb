@@ -506,7 +506,7 @@ Partial Friend Class frmInfill
     ''' Controls lists only direct children, so text boxes nested in inner containers are not
     ''' cleared.
     ''' </summary>
-    Private Sub btnClearAll1_Click(sender As Object, e As EventArgs)
+    Private Sub btnClearAll1_Click(sender As Object, e As EventArgs) Handles btnClearAll1.Click
         Dim obj As Object
         For Each obj In grpOptResData.Controls
             If TypeOf (obj) Is TextBox Then
@@ -519,7 +519,7 @@ Partial Friend Class frmInfill
     ''' <summary>
     ''' Only text boxes directly on TabPanelControls are cleared.
     ''' </summary>
-    Private Sub btnClearAll12_Click(sender As Object, e As EventArgs)
+    Private Sub btnClearAll12_Click(sender As Object, e As EventArgs) Handles btnClearAll2.Click
         Dim obj As Object
         For Each obj In TabPanelControls.Controls
             If TypeOf (obj) Is TextBox Then

@@ -11,7 +11,7 @@ Partial Friend Class frmInfill
 	Inherits System.Windows.Forms.Form
 	Implements DocumentInterface
 
-    Private Sub btnResetDefaults1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnResetDefaults1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnResetDefaults1.Click
         Dim msgstr As String
         Dim msgstyle As MsgBoxStyle = MsgBoxStyle.Critical
         Dim msgtitle As String = "Please input a value"
@@ -146,7 +146,7 @@ Partial Friend Class frmInfill
         End If
     End Sub
 
-    Private Sub btnResetDefaults2_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnResetDefaults2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnResetDefaults2.Click
         Dim msgstr As String
         Dim msgstyle As MsgBoxStyle = MsgBoxStyle.Critical
         Dim msgtitle As String = "Please input a value"
@@ -201,7 +201,7 @@ Partial Friend Class frmInfill
     End Sub
 
 
-    Private Sub ctmnuCopyProfile_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ctmnuCopyProfile_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ctmnuCopyProfile.Click
         Dim i As Integer
         Dim temp As String = ""
         Try

@@ -2,6 +2,171 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class frmMain
     Inherits C1.Win.C1Ribbon.C1RibbonForm
 
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' Copies each saved preference into the _Shared field that the model forms read when they
+        ' set up their charts. Each pair is the one the set* methods below write.
+        myVisualStyle = My.Settings.VisualStyle
+        SetVisualStyle(myVisualStyle)
+        _Shared.Transparent = My.Settings.Transparent
+        _Shared.ChartBackColor = My.Settings.BackColor
+        _Shared.ChartChartBackColor = My.Settings.ChartBackColor
+        _Shared.ChartBackGradientEndColor = My.Settings.BackGradientEndColor
+        _Shared.ChartChartBackGradientEndColor = My.Settings.ChartBackGradientEndColor
+        _Shared.ChartBackGradientType = CType(My.Settings.BackGradientType, GradientStyle)
+        _Shared.ChartChartBackGradientType = CType(My.Settings.ChartBackGradientType, GradientStyle)
+        _Shared.ChartLabelColor = My.Settings.LabelColor
+        _Shared.ChartAxisLabelColor = My.Settings.AxisLabelColor
+        _Shared.ChartAxisXLineColor = My.Settings.XAxisColor
+        _Shared.ChartAxisYLineColor = My.Settings.YAxisColor
+        _Shared.ChartAxisXMajorGridLineColor = My.Settings.XGridColor
+        _Shared.ChartAxisYMajorGridLineColor = My.Settings.YGridColor
+        _Shared.ChartAxisXLineStyle = CType(My.Settings.XAxisStyle, ChartDashStyle)
+        _Shared.ChartAxisYLineStyle = CType(My.Settings.YAxisStyle, ChartDashStyle)
+        _Shared.ChartAxisXMajorGridLineStyle = CType(My.Settings.XGridStyle, ChartDashStyle)
+        _Shared.ChartAxisYMajorGridLineStyle = CType(My.Settings.YGridStyle, ChartDashStyle)
+        _Shared.ChartAxisXLineWidth = My.Settings.XAxisWidth
+        _Shared.ChartAxisYLineWidth = My.Settings.YAxisWidth
+        _Shared.ChartAxisXMajorGridLineWidth = My.Settings.XGridWidth
+        _Shared.ChartAxisYMajorGridLineWidth = My.Settings.YGridWidth
+        _Shared.ChartBorderColor = My.Settings.BorderColor
+        _Shared.ChartBorderStyle = CType(My.Settings.BorderStyle, ChartDashStyle)
+        _Shared.ChartBorderWidth = My.Settings.BorderWidth
+        _Shared.ChartShadowOffset = My.Settings.ShadowOffset
+        _Shared.AxisFont = My.Settings.AxisFont
+        _Shared.AxisFontSize = My.Settings.AxisFontSize
+        _Shared.AxisUnits = My.Settings.AxisUnits
+        _Shared.LegendFont = My.Settings.LegendFont
+        _Shared.LegendFontSize = My.Settings.LegendFontSize
+        _Shared.LegendType = My.Settings.LegendType
+        _Shared.LegendDock = My.Settings.LegendDock
+        _Shared.LegendAlign = My.Settings.LegendAlign
+        _Shared.LegendPlace = My.Settings.LegendPlace
+        _Shared.ReportFont = My.Settings.ReportFont
+        _Shared.ReportFontSize = My.Settings.ReportFontSize
+        _Shared.SelectColorOilRate = My.Settings.ColorOilRate
+        _Shared.SelectColorWaterRate = My.Settings.ColorWaterRate
+        _Shared.SelectColorLiquidRate = My.Settings.ColorLiquidRate
+        _Shared.SelectColorWatInjRate = My.Settings.ColorWatInjRate
+        _Shared.SelectColorCum = My.Settings.ColorCum
+        _Shared.SelectColorCO2Rate = My.Settings.ColorCO2Rate
+        _Shared.SelectColorCO2InjRate = My.Settings.ColorCO2InjRate
+        _Shared.SelectColorSurfactantRate = My.Settings.ColorSurfactantRate
+        _Shared.SelectColorPolymerRate = My.Settings.ColorPolymerRate
+        _Shared.SelectColorSteamRate = My.Settings.ColorSteamRate
+        _Shared.SeriesShadowOffset = My.Settings.SeriesShadowOffset
+        _Shared.SeriesBackGradientType = CType(My.Settings.SeriesBackGradientType, GradientStyle)
+        _Shared.SeriesEndColor = My.Settings.SeriesEndColor
+        _Shared.SeriesBorderColor = My.Settings.SeriesBorderColor
+
+        ' The property grid edits an AppSettings instance made here, not My.Settings directly.
+        chtPropertyGrid.SelectedObject = New AppSettings
+
+    End Sub
+
+    ''' <summary>
+    ''' Opens a model form as an MDI child of this window.
+    ''' </summary>
+    Private Sub ShowChild(ByVal ChildForm As Form)
+        ChildForm.MdiParent = Me
+        ChildForm.Show()
+        ChildForm.Focus()
+    End Sub
+
+    Private Sub btnQuickScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuickScreen.Click
+        ShowChild(New frmQuickScreen)
+    End Sub
+
+    Private Sub mnuC02Execute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuC02Execute.Click
+        ShowChild(New frmCO2Flood)
+    End Sub
+
+    Private Sub mnuPolymerExecute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPolymerExecute.Click
+        ShowChild(New frmPolymer)
+    End Sub
+
+    Private Sub mnuChemicalExecute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChemicalExecute.Click
+        ShowChild(New frmChemicalFlood)
+    End Sub
+
+    Private Sub mnuInsituExecute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInsituExecute.Click
+        ShowChild(New frmCombustion)
+    End Sub
+
+    Private Sub mnuSteamExecute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSteamExecute.Click
+        ShowChild(New frmSteamFlood)
+    End Sub
+
+    Private Sub mnuInfillExecute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInfillExecute.Click
+        ShowChild(New frmInfill)
+    End Sub
+
+    Private Sub AboutButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutButton.Click, mnuHelpAbout.Click
+
+        Dim frmAbout As New frmAbout
+        frmAbout.ShowDialog(Me)
+        ' A form shown with ShowDialog is not disposed when it closes, so it is disposed here.
+        frmAbout.Dispose()
+
+    End Sub
+
+    ''' <summary>
+    ''' One help file, beside the program, serves F1 and every "Help" item of the side bar.
+    ''' </summary>
+    Private Sub F1HelpButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles F1HelpButton.Click, btnScreenHelp.Click, _
+        mnuC02Help.Click, mnuPolymerHelp.Click, mnuChemicalHelp.Click, mnuInsituHelp.Click, mnuSteamHelp.Click, mnuInfillHelp.Click
+
+        ItsThere = FileExists(Application.StartupPath & "\EORguiHelp.chm")
+
+        If ItsThere = True Then
+            Help.ShowHelp(Me, Application.StartupPath & "\EORguiHelp.chm")
+        Else
+            MessageBox.Show("Error loading help file EORguiHelp.chm", "Load Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' The legend setters keep the AppSettings choice in _Shared, which the model forms read when
+    ''' they set up their charts, and in My.Settings for the next run.
+    ''' </summary>
+    Public Sub setLegendFont(ByVal fnt As Font)
+
+        Try
+            _Shared.LegendFont = fnt.Name
+            _Shared.LegendFontSize = fnt.Size
+            My.Settings.LegendFont = _Shared.LegendFont
+            My.Settings.LegendFontSize = _Shared.LegendFontSize
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text)
+        End Try
+
+    End Sub
+    Public Sub setLegendType(ByVal selected As String)
+
+        _Shared.LegendType = selected
+        My.Settings.LegendType = _Shared.LegendType
+
+    End Sub
+    Public Sub setLegendPosition(ByVal selected As String)
+
+        _Shared.LegendDock = selected
+        My.Settings.LegendDock = _Shared.LegendDock
+
+    End Sub
+    Public Sub setLegendAlignment(ByVal selected As String)
+
+        _Shared.LegendAlign = selected
+        My.Settings.LegendAlign = _Shared.LegendAlign
+
+    End Sub
+    Public Sub setLegendPlace(ByVal selected As String)
+
+        _Shared.LegendPlace = selected
+        My.Settings.LegendPlace = _Shared.LegendPlace
+
+    End Sub
+
     ''' <summary>
     ''' Reading fnt.Name fails first when fnt is Nothing, so the catch shows the message and neither
     ''' _Shared nor the settings change. Size is in the font's own Unit.
@@ -190,19 +355,19 @@ Partial Public Class frmMain
     ''' <summary>
     ''' LayoutMdi arranges only this form's MDI child windows.
     ''' </summary>
-    Private Sub btnTileHorizontal_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnTileHorizontal_Click(sender As System.Object, e As System.EventArgs) Handles btnTileHorizontal.Click, mnuTileHorizontal.Click
 
         LayoutMdi(MdiLayout.TileHorizontal)
 
     End Sub
 
-    Private Sub btnTileVertical_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnTileVertical_Click(sender As System.Object, e As System.EventArgs) Handles btnTileVertical.Click, mnuTileVertical.Click
 
         LayoutMdi(MdiLayout.TileVertical)
 
     End Sub
 
-    Private Sub btnCascade_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnCascade_Click(sender As System.Object, e As System.EventArgs) Handles btnCascade.Click, mnuCascade.Click
 
         LayoutMdi(MdiLayout.Cascade)
 
@@ -211,7 +376,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Close raises FormClosing, so a handler there can still cancel the exit.
     ''' </summary>
-    Private Sub ExitButton_Click(sender As System.Object, e As System.EventArgs) Handles ExitButton.Click
+    Private Sub ExitButton_Click(sender As System.Object, e As System.EventArgs) Handles ExitButton.Click, mnuExit.Click
 
         Close()
 

@@ -503,7 +503,7 @@ Partial Friend Class frmPolymer
 
     End Sub
 
-    Private Sub btnResetDefaults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnResetDefaults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnResetDefaults.Click
         Dim ErrStyle As MsgBoxStyle
         Dim ErrorMessage, ErrorTitle As String
 

@@ -15,7 +15,7 @@ Partial Class frmPolymer
 #End Region
 
 #Region "Prediction Chart close tabs"
-  Private Sub cboPredictionChart_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub cboPredictionChart_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPredictionChart.SelectedIndexChanged
         ' Below CalcFrequency 3, the chart is built from the report points. Otherwise it is built
         ' from the calculated points. Nothing is drawn when the matching count is 0.
         If CalcFrequency < 3 Then
@@ -51,11 +51,11 @@ Partial Class frmPolymer
         End If
     End Sub
 
-  Private Sub ctmnuCopyChartPrediction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub ctmnuCopyChartPrediction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuCopyChartPrediction.Click
     CopyChart(ChartPrediction)
   End Sub
 
-  Private Sub ctmnuSaveChartPrediction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub ctmnuSaveChartPrediction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuSaveChartPrediction.Click
     SaveChart(ChartPrediction)
   End Sub
 

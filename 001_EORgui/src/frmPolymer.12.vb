@@ -94,7 +94,7 @@ Partial Friend Class frmPolymer
 
 
     End Sub
-    Private Sub cboEconomics_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboEconomics_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboIECON.SelectedIndexChanged
 #Region "Show economics"
         ' Only indices 0 and 1 change tab visibility. Any other index leaves both tabs as they
         ' were.
@@ -113,7 +113,7 @@ Partial Friend Class frmPolymer
     ''' Double.Parse throws on empty or non-numeric text. CInt rounds half to even, so 2.5 gives 2
     ''' and 3.5 gives 4.
     ''' </summary>
-    Private Sub txtM_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtM_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtM.Leave
 #Region "CallgridEconomicSetupTable"
         MYears = CInt(Double.Parse(txtM.Text, styles, curC))
         ' Only the upper limit is enforced, and the text box is rewritten so it shows the capped
@@ -129,7 +129,7 @@ Partial Friend Class frmPolymer
 #End Region
     End Sub
 
-    Private Sub txtM_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtM_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtM.LostFocus
 #Region "CallgridEconomicSetupTable"
         MYears = CInt(Double.Parse(txtM.Text, styles, curC))
         If MYears > 50 Then
@@ -144,7 +144,7 @@ Partial Friend Class frmPolymer
 
     '========================================================================================= pressEconomics
 
-    Private Sub cboEcoChart_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboEcoChart_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboEcoChart.SelectedIndexChanged
 #Region "Charts"
         Dim yindex As Integer       ' index of variable to plot
         ' Charting is skipped until a project life is set. The combo is zero-based, while the
@@ -156,7 +156,7 @@ Partial Friend Class frmPolymer
 #End Region
     End Sub
 
-    Private Sub ctmnuCopyEconomics1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyEconomics1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuCopyEconomics1.Click
 #Region "Copy table to clipboard"
         Dim A As String = ""
         Dim i As Integer
@@ -185,7 +185,7 @@ Partial Friend Class frmPolymer
 #End Region
     End Sub
 
-    Private Sub ctmnuCopyEconomics2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyEconomics2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuCopyEconomics2.Click
 #Region "Copy table to clipboard"
         Dim A As String = ""
         Dim i As Integer
@@ -210,16 +210,16 @@ Partial Friend Class frmPolymer
         End Try
 #End Region
     End Sub
-    Private Sub ctmnuCopyChartEconomics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuCopyChartEconomics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuCopyChartEconomics.Click
         Call CopyChart(chartEconomics)
     End Sub
 
-    Private Sub ctmnuSaveChartEconomics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctmnuSaveChartEconomics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctmnuSaveChartEconomics.Click
         Call SaveChart(chartEconomics)
     End Sub
 
 
-    Private Sub btnExample_Click(sender As Object, e As EventArgs)
+    Private Sub btnExample_Click(sender As Object, e As EventArgs) Handles btnExample.Click
         TITLE = "DOE Polymer Example"
         txtTitle.Text = TITLE
 

@@ -86,7 +86,7 @@ Partial Friend Class frmPolymer
 
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         With sdlgTextFile
             .Title = "Save Polymer Predictive Model File As ..."
@@ -114,7 +114,7 @@ Partial Friend Class frmPolymer
 
     End Sub
 
-    Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOpen.Click
 
         With odlgTextFile
             .CheckFileExists = True

@@ -558,11 +558,11 @@ Partial Friend Class frmPolymer
 
 #Region "Form Buttons and Menu"
 
-    Private Sub btnExit_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnExit.Click
         Close()
     End Sub
 
-    Private Sub btnScreen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnScreen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         ' Passing True to SetDataObject keeps the captured image on the clipboard after the
         ' application exits.
         Clipboard.SetDataObject(ScreenCapture.GrabWindow(Me.Handle.ToInt32), True)

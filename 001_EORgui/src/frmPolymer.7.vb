@@ -3,7 +3,7 @@ Imports System.Globalization
 Partial Friend Class frmPolymer
     Inherits System.Windows.Forms.Form
 
-    Private Sub chartPrediction_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs)
+    Private Sub chartPrediction_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles chartPrediction.GetToolTipText
 
         Select Case e.HitTestResult.ChartElementType
             Case DataVisualization.Charting.ChartElementType.DataPoint
@@ -250,14 +250,14 @@ Partial Friend Class frmPolymer
     ''' <summary>
     ''' Leaving the grid is what stores the edited layer values in the arrays.
     ''' </summary>
-    Private Sub gridLayers_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub gridLayers_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridLayers.Leave
         Call TabChange_gridLayers()
     End Sub
-    Private Sub cboLayers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboLayers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLayers.SelectedIndexChanged
         Call Init_gridLayers()
         Call GridFill_gridLayers()
     End Sub
-    Private Sub cboLayerCalc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboLayerCalc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLayerCalc.SelectedIndexChanged
         ' The VDP inputs are only enabled for the single-layer choices, index 0 or 1.
         If cboLayerCalc.SelectedIndex = 0 Or cboLayerCalc.SelectedIndex = 1 Then
             lblVDP.Enabled = True
@@ -276,7 +276,7 @@ Partial Friend Class frmPolymer
     ''' the current text is in, so the value is converted from that unit. For example, 2 acres
     ''' becomes 87120 sq ft.
     ''' </summary>
-    Private Sub cboArea_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboArea_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboArea.SelectedIndexChanged
         If txtArea.Text <> "" And OldArea <> cboArea.SelectedIndex Then
             If cboArea.SelectedIndex = 0 Then
                 If OldArea = 1 Then

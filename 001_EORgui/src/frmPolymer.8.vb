@@ -19,7 +19,7 @@ Partial Friend Class frmPolymer
     ''' POLYOUT.DAT back. It then fills the profile and economics grids and charts. Only API gravity
     ''' and area are required. Any other empty box keeps the value its field already holds.
     ''' </summary>
-    Private Sub btnCalculate_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCalculate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
         Dim strFile As String
         Dim strMsg As String
         Dim msgStyle As MsgBoxStyle = MsgBoxStyle.Critical

@@ -475,7 +475,7 @@ Partial Friend Class frmSteamFlood
         End Try
     End Sub
 
-    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.Close()
     End Sub
 
@@ -483,7 +483,7 @@ Partial Friend Class frmSteamFlood
     ''' Copies an image of this window to the clipboard. Passing True keeps the data on the
     ''' clipboard after the application exits.
     ''' </summary>
-    Private Sub btnScreen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnScreen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         ' OK, capture the data.
         Clipboard.SetDataObject(ScreenCapture.GrabWindow(Me.Handle.ToInt32), True)
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -264,7 +264,7 @@ Partial Friend Class frmSteamFlood
 		End If
 		
 	End Sub
-	Private Sub btnClearOptional_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub btnClearOptional_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnClearOptional.Click
 		
 		Dim foo As Object
 		
@@ -279,7 +279,7 @@ Partial Friend Class frmSteamFlood
 				
 	End Sub
 	
-	Private Sub btnOptional_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub btnOptional_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOptional.Click
 		
 		Dim Prompt As String
 		Dim MsgBoxStyle As MsgBoxStyle
@@ -403,7 +403,7 @@ Partial Friend Class frmSteamFlood
 
 	End Sub
 
-    Private Sub cboPredictionChart_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cboPredictionChart_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboPredictionChart.SelectedIndexChanged
 
         ' Frequencies below 3 chart the report arrays; others chart the input points directly.
         If CalcFrequency < 3 Then

@@ -255,7 +255,7 @@ Partial Friend Class frmSteamFlood
 
 #Region "Buttons Clear All & Default Subroutines 3"
 
-    Private Sub btnClearAll3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClearAll3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearAll3.Click
         For Each ctrl As Object In TabControlPanel10.Controls
             If TypeOf (ctrl) Is System.Windows.Forms.TextBox Then
                 Dim tb As TextBox = CType(ctrl, System.Windows.Forms.TextBox)
@@ -265,7 +265,7 @@ Partial Friend Class frmSteamFlood
 
     End Sub
 
-    Private Sub btnReset3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnReset3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset3.Click
 
         AKCEM = 0.5
         txtAKCEM.Text = Format(AKCEM, "0.00")
@@ -324,7 +324,7 @@ Partial Friend Class frmSteamFlood
 
 #Region "Wellbore Tab Clear All & Default Subroutines 4"
 
-    Private Sub btnReset4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnReset4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset4.Click
 
         Dim msgTitle As String
         Dim msgDflt As String
@@ -367,7 +367,7 @@ Partial Friend Class frmSteamFlood
 
 #Region "Buttons Clear All & Default Subroutines 5"
 
-    Private Sub btnClearAll5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClearAll5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearAll5.Click
 
         For Each ctrl As Object In TabControlPanel12.Controls
             If TypeOf (ctrl) Is System.Windows.Forms.TextBox Then
@@ -378,7 +378,7 @@ Partial Friend Class frmSteamFlood
 
     End Sub
 
-    Private Sub btnReset5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnReset5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset5.Click
 
         RSURI = 0.102
         txtRSURI.Text = Format(RSURI, "0.0000")
@@ -415,7 +415,7 @@ Partial Friend Class frmSteamFlood
 
 #Region "Clear All and Default Subroutines 6"
 
-    Private Sub btnClearAll6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClearAll6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearAll6.Click
 
         For Each ctrl As Object In TabControlPanel4.Controls
             If TypeOf (ctrl) Is System.Windows.Forms.TextBox Then
@@ -426,7 +426,7 @@ Partial Friend Class frmSteamFlood
 
     End Sub
 
-    Private Sub btnReset6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnReset6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset6.Click
 
         TIMAX = 7300
         txtTIMAX.Text = Format(TIMAX, "0.0")

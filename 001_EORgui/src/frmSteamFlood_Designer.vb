@@ -387,7 +387,7 @@ Partial Class frmSteamFlood
 
     End Sub
 
-    Private Sub gridWellbore_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub gridWellbore_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridWellbore.Leave
 
         Call TabChange_gridWellbore()
 
