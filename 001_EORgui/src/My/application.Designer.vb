@@ -555,28 +555,6 @@ Namespace My
         End Property
 
         <Global.System.Configuration.UserScopedSettingAttribute()> _
-        <Global.System.Configuration.DefaultSettingValueAttribute("Red")> _
-        Public Property ColorCO2Rate() As Drawing.Color
-            Get
-                Return CType(Me("ColorCO2Rate"), Drawing.Color)
-            End Get
-            Set(value As Drawing.Color)
-                Me("ColorCO2Rate") = value
-            End Set
-        End Property
-
-        <Global.System.Configuration.UserScopedSettingAttribute()> _
-        <Global.System.Configuration.DefaultSettingValueAttribute("Orange")> _
-        Public Property ColorCO2InjRate() As Drawing.Color
-            Get
-                Return CType(Me("ColorCO2InjRate"), Drawing.Color)
-            End Get
-            Set(value As Drawing.Color)
-                Me("ColorCO2InjRate") = value
-            End Set
-        End Property
-
-        <Global.System.Configuration.UserScopedSettingAttribute()> _
         <Global.System.Configuration.DefaultSettingValueAttribute("1")> _
         Public Property SeriesShadowOffset() As Integer
             Get
