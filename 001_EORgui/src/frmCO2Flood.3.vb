@@ -353,7 +353,7 @@ Partial Friend Class frmCO2Flood
 #Region "Recent File OpenFile Event"
     'The recent file list has requested that this file be opened 
     '---------------------------------------------------------------------------
-    Private Sub m_MruList_OpenFile(ByVal file_name As String)
+    Private Sub m_MruList_OpenFile(ByVal file_name As String) Handles m_MruList.OpenFile
         Me.Cursor = Cursors.WaitCursor
         ' The form is cleared first, as in btnOpen_Click. Unlike that path, the name is not passed
         ' to m_MruList.Add here.

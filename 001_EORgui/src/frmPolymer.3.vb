@@ -155,7 +155,7 @@ Partial Friend Class frmPolymer
     ''' The recent-list file is not checked for existence here, unlike the open dialog's
     ''' CheckFileExists.
     ''' </summary>
-    Private Sub m_MruList_OpenFile(ByVal file_name As String)
+    Private Sub m_MruList_OpenFile(ByVal file_name As String) Handles m_MruList.OpenFile
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         ' Clear existing document (NewFile)
