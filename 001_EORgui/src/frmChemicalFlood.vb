@@ -323,13 +323,12 @@ Partial Friend Class frmChemicalFlood
     ''' </summary>
     Friend sbcProgressBar As StatusBarChild
     ''' <summary>
-    ''' Nothing here assigns these. Both culture fields stay Nothing and the NumberStyles value
-    ''' stays 0, which is NumberStyles.None, until code sets them. A parse that uses them unset gets
-    ''' no allowed number styles.
+    ''' Files are written with the invariant culture and the boxes are read with the current
+    ''' one, with the number styles the sibling forms allow.
     ''' </summary>
-    Private invC As System.Globalization.CultureInfo
-    Private curC As System.Globalization.CultureInfo
-    Private styles As System.Globalization.NumberStyles
+    Private invC As System.Globalization.CultureInfo = System.Globalization.CultureInfo.InvariantCulture
+    Private curC As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
+    Private styles As System.Globalization.NumberStyles = Globalization.NumberStyles.AllowLeadingWhite Or Globalization.NumberStyles.AllowTrailingWhite Or Globalization.NumberStyles.AllowLeadingSign Or Globalization.NumberStyles.AllowTrailingSign Or Globalization.NumberStyles.AllowDecimalPoint Or Globalization.NumberStyles.AllowThousands Or Globalization.NumberStyles.AllowExponent
 #Region " Data "
     ''' <summary>
     ''' As a Const, this text is fixed at compile time and cannot be changed while the form runs.
