@@ -385,7 +385,7 @@ Partial Class frmCO2Flood
             ' The simulator runs first. Both imports below read CO2OUT.DAT from the common
             ' application data folder.
             GoFortran()
-            ImportOutput(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Contoso Labs\EORgui\CO2OUT.DAT")
+            ImportOutput(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\CO2OUT.DAT")
 
             ' The frequency is read from the list at calculation time, so changing the list
             ' afterwards has no effect until the next run.
@@ -393,7 +393,7 @@ Partial Class frmCO2Flood
 
             If IECON = 1 Then
                 ' The economics results come from the same output file as the production profile.
-                ImportOutput_Economics(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Contoso Labs\EORgui\CO2OUT.DAT")
+                ImportOutput_Economics(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\CO2OUT.DAT")
                 gridFill_gridEconomicResults()
                 gridFill_gridEconomicSummary()
                 ' Calls the handler directly so the economics chart is redrawn for whichever

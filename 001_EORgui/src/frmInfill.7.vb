@@ -398,7 +398,7 @@ Partial Friend Class frmInfill
             '--------------------------------------------------------------
             ' READ RESULTS
             '--------------------------------------------------------------
-            ImportOutput(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Example Vendor\EORgui\IDPMOUT.DAT")
+            ImportOutput(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\IDPMOUT.DAT")
 
             CalcFrequency = lstFrequency.SelectedIndex
 
@@ -434,7 +434,7 @@ Partial Friend Class frmInfill
         TITLE = txtTitle.Text
 
         ' Overwrites IDPMIN.DAT in IDPM.EXE's working folder on every run.
-        Dim appLogFile As System.IO.StreamWriter = New System.IO.StreamWriter(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Example Vendor\EORgui\IDPMIN.DAT")
+        Dim appLogFile As System.IO.StreamWriter = New System.IO.StreamWriter(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\IDPMIN.DAT")
         appLogFile.WriteLine(TITLE)
         appLogFile.WriteLine(IARRP & ", " & _
                              IANALP & ", " & _
@@ -501,15 +501,15 @@ Partial Friend Class frmInfill
 
         '----------------------------------
         'Start the program
-        Dim exeName As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Example Vendor\EORgui\IDPMOUT.DAT"
+        Dim exeName As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\IDPMOUT.DAT"
         ' The old output is deleted first so stale results are never shown. If IDPM.EXE writes
         ' nothing, the StreamReader below throws FileNotFoundException, which the caller's
         ' Catch shows.
         If System.IO.File.Exists(exeName) Then System.IO.File.Delete(exeName)
 
         Dim objProcess As New System.Diagnostics.Process()
-        objProcess.StartInfo.WorkingDirectory = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Example Vendor\EORgui"
-        objProcess.StartInfo.FileName = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Example Vendor\EORgui\IDPM.EXE"
+        objProcess.StartInfo.WorkingDirectory = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui"
+        objProcess.StartInfo.FileName = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\IDPM.EXE"
         objProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         objProcess.Start()
         ' Blocks the UI thread with no timeout until IDPM.EXE exits.
@@ -522,7 +522,7 @@ Partial Friend Class frmInfill
 
         ' The whole output file is shown as raw text; ImportOutput reads the same file
         ' afterwards for grids and charts.
-        Dim srFile As StreamReader = New StreamReader(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Example Vendor\EORgui\IDPMOUT.DAT")
+        Dim srFile As StreamReader = New StreamReader(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\IDPMOUT.DAT")
         txtboxResults.Text = srFile.ReadToEnd()
         srFile.Close()
     End Sub

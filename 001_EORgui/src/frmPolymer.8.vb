@@ -123,12 +123,12 @@ Partial Friend Class frmPolymer
         Try
             Me.Cursor = Cursors.WaitCursor
             GoFortran()
-            ImportOutput(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Example Software\EORgui\POLYOUT.DAT")
+            ImportOutput(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\POLYOUT.DAT")
             ' Zero imported points counts as a failed run. The result file is removed so a later
             ' run does not read it.
             If NoCalcPoints = 0 Then
                 MsgBox("Fortran routine exited without successfull calculation.  Please recheck all input (perhaps resetting to default inputs) and Recalculate", MsgBoxStyle.OkOnly)
-                strFile = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Example Software\EORgui\POLYOUT.DAT"
+                strFile = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\POLYOUT.DAT"
                 If File.Exists(strFile) Then File.Delete(strFile)
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -146,7 +146,7 @@ Partial Friend Class frmPolymer
             ' The economics import reads the same file, so it has to come before the file is
             ' deleted below.
             If IECON = 1 Then
-                ImportOutput_Economics(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Example Software\EORgui\POLYOUT.DAT")
+                ImportOutput_Economics(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\POLYOUT.DAT")
                 gridFill_gridEconomicResults()
                 gridFill_gridEconomicSummary()
                 ' The handler is called directly so the economics chart is drawn for whatever is
@@ -167,12 +167,12 @@ Partial Friend Class frmPolymer
             End If
             Me.Cursor = Cursors.Default
             ' The file is deleted only after every import above has finished.
-            strFile = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Example Software\EORgui\POLYOUT.DAT"
+            strFile = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\POLYOUT.DAT"
             If File.Exists(strFile) Then File.Delete(strFile)
         Catch ex As Exception
             ' The file is also removed on error, so a partial or earlier result is not read back
             ' by the next calculation.
-            strFile = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Example Software\EORgui\POLYOUT.DAT"
+            strFile = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\POLYOUT.DAT"
             If File.Exists(strFile) Then File.Delete(strFile)
             Me.Cursor = Cursors.Default
             MessageBox.Show(ex.Message, Text)

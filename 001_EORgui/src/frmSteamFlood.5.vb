@@ -646,7 +646,7 @@ Partial Friend Class frmSteamFlood
             ' the common application-data folder under a fixed name, so the two steps must agree
             ' on that location.
             GoFortran()
-            ImportOutput(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Example Software\EORgui\STEAMOUT.DAT")
+            ImportOutput(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\STEAMOUT.DAT")
             ' Frequency 3 plots the raw calculation points directly. Every other frequency is
             ' first reduced by Calculate_Report to report points.
             CalcFrequency = lstFrequency.SelectedIndex

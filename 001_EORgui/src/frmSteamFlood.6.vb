@@ -42,7 +42,7 @@ Partial Class frmSteamFlood
         '        Export the data 
         TITLE = txtTitle.Text
         'Export the data table 
-        Dim sw As New StreamWriter(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Sample Vendor\EORgui\STEAMIN.DAT")
+        Dim sw As New StreamWriter(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\STEAMIN.DAT")
 
         sw.WriteLine(TITLE)
         ' The last two fields are always written as 0.
@@ -197,15 +197,15 @@ Partial Class frmSteamFlood
         'run fortran
         Dim FileN As String
         ' The old report is deleted so the text loaded below can only come from this run.
-        FileN = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Sample Vendor\EORgui\STEAMOUT.DAT"
+        FileN = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\STEAMOUT.DAT"
         If File.Exists(FileN) = True Then
             File.Delete(FileN)
         End If
 
         Dim Proc As Process
         Proc = New System.Diagnostics.Process()
-        Proc.StartInfo.WorkingDirectory = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Sample Vendor\EORgui"
-        Proc.StartInfo.FileName = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Sample Vendor\EORgui\STEAM.EXE"
+        Proc.StartInfo.WorkingDirectory = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui"
+        Proc.StartInfo.FileName = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\STEAM.EXE"
         Proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         Proc.Start()
         ' This blocks the form until the simulator exits. The report must not be read earlier.
@@ -213,7 +213,7 @@ Partial Class frmSteamFlood
         Proc.Close()
         'load output
         txtboxResults.Text = ""
-        Dim swload As New StreamReader(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Sample Vendor\EORgui\STEAMOUT.DAT")
+        Dim swload As New StreamReader(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\STEAMOUT.DAT")
         txtboxResults.Text = swload.ReadToEnd()
         swload.Close()
     End Sub
