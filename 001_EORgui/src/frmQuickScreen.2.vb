@@ -217,7 +217,7 @@ Partial Friend Class frmQuickScreen
         For m As Integer = 0 To xValues.Length - 1
             Dim f() As Fit = RateMethod(m)
             For r As Integer = 1 To f.Length
-                gridScreen.SetCellStyle(r, m + 1, FitStyle(f(r - 1)))
+                gridScreen.GetCellRange(r, m + 1).Style = FitStyle(f(r - 1))
             Next
             Percent(m) = FitPercent(f)
         Next
