@@ -609,17 +609,41 @@ Partial Friend Class frmChemicalFlood
     Private CIPH As Double
 
     ''' <summary>
-    ''' Nothing until a ReDim sizes it. Its length is not linked to the five PATI string fields
-    ''' above.
+    ''' Patterns per year, years 1 to 50 as in the sibling forms. Its length is not linked to the
+    ''' five PATI string fields above.
     ''' </summary>
-    Private PATI() As Double
+    Private PATI(50) As Double
     ''' <summary>
-    ''' Titles, units and values for the economic output are held in separate arrays. Each needs its
-    ''' own ReDim, and nothing here ties their lengths together.
+    ''' Titles, units and values for the economic output are held in separate arrays. The titles
+    ''' follow the series order of SelectEconomicSeries (after "Year"); the summary titles and units
+    ''' pair by index with the 38 summary values.
     ''' </summary>
-    Private EconomicsTitles() As String
-    Private EcoSummaryTitles() As String
-    Private EcoSummaryUnits() As String
+    Private EconomicsTitles() As String = {"Year", "Oil Production, MBBL", "Gas Production, MMscf", "Water Production, MBBL", _
+        "Surfactant Injected, Mlb", "Polymer Injected, Mlb", "Oil Production Rate, BBL/D", "Gas Production Rate, Mscf/D", _
+        "Water Production Rate, BBL/D", "Surfactant Injection Rate, lb/D", "Polymer Injection Rate, lb/D", _
+        "Net Oil Sold (Less Royalty), MBBL", "Net Gas Sold (Less Royalty), MMscf", "Mean Price of Oil, $/BBL", _
+        "Mean Price of Gas, $/Mscf", "Gross Oil Sales,MM$", "Gross Gas Sales,MM$", "Total Gross Sales,MM$", "Royalty, MM$", _
+        "Net Sales,MM$", "Severance Tax/Production, MM$", "Fixed Operating Cost, MM$", "Variable Operating Cost,MM$", _
+        "Chemical Purchase Cost,MM$", "Chemical Handling Cost,MM$", "Well Workover Cost,MM$", "Prod Water Treating Cost,MM$", _
+        "Overhead, MM$", "Total Operating Cost, MM$", "Net Operating Income, MM$", "Cumulative Net Operating Income, MM$", _
+        "Working Capital, MM$", "Tangible Capital, MM$", "Intangible Capital, MM$", "Cumulative Cash Flow Before Taxes, MM$", _
+        "State Income Tax, MM$", "Intangibles And Depr, MM$", "Net Taxable Income, MM$", "Federal Income Tax, MM$", _
+        "After Tax Cash Flow, MM$", "Cumulative Cash Flow After Taxes, MM$"}
+    Private EcoSummaryTitles() As String = {"Project Economic Life", "Cumulative Gross Oil Sold", "Cumulative Gross Gas Sold", _
+        "Cumulative Chemicals Purchased", "Cumulative Oil/Chemical Ratio", "Cumulative Net Oil Sold", "Present Value of Net Oil Sold", _
+        "Present Value of Total Gross Sales", "Present Value of Total Net Sales", "Total Severance Tax (PV)", _
+        "Total Fixed Operating Cost (PV)", "Total Variable Operating Cost (PV)", "Total Chemical Purchased Cost (PV)", _
+        "Total Chemical Handling Cost (PV)", "Total Well Workover Cost (PV)", "Total Prod Water Treating Cost (PV)", _
+        "Total Overhead (PV)", "Total Operating Cost (PV)", "Total Working Capital (PV)", "Total Tangible Capital Invested (PV)", _
+        "Total Intangible Capital (PV)", "Total Capital Investment (PV)", "Total Interest Expense (PV)", "Total Project Expense (PV)", _
+        "Total Loan Principal Repayment (PV)", "Discounted Cost Per Disc Net Oil", "Discounted Cash Flow Before Tax", _
+        "Average Monetary Discount Rate", "90% Confidence DCF", "Mean Discounted Cash Flow", "10% Confidence DCF", _
+        "Standard Deviation of the Mean DCF", "Payout Based on After Tax Mean DCF", "Mean DCF Profit to Investment Ratio", _
+        "Mean DCF Profit to Expense Ratio", "Mean DCF Profit Per Disc Net Oil", "Mean Investment Efficiency", "Mean DCF Rate of Return"}
+    Private EcoSummaryUnits() As String = {"Years", "MBBL", "MMSCF", "Mlb", "BBL/lb", "MBBL", "MBBL", _
+        "MM$", "MM$", "MM$", "MM$", "MM$", "MM$", "MM$", "MM$", "MM$", "MM$", "MM$", "MM$", _
+        "MM$", "MM$", "MM$", "MM$", "MM$", "MM$", "$/BBL", "MM$", "Percent", "MM$", "MM$", _
+        "MM$", "MM$", "YEARS", "P/I", "P/E", "$/BBL", "", "Percent"}
     Private eSummaryValues() As Double
 
     ''' <summary>
