@@ -12,16 +12,6 @@ Partial Public Class frmPVT
 #Region "Calculate Values"
 #Region "Declarations"
 
-    Private C2(), _
-    C3(), _
-    iC4(), _
-    iC5(), _
-    C6(), _
-    C7(), _
-    N2(), _
-    CO2(), _
-    H2S() _
-                        As Single
 
 #End Region
 

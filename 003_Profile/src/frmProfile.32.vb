@@ -553,6 +553,57 @@ Partial Public Class frmProfile
         My.MySettings.Default.SkinEndColor = ChartTitleSkinEndColor
     End Sub
 
+    Public Sub setDisplayTitle(ByVal Selected As Boolean)
+        DisplayTitle = Selected
+        If DisplayTitle Then
+            ChartTitle = txtFieldName.Text
+            chartMain.Titles(0).Text = ChartTitle
+        Else
+            chartMain.Titles(0).Text = ""
+        End If
+        My.MySettings.Default.DisplayTitle = DisplayTitle
+    End Sub
+
+    Public Sub setTitleAlignment(ByVal Selected As Integer)
+        ChartTitleAlignment = Selected
+        If ChartTitleAlignment = 0 Then
+            chartMain.Titles(0).Alignment = ContentAlignment.BottomLeft
+        ElseIf ChartTitleAlignment = 1 Then
+            chartMain.Titles(0).Alignment = ContentAlignment.BottomCenter
+        Else
+            chartMain.Titles(0).Alignment = ContentAlignment.BottomRight
+        End If
+        My.MySettings.Default.TitleAlignment = ChartTitleAlignment
+    End Sub
+
+    Public Sub setTitleBorderWidth(ByVal Selected As Integer)
+        ChartTitleBorderWidth = Selected
+        chartMain.Titles(0).BorderWidth = ChartTitleBorderWidth
+        My.MySettings.Default.TitleBorderWidth = ChartTitleBorderWidth
+    End Sub
+
+    Public Sub setTitleTransparent(ByVal Selected As Boolean)
+        ChartTitleBackColorTransparent = Selected
+        If ChartTitleBackColorTransparent Then
+            chartMain.Titles(0).BackColor = Color.Transparent
+        Else
+            chartMain.Titles(0).BackColor = ChartTitleBackColor
+        End If
+        My.MySettings.Default.BackColorTransparent = ChartTitleBackColorTransparent
+    End Sub
+
+    Public Sub setTitleSkinStyle(ByVal Selected As Integer)
+        ChartTitleSkinStyle = Selected
+        chartMain.BorderSkin.SkinStyle = ChartTitleSkinStyle
+        My.MySettings.Default.SkinStyle = ChartTitleSkinStyle
+    End Sub
+
+    Public Sub setTitleGradientStyle(ByVal Selected As Integer)
+        ChartTitleSkinGradient = Selected
+        chartMain.BorderSkin.BackGradientStyle = ChartTitleSkinGradient
+        My.MySettings.Default.SkinGradient = ChartTitleSkinGradient
+    End Sub
+
 #End Region
 
 End Class

@@ -301,7 +301,7 @@ Partial Public Class frmProfile
     Private intNo As Integer
     Private intNw As Integer
 
-    Private recentDocuments As frmProfile.RecentDocumentList
+    Private recentDocuments As RecentDocumentList
     Private documentPath As String
     Private documentName As String
 
