@@ -481,7 +481,29 @@ Partial Public Class frmActual
     Friend WithEvents TabControlPanel4 As DevComponents.DotNetBar.TabControlPanel
     Friend WithEvents TabControlPanel5 As DevComponents.DotNetBar.TabControlPanel
     Friend WithEvents TabControlPanel1 As DevComponents.DotNetBar.TabControlPanel
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents Bar1 As DevComponents.DotNetBar.Bar
+    Friend WithEvents btnOpen As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnSave As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnNew As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnScreen As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnPredict As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnImportProfile As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnCalculate As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnCancel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents TabControl1 As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControl2 As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanel2 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabControlPanel3 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabItem2 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabItem3 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabItem4 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabItem5 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabInput As DevComponents.DotNetBar.TabItem
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
 #End Region
+
+    Private Predefinedfw As Boolean
 
     Private dataX As ArrayList
     Private dataY As ArrayList

@@ -137,7 +137,7 @@ Partial Class frmProfile
 
 	End Sub
 
-	Private Sub Chart_CursorPositionChanging(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.CursorEventArgs)
+	Private Sub Chart_CursorPositionChanging(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.CursorEventArgs) Handles chartMain.CursorPositionChanging
 		SetPosition(e.Axis, e.NewPosition)
 	End Sub
 	Private Sub SetPosition(ByVal axis As System.Windows.Forms.DataVisualization.Charting.Axis, ByVal position As Double)
