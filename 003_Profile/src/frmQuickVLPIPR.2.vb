@@ -213,6 +213,8 @@ Partial Public Class frmQuickVLPIPR
         Dim HTC As New frmHTCCalculations
         If HTC.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
         End If
+        ' The HTC form has no OK button, so a computed value is handed back however it closes.
+        If HTC.txtHTC.Text <> "" Then txtHeatTrans.Text = HTC.txtHTC.Text
     End Sub
 #End Region
 
