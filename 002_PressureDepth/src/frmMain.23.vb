@@ -460,7 +460,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Forwards the new cursor position on the given axis to the status label.
     ''' </summary>
-    Private Sub Chart_CursorPositionChanging(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.CursorEventArgs)
+    Private Sub Chart_CursorPositionChanging(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.CursorEventArgs) Handles chartMain.CursorPositionChanging, chartExcess.CursorPositionChanging, chartMobility.CursorPositionChanging
         SetPosition(e.Axis, e.NewPosition)
     End Sub
 

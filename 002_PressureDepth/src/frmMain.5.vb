@@ -173,6 +173,92 @@ Partial Public Class frmMain
         InitializeRecentDocumentList()
     End Sub
 
+    ''' <summary>
+    ''' Start-up: the saved settings into the globals and the ribbon, the chart looks, the combos
+    ''' with the item order their handlers assume, the settings grid and an empty case.
+    ''' </summary>
+    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles Me.Load
+        With My.Settings
+            DepthUnits = .DepthUnits : PressureUnits = .PressureUnits : TemperatureUnits = .TemperatureUnits : TVDSS = .TVDSS
+            DepthTitle = .DepthAxisTitle : PressureTitle = .PressureAxisTitle
+            DisplayLayerPosition = .DisplayLayerPosition : DisplayLayerLabels = .DisplayLayerLabels
+            DisplayLayers = .DisplayLayers : DisplayGradients = .DisplayGradients : DisplayIntersections = .DisplayIntersections : DisplayLogs = .DisplayLogs
+            DisplayPVTLabels = .DisplayPVTLabels : DisplayIntersectLabels = .DisplayIntersectLabels
+            LabelFont = .LabelFont : LabelFontSize = Val(.LabelFontSize) : PVTFont = .PVTFont : PVTFontSize = .PVTFontSize
+            IntersectFont = .IntersectFont : IntersectFontSize = .IntersectFontSize
+            LayerLineThickness = .LayerLineThickness : PVTLineThickness = .PVTLineThickness : LogsLineThickness = .LogsLineThickness
+            LayerXTolerance = .LayerXRangeTol : PVTGradXTolerance = .PVTRangeTol : LogsXTolerance = .LogsXRangeTol
+            SMarkerSize = .MarkerSize : IMarkerSize = .IntersectMarkerSize : MinMarkerSize = .MinMarkerSize : MaxMarkerSize = .MaxMarkerSize
+            SeperateLogChart = .SeperateLogChart : LinkPDMobility = .LinkPDMobility : NumSepLogAreas = .NumSepLogAreas : LogAreaWidth1 = .LogAreaWidth1
+            UserVisualStyle = .UserVisualStyle : ReportFont = .ReportFont : ReportFontSize = .ReportFontSize
+            AxisFont = .AxisFont : AxisFontSize = .AxisFontSize : LegendFont = .LegendFont : LegendFontSize = .LegendFontSize
+            LegendType = .LegendType : LegendDock = .LegendDock : LegendAlign = .LegendAlign : LegendPlace = .LegendPlace : AxisUnits = .AxisUnits
+            Series1MarkerStyle = .Series1MarkerStyle : Series2MarkerStyle = .Series2MarkerStyle
+            Series1MarkerColor = .Series1MarkerColor : Series2MarkerColor = .Series2MarkerColor
+            ChartBackColor = .BackColor : BackGradientEndColor = .BackGradientEndColor : ChartBackGradientType = .BackGradientType
+            ChartChartBackColor = .ChartBackColor : ChartBackGradientEndColor = .BackGradientEndColor : ChartChartBackGradientType = .ChartBackGradientType
+            ChartBorderColor = .BorderColor : ChartBorderStyle = .BorderStyle : ChartBorderWidth = .BorderWidth : ChartShadowOffset = .ShadowOffset
+            ChartAxisXLineColor = .XAxisColor : ChartAxisXLineStyle = .XAxisStyle : ChartAxisXLineWidth = .XAxisWidth
+            ChartAxisXMajorGridLineColor = .XGridColor : ChartAxisXMajorGridLineStyle = .XGridStyle : ChartAxisXMajorGridLineWidth = .XGridWidth
+            ChartAxisYLineColor = .YAxisColor : ChartAxisYLineStyle = .YAxisStyle : ChartAxisYLineWidth = .YAxisWidth
+            ChartAxisYMajorGridLineColor = .YGridColor : ChartAxisYMajorGridLineStyle = .YGridStyle : ChartAxisYMajorGridLineWidth = .YGridWidth
+            ChartAxisLabelColor = .AxisLabelColor : ChartLabelColor = .LabelColor : Transparent = .Transparent
+        End With
+
+        InitChartSettings(chartMain)
+        InitChartSettings(chartExcess)
+        InitChartSettings2(chartMobility)
+        InitChartSetting_Logs()
+        InitializeFontFaceComboBox()
+        UpdateFontGroupBasedOnCurrentTextSelection()
+
+        ' Item order as the handlers read SelectedIndex (29.vb, 27.vb, 30.vb:63, 31.vb:7, 13.vb, 32.vb:113).
+        cboUnitsDepth.Items.Add("ft") : cboUnitsDepth.Items.Add("m")
+        cboUnitsPressure.Items.Add("psi") : cboUnitsPressure.Items.Add("bar")
+        cboUnitsTemperature.Items.Add("°F") : cboUnitsTemperature.Items.Add("°C")
+        For Each c As C1.Win.C1Ribbon.RibbonComboBox In New C1.Win.C1Ribbon.RibbonComboBox() {cboWellStyle, cboIntersectStyle}
+            For Each n As String In New String() {"Square", "Circle", "Diamond", "Triangle", "Cross", "Star4", "Star5", "Star6", "Star10"}
+                c.Items.Add(n)
+            Next n
+        Next c
+        For Each c As C1.Win.C1Ribbon.RibbonComboBox In New C1.Win.C1Ribbon.RibbonComboBox() {cboLayerStyle, cboGradientStyle, cboLogStyle}
+            For Each n As String In New String() {"NotSet", "Dash", "DashDot", "DashDotDot", "Dot", "Solid"}
+                c.Items.Add(n)
+            Next n
+        Next c
+        cboLayersPosition.Items.Add("Right") : cboLayersPosition.Items.Add("Left") : cboLayersPosition.Items.Add("None")
+        VisualStyleComboBox.Items.Add("Office 2010 Black") : VisualStyleComboBox.Items.Add("Office 2010 Blue") : VisualStyleComboBox.Items.Add("Office 2010 Silver")
+        For Each n As String In New String() {"Pa/m", "Pa/ft", "psi/m", "psi/ft"}
+            cboGradientFrom.Items.Add(n) : cboGradientTo.Items.Add(n)
+        Next n
+        For Each n As String In New String() {"None", "Depth tvd", "Depth md", "Drawdown Mobility", "Temperature", "Hydrostatic pressure before", "Hydrostatic pressure after"}
+            cboX1Axis.Items.Add(n) : cboX2Axis.Items.Add(n)
+            If cboY1Axis.Items.Count < 3 Then cboY1Axis.Items.Add(n)
+        Next n
+
+        ' The ribbon shows the loaded values; each handler stores the same value back.
+        cboUnitsDepth.SelectedIndex = DepthUnits : cboUnitsPressure.SelectedIndex = PressureUnits : cboUnitsTemperature.SelectedIndex = TemperatureUnits
+        chkTVDSS.Checked = (TVDSS = 1)
+        cboLayersPosition.SelectedIndex = Array.IndexOf(New String() {"Right", "Left", "None"}, DisplayLayerPosition)
+        VisualStyleComboBox.SelectedIndex = Array.IndexOf(New String() {"Black", "Blue", "Silver"}, UserVisualStyle)
+        cboGradientFrom.SelectedIndex = 3 : cboGradientTo.SelectedIndex = 2
+        cboY1Axis.SelectedIndex = 1 : cboX1Axis.SelectedIndex = 3 : cboX2Axis.SelectedIndex = 4
+        udPDMarkerSize.Value = SMarkerSize : udMinMarker.Value = MinMarkerSize : udMaxMarker.Value = MaxMarkerSize
+        chkDDMobility.Checked = LinkPDMobility
+        chkLayerDisplay.Checked = DisplayLayers : txtLayerRange.Text = LayerXTolerance : udLayerWidth.Value = LayerLineThickness
+        chkGradientsDisplay.Checked = DisplayGradients : chkGradientsLabels.Checked = DisplayPVTLabels
+        txtGradientsRange.Text = PVTGradXTolerance : udGradientsWidth.Value = PVTLineThickness
+        chkIntersectionsDisplay.Checked = DisplayIntersections : chkIntersectionsLabels.Checked = DisplayIntersectLabels
+        udIntersectionsMarkerSize.Value = IMarkerSize
+        chkLogDisplay.Checked = DisplayLogs : chkSepChart.Checked = SeperateLogChart
+        txtLogsRange.Text = LogsXTolerance : udLogsWidth.Value = LogsLineThickness : udLogsArea.Value = LogAreaWidth1
+        txtDepthAxisTitle.Text = DepthTitle : txtPressureAxisTitle.Text = PressureTitle
+
+        chtPropertyGrid.SelectedObject = New AppSettings
+        CreateNewDocument()
+        FileNew()
+    End Sub
+
     Private Sub frmMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' A False result sets e.Cancel, which keeps the form open.
         If Not PromptToSaveDocument() Then e.Cancel = True
