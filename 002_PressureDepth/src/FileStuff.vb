@@ -6,9 +6,9 @@ Module FileStuff
         ' In VB, Nothing equals an empty string, so both return "".
         If file_name = Nothing Then Return ""
 
-        ' Only backslashes split; a trailing one yields an empty title.
+        ' Either separator splits; a trailing one yields an empty title.
         Dim last_slash As Integer = _
-            file_name.LastIndexOf("\")
+            file_name.LastIndexOfAny(New Char() {"\"c, "/"c})
         If last_slash >= 0 Then
             Return file_name.Substring(last_slash + 1)
         Else

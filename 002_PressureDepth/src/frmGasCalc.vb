@@ -57,7 +57,7 @@ Public Class frmGasCalc
         lstTemperature.Items.Add("deg. C")
         ' Both unit lists follow PressureUnits. Index 0 is field units and index 1 is metric, and
         ' btnCalculate relies on that order.
-        If PressureUnits = "psi" Then
+        If PressureUnits = 0 Then
 
             lstPressure.SelectedIndex = 0
             lstTemperature.SelectedIndex = 0

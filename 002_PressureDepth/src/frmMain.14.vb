@@ -160,7 +160,7 @@ Partial Public Class frmMain
             End If
             ExcessInterPressure(j) = XInter(j) - ((YInter(j) - CConstant(ExcessGradient)) / (1 / WellPVTGradient(ExcessGradient)))
             Me.chartExcess.Series(IntersectName(j)).Points.AddXY(ExcessInterPressure(j), YInter(j))
-            Me.chartExcess.Series(IntersectName(j)).Points(0).Label = IntersectLabel(NoIntersects)
+            Me.chartExcess.Series(IntersectName(j)).Points(0).Label = IntersectLabel(j)
             Me.chartExcess.Series(IntersectName(j)).SmartLabelStyle.Enabled = True
             Me.chartExcess.Series(IntersectName(j))("LabelStyle") = "Right"
         Next

@@ -23,6 +23,7 @@ Partial Public Class frmMain
         FileNew()
 
         PDPlotFileName = FileTitle(file_name)
+        documentName = Path.GetFileName(file_name) : documentPath = Path.GetDirectoryName(file_name)
 
         'Set the caption
         Me.Text = "PDPlot Pressure v's Depth Analysis" & " [" & FileTitle(file_name) & "]"
@@ -86,6 +87,7 @@ Partial Public Class frmMain
                         ' The handler runs at this point of the read, with only the elements that
                         ' came before TVDSSCheck applied.
                         .Read() : TVDSS = .Value
+                        chkTVDSS.Checked = (TVDSS = 1)
                         chkTVDSS_CheckedChanged(chkTVDSS, New System.EventArgs())
 
                     ElseIf .Name.Equals("PressureUnits") = True AndAlso .IsStartElement Then

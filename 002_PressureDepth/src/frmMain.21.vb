@@ -22,6 +22,7 @@ Partial Public Class frmMain
         Dim J As Integer
 
         Me.Text = APP_NAME
+        CreateNewDocument()
 
         TabInputData.Visible = False
         ' Series are found by the names held in the current arrays. This removal has to come
@@ -202,15 +203,18 @@ Partial Public Class frmMain
         ReDim WellName(300)
         ReDim WellDate(300)
         ReDim NoPoints_PD(300)
-        ReDim Checked(300, 300)
-        ReDim TestNo(300, 300)
-        ReDim Depth(300, 300)
-        ReDim Pressure(300, 300)
-        ReDim HBPressure(300, 300)
-        ReDim HAPressure(300, 300)
-        ReDim Mobility(300, 300)
-        ReDim ToolTime(300, 300)
-        ReDim PDComment(300, 300)
+        ReDim Checked(300, 3000)
+        ReDim TestNo(300, 3000)
+        ReDim DepthMD(300, 3000)
+        ReDim Depth(300, 3000)
+        ReDim Pressure(300, 3000)
+        ReDim Temperature(300, 3000)
+        ReDim HBPressure(300, 3000)
+        ReDim HAPressure(300, 3000)
+        ReDim Mobility(300, 3000)
+        ReDim ToolTime(300, 3000)
+        ReDim PDComment(300, 3000)
+        ReDim Selected(300, 3000)
         ReDim MinDepth(300)
         ReDim MaxDepth(300)
         ReDim MinPressure(300)
@@ -566,9 +570,8 @@ Partial Public Class frmMain
         Return True
     End Function
     Private Sub SaveDocumentAs()
-        ' Joins the stored folder and file name. In Visual Basic the literal is two backslash
-        ' characters, because there are no escape sequences.
-        Dim filePathName As String = documentPath & "\\" & documentName
+        ' Joins the stored folder and file name.
+        Dim filePathName As String = Path.Combine(documentPath, documentName)
 
         SaveData(filePathName)
 

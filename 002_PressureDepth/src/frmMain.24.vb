@@ -101,7 +101,7 @@ Partial Public Class frmMain
                                     If TempPVT(l) <> 0 And PVTType(l) = "Water" Then ToolTips = ToolTips & vbCrLf & "Temperature [deg.F] : " & Format(TempPVT(l), "0.00")
                                     ' Dividing by 0.0001 multiplies by 10,000, e.g. a stored 3.5
                                     ' shows as 35,000 ppm.
-                                    If Salinity(l) <> 0 And PVTType(l) = "Water" Then ToolTips = ToolTips & vbCrLf & "Salinity [ppm] : " & Format(Salinity(PVTSelect) / 0.0001, "#,###,##0")
+                                    If Salinity(l) <> 0 And PVTType(l) = "Water" Then ToolTips = ToolTips & vbCrLf & "Salinity [ppm] : " & Format(Salinity(l) / 0.0001, "#,###,##0")
                                 End If
                             Next l
                             For k As Integer = 1 To NoLogs
@@ -173,7 +173,7 @@ Partial Public Class frmMain
                                     If BoRFT(l) <> 0 And PVTType(l) = "Oil" Then ToolTips = ToolTips & vbCrLf & "Bo [rb/stb]  : " & Format(BoRFT(l), "0.0000")
                                     If RsRFT(l) <> 0 And PVTType(l) = "Oil" Then ToolTips = ToolTips & vbCrLf & "Rs [scf/stb] : " & Format(RsRFT(l), "0.0")
                                     If TempPVT(l) <> 0 And PVTType(l) = "Water" Then ToolTips = ToolTips & vbCrLf & "Temperature [deg.F] : " & Format(TempPVT(l), "0.00")
-                                    If Salinity(l) <> 0 And PVTType(l) = "Water" Then ToolTips = ToolTips & vbCrLf & "Salinity [ppm] : " & Format(Salinity(PVTSelect) / 0.0001, "#,###,##0")
+                                    If Salinity(l) <> 0 And PVTType(l) = "Water" Then ToolTips = ToolTips & vbCrLf & "Salinity [ppm] : " & Format(Salinity(l) / 0.0001, "#,###,##0")
                                 Else
                                     ' Hovering the ghost copy of a fluid line sets the text to
                                     ' empty instead of showing the fluid details.

@@ -255,7 +255,6 @@ Partial Public Class frmMain
         txtDepthAxisTitle.Text = DepthTitle : txtPressureAxisTitle.Text = PressureTitle
 
         chtPropertyGrid.SelectedObject = New AppSettings
-        CreateNewDocument()
         FileNew()
     End Sub
 
