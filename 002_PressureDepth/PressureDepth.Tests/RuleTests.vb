@@ -1,0 +1,46 @@
+Imports PressureDepth
+
+' The rules and error paths the jobs rest on.
+Public Class RuleTests
+
+    <Fact>
+    Public Sub FileTitle_TakesTheNameAfterEitherSeparator()
+        Assert.Equal("a.pdp", FileTitle("C:\cases\a.pdp"))
+        Assert.Equal("a.pdp", FileTitle("/home/u/cases/a.pdp"))
+        Assert.Equal("", FileTitle(Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub GasCalc_FollowsTheIntegerPressureUnitCode()
+        PressureUnits = 1
+        Using g As New frmGasCalc
+            g.Show() : Application.DoEvents()
+            Assert.Equal(1, g.lstPressure.SelectedIndex)
+            Assert.Equal(1, g.lstTemperature.SelectedIndex)
+        End Using
+        PressureUnits = 0
+    End Sub
+
+    <Fact>
+    Public Sub Open_BadFile_ReportsAndKeepsRunning()
+        Dim file As String = Path.GetTempFileName()
+        IO.File.WriteAllText(file, "<PressureDepth_Data><NoWells>x</NoWells></PressureDepth_Data>")
+        Using f = Started()
+            Dim seen = Answer(Sub() CallPrivate(f, "LoadData", file))
+            Assert.Single(seen)
+            Assert.Equal(0, f.NoWells)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FileNew_ResetsEveryPointArrayAtItsDeclaredSize()
+        Using f = Example()
+            Press(f.NewDocumentButton)
+            Assert.Equal(3000, f.Pressure.GetUpperBound(1))
+            Assert.Equal(3000, f.Checked.GetUpperBound(1))
+            Assert.Equal(0.0, f.DepthMD(1, 1))
+            Assert.Equal(0.0, f.Temperature(1, 1))
+        End Using
+    End Sub
+
+End Class

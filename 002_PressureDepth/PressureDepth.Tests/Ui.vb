@@ -1,0 +1,95 @@
+Imports System.Reflection
+
+' The forms share the program's module globals and the one UI thread, so tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Drives frmMain as a user does: presses its buttons, calls its handlers and answers the modal
+' windows (message boxes, input boxes, file dialogs and the program's own dialogs) they open.
+Friend Module Ui
+
+    Const Any As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.IgnoreCase
+
+    ''' <summary>Raises the Click of a control, ribbon or bar item.</summary>
+    Sub Press(ByVal c As Object)
+        Dim t As Type = c.GetType()
+        Dim m As MethodInfo = Nothing
+        Do While m Is Nothing
+            m = t.GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly, Nothing, New Type() {GetType(EventArgs)}, Nothing)
+            t = t.BaseType
+        Loop
+        m.Invoke(c, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Calls a routine of the form that is not public.</summary>
+    Function CallPrivate(ByVal owner As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return owner.GetType().GetMethod(name, Any).Invoke(owner, args)
+    End Function
+
+    ''' <summary>A field of the form, Private included.</summary>
+    Function Field(ByVal owner As Object, ByVal name As String) As Object
+        Return owner.GetType().GetField(name, Any).GetValue(owner)
+    End Function
+
+    ''' <summary>
+    ''' Runs the action; each modal window it opens is handed to answer (when given) and closed if
+    ''' answer leaves it open. Returns the captions of the windows seen.
+    ''' </summary>
+    Function Answer(ByVal action As Action, Optional ByVal answerWith As Action(Of Form) = Nothing) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.Modal AndAlso Not f.IsDisposed AndAlso f.Visible Then
+                                       seen.Add(f.Text)
+                                       If answerWith IsNot Nothing Then answerWith(f)
+                                       If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return seen
+    End Function
+
+    ''' <summary>Every control under c.</summary>
+    Function All(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) New Control() {x}.Concat(All(x)))
+    End Function
+
+    ''' <summary>Types text into an input box or file dialog and presses its OK/Save/Open.</summary>
+    Function Typing(ByVal text As String) As Action(Of Form)
+        Return Sub(f As Form)
+                   Dim box As Control = All(f).FirstOrDefault(Function(c) (TypeOf c Is TextBox) OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox)))
+                   If box Is Nothing Then Exit Sub
+                   box.Text = text
+                   Dim ok As Button = All(f).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "OK" OrElse b.Text.Replace("&", "") = "Save" OrElse b.Text.Replace("&", "") = "Open")
+                   If ok IsNot Nothing Then ok.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>A started main form with the example case loaded.</summary>
+    Function Example() As PressureDepth.frmMain
+        Dim f As PressureDepth.frmMain = Started()
+        Press(f.RibbonButtonLoadExample)
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' A started main form. The module's counts go back to a fresh run's values first, since the
+    ''' program starts only one main form.
+    ''' </summary>
+    Function Started() As PressureDepth.frmMain
+        PressureDepth.NoPVTFluids = 0 : PressureDepth.NoLayers = 0 : PressureDepth.NoIntersects = 0
+        Dim f As New PressureDepth.frmMain
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+End Module
