@@ -6,11 +6,13 @@ Friend Module Ui
     ''' <summary>Raises the Click of the named control or bar item of the form.</summary>
     Sub Press(ByVal owner As Object, ByVal name As String)
         Dim c As Object = Member(owner, name)
-        If TypeOf c Is Control Then
-            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
-        Else
-            c.RaiseClick()
-        End If
+        Dim t As Type = c.GetType()
+        Dim m As MethodInfo = Nothing
+        Do While m Is Nothing
+            m = t.GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly, Nothing, New Type() {GetType(EventArgs)}, Nothing)
+            t = t.BaseType
+        Loop
+        m.Invoke(c, New Object() {EventArgs.Empty})
         Application.DoEvents()
     End Sub
 
@@ -29,14 +31,15 @@ Friend Module Ui
     End Function
 
     ''' <summary>
-    ''' Runs the action and closes each message box it shows, returning their captions.
+    ''' Runs the action and closes each message box or other modal window it shows, returning
+    ''' their captions.
     ''' </summary>
     Function AnswerDialogs(ByVal action As Action) As List(Of String)
         Dim captions As New List(Of String)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name.Contains("MessageBox") Then
+                                   If f.Modal OrElse f.GetType().Name.Contains("MessageBox") Then
                                        captions.Add(f.Text)
                                        f.Close()
                                    End If
