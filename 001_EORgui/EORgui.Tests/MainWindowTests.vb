@@ -80,7 +80,8 @@ Public Class MainWindowTests
         Dim dialogs = AnswerDialogs(Sub() Press(main, "btnScreenCapture"))
         Assert.Equal({"EORgui"}, dialogs.ToArray)
         Dim img As Image = ScreenCapture.GrabWindow(main.Handle.ToInt32)
-        Assert.Equal(main.ClientSize, img.Size)
+        Dim visible As Rectangle = Rectangle.Intersect(main.RectangleToScreen(main.ClientRectangle), SystemInformation.VirtualScreen)
+        Assert.Equal(visible.Size, img.Size)
         main.Close()
     End Sub
 

@@ -6,7 +6,8 @@ Public Class ScreenCapture
     ' area covers, so that everything shown in it, child windows included, is in the picture.
     Public Shared Function GrabWindow(ByVal handle As Integer) As Image
         Dim ctl As Control = Control.FromHandle(New IntPtr(handle))
-        Dim area As Rectangle = ctl.RectangleToScreen(ctl.ClientRectangle)
+        ' Only the part on the screen can be read; a window partly off it gives that part.
+        Dim area As Rectangle = Rectangle.Intersect(ctl.RectangleToScreen(ctl.ClientRectangle), SystemInformation.VirtualScreen)
         Dim bmp As New Bitmap(Math.Max(1, area.Width), Math.Max(1, area.Height))
         Using g As Graphics = Graphics.FromImage(bmp)
             g.CopyFromScreen(area.Location, Point.Empty, bmp.Size)
