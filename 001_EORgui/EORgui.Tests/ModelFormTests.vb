@@ -1,0 +1,97 @@
+Imports EORgui
+
+' The jobs each model form shares: its case file, New, recent files and the option lists that
+' switch parts of the form, driven through the form's own routines.
+Public Class ModelFormTests
+
+    Private Shared Main As frmMain
+
+    ''' <summary>
+    ''' Opens the form as the program does: a child of the main window, whose start has copied
+    ''' the chart settings that the form's Load reads.
+    ''' </summary>
+    Friend Shared Function Opened(ByVal t As Type) As Form
+        If Main Is Nothing OrElse Main.IsDisposed Then
+            Main = New frmMain
+            Main.Show()
+        End If
+        Dim f As Form = CType(Activator.CreateInstance(t), Form)
+        f.MdiParent = Main
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    <Theory>
+    <InlineData(GetType(frmCO2Flood), ".CO2")>
+    <InlineData(GetType(frmChemicalFlood), ".cml")>
+    <InlineData(GetType(frmCombustion), ".icm")>
+    <InlineData(GetType(frmPolymer), ".pfm")>
+    <InlineData(GetType(frmInfill), ".ifm")>
+    <InlineData(GetType(frmSteamFlood), ".sfm")>
+    <InlineData(GetType(frmQuickScreen), ".eqs")>
+    Sub SaveNewAndOpenBringTheCaseBack(ByVal t As Type, ByVal ext As String)
+        Dim f As Form = Opened(t)
+        Dim file As String = Path.Combine(Path.GetTempPath(), "p001case" & ext)
+        Dim box As TextBox = CType(Member(f, If(t Is GetType(frmQuickScreen), "txtDepth", "txtArea")), TextBox)
+        Dim title As TextBox = CType(Member(f, "txtTitle"), TextBox)
+        box.Text = "123.5"
+        title.Text = "Case A"
+        Dim dialogs = AnswerDialogs(Sub() CallPrivate(f, "SaveData", file))
+        Assert.Empty(dialogs)
+        CallPrivate(f, "NewFile")
+        Assert.Equal("", box.Text)
+        dialogs = AnswerDialogs(Sub() CallPrivate(f, "LoadData", file))
+        Assert.Empty(dialogs)
+        Assert.Equal(123.5, Double.Parse(box.Text))
+        Assert.Equal("Case A", title.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ARecentFileOpensItsCase()
+        Dim f As Form = Opened(GetType(frmPolymer))
+        Dim file As String = Path.Combine(Path.GetTempPath(), "p001recent.pfm")
+        CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        CallPrivate(f, "SaveData", file)
+        Dim mru As Object = Member(f, "m_MruList")
+        mru.Add(file)
+        CallPrivate(f, "NewFile")
+        Dim recent As Object = Member(f, "btnRecentFile")
+        Dim item As Object = recent.SubItems(0)
+        Dim click = item.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        click.Invoke(item, New Object() {EventArgs.Empty})
+        Assert.Equal("DOE Polymer Example", CType(Member(f, "txtTitle"), TextBox).Text)
+        mru.Remove(file)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub TheEconomicsChoiceShowsOrHidesTheEconomicsTabs()
+        For Each t In New Type() {GetType(frmCO2Flood), GetType(frmChemicalFlood), GetType(frmCombustion), GetType(frmPolymer)}
+            Dim f As Form = Opened(t)
+            Dim econ As ComboBox = CType(Member(f, "cboIECON"), ComboBox)
+            econ.SelectedIndex = 1
+            Assert.True(Member(f, "TabEconomicResults").Visible, t.Name)
+            econ.SelectedIndex = 0
+            Assert.False(Member(f, "TabEconomicResults").Visible, t.Name)
+            f.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Sub TheAreaIsConvertedWhenItsUnitChanges()
+        Dim f As Form = Opened(GetType(frmCombustion))
+        Dim area As TextBox = CType(Member(f, "txtArea"), TextBox)
+        Dim unit As ComboBox = CType(Member(f, "cboArea"), ComboBox)
+        area.Text = "2"
+        unit.SelectedIndex = 1      ' acres to square feet
+        Assert.Equal(87120, Double.Parse(area.Text), 6)
+        unit.SelectedIndex = 2      ' square feet to square metres
+        Assert.Equal(87120 / 10.7639104167097, Double.Parse(area.Text), 3)
+        unit.SelectedIndex = 0
+        Assert.Equal(2, Double.Parse(area.Text), 6)
+        f.Close()
+    End Sub
+
+End Class
