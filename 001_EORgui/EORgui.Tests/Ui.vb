@@ -16,6 +16,17 @@ Friend Module Ui
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Sets a property as the control's own class declares it (a Shadows one included).</summary>
+    Sub SetOwn(ByVal c As Object, ByVal prop As String, ByVal value As Object)
+        Dim t As Type = c.GetType()
+        Dim p As PropertyInfo = Nothing
+        Do While p Is Nothing
+            p = t.GetProperty(prop, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+            t = t.BaseType
+        Loop
+        p.SetValue(c, value, Nothing)
+    End Sub
+
     ''' <summary>Calls a routine of the form that is not public.</summary>
     Function CallPrivate(ByVal owner As Object, ByVal name As String, ParamArray args() As Object) As Object
         Dim m As MethodInfo = owner.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
@@ -36,11 +47,14 @@ Friend Module Ui
     ''' </summary>
     Function AnswerDialogs(ByVal action As Action) As List(Of String)
         Dim captions As New List(Of String)
+        Messages.Clear()
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                    If f.Modal OrElse f.GetType().Name.Contains("MessageBox") Then
                                        captions.Add(f.Text)
+                                       Dim msg As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       If msg IsNot Nothing Then Messages.Add(CStr(msg.GetValue(f)))
                                        f.Close()
                                    End If
                                Next
@@ -54,6 +68,9 @@ Friend Module Ui
         End Try
         Return captions
     End Function
+
+    ''' <summary>The texts of the message boxes the last AnswerDialogs closed (Mono's own field).</summary>
+    Public ReadOnly Messages As New List(Of String)
 
     ''' <summary>The picture of the screen, for a look at a form while a test runs.</summary>
     Sub Shot(ByVal file As String)

@@ -306,7 +306,10 @@ Namespace DevComponents.Editors.DateTimeAdv
 
         Public Overrides Property Text As String
             Get
-                Return If(_isEmpty, "", MyBase.Text)
+                If _isEmpty Then Return ""
+                ' Mono's picker gives no text until it has been drawn, so the date is formatted here.
+                If MyBase.Text <> "" Then Return MyBase.Text
+                Return MyBase.Value.ToString(If(_format = eDateTimePickerFormat.Custom AndAlso Not String.IsNullOrEmpty(_customFormat), _customFormat, "d"))
             End Get
             Set(value As String)
                 If String.IsNullOrEmpty(value) Then
