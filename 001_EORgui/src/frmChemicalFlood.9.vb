@@ -53,8 +53,8 @@ Partial Friend Class frmChemicalFlood
         i4(0) = 41 : i4(1) = 10
         ' Slot 0 is never written; years use slots 1 to 50. The arrays are recreated on each call,
         ' which drops values from an earlier import.
-        ReDim eYears(50), eOVOL(50), eGVOL(50), eWVOL(50), ePOLYVOL(50),
-        eORATE(50), eGRATE(50), eWRATE(50), ePOLYRATE(50),
+        ReDim eYears(50), eOVOL(50), eGVOL(50), eWVOL(50), eSURFVOL(50), ePOLYVOL(50),
+        eORATE(50), eGRATE(50), eWRATE(50), eSURFRATE(50), ePOLYRATE(50),
         eOSOLD(50), eGSOLD(50), eOPRICE(50), eGPRICE(50), eOSALES(50), eGSALES(50), eTSALES(50), eROY(50), ENETSALES(50),
         eSEVT(50),
         eFOC(50), eVOC(50),

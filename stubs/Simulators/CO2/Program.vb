@@ -58,9 +58,7 @@ Module Program
                 w.WriteLine("1")
             End If
             If iecon = 1 Then
-                ' With economics the reservoir records are followed by the title again, then the
-                ' economics control record.
-                Dim ctlRec As Integer = 8
+                Dim ctlRec As Integer = d.EconControl()
                 Dim econ As New Economics(New EconInput(d, ctlRec), f, 1, 0.25)
                 econ.WriteYearly(w, New String() {"year", "oil", "gas", "water", "injprod", "inj", "", "", "", "",
                     "osold", "gsold", "oprice", "gprice", "osales", "gsales", "tsales", "roy", "netsales", "sevt", "foc", "voc",

@@ -41,6 +41,14 @@ Public Module Simulator
             Return v
         End Function
 
+        ''' <summary>The economics control record: the one after the title's second appearance.</summary>
+        Public Function EconControl() As Integer
+            For k As Integer = 1 To Lines.Count - 1
+                If Lines(k) = Title Then Return k + 1
+            Next
+            Return Lines.Count
+        End Function
+
         ''' <summary>The index of the first END line at or after i, or -1.</summary>
         Public Function EndAfter(ByVal i As Integer) As Integer
             For k As Integer = i To Lines.Count - 1
@@ -338,6 +346,7 @@ Public Module Simulator
             Summary("cuminjprod") = total("injprod")
             Summary("injratio") = If(total("oil") > 0, total("inj") / total("oil"), 0)
             Summary("netratio") = If(total("osold") > 0, (total("inj") - total("injprod")) / total("osold"), 0)
+            Summary("oilperinj") = If(total("inj") > 0, total("oil") / total("inj"), 0)
             Summary("netoil") = total("osold")
             Summary("pvnetoil") = pv("osold")
             Summary("pvgross") = pv("tsales")
