@@ -1,5 +1,8 @@
 Imports System.Reflection
 
+' The forms share one window system and one main window, so the tests run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Drives the forms as a user does: presses their buttons and answers their message boxes.
 Friend Module Ui
 

@@ -315,7 +315,7 @@ Partial Friend Class frmPolymer
 
     Private Sub btnClearOptional_Click( _
             ByVal sender As Object, _
-            ByVal e As System.EventArgs)
+            ByVal e As System.EventArgs) Handles btnClearOptional.Click
         ' clears the optional data entries, Start over
         '
         For Each ctl As Object In grpOptResData.Controls
@@ -336,7 +336,7 @@ Partial Friend Class frmPolymer
     ' specific gravity from the user
     Private Sub btnOptional_Click( _
             ByVal sender As Object, _
-            ByVal e As System.EventArgs)
+            ByVal e As System.EventArgs) Handles btnOptional.Click
         Dim OFPBP, OMPBP, ComprPBPDenom As Double
         Dim c, m, n As Double
         Dim YGmb, AP_Oil, DPBPO, DPBPGBO As Double
@@ -560,7 +560,7 @@ Partial Friend Class frmPolymer
 
     Private Sub ctmnuCopyProfile_Click( _
            ByVal sender As Object, _
-           ByVal e As System.EventArgs)
+           ByVal e As System.EventArgs) Handles ctmnuCopyProfile.Click
 
         Dim col As Integer
         Dim row As Integer

@@ -1,0 +1,107 @@
+Imports EORgui
+
+' Calculate on each model form: the form writes its input file, runs its simulator (the
+' stand-ins of stubs/Simulators, put where the forms start them) and loads the report into its
+' results box, grids and charts.
+Public Class CalculateTests
+
+    Shared Sub New()
+        Dim data As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "Petroleum Solutions", "EORgui")
+        Directory.CreateDirectory(data)
+        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
+        For Each n In New String() {"CO2", "CHEM", "POLY", "INSITU", "STEAM", "IDPM"}
+            File.Copy(Path.Combine(root, "stubs", "Simulators", n, "bin", "Debug", "net48", n & ".exe"), Path.Combine(data, n & ".EXE"), True)
+        Next
+    End Sub
+
+    Private Shared Function Text(ByVal f As Form, ByVal name As String) As Control
+        Return CType(Member(f, name), Control)
+    End Function
+
+    Private Shared Function Run(ByVal f As Form) As List(Of String)
+        SetOwn(Member(f, "dtSStartDate"), "Value", New Date(2008, 1, 1))
+        Return AnswerDialogs(Sub() Press(f, "btnCalculate"))
+    End Function
+
+    <Theory>
+    <InlineData(GetType(frmCO2Flood), "CO2 MISCIBLE")>
+    <InlineData(GetType(frmChemicalFlood), "CHEMICAL FLOOD")>
+    <InlineData(GetType(frmCombustion), "IN-SITU COMBUSTION")>
+    <InlineData(GetType(frmPolymer), "POLYMER FLOOD")>
+    Sub TheExampleRunsThroughItsSimulatorIntoResultsGridsAndCharts(ByVal t As Type, ByVal report As String)
+        Dim f As Form = ModelFormTests.Opened(t)
+        CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        Run(f)
+        Assert.Contains(report, Text(f, "txtboxResults").Text)
+        Dim profiles As Object = Member(f, "gridProfiles")
+        Assert.True(profiles.Rows.Count > 3)
+        Assert.True(CDbl(profiles(2, 2)) > 0)
+        Assert.True(Member(f, "ChartPrediction").Series.Count > 0)
+        ' The examples ask for economics: one row a project year and the summary filled.
+        Dim years As Integer = CInt(Text(f, "txtM").Text)
+        Assert.Equal(years + 1, Member(f, "gridEconomicResults").Rows.Count)
+        Assert.True(CDbl(Member(f, "gridEconomicSummary")(1, 2)) > 0)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub SteamFloodRunsFromItsDefaults()
+        Dim f As Form = ModelFormTests.Opened(GetType(frmSteamFlood))
+        For Each kv In New Dictionary(Of String, String) From {{"txtDepth", "3000"}, {"txtTNET", "50"}, {"txtPERM", "100"},
+                {"txtPOROS", "0.3"}, {"txtArea", "40"}, {"txtEHTI", "0.3"}, {"txtDIP", "1"}, {"txtAPI", "15"}}
+            Text(f, kv.Key).Text = kv.Value
+        Next
+        For i As Integer = 1 To 6
+            Press(f, "btnReset" & i)
+        Next
+        Assert.Empty(Run(f))
+        Assert.Contains("STEAM FLOOD", Text(f, "txtboxResults").Text)
+        Assert.True(CDbl(Member(f, "gridProfiles")(2, 1)) > 0)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub InfillRunsWithAndWithoutTheInfillWells()
+        Dim f As Form = ModelFormTests.Opened(GetType(frmInfill))
+        For Each kv In New Dictionary(Of String, String) From {{"txtArea", "40"}, {"txtVDW100", "500"}, {"txtVCONEC", "0.8"},
+                {"txtVRATE", "500"}, {"txtVCUT", "0.9"}, {"txtVTOP", "3000"}, {"txtAPI", "30"}, {"txtDYKST", "0.5"}}
+            Text(f, kv.Key).Text = kv.Value
+        Next
+        Dim layers As Object = Member(f, "gridLayers")
+        layers(1, 1) = "30" : layers(1, 2) = "0.2" : layers(1, 3) = "100"
+        CallPrivate(f, "gridLayers_Leave", Nothing, EventArgs.Empty)
+        Press(f, "btnResetDefaults1")
+        Press(f, "btnResetDefaults2")
+        Assert.Empty(Run(f))
+        Assert.Contains("INFILL DRILLING", Text(f, "txtboxResults").Text)
+        Dim profiles As Object = Member(f, "gridProfiles")
+        Assert.True(CDbl(profiles(2, 1)) > 0)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ChemicalFloodAsksForAnEmptyRequiredFieldAndRunsNothing()
+        Dim f As Form = ModelFormTests.Opened(GetType(frmChemicalFlood))
+        CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        Text(f, "txtDEPTH").Text = ""
+        Dim dialogs = Run(f)
+        Assert.Equal({"Please input a value"}, dialogs.ToArray)
+        Assert.Equal("Please input a value for Reservoir Depth [ft]", Messages(0))
+        Assert.Equal("", Text(f, "txtboxResults").Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub TheProfileTableIsCopiedAsText()
+        Dim f As Form = ModelFormTests.Opened(GetType(frmPolymer))
+        CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        Run(f)
+        Clipboard.Clear()
+        AnswerDialogs(Sub() Press(f, "ctmnuCopyProfile"))
+        Dim copied As String = Clipboard.GetText()
+        Dim profiles As Object = Member(f, "gridProfiles")
+        Assert.Contains(CStr(profiles(2, 2)), copied)
+        f.Close()
+    End Sub
+
+End Class
