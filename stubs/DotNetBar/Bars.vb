@@ -86,6 +86,18 @@ Namespace DevComponents.DotNetBar
             Visible = False
         End Sub
 
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then
+                For Each m In _menus.Values
+                    BaseItem.ReleaseAll(m.Items)
+                    m.Items.Clear()
+                    m.Dispose()
+                Next
+                _menus.Clear()
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+
         Public Sub SetContextMenuEx(control As Control, item As BaseItem)
             If control Is Nothing Then Return
             If item Is Nothing Then

@@ -81,7 +81,7 @@ Namespace DevComponents.DotNetBar
             End Get
             Set(value As Boolean)
                 _beginGroup = value
-                OnSubItemsChanged()
+                If Parent IsNot Nothing Then Parent.OnSubItemsChanged()
             End Set
         End Property
 
@@ -108,6 +108,9 @@ Namespace DevComponents.DotNetBar
             Views.Add(v)
             SyncView(v)
             SyncSubItems(v)
+            Dim dd = TryCast(v, ToolStripDropDownItem)
+            ' Shown afresh each time it opens, so that controls held by sub-items sit in this drop-down.
+            If dd IsNot Nothing Then AddHandler dd.DropDownOpening, Sub(s, e) SyncSubItems(dd)
             Return v
         End Function
 
@@ -129,16 +132,42 @@ Namespace DevComponents.DotNetBar
         ''' <summary>Fills a view's drop-down with views of the sub-items.</summary>
         Protected Friend Overridable Sub SyncSubItems(v As ToolStripItem)
             Dim dd = TryCast(v, ToolStripDropDownItem)
-            If dd Is Nothing Then Return
+            If dd Is Nothing OrElse (SubItems.Count = 0 AndAlso Not dd.HasDropDownItems) Then Return
             Dim owner = v.Owner
             If owner IsNot Nothing AndAlso owner.ImageList IsNot Nothing Then dd.DropDown.ImageList = owner.ImageList
             FillItems(dd.DropDownItems, SubItems, True)
         End Sub
 
         Friend Sub ReleaseView(v As ToolStripItem)
-            Views.Remove(v)
+            If Not Views.Remove(v) Then Return
             Dim dd = TryCast(v, ToolStripDropDownItem)
-            If dd IsNot Nothing Then ReleaseAll(dd.DropDownItems)
+            If dd IsNot Nothing AndAlso dd.HasDropDownItems Then
+                ReleaseAll(dd.DropDownItems)
+                dd.DropDownItems.Clear()
+            End If
+            ' A view no longer shown is disposed (its drop-down is a window); a host is not, as that
+            ' would dispose the item's own control.
+            If Not TypeOf v Is ToolStripControlHost Then v.Dispose()
+            OnViewReleased()
+        End Sub
+
+        ''' <summary>Called when one of the item's views is no longer shown.</summary>
+        Protected Overridable Sub OnViewReleased()
+        End Sub
+
+        Private _rehosting As Boolean
+
+        ''' <summary>For items that hold a control, which can sit in one view only: when the control is left
+        ''' in no view that is still shown, gives it to the latest one.</summary>
+        Protected Sub RehostInLastView(control As Control)
+            If _rehosting OrElse Views.Count = 0 Then Return
+            If Views.Any(Function(v) v.Owner IsNot Nothing AndAlso v.Owner Is control.Parent) Then Return
+            _rehosting = True
+            Try
+                ReplaceView(Views(Views.Count - 1))
+            Finally
+                _rehosting = False
+            End Try
         End Sub
 
         Protected Sub UpdateViews()
@@ -160,7 +189,6 @@ Namespace DevComponents.DotNetBar
                     ReplaceView(v)
                 End If
             Next
-            If Parent IsNot Nothing Then Parent.OnSubItemsChanged()
             RaiseEvent ItemsChanged(Me, EventArgs.Empty)
         End Sub
 
@@ -482,16 +510,16 @@ Namespace DevComponents.DotNetBar
         Inherits BaseItem
 
         Private ReadOnly _combo As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
-        Private ReadOnly _caption As New Label With {.AutoSize = True, .Dock = DockStyle.Left, .TextAlign = ContentAlignment.MiddleLeft, .Visible = False}
+        Private ReadOnly _caption As New Label With {.AutoSize = False, .TextAlign = ContentAlignment.MiddleLeft, .Visible = False}
         Private ReadOnly _host As New FixedPanel With {.Height = 22}
         Private _comboWidth As Integer = 100
 
         Public Event SelectedIndexChanged As EventHandler
 
         Public Sub New()
-            _combo.Dock = DockStyle.Fill
             _host.Controls.Add(_combo)
             _host.Controls.Add(_caption)
+            AddHandler _host.FontChanged, Sub(s, e) SizeHost()
             SizeHost()
             AddHandler _combo.SelectedIndexChanged, Sub(s, e) RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
             AddHandler _combo.Click, Sub(s, e) RaiseClick()
@@ -590,8 +618,16 @@ Namespace DevComponents.DotNetBar
             End Function
         End Class
 
+        Protected Overrides Sub OnViewReleased()
+            RehostInLastView(_host)
+        End Sub
+
         Private Sub SizeHost()
-            _host.Width = Math.Max(_comboWidth, 40) + If(_caption.Visible, _caption.PreferredWidth + 4, 0)
+            Dim capW = If(_caption.Text <> "", TextRenderer.MeasureText(_caption.Text, _host.Font).Width + 4, 0)
+            Dim w = Math.Max(_comboWidth, 40)
+            _caption.SetBounds(0, 0, capW, _combo.Height)
+            _combo.SetBounds(capW, 0, w, _combo.Height)
+            _host.Size = New Size(capW + w, _combo.Height)
             For Each v In Views
                 v.Size = _host.Size
             Next
@@ -640,6 +676,10 @@ Namespace DevComponents.DotNetBar
         Protected Overrides Function NewView(inMenu As Boolean) As ToolStripItem
             Return New ToolStripControlHost(_box)
         End Function
+
+        Protected Overrides Sub OnViewReleased()
+            RehostInLastView(_box)
+        End Sub
 
         Protected Friend Overrides Sub SyncView(v As ToolStripItem)
             v.Name = Name
