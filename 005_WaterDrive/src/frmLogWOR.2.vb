@@ -2,7 +2,6 @@ Imports System.Math
 Imports System.Data.OleDb
 Imports System.ComponentModel
 Imports C1.Win.C1FlexGrid
-Imports C1.Win.C1Command
 Imports WaterDrive.Classes
 Imports DevComponents.DotNetBar
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement
@@ -13,11 +12,6 @@ Partial Class frmLogWOR
 
     Private WithEvents m_MruList As MruList
 
-    Private SelectMID As Boolean
-    Private SelectHIGH As Boolean
-
-    Private Calc_MID As Boolean
-    Private Calc_HIGH As Boolean
 
     Public Function FilePathAndOrName(ByVal pFilePathAndOrName As DocumentInterface.FilePathAndOrNameEnum) As String Implements DocumentInterface.FilePathAndOrName
 
