@@ -177,10 +177,17 @@ Namespace DevComponents.DotNetBar
             _strip.Font = Font
         End Sub
 
+        Private Sub PanelItemsChanged(sender As Object, e As EventArgs)
+            Rebuild()
+        End Sub
+
         Private Sub Rebuild()
             BaseItem.ReleaseAll(_strip.Items)
             _strip.Items.Clear()
             For Each p In Panels.OfType(Of SideBarPanelItem)()
+                ' The designer fills a panel's buttons after it hands the panel to the side bar.
+                RemoveHandler p.ItemsChanged, AddressOf PanelItemsChanged
+                AddHandler p.ItemsChanged, AddressOf PanelItemsChanged
                 Dim header = CType(p.CreateView(False), ToolStripButton)
                 header.Font = New Font(Font, If(p.FontBold, FontStyle.Bold, FontStyle.Regular))
                 header.Checked = (p Is _expanded)
@@ -189,6 +196,7 @@ Namespace DevComponents.DotNetBar
                 _strip.Items.Add(header)
                 If p Is _expanded Then
                     For Each it In p.SubItems
+                        If it.BeginGroup Then _strip.Items.Add(New ToolStripSeparator())
                         Dim v = it.CreateView(False)
                         v.Margin = New Padding(12, 1, 0, 2)
                         v.TextAlign = ContentAlignment.MiddleLeft
@@ -259,6 +267,8 @@ Namespace DevComponents.DotNetBar
         Private Sub Rebuild()
             BaseItem.FillItems(_buttons.Items, Items, False)
             For Each v As ToolStripItem In _buttons.Items
+                v.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
+                v.ImageAlign = ContentAlignment.MiddleLeft
                 v.TextAlign = ContentAlignment.MiddleLeft
                 v.Margin = New Padding(0, ItemPaddingTop, 0, ItemPaddingBottom)
             Next

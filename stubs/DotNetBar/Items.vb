@@ -402,7 +402,7 @@ Namespace DevComponents.DotNetBar
                 v.ImageIndex = _imageIndex
             End If
             Dim hasImage = img IsNot Nothing OrElse _imageIndex >= 0
-            If TypeOf v Is ToolStripMenuItem Then
+            If TypeOf v Is ToolStripMenuItem OrElse (v.Owner IsNot Nothing AndAlso TypeOf v.Owner.Parent Is NavigationPane) Then
                 v.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
             ElseIf _buttonStyle = eButtonStyle.TextOnlyAlways OrElse Not hasImage Then
                 v.DisplayStyle = ToolStripItemDisplayStyle.Text
