@@ -194,8 +194,10 @@ Namespace C1.Win.C1FlexGrid
             Return row < _rows.Fixed OrElse col < _cols.Fixed
         End Function
 
+        ' A Boolean column shows check boxes below the fixed rows, also when it is a fixed column
+        ' (002's gridPressureDepth keeps its row on/off flags in fixed column 0).
         Private Function IsBooleanCell(row As Integer, col As Integer) As Boolean
-            Return Not IsFixed(row, col) AndAlso _cols(col).DataType Is GetType(Boolean)
+            Return row >= _rows.Fixed AndAlso _cols(col).DataType Is GetType(Boolean)
         End Function
 
         Private Function CanEdit(row As Integer, col As Integer) As Boolean
@@ -472,23 +474,66 @@ Namespace C1.Win.C1FlexGrid
             End Select
         End Function
 
-        ''' <summary>Boolean cells are drawn as check boxes.</summary>
+        ''' <summary>Draws the cells' text itself (so that it shows in rows as low as the designer sets them,
+        ''' which the underlying grid leaves blank under Mono), and Boolean cells as check boxes.</summary>
         Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
             MyBase.OnCellPainting(e)
             If e.Handled OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
             If e.RowIndex >= _rows.Count OrElse e.ColumnIndex >= _cols.Count Then Return
-            If Not IsBooleanCell(e.RowIndex, e.ColumnIndex) Then Return
-            e.PaintBackground(e.ClipBounds, (e.State And DataGridViewElementStates.Selected) <> 0)
-            Dim v As Object = _rows(e.RowIndex).Cells(e.ColumnIndex)
-            Dim isChecked As Boolean = TypeOf v Is Boolean AndAlso CBool(v)
-            Dim size As Integer = Math.Min(13, Math.Min(e.CellBounds.Width, e.CellBounds.Height) - 2)
-            If size > 4 Then
-                Dim box As New Rectangle(e.CellBounds.X + (e.CellBounds.Width - size) \ 2,
-                                         e.CellBounds.Y + (e.CellBounds.Height - size) \ 2, size, size)
-                ControlPaint.DrawCheckBox(e.Graphics, box, If(isChecked, ButtonState.Checked Or ButtonState.Flat, ButtonState.Flat))
+            Dim selected As Boolean = (e.State And DataGridViewElementStates.Selected) <> 0
+            e.Paint(e.ClipBounds, e.PaintParts And Not DataGridViewPaintParts.ContentForeground)
+            Dim inner As Rectangle = e.CellBounds
+            inner.Inflate(-2, -1)
+            If IsBooleanCell(e.RowIndex, e.ColumnIndex) Then
+                Dim v As Object = _rows(e.RowIndex).Cells(e.ColumnIndex)
+                Dim isChecked As Boolean = TypeOf v Is Boolean AndAlso CBool(v)
+                Dim size As Integer = Math.Min(13, Math.Min(inner.Width, inner.Height))
+                If size > 4 Then
+                    Dim box As New Rectangle(inner.X + (inner.Width - size) \ 2, inner.Y + (inner.Height - size) \ 2, size, size)
+                    ControlPaint.DrawCheckBox(e.Graphics, box, If(isChecked, ButtonState.Checked Or ButtonState.Flat, ButtonState.Flat))
+                End If
+            Else
+                Dim text As String = If(e.FormattedValue Is Nothing, "", e.FormattedValue.ToString())
+                If text.Length > 0 AndAlso inner.Width > 0 AndAlso inner.Height > 0 Then
+                    Using sf As New StringFormat()
+                        sf.Alignment = HorizontalPart(e.CellStyle.Alignment)
+                        sf.LineAlignment = VerticalPart(e.CellStyle.Alignment)
+                        sf.Trimming = StringTrimming.EllipsisCharacter
+                        If e.CellStyle.WrapMode <> DataGridViewTriState.True Then sf.FormatFlags = StringFormatFlags.NoWrap
+                        Dim color As Color = If(selected, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor)
+                        Dim saved As Drawing2D.GraphicsState = e.Graphics.Save()
+                        e.Graphics.SetClip(inner)
+                        Using brush As New SolidBrush(color)
+                            e.Graphics.DrawString(text, If(e.CellStyle.Font, Font), brush, New RectangleF(inner.X, inner.Y - 4, inner.Width, inner.Height + 8), sf)
+                        End Using
+                        e.Graphics.Restore(saved)
+                    End Using
+                End If
             End If
             e.Handled = True
         End Sub
+
+        Private Shared Function HorizontalPart(a As DataGridViewContentAlignment) As StringAlignment
+            Select Case a
+                Case DataGridViewContentAlignment.TopCenter, DataGridViewContentAlignment.MiddleCenter, DataGridViewContentAlignment.BottomCenter
+                    Return StringAlignment.Center
+                Case DataGridViewContentAlignment.TopRight, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.BottomRight
+                    Return StringAlignment.Far
+                Case Else
+                    Return StringAlignment.Near
+            End Select
+        End Function
+
+        Private Shared Function VerticalPart(a As DataGridViewContentAlignment) As StringAlignment
+            Select Case a
+                Case DataGridViewContentAlignment.TopLeft, DataGridViewContentAlignment.TopCenter, DataGridViewContentAlignment.TopRight
+                    Return StringAlignment.Near
+                Case DataGridViewContentAlignment.BottomLeft, DataGridViewContentAlignment.BottomCenter, DataGridViewContentAlignment.BottomRight
+                    Return StringAlignment.Far
+                Case Else
+                    Return StringAlignment.Center
+            End Select
+        End Function
 
 #End Region
 
@@ -550,7 +595,8 @@ Namespace C1.Win.C1FlexGrid
         End Sub
 
         Private Sub ToggleCheck(row As Integer, col As Integer)
-            If Not CanEdit(row, col) OrElse Not IsBooleanCell(row, col) Then Return
+            If row >= _rows.Count OrElse col >= _cols.Count OrElse Not IsBooleanCell(row, col) Then Return
+            If Not _cols(col).AllowEditing OrElse MyBase.ReadOnly Then Return
             Dim v As Object = _rows(row).Cells(col)
             StoreUserValue(row, col, Not (TypeOf v Is Boolean AndAlso CBool(v)))
         End Sub
