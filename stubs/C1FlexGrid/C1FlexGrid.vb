@@ -37,6 +37,7 @@ Namespace C1.Win.C1FlexGrid
         Private ReadOnly _styles As CellStyleCollection
         Private ReadOnly _cellStyles As New Dictionary(Of Long, CellStyle)
         Private _initDepth As Integer
+        Private _repaintPending As Boolean
         Private _syncing As Boolean
         Private _columnInfo As String = ""
         Private _editRow As Integer = -1
@@ -234,8 +235,17 @@ Namespace C1.Win.C1FlexGrid
             Return True
         End Function
 
+        ' One repaint of the whole grid serves any number of cell changes made before it (the code fills
+        ' tables of thousands of cells; invalidating each cell on its own is very slow under Mono).
         Private Sub RefreshCell(row As Integer, col As Integer)
-            If _initDepth = 0 AndAlso row < MyBase.RowCount AndAlso col < MyBase.ColumnCount Then MyBase.InvalidateCell(col, row)
+            If _repaintPending OrElse _initDepth > 0 OrElse Not IsHandleCreated Then Return
+            _repaintPending = True
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            _repaintPending = False
+            MyBase.OnPaint(e)
         End Sub
 
 #End Region
@@ -683,6 +693,33 @@ Namespace C1.Win.C1FlexGrid
             End If
             MyBase.OnKeyDown(e)
         End Sub
+
+        ''' <summary>Enter moves to the next cell on the right (then the next row) when KeyActionEnter is MoveAcross.</summary>
+        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            If keyData = Keys.Enter AndAlso KeyActionEnter = KeyActionEnum.MoveAcross AndAlso MoveAcross() Then Return True
+            Return MyBase.ProcessDialogKey(keyData)
+        End Function
+
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If e.KeyData = Keys.Enter AndAlso KeyActionEnter = KeyActionEnum.MoveAcross AndAlso MoveAcross() Then Return True
+            Return MyBase.ProcessDataGridViewKey(e)
+        End Function
+
+        Private Function MoveAcross() As Boolean
+            If MyBase.CurrentCell Is Nothing Then Return False
+            If MyBase.IsCurrentCellInEditMode AndAlso Not MyBase.EndEdit() Then Return False
+            Dim r As Integer = MyBase.CurrentCell.RowIndex, c As Integer = MyBase.CurrentCell.ColumnIndex
+            Do
+                c += 1
+                If c >= MyBase.ColumnCount Then
+                    c = Math.Min(_cols.Fixed, MyBase.ColumnCount - 1)
+                    r += 1
+                    If r >= MyBase.RowCount Then Return True
+                End If
+            Loop Until MyBase.Columns(c).Visible
+            MyBase.CurrentCell = MyBase.Rows(r).Cells(c)
+            Return True
+        End Function
 
         ''' <summary>The selected cells' bounding block as tab- and line-separated text.</summary>
         Private Function SelectionText() As String
