@@ -86,7 +86,7 @@ Partial Friend Class frmPolymer
 
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         With sdlgTextFile
             .Title = "Save Polymer Predictive Model File As ..."
@@ -114,7 +114,7 @@ Partial Friend Class frmPolymer
 
     End Sub
 
-    Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOpen.Click
 
         With odlgTextFile
             .CheckFileExists = True
@@ -155,7 +155,7 @@ Partial Friend Class frmPolymer
     ''' The recent-list file is not checked for existence here, unlike the open dialog's
     ''' CheckFileExists.
     ''' </summary>
-    Private Sub m_MruList_OpenFile(ByVal file_name As String)
+    Private Sub m_MruList_OpenFile(ByVal file_name As String) Handles m_MruList.OpenFile
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         ' Clear existing document (NewFile)

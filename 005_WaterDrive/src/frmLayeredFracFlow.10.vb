@@ -35,7 +35,7 @@ Partial Friend Class frmLayeredFracFlow
     ''' <summary>
     ''' Saves every input as a child element of one MultiLayer_Data element.
     ''' </summary>
-    Private Sub SaveData(ByVal file_name As String) Implements DocumentInterface.SaveData
+    Private Sub SaveData(ByVal file_name As String)
         Me.Text = "Layered Fractional Flow Model [" & FileTitle(file_name) & "]"
         Dim writer As XmlTextWriter = Nothing
         ' The writer is created before the Try, so a path that cannot be opened is raised to the
@@ -253,7 +253,7 @@ Partial Friend Class frmLayeredFracFlow
     ''' permeability, Swc, Sor, kroep, krwep. Rows fill layers 1, 2, 3 and so on in file order. The
     ''' layer arrays must already be large enough, because nothing here resizes them.
     ''' </summary>
-    Private Sub btnImportLayersCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnImportLayersCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportLayersCSV.Click
 
         Dim readerCSV As StreamReader
         Dim layno As Integer = 1
