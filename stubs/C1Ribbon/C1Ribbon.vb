@@ -91,7 +91,7 @@ Namespace C1.Win.C1Ribbon
         Implements ISupportInitialize
 
         Private Const HeaderHeight As Integer = 26
-        Private Const PagesHeight As Integer = GroupPanel.RowsHeight + 18 + 32
+        Private Shared ReadOnly PagesHeight As Integer = GroupPanel.RowsHeight + 18 + 32 + SystemInformation.HorizontalScrollBarHeight
 
         Private ReadOnly _header As New ToolStrip()
         Private ReadOnly _pages As New TabControl()
@@ -191,6 +191,9 @@ Namespace C1.Win.C1Ribbon
             _header.BackColor = back
             For Each page As TabPage In _pages.TabPages
                 page.BackColor = back
+                For Each row As ToolStrip In page.Controls.OfType(Of Panel).SelectMany(Function(p) p.Controls.OfType(Of ToolStrip)())
+                    row.BackColor = back
+                Next
             Next
         End Sub
 
@@ -295,7 +298,7 @@ Namespace C1.Win.C1Ribbon
         Private Shared Function NewRow() As ToolStrip
             Return New ToolStrip() With {
                 .GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.None, .AutoSize = True,
-                .CanOverflow = False, .Renderer = New FlatRenderer(), .BackColor = Color.Transparent,
+                .CanOverflow = False, .Renderer = New FlatRenderer(),
                 .Padding = New Padding(0)}
         End Function
 

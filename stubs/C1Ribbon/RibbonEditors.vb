@@ -11,7 +11,7 @@ Namespace C1.Win.C1Ribbon
     Friend Module EditorViews
 
         Friend Function Host(ByVal label As String, ByVal labelWidth As Integer, ByVal editor As Control, ByVal editorWidth As Integer) As ToolStripControlHost
-            Dim panel As New Panel With {.BackColor = Color.Transparent, .Margin = Padding.Empty}
+            Dim panel As New Panel With {.Margin = Padding.Empty}
             Dim x As Integer = 0
             If label <> "" Then
                 Dim caption As New Label With {.Text = label, .AutoSize = True, .TextAlign = ContentAlignment.MiddleLeft}
@@ -307,7 +307,7 @@ Namespace C1.Win.C1Ribbon
         End Property
 
         Friend Overrides Function NewView(ByVal place As ViewPlace) As ToolStripItem
-            Dim box As New CheckBox With {.AutoSize = True, .BackColor = Color.Transparent}
+            Dim box As New CheckBox With {.AutoSize = True}
             Dim view As New ToolStripControlHost(box)
             AddHandler box.CheckedChanged,
                 Sub(s, e)
