@@ -193,8 +193,8 @@ Namespace C1.Win.C1Ribbon
             view.Available = _visible
             view.ToolTipText = _toolTip
             If TypeOf view Is ToolStripControlHost OrElse TypeOf view Is ToolStripSeparator Then Return
-            Dim image As Image = If(_smallImage, _largeImage)
-            If place = ViewPlace.Group AndAlso _largeImage IsNot Nothing Then
+            Dim image As Image = If(Shown(_smallImage), Shown(_largeImage))
+            If place = ViewPlace.Group AndAlso Shown(_largeImage) IsNot Nothing Then
                 image = _largeImage
                 view.TextImageRelation = TextImageRelation.ImageAboveText
                 view.ImageScaling = ToolStripItemImageScaling.None
@@ -204,7 +204,7 @@ Namespace C1.Win.C1Ribbon
             End If
             view.Image = image
             Dim caption As String = _text
-            If caption = "" AndAlso image Is Nothing Then caption = _toolTip
+            If image Is Nothing AndAlso (caption = "" OrElse place = ViewPlace.Qat) AndAlso _toolTip <> "" Then caption = _toolTip
             view.Text = caption
             If place = ViewPlace.Qat AndAlso image IsNot Nothing Then
                 view.DisplayStyle = ToolStripItemDisplayStyle.Image
@@ -214,6 +214,19 @@ Namespace C1.Win.C1Ribbon
                 view.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
             End If
         End Sub
+
+        ''' <summary>The image, or Nothing when it is a blank placeholder (every pixel alike).</summary>
+        Private Shared Function Shown(ByVal image As Image) As Image
+            Dim bmp As Bitmap = TryCast(image, Bitmap)
+            If bmp Is Nothing OrElse bmp.Width * bmp.Height > 4096 Then Return image
+            Dim first As Color = bmp.GetPixel(0, 0)
+            For y As Integer = 0 To bmp.Height - 1
+                For x As Integer = 0 To bmp.Width - 1
+                    If bmp.GetPixel(x, y) <> first Then Return image
+                Next
+            Next
+            Return Nothing
+        End Function
 
         Protected Sub UpdateViews()
             For Each view As ToolStripItem In Views.ToArray()
