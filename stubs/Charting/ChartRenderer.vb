@@ -10,6 +10,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         ''' <summary>Where the last drawing put things.</summary>
         Friend Class RenderResult
             Friend ReadOnly PointHits As New List(Of PointHit)
+            Friend ReadOnly LineHits As New List(Of LineHit)
             Friend ReadOnly PlotAreas As New List(Of KeyValuePair(Of ChartArea, RectangleF))
             Friend ReadOnly ZoomButtons As New List(Of KeyValuePair(Of Axis, RectangleF))
 
@@ -35,6 +36,20 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                         End If
                     End If
                 Next
+                If best Is Nothing Then
+                    ' Along a line between two points: the nearer of the two.
+                    For Each l As LineHit In LineHits
+                        Dim dx As Double = l.P1.X - l.P0.X, dy As Double = l.P1.Y - l.P0.Y
+                        Dim len2 As Double = dx * dx + dy * dy
+                        Dim t As Double = If(len2 = 0, 0, Math.Max(0, Math.Min(1, ((x - l.P0.X) * dx + (y - l.P0.Y) * dy) / len2)))
+                        Dim ex As Double = l.P0.X + t * dx - x, ey As Double = l.P0.Y + t * dy - y
+                        Dim d As Double = ex * ex + ey * ey
+                        If d <= l.Reach * l.Reach AndAlso d <= bestDistance Then
+                            bestDistance = d
+                            best = New PointHit() With {.Series = l.Series, .Index = If(t < 0.5, l.Index0, l.Index1), .Area = l.Area}
+                        End If
+                    Next
+                End If
                 If best IsNot Nothing Then
                     r.ChartElementType = ChartElementType.DataPoint
                     r.Series = best.Series
@@ -61,6 +76,15 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Friend Index As Integer
             Friend Area As ChartArea
             Friend Bounds As RectangleF
+        End Class
+
+        ''' <summary>A drawn line segment between two points of a series.</summary>
+        Friend Class LineHit
+            Friend Series As Series
+            Friend Index0, Index1 As Integer
+            Friend Area As ChartArea
+            Friend P0, P1 As PointF
+            Friend Reach As Single
         End Class
 
         Private Sub New()
@@ -934,7 +958,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             For i As Integer = 0 To n - 1
                 Dim y As Double = PointY(s.Points(i))
                 Dim x As Double = PointX(s, indexed, i)
-                If Double.IsNaN(y) OrElse Double.IsInfinity(y) OrElse (ay.IsLogarithmic AndAlso y <= 0) OrElse (ax.IsLogarithmic AndAlso x <= 0) Then Continue For
+                If Double.IsNaN(y) OrElse Double.IsInfinity(y) OrElse Double.IsNaN(x) OrElse Double.IsInfinity(x) OrElse (ay.IsLogarithmic AndAlso y <= 0) OrElse (ax.IsLogarithmic AndAlso x <= 0) Then Continue For
                 pts(i) = New PointF(Clamp(ax.ValueToPixelPosition(x)), Clamp(ay.ValueToPixelPosition(y)))
                 ok(i) = True
             Next
@@ -976,6 +1000,18 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                         If pen IsNot Nothing Then pen.Dispose()
                     Next
                 End Try
+            End If
+
+            If IsLineType(s.ChartType) Then
+                Dim prev As Integer = -1
+                For i As Integer = 0 To n - 1
+                    If Not ok(i) Then
+                        prev = -1
+                        Continue For
+                    End If
+                    If prev >= 0 Then result.LineHits.Add(New LineHit() With {.Series = s, .Index0 = prev, .Index1 = i, .Area = a, .P0 = pts(prev), .P1 = pts(i), .Reach = Math.Max(3, s.BorderWidth / 2.0F + 2)})
+                    prev = i
+                Next
             End If
 
             ' Markers, hit areas and labels.
