@@ -4,7 +4,6 @@
 ' throw NotImplementedException, so the parts reference this library instead. Written from the
 ' parts' designers and code: only the members they call. The model is drawn by ChartRenderer.vb.
 Imports System.Collections.ObjectModel
-Imports System.ComponentModel
 
 Namespace System.Windows.Forms.DataVisualization.Charting
 
