@@ -55,7 +55,7 @@ Partial Friend Class frmHConing
 		End With
 	End Sub
 
-	Private Sub btnCalcActual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnCalcActual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalcActual.Click
 
 		' The calculation runs first so that fwcalc is filled before fwcalc(4) is read as the
 		' target value.
@@ -80,7 +80,7 @@ Partial Friend Class frmHConing
 	'**************               Report Methods               *************
 	'***********************************************************************
 
-	Friend Function GetPageRect() As RectangleF Implements DocumentInterface.GetPageRect
+	Friend Function GetPageRect() As RectangleF
 		' Returns the page rectangle deflated by 1 inch on all sides.
 		Dim rcPage As RectangleF = Me._c1pdf.PageRectangle
 		' PDF units are points (72 per inch), so this trims one inch from every side. A 612 x 792
@@ -91,7 +91,7 @@ Partial Friend Class frmHConing
 
 	End Function
 
-	Friend Function RenderParagraph(ByVal text As String, ByVal font As System.Drawing.Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF, ByVal outline As Boolean, ByVal linkTarget As Boolean) As RectangleF Implements DocumentInterface.RenderParagraph
+	Friend Function RenderParagraph(ByVal text As String, ByVal font As System.Drawing.Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF, ByVal outline As Boolean, ByVal linkTarget As Boolean) As RectangleF
 		' Renders a paragraph of text, returns the next vertical position.
 		Dim sz As SizeF = Me._c1pdf.MeasureString(text, font, rc.Width)
 		rc.Height = sz.Height
@@ -127,7 +127,7 @@ Partial Friend Class frmHConing
 	''' <summary>
 	''' Same as the full overload, with no link target.
 	''' </summary>
-	Friend Function RenderParagraph(ByVal text As String, ByVal font As System.Drawing.Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF, ByVal outline As Boolean) As RectangleF Implements DocumentInterface.RenderParagraph
+	Friend Function RenderParagraph(ByVal text As String, ByVal font As System.Drawing.Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF, ByVal outline As Boolean) As RectangleF
 		'RenderParagraph Method Overload
 		Return RenderParagraph(text, font, rcPage, rc, outline, False)
 
@@ -136,7 +136,7 @@ Partial Friend Class frmHConing
 	''' <summary>
 	''' Plain paragraph with no outline rule and no link target.
 	''' </summary>
-	Friend Function RenderParagraph(ByVal text As String, ByVal font As System.Drawing.Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF) As RectangleF Implements DocumentInterface.RenderParagraph
+	Friend Function RenderParagraph(ByVal text As String, ByVal font As System.Drawing.Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF) As RectangleF
 		'RenderParagraph Method Overload
 		Return RenderParagraph(text, font, rcPage, rc, False, False)
 	End Function
@@ -374,7 +374,7 @@ Partial Friend Class frmHConing
 		End Try
 	End Sub
 
-	Private Sub btnMarkerSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnMarkerSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMarkerSize.Click
 		' The saved size serves as the default shown in the prompt.
 		MarkerSize = My.Settings.MarkerSize
 		Dim SizeItem As String = InputBox("Please input Marker Size", "Change Series Marker Size", MarkerSize)
@@ -401,7 +401,7 @@ Partial Friend Class frmHConing
 
 	End Sub
 
-	Private Sub btnDispOR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnDispOR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDispOR.Click
 		' Toggles the check state and saves the choice in the user settings, so it persists
 		' between runs.
 		If Not btnDispOR.Checked Then
@@ -423,7 +423,7 @@ Partial Friend Class frmHConing
 
 	End Sub
 
-	Private Sub btnDispPA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnDispPA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDispPA.Click
 		If Not btnDispPA.Checked Then
 			btnDispPA.Checked = True
 			DispPa = True
@@ -442,17 +442,17 @@ Partial Friend Class frmHConing
 
 	End Sub
 
-	Private Sub btnCopyChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnCopyChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyChart.Click
 		Me.CopyChart(chartMain)
 	End Sub
 
-	Private Sub btnSaveChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnSaveChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveChart.Click
 		Me.SaveChart(chartMain)
 	End Sub
 
 #End Region
 
-	Private Sub btnExample_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnExample_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExample.Click
 		' With Example of course
 
 		AppUnits = "Oilfield"
