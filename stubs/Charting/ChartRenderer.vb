@@ -340,7 +340,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Private Shared Function IsLineType(t As SeriesChartType) As Boolean
             Return t = SeriesChartType.Line OrElse t = SeriesChartType.FastLine OrElse t = SeriesChartType.Spline OrElse t = SeriesChartType.StepLine OrElse
-                   t = SeriesChartType.Radar OrElse t = SeriesChartType.Polar
+                   t = SeriesChartType.Polar
         End Function
 
         Private Shared Function IsPointType(t As SeriesChartType) As Boolean
@@ -639,6 +639,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Dim firstArea As String = If(chart.ChartAreas.Count > 0, chart.ChartAreas(0).Name, "")
             Dim series As List(Of Series) = chart.Series.Where(Function(s) s.Enabled AndAlso
                 If(s.ChartArea.Length = 0 OrElse chart.ChartAreas.IndexOf(s.ChartArea) < 0, firstArea, s.ChartArea) = a.Name).ToList()
+            If series.Any(Function(s) s.ChartType = SeriesChartType.Radar) Then
+                DrawRadarArea(g, a, rect, series, result)
+                Return
+            End If
             Dim indexed As Dictionary(Of Series, Boolean) = series.ToDictionary(Function(s) s, Function(s) IsIndexed(s))
 
             ' Data ranges per axis.
@@ -851,6 +855,132 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 End If
             Next
 
+            result.PlotAreas.Add(New KeyValuePair(Of ChartArea, RectangleF)(a, plot))
+        End Sub
+
+        ''' <summary>Draws a radar area: one spoke per point (category) from the centre, the value axis along the spokes.</summary>
+        Private Shared Sub DrawRadarArea(g As Graphics, a As ChartArea, rect As RectangleF, series As List(Of Series), result As RenderResult)
+            Dim ay As Axis = a.AxisY
+            Dim ext As New Extent()
+            Dim count As Integer = 0
+            Dim names As New List(Of String)
+            For Each s As Series In series
+                count = Math.Max(count, s.Points.Count)
+                For i As Integer = 0 To s.Points.Count - 1
+                    ext.Add(PointY(s.Points(i)))
+                    Dim name As String = s.Points(i).AxisLabel
+                    If name.Length = 0 Then name = FormatValue(a.AxisX, s.Points(i).XValue)
+                    If i >= names.Count Then names.Add(name)
+                Next
+            Next
+            a.AxisX.IsShown = False
+            a.AxisY.IsShown = True
+            ComputeScale(ay, ext, False, 0, rect.Height / 2)
+            Dim labelFont As Font = a.AxisX.LabelStyle.Font
+            If count < 3 Then count = Math.Max(count, 3)
+            ' The largest radius at which every category label still fits beside its spoke.
+            Dim lh As Single = labelFont.GetHeight(g)
+            Dim radius As Single = Math.Min(rect.Width, rect.Height) / 2 - 4
+            For i As Integer = 0 To names.Count - 1
+                Dim w As Single = g.MeasureString(names(i), labelFont).Width
+                Dim ang As Double = -Math.PI / 2 + i * 2 * Math.PI / count
+                Dim cx As Double = Math.Abs(Math.Cos(ang)), sy As Double = Math.Abs(Math.Sin(ang))
+                If cx > 0.01 Then radius = CSng(Math.Min(radius, (rect.Width / 2 - 6 - w) / cx))
+                If sy > 0.01 Then radius = CSng(Math.Min(radius, (rect.Height / 2 - 4 - lh) / sy))
+            Next
+            radius = Math.Max(10, radius)
+            Dim centre As New PointF(rect.X + rect.Width / 2, rect.Y + rect.Height / 2)
+            ay.PixelStart = centre.Y
+            ay.PixelEnd = centre.Y - radius
+            a.AxisX.PixelStart = centre.X - radius
+            a.AxisX.PixelEnd = centre.X + radius
+            Dim spoke As Func(Of Integer, Double, PointF) =
+                Function(i, v)
+                    Dim r As Double = Math.Max(0, Math.Min(radius * 1.5, centre.Y - ay.ValueToPixelPosition(v)))
+                    Dim ang As Double = -Math.PI / 2 + i * 2 * Math.PI / count
+                    Return New PointF(CSng(centre.X + r * Math.Cos(ang)), CSng(centre.Y + r * Math.Sin(ang)))
+                End Function
+            Dim plot As New RectangleF(centre.X - radius, centre.Y - radius, 2 * radius, 2 * radius)
+
+            Using path As New GraphicsPath()
+                path.AddPolygon(Enumerable.Range(0, count).Select(Function(i) spoke(i, ay.ViewHigh)).ToArray())
+                Dim state As GraphicsState = g.Save()
+                g.SetClip(path)
+                FillBack(g, plot, a.BackColor, a.BackSecondaryColor, a.BackGradientStyle)
+                g.Restore(state)
+            End Using
+            Dim ticks As List(Of Double) = TickValues(ay, ay.MajorGrid.Interval)
+            If ay.MajorGrid.Enabled Then
+                Using pen As Pen = MakePen(ay.MajorGrid.LineColor, ay.MajorGrid.LineWidth, ay.MajorGrid.LineDashStyle)
+                    If pen IsNot Nothing Then
+                        For Each v As Double In ticks
+                            g.DrawPolygon(pen, Enumerable.Range(0, count).Select(Function(i) spoke(i, v)).ToArray())
+                        Next
+                    End If
+                End Using
+            End If
+            Using pen As Pen = MakePen(If(a.AxisX.MajorGrid.Enabled, a.AxisX.MajorGrid.LineColor, ay.LineColor), 1, ChartDashStyle.Solid)
+                If pen IsNot Nothing Then
+                    For i As Integer = 0 To count - 1
+                        g.DrawLine(pen, centre, spoke(i, ay.ViewHigh))
+                    Next
+                End If
+            End Using
+            Using b As New SolidBrush(a.AxisX.LabelStyle.ForeColor)
+                For i As Integer = 0 To names.Count - 1
+                    Dim p As PointF = spoke(i, ay.ViewHigh)
+                    Dim size As SizeF = g.MeasureString(names(i), labelFont)
+                    Dim dx As Single = p.X - centre.X, dy As Single = p.Y - centre.Y
+                    Dim x As Single = If(Math.Abs(dx) < 1, p.X - size.Width / 2, If(dx > 0, p.X + 4, p.X - size.Width - 4))
+                    Dim y As Single = If(Math.Abs(dy) < 1, p.Y - size.Height / 2, If(dy > 0, p.Y + 2, p.Y - size.Height - 2))
+                    g.DrawString(names(i), labelFont, b, x, y)
+                Next
+            End Using
+
+            For Each s As Series In series
+                Dim c As Color = SeriesColor(s)
+                Dim pts As New List(Of PointF)
+                Dim idx As New List(Of Integer)
+                For i As Integer = 0 To s.Points.Count - 1
+                    Dim v As Double = PointY(s.Points(i))
+                    If Double.IsNaN(v) Then Continue For
+                    pts.Add(spoke(i, v))
+                    idx.Add(i)
+                Next
+                If pts.Count >= 2 Then
+                    ' Filled unless the series asks for a line or markers only.
+                    Dim style As String = s("RadarDrawingStyle")
+                    If s.ChartType = SeriesChartType.Radar AndAlso Not String.Equals(style, "Line", StringComparison.OrdinalIgnoreCase) AndAlso Not String.Equals(style, "Marker", StringComparison.OrdinalIgnoreCase) Then
+                        Using b As New SolidBrush(c)
+                            g.FillPolygon(b, pts.ToArray())
+                        End Using
+                    End If
+                    If Not String.Equals(style, "Marker", StringComparison.OrdinalIgnoreCase) Then
+                        Using pen As Pen = MakePen(If(s.BorderColor.IsEmpty, c, s.BorderColor), s.BorderWidth, s.BorderDashStyle)
+                            If pen IsNot Nothing Then g.DrawPolygon(pen, pts.ToArray())
+                        End Using
+                    End If
+                End If
+                For k As Integer = 0 To pts.Count - 1
+                    Dim p As DataPoint = s.Points(idx(k))
+                    Dim pc As Color = If(p.Color.IsEmpty, c, p.Color)
+                    If p.MarkerStyle <> MarkerStyle.None Then DrawMarker(g, p.MarkerStyle, pts(k).X, pts(k).Y, p.MarkerSize, MarkerFill(p, pc), MarkerEdge(p, pc))
+                    Dim half As Single = CSng(Math.Max(p.MarkerSize / 2.0, 3) + 2)
+                    result.PointHits.Add(New PointHit() With {.Series = s, .Index = idx(k), .Area = a, .Bounds = New RectangleF(pts(k).X - half, pts(k).Y - half, 2 * half, 2 * half)})
+                    DrawPointLabel(g, p, pts(k), p.MarkerSize)
+                Next
+            Next
+            ' The value labels along the first spoke, over the series.
+            Using b As New SolidBrush(ay.LabelStyle.ForeColor)
+                If ay.LabelStyle.Enabled Then
+                    For Each v As Double In ticks
+                        Dim p As PointF = spoke(0, v)
+                        Dim text As String = FormatValue(ay, v)
+                        Dim size As SizeF = g.MeasureString(text, ay.LabelStyle.Font)
+                        g.DrawString(text, ay.LabelStyle.Font, b, p.X - size.Width - 1, p.Y)
+                    Next
+                End If
+            End Using
             result.PlotAreas.Add(New KeyValuePair(Of ChartArea, RectangleF)(a, plot))
         End Sub
 
