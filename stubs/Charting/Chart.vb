@@ -252,6 +252,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                             Dim vargs As New ViewEventArgs(ax, lo, hi - lo)
                             RaiseEvent AxisViewChanging(Me, vargs)
                             ax.ScaleView.Zoom(lo, hi)
+                            ZoomAligned(a, ax, lo, hi)
                             RaiseEvent AxisViewChanged(Me, vargs)
                         End If
                     ElseIf Not _dragging AndAlso c.IsUserEnabled Then
@@ -264,6 +265,22 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 _dragging = False
             End If
             MyBase.OnMouseUp(e)
+        End Sub
+
+        ''' <summary>Zooms the same axis of the areas aligned with this one (AxesView), along their shared direction.</summary>
+        Private Sub ZoomAligned(a As ChartArea, ax As Axis, lo As Double, hi As Double)
+            For Each o As ChartArea In ChartAreas
+                If o Is a Then Continue For
+                Dim decl As ChartArea = Nothing
+                If ChartRenderer.AlignTarget(Me, o) Is a Then decl = o
+                If ChartRenderer.AlignTarget(Me, a) Is o Then decl = a
+                If decl Is Nothing OrElse (decl.AlignmentStyle And AreaAlignmentStyles.AxesView) = 0 Then Continue For
+                Dim sideBySide As Boolean = (decl.AlignmentOrientation And AreaAlignmentOrientations.Horizontal) <> 0
+                Dim stacked As Boolean = (decl.AlignmentOrientation And AreaAlignmentOrientations.Vertical) <> 0
+                If (ax.IsVertical AndAlso sideBySide) OrElse (Not ax.IsVertical AndAlso stacked) Then
+                    o.Axes(CInt(ax.AxisName)).ScaleView.Zoom(lo, hi)
+                End If
+            Next
         End Sub
 
         ''' <summary>The value under a pixel on a cursor's axis, rounded to the cursor's interval.</summary>

@@ -143,16 +143,21 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Dim areas As List(Of ChartArea) = chart.ChartAreas.Where(Function(a) a.Visible).ToList()
             Dim autoCount As Integer = areas.Where(Function(a) a.Position.Auto).Count()
             Dim slot As Integer = 0
+            Dim rects As New Dictionary(Of ChartArea, RectangleF)
             For Each a As ChartArea In areas
-                Dim rect As RectangleF
                 If a.Position.Auto Then
                     Dim h As Single = inner.Height / autoCount
-                    rect = New RectangleF(inner.X, inner.Y + h * slot, inner.Width, h)
+                    rects(a) = New RectangleF(inner.X, inner.Y + h * slot, inner.Width, h)
                     slot += 1
                 Else
-                    rect = a.Position.ToRectangle(bounds)
+                    rects(a) = a.Position.ToRectangle(bounds)
                 End If
-                DrawArea(g, chart, a, rect, result)
+            Next
+            Dim aligned As Dictionary(Of ChartArea, RectangleF) = AlignedPlots(chart, areas, rects)
+            For Each a As ChartArea In areas
+                Dim forced As RectangleF = Nothing
+                aligned.TryGetValue(a, forced)
+                DrawArea(g, chart, a, rects(a), result, forced)
             Next
 
             For Each lg As Legend In inside
@@ -634,8 +639,55 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                    t = SeriesChartType.Bar OrElse t = SeriesChartType.StackedBar OrElse t = SeriesChartType.StackedBar100
         End Function
 
-        ''' <summary>Draws one chart area in rect: background, grid, series, axes, cursors.</summary>
-        Private Shared Sub DrawArea(g As Graphics, chart As Chart, a As ChartArea, rect As RectangleF, result As RenderResult)
+        ''' <summary>The area another area aligns with (AlignWithChartArea), or Nothing.</summary>
+        Friend Shared Function AlignTarget(chart As Chart, a As ChartArea) As ChartArea
+            If String.IsNullOrEmpty(a.AlignWithChartArea) OrElse a.AlignWithChartArea = a.Name Then Return Nothing
+            Return chart.ChartAreas.FindByName(a.AlignWithChartArea)
+        End Function
+
+        ''' <summary>
+        ''' Plot rectangles of areas that align their plots with another area: side by side (Horizontal)
+        ''' they share the top and bottom of their plots, one above the other (Vertical) the left and right.
+        ''' Each area's own plot is found first by drawing on a scratch surface.
+        ''' </summary>
+        Private Shared Function AlignedPlots(chart As Chart, areas As List(Of ChartArea), rects As Dictionary(Of ChartArea, RectangleF)) As Dictionary(Of ChartArea, RectangleF)
+            Dim forced As New Dictionary(Of ChartArea, RectangleF)
+            Dim pairs As List(Of ChartArea) = areas.Where(Function(a) (a.AlignmentStyle And AreaAlignmentStyles.PlotPosition) <> 0 AndAlso
+                                                                     AlignTarget(chart, a) IsNot Nothing AndAlso rects.ContainsKey(AlignTarget(chart, a))).ToList()
+            If pairs.Count = 0 Then Return forced
+            Dim own As New RenderResult()
+            Using bmp As New Bitmap(1, 1), sg As Graphics = Graphics.FromImage(bmp)
+                For Each a As ChartArea In areas
+                    DrawArea(sg, chart, a, rects(a), own, Nothing)
+                Next
+            End Using
+            Dim natural As Dictionary(Of ChartArea, RectangleF) = own.PlotAreas.ToDictionary(Function(kv) kv.Key, Function(kv) kv.Value)
+            For Each a As ChartArea In pairs
+                Dim b As ChartArea = AlignTarget(chart, a)
+                Dim pa As RectangleF = If(forced.ContainsKey(a), forced(a), natural(a))
+                Dim pb As RectangleF = If(forced.ContainsKey(b), forced(b), natural(b))
+                If (a.AlignmentOrientation And AreaAlignmentOrientations.Horizontal) <> 0 Then
+                    Dim top As Single = Math.Max(pa.Top, pb.Top), bottom As Single = Math.Min(pa.Bottom, pb.Bottom)
+                    If bottom > top Then
+                        pa = New RectangleF(pa.X, top, pa.Width, bottom - top)
+                        pb = New RectangleF(pb.X, top, pb.Width, bottom - top)
+                    End If
+                End If
+                If (a.AlignmentOrientation And AreaAlignmentOrientations.Vertical) <> 0 Then
+                    Dim left As Single = Math.Max(pa.Left, pb.Left), right As Single = Math.Min(pa.Right, pb.Right)
+                    If right > left Then
+                        pa = New RectangleF(left, pa.Y, right - left, pa.Height)
+                        pb = New RectangleF(left, pb.Y, right - left, pb.Height)
+                    End If
+                End If
+                forced(a) = pa
+                forced(b) = pb
+            Next
+            Return forced
+        End Function
+
+        ''' <summary>Draws one chart area in rect: background, grid, series, axes, cursors. A forced plot rectangle (from alignment) replaces the area's own.</summary>
+        Private Shared Sub DrawArea(g As Graphics, chart As Chart, a As ChartArea, rect As RectangleF, result As RenderResult, forced As RectangleF)
             Dim firstArea As String = If(chart.ChartAreas.Count > 0, chart.ChartAreas(0).Name, "")
             Dim series As List(Of Series) = chart.Series.Where(Function(s) s.Enabled AndAlso
                 If(s.ChartArea.Length = 0 OrElse chart.ChartAreas.IndexOf(s.ChartArea) < 0, firstArea, s.ChartArea) = a.Name).ToList()
@@ -753,6 +805,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 Next
                 plot = New RectangleF(rect.X + left, rect.Y + top, Math.Max(10, rect.Width - left - right), Math.Max(10, rect.Height - top - bottom))
             End If
+            If forced.Width > 0 AndAlso forced.Height > 0 Then plot = forced
 
             For Each ax As Axis In a.Axes
                 If ax.IsVertical Then
@@ -1038,20 +1091,28 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Dim lh As Single = font.GetHeight(g)
             Dim depth As Single = TickLength + 3
             Dim staggered As Boolean = Not ax.IsVertical AndAlso IsStaggered(g, ax, labels)
+            ' Labels too close to be read apart: only every step-th is written.
+            Dim stepEvery As Integer = 1
+            If labels.Count > 1 Then
+                Dim gap As Double = Enumerable.Range(1, labels.Count - 1).Min(Function(i) Math.Abs(ax.ValueToPixelPosition(labels(i).Key) - ax.ValueToPixelPosition(labels(i - 1).Key)))
+                Dim extent As Double = If(ax.IsVertical, lh, labels.Max(Function(kv) g.MeasureString(kv.Value, font).Width) / If(staggered, 2, 1)) + 2
+                If gap > 0 AndAlso gap < extent Then stepEvery = CInt(Math.Ceiling(extent / gap))
+            End If
             Using b As New SolidBrush(ax.LabelStyle.ForeColor)
                 Dim row As Integer = 0
                 For Each kv As KeyValuePair(Of Double, String) In labels
+                    row += 1
+                    If (row - 1) Mod stepEvery <> 0 Then Continue For
                     Dim p As Single = Clamp(ax.ValueToPixelPosition(kv.Key))
                     Dim size As SizeF = g.MeasureString(kv.Value, font)
                     If ax.IsVertical Then
                         Dim x As Single = If(outward < 0, sideX - depth - size.Width, sideX + depth)
                         g.DrawString(kv.Value, font, b, x, p - size.Height / 2)
                     Else
-                        Dim off As Single = If(staggered AndAlso row Mod 2 = 1, lh, 0)
+                        Dim off As Single = If(staggered AndAlso ((row - 1) \ stepEvery) Mod 2 = 1, lh, 0)
                         Dim y As Single = If(outward > 0, sideY + depth + off, sideY - depth - size.Height - off)
                         g.DrawString(kv.Value, font, b, p - size.Width / 2, y)
                     End If
-                    row += 1
                 Next
             End Using
             If labels.Count > 0 Then
