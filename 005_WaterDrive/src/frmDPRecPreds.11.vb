@@ -448,7 +448,7 @@ Partial Friend Class frmDPRecPreds
         End If
     End Sub
 
-    Private Sub btnScreen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub btnScreen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnScreen.Click
         Dim FormBitmap As Bitmap
         ' Copies the form's client area as a bitmap.
         FormBitmap = captureForm(Me, area.clientRectangle)
