@@ -535,7 +535,9 @@ Namespace C1.Win.C1FlexGrid
             If MyBase.IsCurrentCellInEditMode Then MyBase.CommitEdit(DataGridViewDataErrorContexts.Commit)
             CloseCombo(True)
             MyBase.OnCellLeave(e)
-            RaiseEvent LeaveCell(Me, EventArgs.Empty)
+            ' Only a cursor the user holds leaves a cell: the DataGridView also moves its current
+            ' cell while it is created and bound, which is no move of the grid's cursor.
+            If MyBase.ContainsFocus Then RaiseEvent LeaveCell(Me, EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub OnLeave(e As EventArgs)
