@@ -48,4 +48,57 @@ Public Class ProfileTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub CalculateGasFieldProfile()
+        Dim f As frmProfile = FieldCase(1)
+        Dim said = Answer(Sub() Click(f, "btnCalculate_Click"))
+        Assert.Empty(said)
+        Dim gasCum() As Double = Member(f, "monthly_CumGasProd")
+        Dim months As Integer = Member(Shared_, "TotalMonths")
+        Assert.Equal(24 + 60 + 360, months)
+        Assert.Equal(20.0, CDbl(f.gridField(3, f.gridField.Cols("GasProduction").Index)), 3)
+        Assert.Equal(gasCum(months) / 1000, CDbl(f.lblTotalProduction.Text), 3)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub BackSolveSetsPlateauToRecoverTheReserves()
+        Dim f As frmProfile = FieldCase(0)
+        f.txtRecovery.Text = "300"
+        Dim said = Answer(Sub() Click(f, "btnFieldBackSolve_Click"))
+        Assert.Empty(said)
+        Dim cum() As Double = Member(Shared_, "monthly_CumOilProd")
+        Dim months As Integer = Member(Shared_, "TotalMonths")
+        ' Whole plateau years: within one plateau year (20 mstb/d x 365 d = 7.3 mmstb) of 300.
+        Assert.InRange(cum(months) / 1000, 300 - 7.3, 300 + 7.3)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub SaveAndOpenCase()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
+        Directory.CreateDirectory(dir)
+        Dim file As String = Path.Combine(dir, "case.ppd")
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        Dim f As frmProfile = FieldCase(0)
+        ' What Save As does once its dialog has named the file.
+        SetMember(f, "documentPath", dir)
+        SetMember(f, "documentName", "case.ppd")
+        Assert.Empty(Answer(Sub() CallPrivate(f, "SaveDocumentAs")))
+        Assert.True(IO.File.Exists(file))
+        Assert.Contains(New FileInfo(file).FullName, Profile.My.MySettings.Default.RecentDocuments.Cast(Of String))
+        f.Close()
+
+        Dim g As frmProfile = ShowProfile()
+        Answer(Sub()
+                   CallPrivate(g, "FileNew")
+                   CallPrivate(g, "LoadData", file)
+               End Sub)
+        Assert.Equal("100", g.txtRecovery.Text)
+        Assert.Equal("5", g.txtPlateauDuration.Text)
+        Assert.Equal(20.0, CDbl(g.gridBuildUp(1, 1)))
+        Assert.Equal(0.4, CDbl(g.txtRF.Text))
+        g.Close()
+    End Sub
+
 End Class

@@ -303,7 +303,8 @@ Namespace DevComponents.DotNetBar.Controls
                 Return _track.Value
             End Get
             Set(value As Integer)
-                _track.Value = value
+                ' A value outside the range is held at the nearer end rather than refused.
+                _track.Value = Math.Max(_track.Minimum, Math.Min(_track.Maximum, value))
             End Set
         End Property
 
