@@ -101,4 +101,33 @@ Public Class ProfileTests
         g.Close()
     End Sub
 
+    <Fact>
+    Sub QuickFacilitySizingDividesPeaksByUptime()
+        Dim f As frmProfile = FieldCase(0)
+        f.txtQLFDowntime.Text = "80"
+        Assert.Empty(Answer(Sub() Click(f, "btnQuickFacCalc_Click")))
+        ' The 20 mstb/d plateau at 80 % uptime.
+        Assert.Equal(25.0, CDbl(f.lblFOilSep2.Text), 1)
+        f.txtQLFDowntime.Text = ""
+        Assert.Equal({"Please input a value for System Uptime [%]"}, Answer(Sub() Click(f, "btnQuickFacCalc_Click")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub UnitsChangeConvertsTheInputs()
+        Dim f As frmProfile = FieldCase(0)
+        Try
+            f.cboUnits.SelectedIndex = 1
+            Assert.Equal("Metric", CStr(Member(Shared_, "ProfileUnits")))
+            ' 100 mmstb is 15.9 million m3; 2 mstb/d is 0.318 thousand m3/d.
+            Assert.Equal(15.898730, CDbl(f.txtRecovery.Text), 5)
+            Assert.Equal(0.317975, CDbl(f.txtFWellQi.Text), 5)
+            f.cboUnits.SelectedIndex = 0
+            Assert.Equal(100.0, CDbl(f.txtRecovery.Text), 4)
+        Finally
+            f.cboUnits.SelectedIndex = 0
+            f.Close()
+        End Try
+    End Sub
+
 End Class
