@@ -80,6 +80,25 @@ Public Class ModelFormTests
     End Sub
 
     <Fact>
+    Sub OptionalDataIsWorkedOutFromDepthAndGravity()
+        Dim f As Form = Opened(GetType(frmCO2Flood))
+        CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        Press(f, "btnClearOptional")
+        Assert.Equal("", CType(Member(f, "txtPRES"), TextBox).Text)
+        CType(Member(f, "txtDEPTH"), TextBox).Text = "5000"
+        CType(Member(f, "txtAPI"), TextBox).Text = ""
+        Assert.Equal({"Please input a value"}, AnswerDialogs(Sub() Press(f, "btnOptional")).ToArray)
+        Assert.Equal("", CType(Member(f, "txtPRES"), TextBox).Text)
+        CType(Member(f, "txtAPI"), TextBox).Text = "32"
+        Press(f, "btnOptional")
+        Assert.Equal(15 + 0.433 * 5000, Double.Parse(CType(Member(f, "txtPRES"), TextBox).Text), 6)
+        Assert.Equal(60 + 0.017 * 5000, Double.Parse(CType(Member(f, "txtTRES"), TextBox).Text), 6)
+        Dim bo As Double = Double.Parse(CType(Member(f, "txtBO"), TextBox).Text)
+        Assert.InRange(bo, 1.0, 2.0)
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub TheAreaIsConvertedWhenItsUnitChanges()
         Dim f As Form = Opened(GetType(frmCombustion))
         Dim area As TextBox = CType(Member(f, "txtArea"), TextBox)
