@@ -13,15 +13,17 @@ Module Program
         Dim slug As Double() = d.Rec(6), kr As Double() = d.Rec(7), pat As Double() = d.Rec(8)
         Dim vdp As Double = Math.Min(0.95, Math.Max(0, rock(3)))
         Dim cs As Double = slug(2), vpsds As Double = Pos(slug(3), 0.1), edin As Double = slug(4)
+        If vpsds > 1 Then vpsds = vpsds / 100         ' given in percent of the pore volume
         Dim qss As Double = pat(2), cp As Double = pat(3), vpmb As Double = Pos(pat(4), 0.5)
         Dim pv As Double = 7758 * Pos(pat(1), 40) * Pos(rock(2), 20) * Pos(rock(0), 0.2)
         Dim life As Double = Math.Min(50, (1 + vpsds + vpmb) * pv / (Pos(qss, pv / 3650) * 365))
         ' The residual oil the slug can move: the displacement efficiency given, or one that
         ' grows with the surfactant concentration; less as the permeability varies.
         Dim eff As Double = If(edin > 0, edin, Math.Min(0.8, 10 * cs))
-        ' Surfactant, lb per barrel of slug (about 350 lb of solution a barrel).
+        ' Surfactant, lb per barrel injected over the life: about 350 lb of solution a barrel of
+        ' slug, and the slug is the share vpsds of all that is injected.
         Dim f As Forecast = Displacement(pat(1), rock(2), rock(0), 1 - kr(0), kr(1), fl(0), fl(2), qss, life,
-                                         eff * (1 - vdp), 0.6 + vdp, rs, 350 * Math.Max(cs, 0.001))
+                                         eff * (1 - vdp), 0.6 + vdp, rs, 350 * Math.Max(cs, 0.001) * vpsds / (1 + vpsds + vpmb))
         Using w As New StreamWriter("CHEMOUT.DAT")
             w.WriteLine(" CHEMICAL FLOOD PREDICTIVE MODEL (STAND-IN)   " & d.Title)
             w.WriteLine(" PORE VOLUME, RB " & Fmt(f.PoreVolume, 14) & "   OIL IN PLACE, STB " & Fmt(f.OOIP, 14))
