@@ -87,4 +87,37 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub QuicklookVlpAndIprMeet()
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        f.txtSepP.Text = "100" : f.txtSepT.Text = "60" : f.txtResP.Text = "4500" : f.txtResT.Text = "200"
+        f.txtAPIGravity.Text = "35" : f.txtGOR.Text = "400" : f.txtGasGravity.Text = "0.75" : f.txtSalinity.Text = "50000"
+        Assert.Empty(Answer(Sub() Click(f, "btnCalcPVT_Click")))
+        Dim rows = {New Double() {100, 100, 2.992}, New Double() {5000, 5000, 2.992}, New Double() {8000, 8000, 2.992}}
+        For r As Integer = 0 To 2
+            For c As Integer = 0 To 2
+                f.gridWellInput(r + 1, c) = rows(r)(c)
+            Next
+        Next
+        f.txtWHP.Text = "200" : f.txtWatercut.Text = "0.2" : f.txtProdGOR.Text = "400" : f.txtGeoGrad.Text = "1.5"
+        f.txtHeatTrans.Text = "2" : f.txtMinRate.Text = "200" : f.txtMaxRate.Text = "3000"
+        f.lstPoints.SelectedIndex = 4
+        Dim said = Answer(Sub() Click(f, "btnCalcVLP_Click"))
+        Assert.Equal(1, said.Count)
+        Dim pfl(,) As Double = Member(f, "Pfl")
+        Dim last As Integer = Member(f, "NumCalcPoints")
+        ' A flowing gradient between gas-cut (0.1 psi/ft) and water (0.45 psi/ft) over 7900 ft.
+        For i As Integer = 1 To 10
+            Assert.InRange(pfl(i, last), 200 + 0.1 * 7900, 200 + 0.45 * 7900)
+        Next
+        f.txtIPRPres.Text = "4500"
+        f.lstPIMethod.SelectedIndex = 0
+        f.txtConstPI.Text = "1"
+        Answer(Sub() Click(f, "btnCalcIPR_Click"))
+        ' The operating point lies on the straight-line inflow.
+        Dim q As Double = CDbl(f.txtiRate.Text), bhp As Double = CDbl(f.txtiBHP.Text)
+        Assert.Equal(4500 - q, bhp, 0)
+        f.Close()
+    End Sub
+
 End Class
