@@ -130,4 +130,32 @@ Public Class ProfileTests
         End Try
     End Sub
 
+    <Fact>
+    Sub DepletionGorFillsTheAssociatedGas()
+        Dim f As frmProfile = FieldCase(0)
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        Dim d As New frmDepletion
+        Answer(Sub()
+                   d.Show()
+                   Application.DoEvents()
+               End Sub)
+        d.txtResPi.Text = "4000" : d.txtResPa.Text = "500" : d.txtResTi.Text = "200" : d.txtAPI.Text = "35"
+        d.txtGasGravity.Text = "0.75" : d.txtGOR.Text = "600" : d.txtCw.Text = "0.000003" : d.txtCf.Text = "0.000004"
+        d.txtSwc.Text = "0.2" : d.txtSor.Text = "0.25" : d.txtSgc.Text = "0.05" : d.txtkrgep.Text = "0.8"
+        Dim ok As Boolean
+        Assert.Empty(Answer(Sub() ok = d.Calculate()))
+        Assert.True(ok)
+        Dim months As Integer = Member(Shared_, "TotalMonths")
+        Dim gor() As Double = Member(Shared_, "fGOR")
+        Dim cum() As Double = Member(Shared_, "fCumGasProd")
+        ' Solution GOR until the bubble point is passed, then the free gas lifts the producing GOR.
+        Assert.Equal(600.0, gor(1), 3)
+        Assert.True(gor(months) > 600)
+        Assert.True(cum(months) > cum(months \ 2))
+        Dim curve As Integer = Member(Shared_, "Curve")
+        Assert.InRange(curve, 1, 10)
+        d.Close()
+        f.Close()
+    End Sub
+
 End Class

@@ -2,6 +2,15 @@ Imports Profile
 
 ' The tool forms that the main window opens, through their own handlers.
 Public Class ToolTests
+    Implements IDisposable
+
+    ' The tools open from the main window, whose Load reads the chart and report settings that
+    ' they share; it is closed after each test, so that nothing is left to the finalizers.
+    Private ReadOnly main As frmProfile = ShowProfile()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        main.Close()
+    End Sub
 
     ''' <summary>Issue 7: the fit returns the decline of points made from a known exponential decline.</summary>
     <Fact>
@@ -117,6 +126,43 @@ Public Class ToolTests
         ' The operating point lies on the straight-line inflow.
         Dim q As Double = CDbl(f.txtiRate.Text), bhp As Double = CDbl(f.txtiBHP.Text)
         Assert.Equal(4500 - q, bhp, 0)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub PvtGasFromComposition()
+        Dim f = Shown(Of frmPVT)()
+        f.TabControl1.SelectedTab = f.TabComposition
+        For Each box As TextBox In {f.txtC2, f.txtC3, f.txtC4, f.txtiC4, f.txtC5, f.txtiC5, f.txtC6, f.txtC7, f.txtN2, f.txtH2S, f.txtCO2}
+            box.Text = "0"
+        Next
+        f.txtC1.Text = "100"
+        f.txtPressure.Text = "2000"
+        f.txtTemperature.Text = "150"
+        f.lstPressure.SelectedIndex = 0
+        f.lstTemperature.SelectedIndex = 0
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculateGas_Click")))
+        ' Methane: gravity 16.04 / 28.97, and Z near 0.89 at Ppr 3.0, Tpr 1.78.
+        Assert.Equal(0.554, CDbl(f.lblGasGravity.Text), 2)
+        Assert.InRange(CDbl(f.lblZfactor.Text), 0.85, 0.93)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub WellSchedulerLearningCurve()
+        Dim f = Shown(Of frmWellScheduler)()
+        f.txtNoWells.Text = "3"
+        f.txtDrillFirstWell.Text = "50" : f.txtDrillLastWell.Text = "30"
+        f.txtCompFirstWell.Text = "10" : f.txtCompLastWell.Text = "10"
+        f.cboDrillPerform.SelectedIndex = 0
+        f.cboCompPerform.SelectedIndex = 0
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+        ' With no learning each well takes 50 + 10 days; the third comes online 120 days after the first.
+        Assert.Equal(120.0, CDbl(f.gridWellSched(3, 4)), 1)
+        f.cboDrillPerform.SelectedIndex = 3
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        ' Drilling days fall from the first well's towards the last well's: (50 - 30) e^-0.32 + 30 for the second.
+        Assert.Equal(44.5, CDbl(f.gridWellSched(2, 1)), 1)
         f.Close()
     End Sub
 

@@ -12,9 +12,9 @@ Public Class frmDepletion
         cboPbCorrelation.Items.AddRange(New Object() {"Standing", "Lasater", "Vasquez-Beggs", "Glaso", "Al-Marhoun", "McCain", "Dokla-Osman", "Farshad", "DeGhetto"})
         cboBoCorrelation.Items.AddRange(New Object() {"Standing", "Vasquez-Beggs", "Glaso", "Al-Marhoun", "McCain", "Dokla-Osman", "Farshad", "DeGhetto"})
         cboUoCorrelation.Items.AddRange(New Object() {"Chew-Connally", "Beggs-Robinson", "Glaso", "McCain", "DeGhetto"})
-        cboPbCorrelation.SelectedIndex = Math.Max(0, cboPbCorrelation.Items.IndexOf(PbCorrelation))
-        cboBoCorrelation.SelectedIndex = Math.Max(0, cboBoCorrelation.Items.IndexOf(BoCorrelation))
-        cboUoCorrelation.SelectedIndex = Math.Max(0, cboUoCorrelation.Items.IndexOf(UoCorrelation))
+        cboPbCorrelation.SelectedIndex = Math.Max(0, cboPbCorrelation.Items.IndexOf(If(PbCorrelation, "")))
+        cboBoCorrelation.SelectedIndex = Math.Max(0, cboBoCorrelation.Items.IndexOf(If(BoCorrelation, "")))
+        cboUoCorrelation.SelectedIndex = Math.Max(0, cboUoCorrelation.Items.IndexOf(If(UoCorrelation, "")))
 
         ' Values entered before are shown again, in oilfield units.
         Dim metric As Boolean = (ProfileUnits = "Metric")
