@@ -158,4 +158,22 @@ Public Class ProfileTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub ExcelAndPdfReportsOfACalculatedProfile()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
+        Directory.CreateDirectory(dir)
+        Dim xls As String = Path.Combine(dir, "report.xls"), pdf As String = Path.Combine(dir, "report.pdf")
+        For Each file As String In {xls, pdf}
+            If IO.File.Exists(file) Then IO.File.Delete(file)
+        Next
+        Dim f As frmProfile = FieldCase(0)
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        Assert.Equal({"Microsoft Excel Report saved successfully"}, Answer(Sub() Click(f, "btnExcel_Click"), xls))
+        Assert.True(New FileInfo(xls).Length > 0)
+        Answer(Sub() Click(f, "btnPDF_Click"), pdf)
+        Assert.True(New FileInfo(pdf).Length > 0)
+        Assert.StartsWith("%PDF", IO.File.ReadAllText(pdf).Substring(0, 4))
+        f.Close()
+    End Sub
+
 End Class

@@ -42,12 +42,26 @@ Friend Module Ui
     ''' <summary>
     ''' Runs the action and closes each message box it shows, returning their texts.
     ''' </summary>
-    Function Answer(ByVal action As Action) As List(Of String)
+    Function Answer(ByVal action As Action, Optional ByVal fileName As String = Nothing) As List(Of String)
         Dim texts As New List(Of String)
         Dim t As New Timer With {.Interval = 30}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name.Contains("MessageBox") Then
+                                   If f.GetType().FullName.EndsWith("CommonDialog+DialogForm") AndAlso fileName IsNot Nothing Then
+                                       ' A file dialog: the file name goes in its editable box, then Save or Open.
+                                       Dim all As New List(Of Control)
+                                       Dim walk As Action(Of Control) = Sub(c)
+                                                                            all.Add(c)
+                                                                            For Each k As Control In c.Controls
+                                                                                walk(k)
+                                                                            Next
+                                                                        End Sub
+                                       walk(f)
+                                       Dim box = all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox))
+                                       box.Text = fileName
+                                       all.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                                       fileName = Nothing
+                                   ElseIf f.GetType().Name.Contains("MessageBox") Then
                                        Dim fi As FieldInfo = f.GetType().GetField("msgbox_text", Any)
                                        texts.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
                                        f.Close()
