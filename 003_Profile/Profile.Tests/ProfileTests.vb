@@ -176,4 +176,39 @@ Public Class ProfileTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub ChartPropertyGridSetsTheMainWindowsChartTitle()
+        ' The property grid's settings object drives the main window, the program's default form.
+        Dim f As frmProfile = Profile.My.MyProject.Forms.frmProfile
+        Answer(Sub()
+                   f.Show()
+                   Application.DoEvents()
+               End Sub)
+        Dim settings As New AppSettings
+        settings.pgDisplayTitle = True
+        settings.pgChartTitleAlignment = "Left"
+        Assert.Equal(ContentAlignment.BottomLeft, f.chartMain.Titles(0).Alignment)
+        Assert.Equal(0, Profile.My.MySettings.Default.TitleAlignment)
+        settings.pgDisplayTitle = False
+        Assert.Equal("", f.chartMain.Titles(0).Text)
+        settings.pgDisplayTitle = True
+        settings.pgChartTitleAlignment = "Center"
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub DecimalsAndTableCopyOfACalculatedProfile()
+        Dim f As frmProfile = FieldCase(0)
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        f.nbxDecimals.Value = 4
+        Assert.Equal("N4", f.gridField.Cols("OilProduction").Format)
+        Assert.Equal(4, Profile.My.MySettings.Default.DecimalPlaces)
+        f.nbxDecimals.Value = 2
+        Answer(Sub() Click(f, "btnCopyFieldGrid_Click"))
+        Dim text As String = Clipboard.GetText()
+        Assert.Contains(vbTab, text)
+        Assert.Contains("2020", text)
+        f.Close()
+    End Sub
+
 End Class

@@ -300,6 +300,7 @@ Partial Public Class frmProfile
                     End If
                     PredefinedfwType = cboFwNp.Text
                     .WriteElementString("PredefinedfwType", PredefinedfwType)
+                    .WriteElementString("NoNpPoints", NoNpPoints.ToString(invC))
                     'NpRF
                     Double.TryParse(txtRF.Text, AllNumberStyles, curC, k)
                     ' The percent entered is stored as a fraction. For example, 35 becomes 0.35.
