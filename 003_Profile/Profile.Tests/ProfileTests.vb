@@ -211,4 +211,25 @@ Public Class ProfileTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub CalculateOilWellProfile()
+        Dim f As frmProfile = FieldCase(0)
+        f.cboProfileType.SelectedIndex = 1
+        Try
+            ' One type well: 1 mstb/d for a year, then 20 %/yr to Qa/Qi 0.1; four of them in Jan-2021.
+            f.gridDefineWells(1, 0) = "W1" : f.gridDefineWells(1, 1) = 1 : f.gridDefineWells(1, 2) = 1
+            f.gridDefineWells(1, 3) = "Exponential" : f.gridDefineWells(1, 4) = 0.2 : f.gridDefineWells(1, 5) = 0 : f.gridDefineWells(1, 6) = 0.1
+            f.gridSchedWells(1, 0) = True : f.gridSchedWells(1, 1) = "Jan-2021" : f.gridSchedWells(1, 2) = "W1" : f.gridSchedWells(1, 3) = 4
+            Dim said = Answer(Sub() Click(f, "btnCalculate_Click"))
+            Assert.Empty(said)
+            Dim rate() As Double = Member(Shared_, "rpt_OilProd")
+            ' Annual report: nothing in 2020, four wells at 1 mstb/d through 2021.
+            Assert.Equal(0.0, rate(1), 3)
+            Assert.Equal(4.0, rate(2), 2)
+        Finally
+            f.cboProfileType.SelectedIndex = 0
+            f.Close()
+        End Try
+    End Sub
+
 End Class
