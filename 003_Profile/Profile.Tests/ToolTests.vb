@@ -2,6 +2,15 @@ Imports Profile
 
 ' The tool forms that the main window opens, through their own handlers.
 Public Class ToolTests
+    Implements IDisposable
+
+    ' The tools open from the main window, whose Load reads the chart and report settings that
+    ' they share; it is closed after each test, so that nothing is left to the finalizers.
+    Private ReadOnly main As frmProfile = ShowProfile()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        main.Close()
+    End Sub
 
     ''' <summary>Issue 7: the fit returns the decline of points made from a known exponential decline.</summary>
     <Fact>
@@ -84,6 +93,76 @@ Public Class ToolTests
         Assert.Equal(1.576, CDbl(f.txtPI.Text), 3)
         f.txtre.Text = "0.2"
         Assert.Single(Answer(Sub() Click(f, "btnCalculate_Click")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub QuicklookVlpAndIprMeet()
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        f.txtSepP.Text = "100" : f.txtSepT.Text = "60" : f.txtResP.Text = "4500" : f.txtResT.Text = "200"
+        f.txtAPIGravity.Text = "35" : f.txtGOR.Text = "400" : f.txtGasGravity.Text = "0.75" : f.txtSalinity.Text = "50000"
+        Assert.Empty(Answer(Sub() Click(f, "btnCalcPVT_Click")))
+        Dim rows = {New Double() {100, 100, 2.992}, New Double() {5000, 5000, 2.992}, New Double() {8000, 8000, 2.992}}
+        For r As Integer = 0 To 2
+            For c As Integer = 0 To 2
+                f.gridWellInput(r + 1, c) = rows(r)(c)
+            Next
+        Next
+        f.txtWHP.Text = "200" : f.txtWatercut.Text = "0.2" : f.txtProdGOR.Text = "400" : f.txtGeoGrad.Text = "1.5"
+        f.txtHeatTrans.Text = "2" : f.txtMinRate.Text = "200" : f.txtMaxRate.Text = "3000"
+        f.lstPoints.SelectedIndex = 4
+        Dim said = Answer(Sub() Click(f, "btnCalcVLP_Click"))
+        Assert.Equal(1, said.Count)
+        Dim pfl(,) As Double = Member(f, "Pfl")
+        Dim last As Integer = Member(f, "NumCalcPoints")
+        ' A flowing gradient between gas-cut (0.1 psi/ft) and water (0.45 psi/ft) over 7900 ft.
+        For i As Integer = 1 To 10
+            Assert.InRange(pfl(i, last), 200 + 0.1 * 7900, 200 + 0.45 * 7900)
+        Next
+        f.txtIPRPres.Text = "4500"
+        f.lstPIMethod.SelectedIndex = 0
+        f.txtConstPI.Text = "1"
+        Answer(Sub() Click(f, "btnCalcIPR_Click"))
+        ' The operating point lies on the straight-line inflow.
+        Dim q As Double = CDbl(f.txtiRate.Text), bhp As Double = CDbl(f.txtiBHP.Text)
+        Assert.Equal(4500 - q, bhp, 0)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub PvtGasFromComposition()
+        Dim f = Shown(Of frmPVT)()
+        f.TabControl1.SelectedTab = f.TabComposition
+        For Each box As TextBox In {f.txtC2, f.txtC3, f.txtC4, f.txtiC4, f.txtC5, f.txtiC5, f.txtC6, f.txtC7, f.txtN2, f.txtH2S, f.txtCO2}
+            box.Text = "0"
+        Next
+        f.txtC1.Text = "100"
+        f.txtPressure.Text = "2000"
+        f.txtTemperature.Text = "150"
+        f.lstPressure.SelectedIndex = 0
+        f.lstTemperature.SelectedIndex = 0
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculateGas_Click")))
+        ' Methane: gravity 16.04 / 28.97, and Z near 0.89 at Ppr 3.0, Tpr 1.78.
+        Assert.Equal(0.554, CDbl(f.lblGasGravity.Text), 2)
+        Assert.InRange(CDbl(f.lblZfactor.Text), 0.85, 0.93)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub WellSchedulerLearningCurve()
+        Dim f = Shown(Of frmWellScheduler)()
+        f.txtNoWells.Text = "3"
+        f.txtDrillFirstWell.Text = "50" : f.txtDrillLastWell.Text = "30"
+        f.txtCompFirstWell.Text = "10" : f.txtCompLastWell.Text = "10"
+        f.cboDrillPerform.SelectedIndex = 0
+        f.cboCompPerform.SelectedIndex = 0
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+        ' With no learning each well takes 50 + 10 days; the third comes online 120 days after the first.
+        Assert.Equal(120.0, CDbl(f.gridWellSched(3, 4)), 1)
+        f.cboDrillPerform.SelectedIndex = 3
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        ' Drilling days fall from the first well's towards the last well's: (50 - 30) e^-0.32 + 30 for the second.
+        Assert.Equal(44.5, CDbl(f.gridWellSched(2, 1)), 1)
         f.Close()
     End Sub
 
