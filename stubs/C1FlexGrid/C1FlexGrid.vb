@@ -1,7 +1,8 @@
 ' Stand-in for the outside library C1.Win.C1FlexGrid (a grid control that cannot be had here).
 ' Written from this project's callers only, with the members that they use. The grid holds its own
 ' table of cells (row 0 is the fixed caption row when Rows.Fixed = 1, column 0 the fixed row-header
-' column when Cols.Fixed = 1) and shows it through a DataGridView in virtual mode.
+' column when Cols.Fixed = 1) and shows it through a DataGridView in virtual mode: the fixed rows
+' in its column headers, the fixed columns in its row headers, the other cells as its cells.
 '
 ' ColumnInfo format (inline in a designer, or a string in the form's .resx read by resources.GetString):
 '
@@ -61,6 +62,8 @@ Namespace C1.Win.C1FlexGrid
             MyBase.RowHeadersVisible = False
             MyBase.ColumnHeadersVisible = False
             MyBase.SelectionMode = DataGridViewSelectionMode.CellSelect
+            MyBase.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+            MyBase.RowHeadersWidthSizeMode = DataGridViewRowHeadersWidthSizeMode.DisableResizing
             MyBase.BackgroundColor = SystemColors.Window
             MyBase.RowTemplate.MinimumHeight = 2
             MyBase.RowTemplate.Height = _rows.DefaultSize
@@ -252,12 +255,28 @@ Namespace C1.Win.C1FlexGrid
 
 #Region "Layout"
 
+        ' The fixed rows are drawn in the underlying grid's column-header strip and the fixed columns in
+        ' its row-header strip, so that they stay in place while the cells scroll (the underlying grid
+        ' does not keep frozen rows in place under Mono). The shown cell (vr, vc) is grid cell
+        ' (vr + FixedRows, vc + FixedCols).
+        Private ReadOnly Property FixedRows As Integer
+            Get
+                Return Math.Min(_rows.Fixed, _rows.Count)
+            End Get
+        End Property
+
+        Private ReadOnly Property FixedCols As Integer
+            Get
+                Return Math.Min(_cols.Fixed, _cols.Count)
+            End Get
+        End Property
+
         Friend Sub SyncLayout()
             If _initDepth > 0 OrElse _syncing Then Return
             _syncing = True
             Try
-                Dim nc As Integer = _cols.Count
-                Dim nr As Integer = If(nc = 0, 0, _rows.Count)
+                Dim nc As Integer = _cols.Count - FixedCols
+                Dim nr As Integer = If(nc = 0, 0, _rows.Count - FixedRows)
                 If MyBase.RowCount > nr Then MyBase.RowCount = nr
                 If MyBase.ColumnCount <> nc Then
                     Dim first As Integer = Math.Min(MyBase.ColumnCount, nc)
@@ -267,45 +286,64 @@ Namespace C1.Win.C1FlexGrid
                         MyBase.Columns(c).ValueType = GetType(Object)
                     Next
                 End If
-                For c As Integer = 0 To nc - 1
+                For c As Integer = FixedCols To _cols.Count - 1
                     ApplyColumn(_cols(c))
                 Next
+                ApplyHeaders()
                 MyBase.RowTemplate.Height = _rows.DefaultSize
                 If MyBase.RowCount < nr Then
                     Dim first As Integer = MyBase.RowCount
                     MyBase.RowCount = nr
-                    For r As Integer = first To nr - 1
+                    For r As Integer = first + FixedRows To _rows.Count - 1
                         If _rows(r).CustomHeight >= 0 Then ApplyRowHeight(_rows(r))
                     Next
                 End If
-                For r As Integer = 0 To Math.Min(nr, _rows.Fixed + 1) - 1
-                    Dim fixedNow As Boolean = r < _rows.Fixed
-                    If MyBase.Rows(r).Frozen <> fixedNow Then MyBase.Rows(r).Frozen = fixedNow
-                Next
             Finally
                 _syncing = False
             End Try
             Invalidate()
         End Sub
 
-        ''' <summary>Rebuilds the shown rows after Rows.DefaultSize changes, keeping rows that have their own height.</summary>
-        Friend Sub ResetRowHeights()
+        ''' <summary>Shows the shown rows and columns anew (after Rows.DefaultSize or a fixed count changes).</summary>
+        Friend Sub ResetView()
             If _initDepth > 0 Then Return
             MyBase.RowCount = 0
+            MyBase.ColumnCount = 0
             SyncLayout()
         End Sub
 
+        Private Sub ApplyHeaders()
+            Dim h As Integer = 0, w As Integer = 0
+            For r As Integer = 0 To FixedRows - 1
+                h += _rows(r).Height
+            Next
+            For c As Integer = 0 To FixedCols - 1
+                If _cols(c).Visible Then w += _cols(c).Width
+            Next
+            MyBase.ColumnHeadersVisible = h > 0
+            If h > 0 Then MyBase.ColumnHeadersHeight = Math.Max(4, h)
+            MyBase.RowHeadersVisible = w > 0
+            If w > 0 Then MyBase.RowHeadersWidth = Math.Max(4, w)
+        End Sub
+
         Friend Sub ApplyRowHeight(r As Row)
-            If _initDepth > 0 OrElse r.Index >= MyBase.RowCount Then Return
-            MyBase.Rows(r.Index).Height = Math.Max(2, r.Height)
+            If _initDepth > 0 Then Return
+            If r.Index < FixedRows Then
+                ApplyHeaders()
+            ElseIf r.Index - FixedRows < MyBase.RowCount Then
+                MyBase.Rows(r.Index - FixedRows).Height = Math.Max(2, r.Height)
+            End If
         End Sub
 
         Friend Sub ApplyColumn(c As Column)
-            If _initDepth > 0 OrElse c.Index >= MyBase.ColumnCount Then Return
-            Dim gc As DataGridViewColumn = MyBase.Columns(c.Index)
-            gc.Width = Math.Max(2, c.Width)
-            gc.Visible = c.Visible
-            gc.Frozen = c.Index < _cols.Fixed
+            If _initDepth > 0 Then Return
+            If c.Index < FixedCols Then
+                ApplyHeaders()
+            ElseIf c.Index - FixedCols < MyBase.ColumnCount Then
+                Dim gc As DataGridViewColumn = MyBase.Columns(c.Index - FixedCols)
+                gc.Width = Math.Max(2, c.Width)
+                gc.Visible = c.Visible
+            End If
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -314,7 +352,7 @@ Namespace C1.Win.C1FlexGrid
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             If _initDepth > 0 Then _initDepth -= 1
-            If _initDepth = 0 Then SyncLayout()
+            If _initDepth = 0 Then ResetView()
         End Sub
 
 #End Region
@@ -429,13 +467,14 @@ Namespace C1.Win.C1FlexGrid
 #Region "Showing the cells"
 
         Protected Overrides Sub OnCellValueNeeded(e As DataGridViewCellValueEventArgs)
-            If e.RowIndex < _rows.Count AndAlso e.ColumnIndex < _cols.Count Then e.Value = _rows(e.RowIndex).Cells(e.ColumnIndex)
+            Dim r As Integer = e.RowIndex + FixedRows, c As Integer = e.ColumnIndex + FixedCols
+            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso r < _rows.Count AndAlso c < _cols.Count Then e.Value = _rows(r).Cells(c)
             MyBase.OnCellValueNeeded(e)
         End Sub
 
         Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
-            Dim r As Integer = e.RowIndex, c As Integer = e.ColumnIndex
-            If r < 0 OrElse c < 0 OrElse r >= _rows.Count OrElse c >= _cols.Count Then
+            Dim r As Integer = e.RowIndex + FixedRows, c As Integer = e.ColumnIndex + FixedCols
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse r >= _rows.Count OrElse c >= _cols.Count Then
                 MyBase.OnCellFormatting(e)
                 Return
             End If
@@ -448,18 +487,9 @@ Namespace C1.Win.C1FlexGrid
                 e.Value = DisplayText(r, c)
             End If
             e.FormattingApplied = True
-            Dim fixedCell As Boolean = IsFixed(r, c)
-            Dim align As TextAlignEnum = If(fixedCell, _cols(c).TextAlignFixed, _cols(c).TextAlign)
-            e.CellStyle.Alignment = ToContentAlignment(align, v)
-            If fixedCell Then
-                e.CellStyle.BackColor = SystemColors.Control
-                e.CellStyle.SelectionBackColor = SystemColors.Control
-                e.CellStyle.SelectionForeColor = SystemColors.ControlText
-                e.CellStyle.WrapMode = DataGridViewTriState.True
-            Else
-                Dim s As CellStyle = GetCellStyle(r, c)
-                If s IsNot Nothing AndAlso Not s.BackColor.IsEmpty Then e.CellStyle.BackColor = s.BackColor
-            End If
+            e.CellStyle.Alignment = ToContentAlignment(_cols(c).TextAlign, v)
+            Dim s As CellStyle = GetCellStyle(r, c)
+            If s IsNot Nothing AndAlso Not s.BackColor.IsEmpty Then e.CellStyle.BackColor = s.BackColor
             MyBase.OnCellFormatting(e)
         End Sub
 
@@ -485,42 +515,89 @@ Namespace C1.Win.C1FlexGrid
         End Function
 
         ''' <summary>Draws the cells' text itself (so that it shows in rows as low as the designer sets them,
-        ''' which the underlying grid leaves blank under Mono), and Boolean cells as check boxes.</summary>
+        ''' which the underlying grid leaves blank under Mono), Boolean cells as check boxes, and in the
+        ''' header strips the fixed cells that they stand for.</summary>
         Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
             MyBase.OnCellPainting(e)
-            If e.Handled OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
-            If e.RowIndex >= _rows.Count OrElse e.ColumnIndex >= _cols.Count Then Return
+            If e.Handled Then Return
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then
+                PaintFixedCells(e)
+                Return
+            End If
+            Dim r As Integer = e.RowIndex + FixedRows, c As Integer = e.ColumnIndex + FixedCols
+            If r >= _rows.Count OrElse c >= _cols.Count Then Return
             Dim selected As Boolean = (e.State And DataGridViewElementStates.Selected) <> 0
             e.Paint(e.ClipBounds, e.PaintParts And Not DataGridViewPaintParts.ContentForeground)
-            Dim inner As Rectangle = e.CellBounds
-            inner.Inflate(-2, -1)
-            If IsBooleanCell(e.RowIndex, e.ColumnIndex) Then
-                Dim v As Object = _rows(e.RowIndex).Cells(e.ColumnIndex)
-                Dim isChecked As Boolean = TypeOf v Is Boolean AndAlso CBool(v)
-                Dim size As Integer = Math.Min(13, Math.Min(inner.Width, inner.Height))
-                If size > 4 Then
-                    Dim box As New Rectangle(inner.X + (inner.Width - size) \ 2, inner.Y + (inner.Height - size) \ 2, size, size)
-                    ControlPaint.DrawCheckBox(e.Graphics, box, If(isChecked, ButtonState.Checked Or ButtonState.Flat, ButtonState.Flat))
-                End If
+            If IsBooleanCell(r, c) Then
+                DrawCheck(e.Graphics, e.CellBounds, _rows(r).Cells(c))
             Else
-                Dim text As String = If(e.FormattedValue Is Nothing, "", e.FormattedValue.ToString())
-                If text.Length > 0 AndAlso inner.Width > 0 AndAlso inner.Height > 0 Then
-                    Using sf As New StringFormat()
-                        sf.Alignment = HorizontalPart(e.CellStyle.Alignment)
-                        sf.LineAlignment = VerticalPart(e.CellStyle.Alignment)
-                        sf.Trimming = StringTrimming.EllipsisCharacter
-                        If e.CellStyle.WrapMode <> DataGridViewTriState.True Then sf.FormatFlags = StringFormatFlags.NoWrap
-                        Dim color As Color = If(selected, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor)
-                        Dim saved As Drawing2D.GraphicsState = e.Graphics.Save()
-                        e.Graphics.SetClip(inner)
-                        Using brush As New SolidBrush(color)
-                            e.Graphics.DrawString(text, If(e.CellStyle.Font, Font), brush, New RectangleF(inner.X, inner.Y - 4, inner.Width, inner.Height + 8), sf)
-                        End Using
-                        e.Graphics.Restore(saved)
-                    End Using
-                End If
+                DrawText(e.Graphics, e.CellBounds, If(e.FormattedValue Is Nothing, "", e.FormattedValue.ToString()),
+                         e.CellStyle.Alignment, e.CellStyle.WrapMode = DataGridViewTriState.True,
+                         If(selected, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor), If(e.CellStyle.Font, Font))
             End If
             e.Handled = True
+        End Sub
+
+        ''' <summary>A column header holds the column's fixed-row cells one above the other, a row header
+        ''' the row's fixed-column cells side by side, and the corner the cells that are fixed both ways.</summary>
+        Private Sub PaintFixedCells(e As DataGridViewCellPaintingEventArgs)
+            Dim r0 As Integer = If(e.RowIndex < 0, 0, e.RowIndex + FixedRows)
+            Dim r1 As Integer = If(e.RowIndex < 0, FixedRows - 1, r0)
+            Dim c0 As Integer = If(e.ColumnIndex < 0, 0, e.ColumnIndex + FixedCols)
+            Dim c1 As Integer = If(e.ColumnIndex < 0, FixedCols - 1, c0)
+            Using back As New SolidBrush(SystemColors.Control)
+                e.Graphics.FillRectangle(back, e.CellBounds)
+            End Using
+            Dim y As Integer = e.CellBounds.Y
+            For r As Integer = r0 To Math.Min(r1, _rows.Count - 1)
+                Dim h As Integer = If(e.RowIndex < 0, _rows(r).Height, e.CellBounds.Height)
+                Dim x As Integer = e.CellBounds.X
+                For c As Integer = c0 To Math.Min(c1, _cols.Count - 1)
+                    If e.ColumnIndex < 0 AndAlso Not _cols(c).Visible Then Continue For
+                    Dim w As Integer = If(e.ColumnIndex < 0, _cols(c).Width, e.CellBounds.Width)
+                    Dim rect As New Rectangle(x, y, w, h)
+                    e.Graphics.DrawLine(SystemPens.ControlDark, rect.Right - 1, rect.Top, rect.Right - 1, rect.Bottom - 1)
+                    e.Graphics.DrawLine(SystemPens.ControlDark, rect.Left, rect.Bottom - 1, rect.Right - 1, rect.Bottom - 1)
+                    If IsBooleanCell(r, c) Then
+                        DrawCheck(e.Graphics, rect, _rows(r).Cells(c))
+                    Else
+                        Dim v As Object = _rows(r).Cells(c)
+                        DrawText(e.Graphics, rect, DisplayText(r, c), ToContentAlignment(_cols(c).TextAlignFixed, v), True, SystemColors.ControlText, Font)
+                    End If
+                    x += w
+                Next
+                y += h
+            Next
+            e.Handled = True
+        End Sub
+
+        Private Shared Sub DrawCheck(g As Graphics, bounds As Rectangle, value As Object)
+            Dim inner As Rectangle = bounds
+            inner.Inflate(-2, -1)
+            Dim size As Integer = Math.Min(13, Math.Min(inner.Width, inner.Height))
+            If size <= 4 Then Return
+            Dim box As New Rectangle(inner.X + (inner.Width - size) \ 2, inner.Y + (inner.Height - size) \ 2, size, size)
+            Dim isChecked As Boolean = TypeOf value Is Boolean AndAlso CBool(value)
+            ControlPaint.DrawCheckBox(g, box, If(isChecked, ButtonState.Checked Or ButtonState.Flat, ButtonState.Flat))
+        End Sub
+
+        Private Shared Sub DrawText(g As Graphics, bounds As Rectangle, text As String, align As DataGridViewContentAlignment,
+                                    wrap As Boolean, color As Color, font As Font)
+            Dim inner As Rectangle = bounds
+            inner.Inflate(-2, -1)
+            If text.Length = 0 OrElse inner.Width <= 0 OrElse inner.Height <= 0 Then Return
+            Using sf As New StringFormat()
+                sf.Alignment = HorizontalPart(align)
+                sf.LineAlignment = VerticalPart(align)
+                sf.Trimming = StringTrimming.EllipsisCharacter
+                If Not wrap Then sf.FormatFlags = StringFormatFlags.NoWrap
+                Dim saved As Drawing2D.GraphicsState = g.Save()
+                g.SetClip(inner, Drawing2D.CombineMode.Intersect)
+                Using brush As New SolidBrush(color)
+                    g.DrawString(text, font, brush, New RectangleF(inner.X, inner.Y - 4, inner.Width, inner.Height + 8), sf)
+                End Using
+                g.Restore(saved)
+            End Using
         End Sub
 
         Private Shared Function HorizontalPart(a As DataGridViewContentAlignment) As StringAlignment
@@ -550,7 +627,7 @@ Namespace C1.Win.C1FlexGrid
 #Region "Editing"
 
         Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
-            Dim r As Integer = e.RowIndex, c As Integer = e.ColumnIndex
+            Dim r As Integer = e.RowIndex + FixedRows, c As Integer = e.ColumnIndex + FixedCols
             If Not CanEdit(r, c) OrElse IsBooleanCell(r, c) Then
                 e.Cancel = True
                 Return
@@ -571,13 +648,14 @@ Namespace C1.Win.C1FlexGrid
 
         Protected Overrides Sub OnCellValuePushed(e As DataGridViewCellValueEventArgs)
             MyBase.OnCellValuePushed(e)
-            If e.RowIndex < _rows.Count AndAlso e.ColumnIndex < _cols.Count Then StoreUserValue(e.RowIndex, e.ColumnIndex, e.Value)
+            Dim r As Integer = e.RowIndex + FixedRows, c As Integer = e.ColumnIndex + FixedCols
+            If r < _rows.Count AndAlso c < _cols.Count Then StoreUserValue(r, c, e.Value)
         End Sub
 
         Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
             _editRow = -1 : _editCol = -1
             MyBase.OnCellEndEdit(e)
-            RefreshCell(e.RowIndex, e.ColumnIndex)
+            RefreshCell(e.RowIndex + FixedRows, e.ColumnIndex + FixedCols)
         End Sub
 
         Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
@@ -599,9 +677,30 @@ Namespace C1.Win.C1FlexGrid
             MyBase.OnLeave(e)
         End Sub
 
+        ''' <summary>A click on a Boolean cell turns it over.</summary>
         Protected Overrides Sub OnCellMouseClick(e As DataGridViewCellMouseEventArgs)
             MyBase.OnCellMouseClick(e)
-            If e.Button = MouseButtons.Left AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then ToggleCheck(e.RowIndex, e.ColumnIndex)
+            If e.Button = MouseButtons.Left AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+                ToggleCheck(e.RowIndex + FixedRows, e.ColumnIndex + FixedCols)
+            End If
+        End Sub
+
+        ''' <summary>So does a click on a Boolean cell of a fixed column (drawn in the row header).</summary>
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            If e.Button <> MouseButtons.Left Then Return
+            Dim hit As HitTestInfo = MyBase.HitTest(e.X, e.Y)
+            If hit.Type <> DataGridViewHitTestType.RowHeader OrElse hit.RowIndex < 0 Then Return
+            Dim x As Integer = 0
+            For c As Integer = 0 To FixedCols - 1
+                If Not _cols(c).Visible Then Continue For
+                If e.X >= x AndAlso e.X < x + _cols(c).Width Then
+                    ToggleCheck(hit.RowIndex + FixedRows, c)
+                    Invalidate()
+                    Return
+                End If
+                x += _cols(c).Width
+            Next
         End Sub
 
         Private Sub ToggleCheck(row As Integer, col As Integer)
@@ -623,7 +722,7 @@ Namespace C1.Win.C1FlexGrid
             Next
             Dim v As Object = _rows(row).Cells(col)
             _combo.Text = If(v Is Nothing, "", Convert.ToString(v, CultureInfo.CurrentCulture))
-            Dim rect As Rectangle = MyBase.GetCellDisplayRectangle(col, row, False)
+            Dim rect As Rectangle = MyBase.GetCellDisplayRectangle(col - FixedCols, row - FixedRows, False)
             _combo.SetBounds(rect.X, rect.Y, Math.Max(rect.Width, 60), rect.Height)
             _comboRow = row : _comboCol = col
             _combo.Visible = True
@@ -684,7 +783,7 @@ Namespace C1.Win.C1FlexGrid
                 Return
             End If
             If e.KeyCode = Keys.Space AndAlso MyBase.CurrentCell IsNot Nothing Then
-                Dim r As Integer = MyBase.CurrentCell.RowIndex, c As Integer = MyBase.CurrentCell.ColumnIndex
+                Dim r As Integer = MyBase.CurrentCell.RowIndex + FixedRows, c As Integer = MyBase.CurrentCell.ColumnIndex + FixedCols
                 If IsBooleanCell(r, c) Then
                     ToggleCheck(r, c)
                     e.Handled = True
@@ -712,7 +811,7 @@ Namespace C1.Win.C1FlexGrid
             Do
                 c += 1
                 If c >= MyBase.ColumnCount Then
-                    c = Math.Min(_cols.Fixed, MyBase.ColumnCount - 1)
+                    c = 0
                     r += 1
                     If r >= MyBase.RowCount Then Return True
                 End If
@@ -744,6 +843,7 @@ Namespace C1.Win.C1FlexGrid
                 r1 = Math.Min(r1, cell.RowIndex) : r2 = Math.Max(r2, cell.RowIndex)
                 c1 = Math.Min(c1, cell.ColumnIndex) : c2 = Math.Max(c2, cell.ColumnIndex)
             Next
+            r1 += FixedRows : r2 += FixedRows : c1 += FixedCols : c2 += FixedCols
             Return True
         End Function
 
@@ -763,7 +863,7 @@ Namespace C1.Win.C1FlexGrid
         ''' <summary>Puts tab- and line-separated text into the cells from the current cell on (cells past the grid's end are dropped).</summary>
         Private Sub PasteText(text As String)
             If text.Length = 0 OrElse MyBase.CurrentCell Is Nothing Then Return
-            Dim r0 As Integer = MyBase.CurrentCell.RowIndex, c0 As Integer = MyBase.CurrentCell.ColumnIndex
+            Dim r0 As Integer = MyBase.CurrentCell.RowIndex + FixedRows, c0 As Integer = MyBase.CurrentCell.ColumnIndex + FixedCols
             Dim lines As String() = text.Replace(vbCrLf, vbLf).TrimEnd(ControlChars.Lf).Split(ControlChars.Lf)
             For i As Integer = 0 To lines.Length - 1
                 Dim parts As String() = lines(i).Split(ControlChars.Tab)

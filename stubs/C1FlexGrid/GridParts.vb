@@ -373,6 +373,7 @@ Namespace C1.Win.C1FlexGrid
             Set(value As Integer)
                 If value < 0 Then value = 0
                 If value = _rows.Count Then Return
+                Dim fixedChanges As Boolean = Math.Min(_rows.Count, value) < _fixed
                 If value < _rows.Count Then
                     _rows.RemoveRange(value, _rows.Count - value)
                 Else
@@ -381,7 +382,7 @@ Namespace C1.Win.C1FlexGrid
                         _rows.Add(New Row(_owner, _rows.Count, nc))
                     End While
                 End If
-                _owner.SyncLayout()
+                If fixedChanges Then _owner.ResetView() Else _owner.SyncLayout()
             End Set
         End Property
 
@@ -391,7 +392,7 @@ Namespace C1.Win.C1FlexGrid
             End Get
             Set(value As Integer)
                 _fixed = Math.Max(0, value)
-                _owner.SyncLayout()
+                _owner.ResetView()
             End Set
         End Property
 
@@ -402,7 +403,7 @@ Namespace C1.Win.C1FlexGrid
             Set(value As Integer)
                 If value = _defaultSize Then Return
                 _defaultSize = Math.Max(2, value)
-                _owner.ResetRowHeights()
+                _owner.ResetView()
             End Set
         End Property
 
@@ -436,6 +437,7 @@ Namespace C1.Win.C1FlexGrid
             Set(value As Integer)
                 If value < 0 Then value = 0
                 If value = _cols.Count Then Return
+                Dim fixedChanges As Boolean = Math.Min(_cols.Count, value) < _fixed
                 If value < _cols.Count Then
                     _cols.RemoveRange(value, _cols.Count - value)
                 Else
@@ -444,7 +446,7 @@ Namespace C1.Win.C1FlexGrid
                     End While
                 End If
                 _owner.Rows.ResizeCells(value)
-                _owner.SyncLayout()
+                If fixedChanges Then _owner.ResetView() Else _owner.SyncLayout()
             End Set
         End Property
 
@@ -454,7 +456,7 @@ Namespace C1.Win.C1FlexGrid
             End Get
             Set(value As Integer)
                 _fixed = Math.Max(0, value)
-                _owner.SyncLayout()
+                _owner.ResetView()
             End Set
         End Property
 
