@@ -84,7 +84,7 @@ Namespace C1.Win.C1FlexGrid
             Set(value As Object)
                 If row >= _rows.Fixed AndAlso col < _cols.Count Then value = Coerce(value, _cols(col).DataType, False)
                 _rows(row).Cells(col) = value
-                RefreshCell(row, col)
+                ScheduleRepaint()
             End Set
         End Property
 
@@ -233,14 +233,14 @@ Namespace C1.Win.C1FlexGrid
             Catch ex As Exception
                 Return False
             End Try
-            RefreshCell(row, col)
+            ScheduleRepaint()
             RaiseEvent AfterEdit(Me, New RowColEventArgs(row, col))
             Return True
         End Function
 
         ' One repaint of the whole grid serves any number of cell changes made before it (the code fills
         ' tables of thousands of cells; invalidating each cell on its own is very slow under Mono).
-        Private Sub RefreshCell(row As Integer, col As Integer)
+        Private Sub ScheduleRepaint()
             If _repaintPending OrElse _initDepth > 0 OrElse Not IsHandleCreated Then Return
             _repaintPending = True
             Invalidate()
@@ -655,7 +655,7 @@ Namespace C1.Win.C1FlexGrid
         Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
             _editRow = -1 : _editCol = -1
             MyBase.OnCellEndEdit(e)
-            RefreshCell(e.RowIndex + FixedRows, e.ColumnIndex + FixedCols)
+            ScheduleRepaint()
         End Sub
 
         Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
