@@ -1,0 +1,235 @@
+Imports Profile
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' The main window's jobs, through frmProfile's own handlers.
+Public Class ProfileTests
+
+    ''' <summary>A field case: 10 then 20 mstb/d build-up, 5 years plateau, 10 %/yr to Qa/Qi 0.05.</summary>
+    Private Function FieldCase(ByVal fieldType As Integer) As frmProfile
+        Dim f As frmProfile = ShowProfile()
+        f.cboFieldtype.SelectedIndex = fieldType
+        f.cboCalcFrequency.SelectedIndex = 2
+        f.txtFieldName.Text = "Test"
+        f.dtStart.Value = New Date(2020, 1, 1)
+        f.txtArea.Text = "1000"
+        f.txtRecovery.Text = "100"
+        f.gridBuildUp(0, 1) = 10
+        f.gridBuildUp(1, 1) = 20
+        f.txtPlateauDuration.Text = "5"
+        f.txtDecline.Text = "0.1"
+        f.txtAband.Text = "0.05"
+        f.chkAssocWells.Checked = True
+        f.txtFWellQi.Text = "2"
+        f.txtFWYears.Text = "2"
+        f.txtFWQa.Text = "0.05"
+        f.txtSRecovery.Text = "50"
+        f.txtRsi.Text = "500"
+        f.txtRsf.Text = "1500"
+        f.txtRF.Text = "0.4"
+        f.txtAbandfw.Text = "0.95"
+        f.chkWInj.Checked = False
+        f.chkGInj.Checked = False
+        Return f
+    End Function
+
+    <Fact>
+    Sub CalculateOilFieldProfile()
+        Dim f As frmProfile = FieldCase(0)
+        Dim said = Answer(Sub() Click(f, "btnCalculate_Click"))
+        Assert.Empty(said)
+        Dim months As Integer = Member(Shared_, "TotalMonths")
+        ' Two build-up years, five plateau years and ln(20)/0.1 = 30 years of decline.
+        Assert.Equal(24 + 60 + 360, months)
+        Assert.Equal(10.0, CDbl(f.gridField(1, f.gridField.Cols("OilProduction").Index)), 3)
+        Assert.Equal(20.0, CDbl(f.gridField(3, f.gridField.Cols("OilProduction").Index)), 3)
+        ' 20 mstb/d from wells of 2 mstb/d needs at least ten producers.
+        Assert.True(CInt(f.lblNoProdWells.Text) >= 10)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub CalculateGasFieldProfile()
+        Dim f As frmProfile = FieldCase(1)
+        Dim said = Answer(Sub() Click(f, "btnCalculate_Click"))
+        Assert.Empty(said)
+        Dim gasCum() As Double = Member(f, "monthly_CumGasProd")
+        Dim months As Integer = Member(Shared_, "TotalMonths")
+        Assert.Equal(24 + 60 + 360, months)
+        Assert.Equal(20.0, CDbl(f.gridField(3, f.gridField.Cols("GasProduction").Index)), 3)
+        Assert.Equal(gasCum(months) / 1000, CDbl(f.lblTotalProduction.Text), 3)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub BackSolveSetsPlateauToRecoverTheReserves()
+        Dim f As frmProfile = FieldCase(0)
+        f.txtRecovery.Text = "300"
+        Dim said = Answer(Sub() Click(f, "btnFieldBackSolve_Click"))
+        Assert.Empty(said)
+        Dim cum() As Double = Member(Shared_, "monthly_CumOilProd")
+        Dim months As Integer = Member(Shared_, "TotalMonths")
+        ' Whole plateau years: within one plateau year (20 mstb/d x 365 d = 7.3 mmstb) of 300.
+        Assert.InRange(cum(months) / 1000, 300 - 7.3, 300 + 7.3)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub SaveAndOpenCase()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
+        Directory.CreateDirectory(dir)
+        Dim file As String = Path.Combine(dir, "case.ppd")
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        Dim f As frmProfile = FieldCase(0)
+        ' What Save As does once its dialog has named the file.
+        SetMember(f, "documentPath", dir)
+        SetMember(f, "documentName", "case.ppd")
+        Assert.Empty(Answer(Sub() CallPrivate(f, "SaveDocumentAs")))
+        Assert.True(IO.File.Exists(file))
+        Assert.Contains(New FileInfo(file).FullName, Profile.My.MySettings.Default.RecentDocuments.Cast(Of String))
+        f.Close()
+
+        Dim g As frmProfile = ShowProfile()
+        Answer(Sub()
+                   CallPrivate(g, "FileNew")
+                   CallPrivate(g, "LoadData", file)
+               End Sub)
+        Assert.Equal("100", g.txtRecovery.Text)
+        Assert.Equal("5", g.txtPlateauDuration.Text)
+        Assert.Equal(20.0, CDbl(g.gridBuildUp(1, 1)))
+        Assert.Equal(0.4, CDbl(g.txtRF.Text))
+        g.Close()
+    End Sub
+
+    <Fact>
+    Sub QuickFacilitySizingDividesPeaksByUptime()
+        Dim f As frmProfile = FieldCase(0)
+        f.txtQLFDowntime.Text = "80"
+        Assert.Empty(Answer(Sub() Click(f, "btnQuickFacCalc_Click")))
+        ' The 20 mstb/d plateau at 80 % uptime.
+        Assert.Equal(25.0, CDbl(f.lblFOilSep2.Text), 1)
+        f.txtQLFDowntime.Text = ""
+        Assert.Equal({"Please input a value for System Uptime [%]"}, Answer(Sub() Click(f, "btnQuickFacCalc_Click")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub UnitsChangeConvertsTheInputs()
+        Dim f As frmProfile = FieldCase(0)
+        Try
+            f.cboUnits.SelectedIndex = 1
+            Assert.Equal("Metric", CStr(Member(Shared_, "ProfileUnits")))
+            ' 100 mmstb is 15.9 million m3; 2 mstb/d is 0.318 thousand m3/d.
+            Assert.Equal(15.898730, CDbl(f.txtRecovery.Text), 5)
+            Assert.Equal(0.317975, CDbl(f.txtFWellQi.Text), 5)
+            f.cboUnits.SelectedIndex = 0
+            Assert.Equal(100.0, CDbl(f.txtRecovery.Text), 4)
+        Finally
+            f.cboUnits.SelectedIndex = 0
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub DepletionGorFillsTheAssociatedGas()
+        Dim f As frmProfile = FieldCase(0)
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        Dim d As New frmDepletion
+        Answer(Sub()
+                   d.Show()
+                   Application.DoEvents()
+               End Sub)
+        d.txtResPi.Text = "4000" : d.txtResPa.Text = "500" : d.txtResTi.Text = "200" : d.txtAPI.Text = "35"
+        d.txtGasGravity.Text = "0.75" : d.txtGOR.Text = "600" : d.txtCw.Text = "0.000003" : d.txtCf.Text = "0.000004"
+        d.txtSwc.Text = "0.2" : d.txtSor.Text = "0.25" : d.txtSgc.Text = "0.05" : d.txtkrgep.Text = "0.8"
+        Dim ok As Boolean
+        Assert.Empty(Answer(Sub() ok = d.Calculate()))
+        Assert.True(ok)
+        Dim months As Integer = Member(Shared_, "TotalMonths")
+        Dim gor() As Double = Member(Shared_, "fGOR")
+        Dim cum() As Double = Member(Shared_, "fCumGasProd")
+        ' Solution GOR until the bubble point is passed, then the free gas lifts the producing GOR.
+        Assert.Equal(600.0, gor(1), 3)
+        Assert.True(gor(months) > 600)
+        Assert.True(cum(months) > cum(months \ 2))
+        Dim curve As Integer = Member(Shared_, "Curve")
+        Assert.InRange(curve, 1, 10)
+        d.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ExcelAndPdfReportsOfACalculatedProfile()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
+        Directory.CreateDirectory(dir)
+        Dim xls As String = Path.Combine(dir, "report.xls"), pdf As String = Path.Combine(dir, "report.pdf")
+        For Each file As String In {xls, pdf}
+            If IO.File.Exists(file) Then IO.File.Delete(file)
+        Next
+        Dim f As frmProfile = FieldCase(0)
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        Assert.Equal({"Microsoft Excel Report saved successfully"}, Answer(Sub() Click(f, "btnExcel_Click"), xls))
+        Assert.True(New FileInfo(xls).Length > 0)
+        Answer(Sub() Click(f, "btnPDF_Click"), pdf)
+        Assert.True(New FileInfo(pdf).Length > 0)
+        Assert.StartsWith("%PDF", IO.File.ReadAllText(pdf).Substring(0, 4))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ChartPropertyGridSetsTheMainWindowsChartTitle()
+        ' The property grid's settings object drives the main window, the program's default form.
+        Dim f As frmProfile = Profile.My.MyProject.Forms.frmProfile
+        Answer(Sub()
+                   f.Show()
+                   Application.DoEvents()
+               End Sub)
+        Dim settings As New AppSettings
+        settings.pgDisplayTitle = True
+        settings.pgChartTitleAlignment = "Left"
+        Assert.Equal(ContentAlignment.BottomLeft, f.chartMain.Titles(0).Alignment)
+        Assert.Equal(0, Profile.My.MySettings.Default.TitleAlignment)
+        settings.pgDisplayTitle = False
+        Assert.Equal("", f.chartMain.Titles(0).Text)
+        settings.pgDisplayTitle = True
+        settings.pgChartTitleAlignment = "Center"
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub DecimalsAndTableCopyOfACalculatedProfile()
+        Dim f As frmProfile = FieldCase(0)
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        f.nbxDecimals.Value = 4
+        Assert.Equal("N4", f.gridField.Cols("OilProduction").Format)
+        Assert.Equal(4, Profile.My.MySettings.Default.DecimalPlaces)
+        f.nbxDecimals.Value = 2
+        Answer(Sub() Click(f, "btnCopyFieldGrid_Click"))
+        Dim text As String = Clipboard.GetText()
+        Assert.Contains(vbTab, text)
+        Assert.Contains("2020", text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub CalculateOilWellProfile()
+        Dim f As frmProfile = FieldCase(0)
+        f.cboProfileType.SelectedIndex = 1
+        Try
+            ' One type well: 1 mstb/d for a year, then 20 %/yr to Qa/Qi 0.1; four of them in Jan-2021.
+            f.gridDefineWells(1, 0) = "W1" : f.gridDefineWells(1, 1) = 1 : f.gridDefineWells(1, 2) = 1
+            f.gridDefineWells(1, 3) = "Exponential" : f.gridDefineWells(1, 4) = 0.2 : f.gridDefineWells(1, 5) = 0 : f.gridDefineWells(1, 6) = 0.1
+            f.gridSchedWells(1, 0) = True : f.gridSchedWells(1, 1) = "Jan-2021" : f.gridSchedWells(1, 2) = "W1" : f.gridSchedWells(1, 3) = 4
+            Dim said = Answer(Sub() Click(f, "btnCalculate_Click"))
+            Assert.Empty(said)
+            Dim rate() As Double = Member(Shared_, "rpt_OilProd")
+            ' Annual report: nothing in 2020, four wells at 1 mstb/d through 2021.
+            Assert.Equal(0.0, rate(1), 3)
+            Assert.Equal(4.0, rate(2), 2)
+        Finally
+            f.cboProfileType.SelectedIndex = 0
+            f.Close()
+        End Try
+    End Sub
+
+End Class
