@@ -92,6 +92,9 @@ Public Class JobTests
         PVTSelect = 1 : PressureUnits = 0
         Using g As New frmGasCalc
             g.Show() : Application.DoEvents()
+            For Each t In All(g).OfType(Of TextBox)()
+                t.Text = ""
+            Next
             g.txtC1.Text = "100" : g.txtPressure.Text = "3000" : g.txtTemperature.Text = "200"
             Answer(Sub() Press(g.btnCalculate))
             Assert.Equal(16.04 / 28.97, GasGrav(1), 2)
@@ -119,6 +122,138 @@ Public Class JobTests
             Answer(Sub() Press(f.btnPDFReport), Typing(file))
             Assert.True(IO.File.Exists(file))
             Assert.Equal("%PDF", IO.File.ReadAllText(file).Substring(0, 4))
+        End Using
+    End Sub
+
+End Class
+
+Public Class InputJobTests
+
+    Private ReadOnly tmp As String = Path.Combine(Path.GetTempPath(), "pdtests-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        Directory.CreateDirectory(tmp)
+    End Sub
+
+    <Fact>
+    Public Sub AddWellAndImportCsv_TakesMoreThan300Points()
+        Dim csv As String = Path.Combine(tmp, "points.csv")
+        IO.File.WriteAllLines(csv, Enumerable.Range(1, 400).Select(Function(i) (7000 + i).ToString() & "," & (3000 + i * 0.4).ToString(Globalization.CultureInfo.InvariantCulture)))
+        Using f = Started()
+            Answer(Sub() Press(f.btnAddWell), Steps(Typing("W1"), Typing("01-Jan-2020")))
+            Assert.Equal(1, f.NoWells)
+            Assert.Equal(New Date(2020, 1, 1), f.WellDate(1))
+            Answer(Sub() Press(f.btnImportCSV1), Typing(csv))
+            Assert.Equal(400, f.NoPoints_PD(1))
+            Assert.Equal(3160.0, f.Pressure(1, 400), 6)
+            Assert.Equal(400, f.chartMain.Series("W1").Points.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddLayerThenDelete_ChangesTheLayerList()
+        Using f = Example()
+            Answer(Sub() Press(f.btnAddLayer), Typing("Layer F"))
+            Assert.Equal(6, NoLayers)
+            Assert.Equal("Layer F", LayerName(6))
+            Answer(Sub() Press(f.btnDelLayer), Steps(Clicking("OK"), Clicking("Yes", "OK")))
+            Assert.Equal(5, NoLayers)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddWaterGradient_CalculateStoresTheGradientLine()
+        Using f = Example()
+            Dim n0 As Integer = NoPVTFluids
+            Answer(Sub() Press(f.btnAddFluid), Steps(Clicking("Yes"), Typing("Brine")))
+            Assert.Equal(n0 + 1, NoPVTFluids)
+            f.rdoFluid3.Checked = True
+            f.txtDepthPVT.Text = "7600" : f.txtPressurePVT.Text = "2900"
+            f.txtSalinityPVT.Text = "35000" : f.txtResTPVT.Text = "180"
+            Answer(Sub() Press(f.btnCalcPVT), Clicking("Yes", "OK"))
+            Dim g As Double = f.WellPVTGradient(NoPVTFluids)
+            Assert.InRange(g, 0.43, 0.47)
+            ' The stored line passes through the reference point: Depth = P / gradient + C.
+            Assert.Equal(7600.0, 2900.0 / g + f.CConstant(NoPVTFluids), 3)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub IntersectTwoGradients_AddsTheIntersectionThenDeleteRemovesIt()
+        Using f = Example()
+            Dim n0 As Integer = NoIntersects
+            Dim pick As Action(Of Form) = Sub(d As Form)
+                                              Dim g = CType(d, frmIntersectGrad)
+                                              g.cboFluid1.SelectedIndex = 1 : g.cboFluid2.SelectedIndex = 2
+                                              g.btnOK.PerformClick()
+                                          End Sub
+            Answer(Sub() Press(f.mbtnCalcIntercept), Steps(pick, Clicking("OK"), Clicking("Yes"), Typing("Oil-water contact")))
+            Assert.Equal(n0 + 1, NoIntersects)
+            ' Oil and water lines meet where their depths agree.
+            Dim x As Double = f.XInter(NoIntersects), y As Double = f.YInter(NoIntersects)
+            Assert.Equal(x / f.WellPVTGradient(2) + f.CConstant(2), y, 1)
+            Assert.Equal(x / f.WellPVTGradient(3) + f.CConstant(3), y, 1)
+
+            Answer(Sub() Press(f.mbtnDelIntercept), Clicking("OK"))
+            Assert.Equal(n0, NoIntersects)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AxisValues_SetTheMainChartRange()
+        Using f = Example()
+            Dim setAxes As Action(Of Form) = Sub(d As Form)
+                                                 Dim a = CType(d, frmAxisValues)
+                                                 a.txtMinimumX.Text = "2800" : a.txtMaximumX.Text = "3000" : a.txtMinimumY.Text = "7300" : a.txtMaximumY.Text = "7800"
+                                                 a.btnOK.PerformClick()
+                                             End Sub
+            Answer(Sub() Press(f.mbtnXYAxisValue), setAxes)
+            Assert.Equal(2800.0, f.chartMain.ChartAreas("Default").AxisX.Minimum)
+            Assert.Equal(7800.0, f.chartMain.ChartAreas("Default").AxisY.Maximum)
+            Press(f.mbtnUnzoom)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaveChart_WritesThePicture()
+        Dim png As String = Path.Combine(tmp, "main.png")
+        Using f = Example()
+            Answer(Sub() Press(f.btnSaveGraph1), Typing(png))
+            Assert.True(IO.File.Exists(png))
+            Using b As New Bitmap(png)
+                Assert.True(b.Width > 100)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SeriesAppearance_WellStyleSetsTheMarker()
+        Using f = Example()
+            f.cboWellAppear.SelectedIndex = 0
+            f.cboWellStyle.SelectedIndex = 1
+            Assert.Equal(DataVisualization.Charting.MarkerStyle.Circle, f.chartMain.Series(f.WellName(1)).MarkerStyle)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DisplayOptions_LayersOffHidesTheLayerLines()
+        Using f = Example()
+            f.chkLayerDisplay.Checked = False
+            Assert.False(f.chartMain.Series(f.LayerSeriesName(1, 1)).Enabled)
+            f.chkLayerDisplay.Checked = True
+            Assert.True(f.chartMain.Series(f.LayerSeriesName(1, 1)).Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PressureAndTemperatureUnits_ConvertThePoints()
+        Using f = Example()
+            Dim p As Double = f.Pressure(1, 4), t As Double = f.Temperature(1, 4)
+            f.cboUnitsPressure.SelectedIndex = 1
+            Assert.Equal(p * 0.06894747, f.Pressure(1, 4), 4)
+            f.cboUnitsTemperature.SelectedIndex = 1
+            Assert.Equal((t - 32) / 1.8, f.Temperature(1, 4), 4)
+            f.cboUnitsPressure.SelectedIndex = 0 : f.cboUnitsTemperature.SelectedIndex = 0
         End Using
     End Sub
 

@@ -65,11 +65,26 @@ Friend Module Ui
     ''' <summary>Types text into an input box or file dialog and presses its OK/Save/Open.</summary>
     Function Typing(ByVal text As String) As Action(Of Form)
         Return Sub(f As Form)
-                   Dim box As Control = All(f).FirstOrDefault(Function(c) (TypeOf c Is TextBox) OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox)))
+                   Dim box As Control = All(f).FirstOrDefault(Function(c) (TypeOf c Is TextBox) OrElse (c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
                    If box Is Nothing Then Exit Sub
                    box.Text = text
-                   Dim ok As Button = All(f).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "OK" OrElse b.Text.Replace("&", "") = "Save" OrElse b.Text.Replace("&", "") = "Open")
-                   If ok IsNot Nothing Then ok.PerformClick()
+                   Clicking("OK", "Save", "Open")(f)
+               End Sub
+    End Function
+
+    ''' <summary>Presses the first button of the window that bears one of the labels.</summary>
+    Function Clicking(ParamArray labels() As String) As Action(Of Form)
+        Return Sub(f As Form)
+                   Dim b As Button = All(f).OfType(Of Button).FirstOrDefault(Function(x) labels.Contains(x.Text.Replace("&", "")))
+                   If b IsNot Nothing Then b.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Answers the windows in the order they open, one step each.</summary>
+    Function Steps(ParamArray answers() As Action(Of Form)) As Action(Of Form)
+        Dim q As New Queue(Of Action(Of Form))(answers)
+        Return Sub(f As Form)
+                   If q.Count > 0 Then q.Dequeue()(f)
                End Sub
     End Function
 
