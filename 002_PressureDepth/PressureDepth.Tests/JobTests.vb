@@ -60,6 +60,12 @@ Public Class JobTests
             Assert.Equal(5, NoLayers)
             Assert.Equal(3, NoPVTFluids)
 
+            ' The recent list opens the saved case again.
+            Press(f.NewDocumentButton)
+            Dim recent = CType(Field(f, "c1Ribbon1"), C1.Win.C1Ribbon.C1Ribbon).ApplicationMenu.RightPaneItems.Cast(Of Object).Last(Function(i) i.GetType().Name = "RecentDocumentItem" AndAlso i.ToolTip = file)
+            Press(recent)
+            Assert.Equal(25, f.NoPoints_PD(1))
+
             ' Save after Open writes back to the opened file without asking.
             IO.File.Delete(file)
             Dim seen = Answer(Sub() Press(f.SaveDocumentButton))
@@ -254,6 +260,45 @@ Public Class InputJobTests
             f.cboUnitsTemperature.SelectedIndex = 1
             Assert.Equal((t - 32) / 1.8, f.Temperature(1, 4), 4)
             f.cboUnitsPressure.SelectedIndex = 0 : f.cboUnitsTemperature.SelectedIndex = 0
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GradientsDP_ReportsThePressureDifferenceAtADepth()
+        Using f = Example()
+            Dim pick As Action(Of Form) = Sub(d As Form)
+                                              Dim g = CType(d, frmIntersectGrad)
+                                              g.cboFluid1.SelectedIndex = 1 : g.cboFluid2.SelectedIndex = 2
+                                              g.btnOK.PerformClick()
+                                          End Sub
+            Answer(Sub() Press(f.mbtnCalcDP), Steps(pick, Typing("7600"), Clicking("OK")))
+            Dim dp As Double = Math.Abs((7600 - f.CConstant(2)) * f.WellPVTGradient(2) - (7600 - f.CConstant(3)) * f.WellPVTGradient(3))
+            Assert.Contains(Messages, Function(m) m.Contains(Format(dp, "0.0000") & " psi at 7600 feet"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImportLayerDepths_SetsTheWellsLayers()
+        Dim file As String = Path.Combine(tmp, "layers.txt")
+        IO.File.WriteAllLines(file, {"7410", "7470", "7520", "7590", "7740"})
+        Using f = Example()
+            Answer(Sub() Press(f.btnImportCSV2), Typing(file))
+            Assert.Equal(7470.0, f.LDepth(1, 2))
+            Assert.Equal(7740.0, f.LDepth(1, 5))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddLogAndImport_ReadsTheDepthValuePairs()
+        Dim file As String = Path.Combine(tmp, "log.las")
+        IO.File.WriteAllLines(file, Enumerable.Range(0, 200).Select(Function(i) (7400 + i).ToString() & " " & (50 + i Mod 30).ToString()))
+        Using f = Example()
+            Answer(Sub() Press(f.btnAddLog), Steps(Clicking("Yes"), Typing("GR2")))
+            Assert.Equal(2, f.NoLogs)
+            Answer(Sub() Press(f.btnImportCSV3), Typing(file))
+            Assert.Equal(200, f.NoPoints_RawLogs(2))
+            Assert.True(f.NoPoints_Logs(2) > 0)
+            Assert.True(f.chartMain.Series(f.LogSeriesName(2)).Points.Count > 0)
         End Using
     End Sub
 

@@ -26,8 +26,10 @@ Friend Module Ui
         Return owner.GetType().GetMethod(name, Any).Invoke(owner, args)
     End Function
 
-    ''' <summary>A field of the form, Private included.</summary>
+    ''' <summary>A field or control of the form, Private included.</summary>
     Function Field(ByVal owner As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = owner.GetType().GetProperty(name, Any)
+        If p IsNot Nothing Then Return p.GetValue(owner, Nothing)
         Return owner.GetType().GetField(name, Any).GetValue(owner)
     End Function
 
@@ -37,11 +39,14 @@ Friend Module Ui
     ''' </summary>
     Function Answer(ByVal action As Action, Optional ByVal answerWith As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
+        Messages.Clear()
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                    If f.Modal AndAlso Not f.IsDisposed AndAlso f.Visible Then
                                        seen.Add(f.Text)
+                                       Dim msg As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       If msg IsNot Nothing Then Messages.Add(CStr(msg.GetValue(f)))
                                        If answerWith IsNot Nothing Then answerWith(f)
                                        If Not f.IsDisposed AndAlso f.Visible Then f.Close()
                                    End If
@@ -56,6 +61,9 @@ Friend Module Ui
         End Try
         Return seen
     End Function
+
+    ''' <summary>The texts of the message boxes the last Answer saw (Mono's own field).</summary>
+    Public ReadOnly Messages As New List(Of String)
 
     ''' <summary>Every control under c.</summary>
     Function All(ByVal c As Control) As IEnumerable(Of Control)
