@@ -302,4 +302,73 @@ Public Class InputJobTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TypedPoints_AreStoredAndPlottedWhenTheGridIsLeft()
+        Using f = Started()
+            Answer(Sub() Press(f.btnAddWell), Steps(Typing("W1"), Typing("01-Jan-2020")))
+            For i = 1 To 3
+                f.gridPressureDepth(i, 0) = True
+                f.gridPressureDepth(i, 3) = (7000 + 10 * i).ToString()
+                f.gridPressureDepth(i, 4) = (3000 + 4 * i).ToString()
+            Next
+            CallPrivate(f, "gridPressureDepth_Leave", f.gridPressureDepth, EventArgs.Empty)
+            Assert.Equal(3, f.NoPoints_PD(1))
+            Assert.Equal(7020.0, f.Depth(1, 2))
+            Assert.Equal(3012.0, f.Pressure(1, 3))
+            Assert.Equal(3, f.chartMain.Series("W1").Points.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GasFromComposition_ReturnsGravityToTheGasGradient()
+        Using f = Example()
+            f.lstPVTName.SelectedIndex = 0
+            Dim calc As Action(Of Form) = Sub(d As Form)
+                                              Dim g = CType(d, frmGasCalc)
+                                              For Each t In All(g).OfType(Of TextBox)()
+                                                  If t IsNot g.txtPressure Then t.Text = ""
+                                              Next
+                                              g.txtC1.Text = "90" : g.txtC2.Text = "10" : g.txtTemperature.Text = "180"
+                                              g.btnCalculate.PerformClick()
+                                              g.btnOK.PerformClick()
+                                          End Sub
+            Answer(Sub() Press(f.btnCalcGas), calc)
+            Dim expected As Double = (0.9 * 16.043 + 0.1 * 30.07) / 28.97
+            Assert.Equal(expected, Val(f.txtGasGravity.Text), 2)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CaptureAndCopy_ReachTheClipboardWithoutError()
+        ' Mono's clipboard does not hand an image back in the same process, so the tests see
+        ' the program's own confirmation (an error shows its message instead).
+        Using f = Example()
+            f.TabControlMain.SelectedTabIndex = 0
+            Answer(Sub() Press(f.btnCopyGraph1))
+            Assert.Equal({"Chart copied to clipboard successfully"}, Messages)
+            Answer(Sub() Press(f.btnScreenCapture))
+            Assert.Equal({"Active Screen Successfully Captured to Clipboard"}, Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DisplaySeries_UncheckingAWellHidesIt()
+        Using f = Example()
+            f.chkListWellDisplay.SetItemChecked(0, False)
+            f.chkListWellDisplay.SelectedIndex = 0
+            Assert.False(f.chartMain.Series(f.WellName(1)).Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TVDSS_SwitchesTheDepthCaptions()
+        Using f = Started()
+            f.chkTVDSS.Checked = False
+            Assert.Equal(0, TVDSS)
+            Assert.Equal("Depth [ft tvd]", f.lblPVTDepth.Text)
+            f.chkTVDSS.Checked = True
+            Assert.Equal("Depth [ft tvdss]", f.lblPVTDepth.Text)
+        End Using
+    End Sub
+
 End Class
