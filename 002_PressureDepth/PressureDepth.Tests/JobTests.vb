@@ -78,17 +78,24 @@ Public Class JobTests
     Public Sub FitGradient_OnSelectedPoints_AddsAGradientOfTheFittedSlope()
         Using f = Example()
             Dim n0 As Integer = NoPVTFluids
-            ' Pick the first five points as a click on each would.
-            f.SelectNumberPoints = 0
+            f.TabControlMain.SelectedTabIndex = 0
+            f.chartMain.Refresh()
+            Press(f.mbtnSelectPoints)
             For j = 1 To 5
-                f.SelectNumberPoints += 1
-                f.SelectDepth(j) = f.Depth(1, j) : f.SelectPressure(j) = f.Pressure(1, j)
+                Mouse(f.chartMain, "OnMouseDown", f.Pressure(1, j), f.Depth(1, j))
+                Mouse(f.chartMain, "OnMouseUp", f.Pressure(1, j), f.Depth(1, j))
             Next
-            Dim slope As Double = (f.SelectPressure(5) - f.SelectPressure(1)) / (f.SelectDepth(5) - f.SelectDepth(1))
+            Dim n As Integer = f.SelectNumberPoints
+            Assert.True(n >= 3)
+            ' Least squares of depth on pressure, D = A + B P; the gradient is 1 / B.
+            Dim ps = Enumerable.Range(1, n).Select(Function(k) f.SelectPressure(k)).ToArray()
+            Dim ds = Enumerable.Range(1, n).Select(Function(k) f.SelectDepth(k)).ToArray()
+            Dim mp As Double = ps.Average(), md As Double = ds.Average()
+            Dim slope As Double = Enumerable.Range(0, n).Sum(Function(k) (ps(k) - mp) ^ 2) / Enumerable.Range(0, n).Sum(Function(k) (ps(k) - mp) * (ds(k) - md))
             Answer(Sub() Press(f.mbtnEndSelectionFit), Typing("Fit A"))
             Assert.Equal(n0 + 1, NoPVTFluids)
             Assert.Equal("Fit A", PVTName(NoPVTFluids))
-            Assert.Equal(slope, f.WellPVTGradient(NoPVTFluids), 2)
+            Assert.Equal(slope, f.WellPVTGradient(NoPVTFluids), 4)
             Assert.Equal(3, f.chartMain.Series(f.PVTSeriesName(NoPVTFluids)).Points.Count)
         End Using
     End Sub
@@ -369,6 +376,30 @@ Public Class InputJobTests
             f.chkTVDSS.Checked = True
             Assert.Equal("Depth [ft tvdss]", f.lblPVTDepth.Text)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub MoveLayerValues_DraggingALayerLineOnTheLogChartMovesItsDepth()
+        Using f = Example()
+            f.TabControlMain.SelectedTabIndex = 3
+            f.TabInputData.SelectedTabIndex = 3
+            f.ChartLog.Refresh()
+            Press(f.mbtnMoveLayer)
+            Dim s = f.ChartLog.Series(f.LayerSeriesName(1, 2))
+            Dim x As Double = s.Points(0).XValue, d As Double = s.Points(0).YValues(0)
+            Mouse(f.ChartLog, "OnMouseDown", x, d)
+            Mouse(f.ChartLog, "OnMouseMove", x, d + 40)
+            Mouse(f.ChartLog, "OnMouseUp", x, d + 40)
+            Assert.InRange(f.LDepth(1, 2), d + 35, d + 45)
+            Assert.Equal(f.LDepth(1, 2), f.chartMain.Series(f.LayerSeriesName(1, 2)).Points(0).YValues(0), 6)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Exit_ClosesTheWindow()
+        Dim f = Started()
+        Press(f.ExitButton)
+        Assert.True(f.IsDisposed OrElse Not f.Visible)
     End Sub
 
 End Class

@@ -96,6 +96,14 @@ Friend Module Ui
                End Sub
     End Function
 
+    ''' <summary>Raises a left-button mouse event (OnMouseDown, OnMouseMove, OnMouseUp) at the pixel of a chart value.</summary>
+    Sub Mouse(ByVal chart As DataVisualization.Charting.Chart, ByVal name As String, ByVal x As Double, ByVal y As Double)
+        Dim area = chart.ChartAreas("Default")
+        Dim px As Integer = CInt(area.AxisX.ValueToPixelPosition(x)), py As Integer = CInt(area.AxisY.ValueToPixelPosition(y))
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(chart, New Object() {New MouseEventArgs(MouseButtons.Left, 1, px, py, 0)})
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>A started main form with the example case loaded.</summary>
     Function Example() As PressureDepth.frmMain
         Dim f As PressureDepth.frmMain = Started()
