@@ -402,4 +402,51 @@ Public Class InputJobTests
         Assert.True(f.IsDisposed OrElse Not f.Visible)
     End Sub
 
+    ''' <summary>Adds a gradient, fills its type's inputs and presses Calculate / Store Values.</summary>
+    Private Function StoreGradient(ByVal f As frmMain, ByVal fill As Action) As Double
+        Answer(Sub() Press(f.btnAddFluid), Steps(Clicking("Yes"), Typing("G" & NoPVTFluids)))
+        f.txtDepthPVT.Text = "7500" : f.txtPressurePVT.Text = "2850"
+        fill()
+        Answer(Sub() Press(f.btnCalcPVT), Clicking("Yes", "OK"))
+        Return f.WellPVTGradient(NoPVTFluids)
+    End Function
+
+    <Fact>
+    Public Sub GasOilAndHydrostaticGradients_FollowTheirDensities()
+        Using f = Example()
+            Dim gas = StoreGradient(f, Sub()
+                                          f.rdoFluid1.Checked = True
+                                          f.txtGasGravity.Text = "0.7" : f.txtGasExp.Text = "200" : f.txtGasGradient.Text = ""
+                                      End Sub)
+            Assert.Equal(0.0763 * 0.7 * 200 / 144, gas, 6)
+            Dim oil = StoreGradient(f, Sub()
+                                          f.rdoFluid2.Checked = True
+                                          f.txtAPIGravity.Text = "35" : f.txtGasGravityO.Text = "0.8" : f.txtOilRs.Text = "500" : f.txtOilBo.Text = "1.3" : f.txtODensRC.Text = ""
+                                      End Sub)
+            Dim rhoSc As Double = 141.5 / (35 + 131.5) * 62.43
+            Assert.Equal((rhoSc * 5.614584 + 500 * 0.0763 * 0.8) / (1.3 * 5.614584) / 144, oil, 6)
+            Dim hyd = StoreGradient(f, Sub()
+                                          f.rdoFluid4.Checked = True
+                                          f.txtHydrostaticGradient.Text = "0.465"
+                                      End Sub)
+            Assert.Equal(0.465, hyd)
+            Assert.Equal(7500.0, 2850.0 / hyd + f.CConstant(NoPVTFluids), 3)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StretchGradient_DraggingALineEndMovesIt()
+        Using f = Example()
+            f.TabControlMain.SelectedTabIndex = 0
+            f.chartMain.Refresh()
+            Press(f.mbtnStretchPVT)
+            Dim s = f.chartMain.Series(f.PVTSeriesName(3))
+            Dim x As Double = s.Points(2).XValue, d As Double = s.Points(2).YValues(0)
+            Mouse(f.chartMain, "OnMouseDown", x, d)
+            Mouse(f.chartMain, "OnMouseMove", x, d - 60)
+            Mouse(f.chartMain, "OnMouseUp", x, d - 60)
+            Assert.InRange(f.DepthPVT(3, 3), d - 70, d - 50)
+        End Using
+    End Sub
+
 End Class
