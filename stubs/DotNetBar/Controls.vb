@@ -289,6 +289,7 @@ Namespace DevComponents.DotNetBar.Controls
         Public Event ValueChanged As EventHandler
 
         Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             Controls.Add(_track)
             Controls.Add(_label)
             AddHandler _track.ValueChanged, Sub(s, e) OnValueChanged(EventArgs.Empty)
