@@ -278,13 +278,15 @@ Namespace DevComponents.DotNetBar.Controls
         End Sub
     End Class
 
-    ''' <summary>A track bar with a text label on its left: Value, Minimum, Maximum and ValueChanged.</summary>
+    ''' <summary>A track bar with a text label on its left: Value, Minimum, Maximum and ValueChanged.
+    ''' Between BeginInit and EndInit (the designer's settings) it raises no ValueChanged.</summary>
     Public Class Slider
         Inherits Control
         Implements ISupportInitialize
 
         Private ReadOnly _label As New Label With {.Dock = DockStyle.Left, .TextAlign = ContentAlignment.MiddleLeft, .AutoSize = False, .Width = 60}
         Private ReadOnly _track As New TrackBar With {.Dock = DockStyle.Fill, .TickStyle = TickStyle.None, .AutoSize = False}
+        Private _initializing As Boolean
 
         Public Event ValueChanged As EventHandler
 
@@ -356,13 +358,15 @@ Namespace DevComponents.DotNetBar.Controls
         End Property
 
         Protected Overridable Sub OnValueChanged(e As EventArgs)
-            RaiseEvent ValueChanged(Me, e)
+            If Not _initializing Then RaiseEvent ValueChanged(Me, e)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _initializing = True
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _initializing = False
         End Sub
     End Class
 
