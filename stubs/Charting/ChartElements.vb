@@ -1243,6 +1243,9 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End If
             p.XValue = x
             p.SetValueY(yValue)
+            ' A series given dates, with no value type set, takes dates as its type.
+            If TypeOf xValue Is Date AndAlso _series.XValueType = ChartValueType.Auto Then _series.XValueType = ChartValueType.DateTime
+            If yValue.Length > 0 AndAlso TypeOf yValue(0) Is Date AndAlso _series.YValueType = ChartValueType.Auto Then _series.YValueType = ChartValueType.DateTime
             Add(p)
             Return Count - 1
         End Function
