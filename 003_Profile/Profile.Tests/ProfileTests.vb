@@ -130,4 +130,106 @@ Public Class ProfileTests
         End Try
     End Sub
 
+    <Fact>
+    Sub DepletionGorFillsTheAssociatedGas()
+        Dim f As frmProfile = FieldCase(0)
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        Dim d As New frmDepletion
+        Answer(Sub()
+                   d.Show()
+                   Application.DoEvents()
+               End Sub)
+        d.txtResPi.Text = "4000" : d.txtResPa.Text = "500" : d.txtResTi.Text = "200" : d.txtAPI.Text = "35"
+        d.txtGasGravity.Text = "0.75" : d.txtGOR.Text = "600" : d.txtCw.Text = "0.000003" : d.txtCf.Text = "0.000004"
+        d.txtSwc.Text = "0.2" : d.txtSor.Text = "0.25" : d.txtSgc.Text = "0.05" : d.txtkrgep.Text = "0.8"
+        Dim ok As Boolean
+        Assert.Empty(Answer(Sub() ok = d.Calculate()))
+        Assert.True(ok)
+        Dim months As Integer = Member(Shared_, "TotalMonths")
+        Dim gor() As Double = Member(Shared_, "fGOR")
+        Dim cum() As Double = Member(Shared_, "fCumGasProd")
+        ' Solution GOR until the bubble point is passed, then the free gas lifts the producing GOR.
+        Assert.Equal(600.0, gor(1), 3)
+        Assert.True(gor(months) > 600)
+        Assert.True(cum(months) > cum(months \ 2))
+        Dim curve As Integer = Member(Shared_, "Curve")
+        Assert.InRange(curve, 1, 10)
+        d.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ExcelAndPdfReportsOfACalculatedProfile()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
+        Directory.CreateDirectory(dir)
+        Dim xls As String = Path.Combine(dir, "report.xls"), pdf As String = Path.Combine(dir, "report.pdf")
+        For Each file As String In {xls, pdf}
+            If IO.File.Exists(file) Then IO.File.Delete(file)
+        Next
+        Dim f As frmProfile = FieldCase(0)
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        Assert.Equal({"Microsoft Excel Report saved successfully"}, Answer(Sub() Click(f, "btnExcel_Click"), xls))
+        Assert.True(New FileInfo(xls).Length > 0)
+        Answer(Sub() Click(f, "btnPDF_Click"), pdf)
+        Assert.True(New FileInfo(pdf).Length > 0)
+        Assert.StartsWith("%PDF", IO.File.ReadAllText(pdf).Substring(0, 4))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ChartPropertyGridSetsTheMainWindowsChartTitle()
+        ' The property grid's settings object drives the main window, the program's default form.
+        Dim f As frmProfile = Profile.My.MyProject.Forms.frmProfile
+        Answer(Sub()
+                   f.Show()
+                   Application.DoEvents()
+               End Sub)
+        Dim settings As New AppSettings
+        settings.pgDisplayTitle = True
+        settings.pgChartTitleAlignment = "Left"
+        Assert.Equal(ContentAlignment.BottomLeft, f.chartMain.Titles(0).Alignment)
+        Assert.Equal(0, Profile.My.MySettings.Default.TitleAlignment)
+        settings.pgDisplayTitle = False
+        Assert.Equal("", f.chartMain.Titles(0).Text)
+        settings.pgDisplayTitle = True
+        settings.pgChartTitleAlignment = "Center"
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub DecimalsAndTableCopyOfACalculatedProfile()
+        Dim f As frmProfile = FieldCase(0)
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        f.nbxDecimals.Value = 4
+        Assert.Equal("N4", f.gridField.Cols("OilProduction").Format)
+        Assert.Equal(4, Profile.My.MySettings.Default.DecimalPlaces)
+        f.nbxDecimals.Value = 2
+        Answer(Sub() Click(f, "btnCopyFieldGrid_Click"))
+        Dim text As String = Clipboard.GetText()
+        Assert.Contains(vbTab, text)
+        Assert.Contains("2020", text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub CalculateOilWellProfile()
+        Dim f As frmProfile = FieldCase(0)
+        f.cboProfileType.SelectedIndex = 1
+        Try
+            ' One type well: 1 mstb/d for a year, then 20 %/yr to Qa/Qi 0.1; four of them in Jan-2021.
+            f.gridDefineWells(1, 0) = "W1" : f.gridDefineWells(1, 1) = 1 : f.gridDefineWells(1, 2) = 1
+            f.gridDefineWells(1, 3) = "Exponential" : f.gridDefineWells(1, 4) = 0.2 : f.gridDefineWells(1, 5) = 0 : f.gridDefineWells(1, 6) = 0.1
+            f.gridSchedWells(1, 0) = True : f.gridSchedWells(1, 1) = "Jan-2021" : f.gridSchedWells(1, 2) = "W1" : f.gridSchedWells(1, 3) = 4
+            Dim said = Answer(Sub() Click(f, "btnCalculate_Click"))
+            Assert.Empty(said)
+            Dim rate() As Double = Member(Shared_, "rpt_OilProd")
+            ' Annual report: nothing in 2020, four wells at 1 mstb/d through 2021.
+            Assert.Equal(0.0, rate(1), 3)
+            Assert.Equal(4.0, rate(2), 2)
+        Finally
+            f.cboProfileType.SelectedIndex = 0
+            f.Close()
+        End Try
+    End Sub
+
 End Class
