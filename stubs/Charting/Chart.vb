@@ -26,7 +26,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Private _dragging As Boolean
 
         Public Sub New()
-            SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.UserPaint Or ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
+            ' The chart draws into its own bitmap and copies it to the screen, so it asks for no
+            ' double buffer: Mono's double buffer throws from its finalizer when a chart is never
+            ' disposed before the program ends.
+            SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint Or ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
             ChartAreas = New ChartAreaCollection(Me)
             Series = New SeriesCollection(Me)
             Legends = New LegendCollection(Me)
@@ -116,8 +119,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            If _initializing Then Return
-            LastLayout = ChartRenderer.Render(Me, e.Graphics, ClientRectangle)
+            If _initializing OrElse Width <= 0 OrElse Height <= 0 Then Return
+            Using bmp As Bitmap = RenderBitmap()
+                e.Graphics.DrawImageUnscaled(bmp, 0, 0)
+            End Using
             MyBase.OnPaint(e)
         End Sub
 
