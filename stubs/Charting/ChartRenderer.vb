@@ -444,11 +444,12 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End If
 
             Dim mn As Double = data.Min, mx As Double = data.Max
-            If Not data.HasAny Then
+            If data.HasAny Then
+                mn -= pad : mx += pad
+            Else
                 mn = If(Double.IsNaN(setMin), 0, setMin)
                 mx = If(Double.IsNaN(setMax), mn + If(isDate, 30, 100), setMax)
             End If
-            mn -= pad : mx += pad
             If ax.IsStartedFromZero AndAlso Not isDate Then
                 If mn > 0 Then mn = 0
                 If mx < 0 Then mx = 0
@@ -827,7 +828,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Dim gridX As Axis = If(a.AxisX.IsShown OrElse Not a.AxisX2.IsShown, a.AxisX, a.AxisX2)
             Dim gridY As Axis = If(a.AxisY.IsShown OrElse Not a.AxisY2.IsShown, a.AxisY, a.AxisY2)
             For Each ax As Axis In {gridX, gridY}
-                If Not ax.MajorGrid.Enabled Then Continue For
+                If Not ax.MajorGrid.Enabled OrElse ax.Enabled = AxisEnabled.False Then Continue For
                 Using pen As Pen = MakePen(ax.MajorGrid.LineColor, ax.MajorGrid.LineWidth, ax.MajorGrid.LineDashStyle)
                     If pen Is Nothing Then Continue For
                     For Each v As Double In TickValues(ax, ax.MajorGrid.Interval)
