@@ -166,4 +166,34 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub ActualProfileImportAndHistory()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
+        Directory.CreateDirectory(dir)
+        Dim csv As String = Path.Combine(dir, "history.csv")
+        Dim lines As New List(Of String) From {"Month,ProdDays,Oil,Gas,Water"}
+        For m As Integer = 1 To 12
+            lines.Add(String.Format("01/{0:00}/2015,30,{1},{2},{3}", m, 3100, 1550, 310))
+        Next
+        IO.File.WriteAllLines(csv, lines)
+        Dim f As New frmActual
+        Answer(Sub()
+                   f.Show()
+                   Application.DoEvents()
+               End Sub)
+        Answer(Sub() Click(f, "btnImportProfile_Click"), csv)
+        Assert.Equal(12, CInt(Member(f, "NoHistoryPoints")))
+        Dim cum() As Double = Member(f, "HistCumOilVolume")
+        Assert.Equal(12 * 3100.0, cum(12), 3)
+        f.txtInPlace.Text = "1000"
+        f.txtRecovery.Text = "300"
+        f.cboCalcFrequency.SelectedIndex = 0
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        ' January, calendar months: 3100 over 31 calendar days, or over 30 producing days.
+        Dim cd() As Double = Member(f, "CalcCDOilRate"), pd() As Double = Member(f, "CalcPDOilRate")
+        Assert.Equal(100.0, cd(1), 1)
+        Assert.Equal(103.33, pd(1), 1)
+        f.Close()
+    End Sub
+
 End Class
