@@ -196,4 +196,24 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub IprBackCalculatedFromTestPoints()
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        f.txtIPRPres.Text = "4500"
+        f.gridRateBHP(1, 0) = 1000 : f.gridRateBHP(1, 1) = 3500
+        f.gridRateBHP(2, 0) = 2000 : f.gridRateBHP(2, 1) = 2500
+        f.lstPIMethod.SelectedIndex = 0
+        Assert.Empty(Answer(Sub() Click(f, "btnIPRBackCalculate_Click")))
+        Assert.Equal(1.0, CDbl(f.txtConstPI.Text), 4)
+        ' Fetkovich: q = C (Pr^2 - Pwf^2)^n through both points.
+        f.lstPIMethod.SelectedIndex = 2
+        Answer(Sub() Click(f, "btnIPRBackCalculate_Click"))
+        Dim c As Double = CDbl(f.txtFetC.Text), n As Double = CDbl(f.txtFetn.Text)
+        Assert.Equal(1000.0, c * (4500.0 ^ 2 - 3500.0 ^ 2) ^ n, 0)
+        Assert.Equal(2000.0, c * (4500.0 ^ 2 - 2500.0 ^ 2) ^ n, 0)
+        f.txtIPRPres.Text = ""
+        Assert.Single(Answer(Sub() Click(f, "btnIPRBackCalculate_Click")))
+        f.Close()
+    End Sub
+
 End Class
