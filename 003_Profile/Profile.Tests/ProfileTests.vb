@@ -99,6 +99,14 @@ Public Class ProfileTests
         Assert.Equal(20.0, CDbl(g.gridBuildUp(1, 1)))
         Assert.Equal(0.4, CDbl(g.txtRF.Text))
         g.Close()
+
+        ' The next start lists the case in the application menu, and a click on it opens it.
+        Dim h As frmProfile = ShowProfile()
+        Dim ribbon As C1.Win.C1Ribbon.C1Ribbon = Member(h, "c1Ribbon1")
+        Dim item = ribbon.ApplicationMenu.RightPaneItems.OfType(Of RecentDocumentList.RecentDocumentItem)().First(Function(i) i.FullFileName = New FileInfo(file).FullName)
+        Answer(Sub() item.PerformClick())
+        Assert.Equal("100", h.txtRecovery.Text)
+        h.Close()
     End Sub
 
     <Fact>
@@ -230,6 +238,17 @@ Public Class ProfileTests
             f.cboProfileType.SelectedIndex = 0
             f.Close()
         End Try
+    End Sub
+
+    <Fact>
+    Sub CalculateStopsAtAMissingInput()
+        Dim f As frmProfile = FieldCase(0)
+        f.txtArea.Text = ""
+        Assert.Equal({"Please input a value for " & f.lblFieldArea.Text}, Answer(Sub() Click(f, "btnCalculate_Click")))
+        f.txtArea.Text = "1000"
+        f.txtRecovery.Text = ""
+        Assert.Equal({"Please input a value for " & f.lblRecovery.Text}, Answer(Sub() Click(f, "btnCalculate_Click")))
+        f.Close()
     End Sub
 
 End Class
