@@ -251,4 +251,24 @@ Public Class ProfileTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub ChartCopySaveAndScreenCapture()
+        Dim png As String = Path.Combine(Path.GetTempPath(), "ProfileTests", "well.png")
+        Directory.CreateDirectory(Path.GetDirectoryName(png))
+        If IO.File.Exists(png) Then IO.File.Delete(png)
+        Dim f As frmProfile = FieldCase(0)
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        Clipboard.Clear()
+        Assert.Equal({"Chart copied to clipboard successfully"}, Answer(Sub() Click(f, "btnCopyChartMain_Click")))
+        Assert.True(Clipboard.ContainsImage())
+        Clipboard.Clear()
+        Answer(Sub() Click(f, "btnScreen_Click"))
+        Assert.True(Clipboard.ContainsImage())
+        Assert.Equal({"Saved Chart successfully"}, Answer(Sub() Click(f, "btnSaveChartWell_Click"), png))
+        Using img As Image = Image.FromFile(png)
+            Assert.True(img.Width > 0)
+        End Using
+        f.Close()
+    End Sub
+
 End Class

@@ -235,8 +235,8 @@ Partial Public Class frmActual
         Dim stream As New IO.MemoryStream()
         ChartName.SaveImage(stream, DataVisualization.Charting.ChartImageFormat.Bmp)
         Dim bmp As New Bitmap(stream)
-        ' Passing True keeps the image on the clipboard after the application exits.
-        Clipboard.SetDataObject(bmp, True)
+        ' SetImage keeps the image on the clipboard after the application exits.
+        Clipboard.SetImage(bmp)
     End Sub
     Private Sub SaveChart(ByVal ChartName As DataVisualization.Charting.Chart)
         Try

@@ -562,8 +562,8 @@ Partial Public Class frmActual
     Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         Dim bmp As Bitmap = captureForm(Me, area.clientRectangle)
 
-        ' True keeps the bitmap on the clipboard after the application exits.
-        Clipboard.SetDataObject(bmp, True)
+        ' SetImage keeps the bitmap on the clipboard after the application exits.
+        Clipboard.SetImage(bmp)
 
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK,
                         MessageBoxIcon.Information)

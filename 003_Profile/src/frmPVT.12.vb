@@ -72,8 +72,8 @@ Partial Public Class frmPVT
     End Sub
     Private Sub btnScreen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         Dim img As Bitmap = captureForm(Me, area.clientRectangle)
-        ' Passing True keeps the image on the clipboard after the application exits.
-        Clipboard.SetDataObject(img, True)
+        ' SetImage keeps the image on the clipboard after the application exits.
+        Clipboard.SetImage(img)
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 End Class

@@ -321,7 +321,7 @@ Partial Class frmProfile
 		' long as the Bitmap is used.
 		btm = New Bitmap(streamMeta)
 
-		Clipboard.SetDataObject(btm, True)
+		Clipboard.SetImage(btm)
 		MsgBox("Chart copied to clipboard successfully", MsgBoxStyle.Information, "Copy Chart to Clipboard")
 	End Sub
 	Private Sub btnCopyChartWell_Click(sender As Object, e As EventArgs) Handles btnCopyChartWell.Click
@@ -330,7 +330,7 @@ Partial Class frmProfile
 		chartWell.SaveImage(streamMeta, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
 		btm = New Bitmap(streamMeta)
 
-		Clipboard.SetDataObject(btm, True)
+		Clipboard.SetImage(btm)
 		MsgBox("Chart copied to clipboard successfully", MsgBoxStyle.Information, "Copy Chart to Clipboard")
 	End Sub
 	Private Sub btnCopyChartGOR_Click(sender As Object, e As EventArgs) Handles btnCopyChartGOR.Click
@@ -339,7 +339,7 @@ Partial Class frmProfile
 		chartGORNp.SaveImage(streamMeta, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
 		btm = New Bitmap(streamMeta)
 
-		Clipboard.SetDataObject(btm, True)
+		Clipboard.SetImage(btm)
 		MsgBox("Chart copied to clipboard successfully", MsgBoxStyle.Information, "Copy Chart to Clipboard")
 	End Sub
 	Private Sub mnuCopyChartWater_Click(sender As Object, e As EventArgs) Handles btnCopyChartWater.Click
@@ -348,7 +348,7 @@ Partial Class frmProfile
 		chartNpfw.SaveImage(streamMeta, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
 		btm = New Bitmap(streamMeta)
 
-		Clipboard.SetDataObject(btm, True)
+		Clipboard.SetImage(btm)
 		MsgBox("Chart copied to clipboard successfully", MsgBoxStyle.Information, "Copy Chart to Clipboard")
 	End Sub
 

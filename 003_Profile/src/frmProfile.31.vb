@@ -433,8 +433,8 @@ Partial Public Class frmProfile
     Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         'This routine allows the user to capture the current screen
         Dim bm As Bitmap = captureForm(Me, area.clientRectangle)
-        ' True keeps the captured bitmap on the clipboard after the application exits.
-        Clipboard.SetDataObject(bm, True)
+        ' SetImage keeps the captured bitmap on the clipboard after the application exits.
+        Clipboard.SetImage(bm)
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
     End Sub

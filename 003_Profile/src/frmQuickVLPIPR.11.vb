@@ -315,8 +315,8 @@ Partial Public Class frmQuickVLPIPR
     Private Sub btnScreen_Click(sender As System.Object, e As System.EventArgs) Handles btnScreen.Click
         ' Only the form's client area is captured.
         Dim myImage As Bitmap = captureForm(Me, area.clientRectangle)
-        ' Passing True keeps the image on the clipboard after the application exits.
-        Clipboard.SetDataObject(myImage, True)
+        ' SetImage keeps the image on the clipboard after the application exits.
+        Clipboard.SetImage(myImage)
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
     End Sub

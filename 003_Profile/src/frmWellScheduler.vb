@@ -395,7 +395,7 @@ Public Class frmWellScheduler
         ' keeps it on the clipboard after the program exits.
         chartDrilling.SaveImage(mStream, DataVisualization.Charting.ChartImageFormat.Bmp)
         Dim bm As New Bitmap(mStream)
-        Clipboard.SetDataObject(bm, True)
+        Clipboard.SetImage(bm)
         MsgBox("Chart copied to clipboard successfully", MsgBoxStyle.Information, "Copy Chart to Clipboard")
     End Sub
 
@@ -433,7 +433,7 @@ Public Class frmWellScheduler
         Dim mStream As New System.IO.MemoryStream
         chartCompletion.SaveImage(mStream, DataVisualization.Charting.ChartImageFormat.Bmp)
         Dim bm As New Bitmap(mStream)
-        Clipboard.SetDataObject(bm, True)
+        Clipboard.SetImage(bm)
         MsgBox("Chart copied to clipboard successfully", MsgBoxStyle.Information, "Copy Chart to Clipboard")
     End Sub
 
