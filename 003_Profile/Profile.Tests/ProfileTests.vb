@@ -248,6 +248,9 @@ Public Class ProfileTests
         f.txtArea.Text = "1000"
         f.txtRecovery.Text = ""
         Assert.Equal({"Please input a value for " & f.lblRecovery.Text}, Answer(Sub() Click(f, "btnCalculate_Click")))
+        f.txtRecovery.Text = "100"
+        f.txtDecline.Text = ""
+        Assert.Contains("Please input an initial value for Decline Rate", Answer(Sub() Click(f, "btnCalculate_Click")))
         f.Close()
     End Sub
 

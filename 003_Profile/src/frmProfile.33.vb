@@ -19,6 +19,9 @@ Partial Public Class frmProfile
         Dim msgTitle As String = "Please input a value"
 
         TabChange_BU()
+        ' Sized before the inputs are checked: the calculation goes on after a missing input.
+        ReDim monthly_OilProd(2400), monthly_CumOilProd(2400), DaysperMonth(2400)
+        ReDim monthly_GasProd(2400), monthly_CumGasProd(2400), monthly_DryGasProd(2400), monthly_DryCumGasProd(2400)
         Double.TryParse(txtPlateauDuration.Text, AllNumberStyles, curC, Plateau_Duration)
         If ProfileFrequency = "Monthly" Then
             Months_Plateau = Plateau_Duration
@@ -43,8 +46,6 @@ Partial Public Class frmProfile
         End If
         Double.TryParse(txtSwing.Text, AllNumberStyles, curC, Swing)
         If Swing = 0 Then Swing = 1
-        ReDim monthly_OilProd(2400), monthly_CumOilProd(2400), DaysperMonth(2400)
-        ReDim monthly_GasProd(2400), monthly_CumGasProd(2400), monthly_DryGasProd(2400), monthly_DryCumGasProd(2400)
         For i = 1 To 2400
             DaysperMonth(i) = DateDiff(DateInterval.Day, DateAdd(DateInterval.Month, i - 1, FindSOCM(StartDate)), DateAdd(DateInterval.Month, i, FindSOCM(StartDate)))
         Next
