@@ -167,7 +167,7 @@ Public Class ToolTests
     End Sub
 
     <Fact>
-    Sub ActualProfileImportAndHistory()
+    Private Function ImportedHistory() As frmActual
         Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
         Directory.CreateDirectory(dir)
         Dim csv As String = Path.Combine(dir, "history.csv")
@@ -176,12 +176,14 @@ Public Class ToolTests
             lines.Add(String.Format("01/{0:00}/2015,30,{1},{2},{3}", m, 3100, 1550, 310))
         Next
         IO.File.WriteAllLines(csv, lines)
-        Dim f As New frmActual
-        Answer(Sub()
-                   f.Show()
-                   Application.DoEvents()
-               End Sub)
+        Dim f = Shown(Of frmActual)()
         Answer(Sub() Click(f, "btnImportProfile_Click"), csv)
+        Return f
+    End Function
+
+    <Fact>
+    Sub ActualProfileImportAndHistory()
+        Dim f As frmActual = ImportedHistory()
         Assert.Equal(12, CInt(Member(f, "NoHistoryPoints")))
         Dim cum() As Double = Member(f, "HistCumOilVolume")
         Assert.Equal(12 * 3100.0, cum(12), 3)
@@ -213,6 +215,29 @@ Public Class ToolTests
         Assert.Equal(2000.0, c * (4500.0 ^ 2 - 2500.0 ^ 2) ^ n, 0)
         f.txtIPRPres.Text = ""
         Assert.Single(Answer(Sub() Click(f, "btnIPRBackCalculate_Click")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ActualProfilePredictsUltimateAndAbandonment()
+        Dim f As frmActual = ImportedHistory()
+        Dim times(1000) As Double, rates(1000) As Double
+        For i As Integer = 1 To 12
+            times(i) = New Date(2015, 1, 1).ToOADate() + (i - 1) * 30
+            rates(i) = 1000 * Math.Exp(-0.002 * (i - 1) * 30)
+        Next
+        SetMember(f, "SelectTime", times)
+        SetMember(f, "SelectRate", rates)
+        SetMember(f, "SelectNumberPoints", 12)
+        f.chkAnchor.Checked = False
+        f.chkChart.Checked = True
+        f.rdoDecline1.Checked = True
+        Answer(Sub() CallPrivate(f, "Best_Fit"))
+        f.txtDeclQa.Text = "100"
+        Assert.Empty(Answer(Sub() Click(f, "btnPredict_Click")))
+        ' January's 3100 produced, then (1000 - 100) / 0.002 to abandonment, ln(10) / 0.002 days on.
+        Assert.Equal(0.45, CDbl(f.txtNpa.Text), 2)
+        Assert.Equal(New Date(2015, 1, 1).AddDays(1151.29).Date, Date.Parse(f.txtTa.Text).Date)
         f.Close()
     End Sub
 
