@@ -126,6 +126,11 @@ Public Class ToolTests
         ' The operating point lies on the straight-line inflow.
         Dim q As Double = CDbl(f.txtiRate.Text), bhp As Double = CDbl(f.txtiBHP.Text)
         Assert.Equal(4500 - q, bhp, 0)
+        Dim xls As String = Path.Combine(Path.GetTempPath(), "ProfileTests", "vlpipr.xls")
+        Directory.CreateDirectory(Path.GetDirectoryName(xls))
+        If IO.File.Exists(xls) Then IO.File.Delete(xls)
+        Assert.Empty(Answer(Sub() Click(f, "btnExcel_Click"), xls))
+        Assert.True(New FileInfo(xls).Length > 0)
         f.Close()
     End Sub
 
