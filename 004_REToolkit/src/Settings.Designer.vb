@@ -425,6 +425,29 @@ Partial Friend NotInheritable Class MySettings
             Me("VisualStyle") = value
         End Set
     End Property
+    <Global.System.Configuration.UserScopedSettingAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Configuration.DefaultSettingValueAttribute("Microsoft Sans Serif")> _
+    Public Property SeriesFont() As String
+        Get
+            Return CType(Me("SeriesFont"), String)
+        End Get
+        Set(ByVal value As String)
+            Me("SeriesFont") = value
+        End Set
+    End Property
+
+    <Global.System.Configuration.UserScopedSettingAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Configuration.DefaultSettingValueAttribute("8")> _
+    Public Property SeriesFontSize() As Double
+        Get
+            Return CType(Me("SeriesFontSize"), Double)
+        End Get
+        Set(ByVal value As Double)
+            Me("SeriesFontSize") = value
+        End Set
+    End Property
 End Class
 
 Namespace My

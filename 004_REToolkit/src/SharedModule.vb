@@ -69,6 +69,10 @@ Module SharedModule
       NumberStyles.AllowLeadingSign Or NumberStyles.AllowTrailingSign Or _
       NumberStyles.AllowDecimalPoint Or NumberStyles.AllowThousands Or _
       NumberStyles.AllowExponent
+    ''' <summary>
+    ''' The same styles under the name the linked forms (frmRF, frmBackCalcDecline) parse with.
+    ''' </summary>
+    Public AllNumberStyles As NumberStyles = styles
 
     ''' <summary>
     ''' Each conversion pair is written as reciprocals, so changing one means changing its partner.
@@ -983,12 +987,10 @@ NoSuchFile:
         ElseIf Correlation = "Kartoatmodjo-Schmidt" Then
             Y = ResT ^ -2.8177 * Log10(APIGravity) ^ (5.7526 * (Log10(ResT)) - 26.9718)
             MuodCalc = 1600000000.0# * Y
-        ElseIf Correlation = "De-Ghetto" Then
+        ElseIf Correlation = "DeGhetto" Then
             'Variables required to define correlation for light, medium, heavy and extra-heavy oils
 
             If APIGravity <= 10 Then
-                ' This function spells the name "De-Ghetto", while PbCalc, GORCalc, BoCalc, CoCalc
-                ' and MuoCalc use "DeGhetto".
                 MuodCalc = 10 ^ (10 ^ (1.90296 - 0.012619 * APIGravity - 0.61748 * Log10(ResT))) - 1
             ElseIf APIGravity <= 22.3 Then
                 MuodCalc = 10 ^ (10 ^ (2.06492 - 0.0179 * APIGravity - 0.70226 * Log10(ResT))) - 1

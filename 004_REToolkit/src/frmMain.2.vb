@@ -346,19 +346,18 @@ Partial Public Class frmMain
     End Sub
 
     ' ********************************************************************************************
-    Private Sub btnTileHorizontal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' There is no Handles clause, so this and the other two layout handlers run only when
-        ' attached with AddHandler. LayoutMdi arranges MDI children only.
+    Private Sub btnTileHorizontal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTileHorizontal.Click
+        ' LayoutMdi arranges MDI children only.
         LayoutMdi(MdiLayout.TileHorizontal)
     End Sub
 
     ' ********************************************************************************************
-    Private Sub btnTileVertical_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTileVertical_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTileVertical.Click
         LayoutMdi(MdiLayout.TileVertical)
     End Sub
 
     ' ********************************************************************************************
-    Private Sub btnCascade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCascade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCascade.Click
         LayoutMdi(MdiLayout.Cascade)
     End Sub
 
@@ -414,7 +413,7 @@ Partial Public Class frmMain
 
     ' ********************************************************************************************
     'set visual Style
-    Private Sub visualStyle_PressedButtonChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub visualStyle_PressedButtonChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles blue2007Button.PressedButtonChanged, silver2007Button.PressedButtonChanged, black2007Button.PressedButtonChanged, blue2010Button.PressedButtonChanged, silver2010Button.PressedButtonChanged, black2010Button.PressedButtonChanged, windows7Button.PressedButtonChanged
 
         ' Set visual Style
 

@@ -701,7 +701,7 @@ Partial Class frmPVT
         Me.ContextMenuBar1.DockSide = DevComponents.DotNetBar.eDockSide.Document
         Me.ContextMenuBar1.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.ContextMenuBar1.Images = Me.ImageList2
-        Me.ContextMenuBar1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ctmnuGas, Me.ctmnuOil, Me.mnuCopyTableWater})
+        Me.ContextMenuBar1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ctmnuGas, Me.ctmnuOil, Me.ctmnuCopyTableWater})
         Me.ContextMenuBar1.Location = New System.Drawing.Point(47, 506)
         Me.ContextMenuBar1.Name = "ContextMenuBar1"
         Me.ContextMenuBar1.Size = New System.Drawing.Size(372, 25)
@@ -788,19 +788,19 @@ Partial Class frmPVT
         Me.mnuSaveChartGas.Text = "Save Gas Chart to File"
         Me.mnuSaveChartGas.Tooltip = "Save Gas Chart to File"
         '
-        'mnuCopyTableWater
-        '
-        Me.mnuCopyTableWater.AutoExpandOnClick = True
-        Me.mnuCopyTableWater.Name = "mnuCopyTableWater"
-        Me.mnuCopyTableWater.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ctmnuCopyTableWater, Me.mnuCopyChartWater, Me.mnuSaveChartWater})
-        Me.mnuCopyTableWater.Text = "Context Menu"
-        '
         'ctmnuCopyTableWater
         '
-        Me.ctmnuCopyTableWater.ImageIndex = 4
+        Me.ctmnuCopyTableWater.AutoExpandOnClick = True
         Me.ctmnuCopyTableWater.Name = "ctmnuCopyTableWater"
-        Me.ctmnuCopyTableWater.Text = "Copy Water Table"
-        Me.ctmnuCopyTableWater.Tooltip = "Copy Water Results Table to Clipboard"
+        Me.ctmnuCopyTableWater.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuCopyTableWater, Me.mnuCopyChartWater, Me.mnuSaveChartWater})
+        Me.ctmnuCopyTableWater.Text = "Context Menu"
+        '
+        'mnuCopyTableWater
+        '
+        Me.mnuCopyTableWater.ImageIndex = 4
+        Me.mnuCopyTableWater.Name = "mnuCopyTableWater"
+        Me.mnuCopyTableWater.Text = "Copy Water Table"
+        Me.mnuCopyTableWater.Tooltip = "Copy Water Results Table to Clipboard"
         '
         'mnuCopyChartWater
         '

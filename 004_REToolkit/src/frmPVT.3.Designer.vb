@@ -53,7 +53,7 @@ Partial Class frmPVT
         '
         Me.gridWater.AutoClipboard = True
         Me.gridWater.ColumnInfo = "10,0,0,0,0,85,Columns:"
-        Me.ContextMenuBar1.SetContextMenuEx(Me.gridWater, Me.mnuCopyTableWater)
+        Me.ContextMenuBar1.SetContextMenuEx(Me.gridWater, Me.ctmnuCopyTableWater)
         Me.gridWater.Dock = System.Windows.Forms.DockStyle.Fill
         Me.gridWater.Location = New System.Drawing.Point(1, 1)
         Me.gridWater.Name = "gridWater"
@@ -70,7 +70,7 @@ Partial Class frmPVT
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         ChartArea2.Name = "Default"
         Me.chartWater.ChartAreas.Add(ChartArea2)
-        Me.ContextMenuBar1.SetContextMenuEx(Me.chartWater, Me.mnuCopyTableWater)
+        Me.ContextMenuBar1.SetContextMenuEx(Me.chartWater, Me.ctmnuCopyTableWater)
         Legend2.Enabled = False
         Legend2.Name = "Default"
         Me.chartWater.Legends.Add(Legend2)

@@ -210,7 +210,7 @@ Partial Friend Class frmPVT
             U = 31410000000 * (ResT ^ (-3.444)) * ((Math.Log10(APIGravity)) ^ (10.313 * Math.Log10(ResT) - 36.447))
         ElseIf Correlation = "Kartoatmodjo-Schmidt" Then
             U = 1600000000.0 * (ResT ^ (-2.8177)) * ((Math.Log10(APIGravity)) ^ (5.7526 * Math.Log10(ResT) - 26.9718))
-        ElseIf Correlation = "De-Ghetto" Then
+        ElseIf Correlation = "DeGhetto" Then
             If APIGravity <= 10 Then
                 U = 10 ^ (10 ^ (1.90296 - 0.012619 * APIGravity - 0.61748 * Math.Log10(ResT))) - 1
             ElseIf APIGravity <= 22.3 Then

@@ -58,7 +58,7 @@ Partial Friend Class frmPVT
             End If
         End If
 
-        If txtSepT2.Text <> "" Then
+        If txtSepT1.Text <> "" Then
             If AppUnits = "Metric" Then
                 ' Temperatures are converted to °F before the checks, because the limits below are
                 ' in °F.
@@ -96,7 +96,7 @@ Partial Friend Class frmPVT
         End If
 
         ' ReDim clears all four arrays and sizes them 0 to 14. Index 0 is unused, and index i
-        ' matches grid row i. Unselected rows are left at zero in ArrayPb.
+        ' of the Calc arrays matches grid row i. ArrayPb is packed from index 1 with the ticked rows.
         ReDim CalcPb(14), ArrayPb(14), CalcPbSuccess(14), CalcPbString(14)
 
         ' The correction runs only when both separator values are positive.
@@ -312,7 +312,7 @@ Partial Friend Class frmPVT
                 Count = Count + 1
                 ' Selected results enter the average even when they are out of range. Being out of
                 ' range only colours the result cell orange and writes the message.
-                ArrayPb(i) = CalcPb(i)
+                ArrayPb(Count) = CalcPb(i)
                 rangeCalc = gridPbCorrelation.GetCellRange(i, 4)
                 If CalcPbSuccess(i) = False Then
                     rangeCalc.Style = gridPbCorrelation.Styles("MyStyle")
@@ -328,7 +328,7 @@ Partial Friend Class frmPVT
         Next i
         gridPbCorrelation.AutoSizeCols(5)
 
-        ' ArrayPb holds zeros for unselected rows, and Count is the number of selected rows.
+        ' ArrayPb holds the selected rows from index 1, and Count is the number of them.
         Call AVEVAR(ArrayPb, Count, Pbavg, Pbvar)
         If AppUnits = "Metric" Then
             txtAvgPb.Text = Format(Pbavg * 0.06894747, "N2") & " bar"

@@ -299,13 +299,13 @@ Partial Friend Class frmPVT
         myStyle = gridRsCorrelation.Styles.Add("MyStyle")
         myStyle.BackColor = Color.Orange
         For i = 1 To 14
-            ' Only rows ticked in column 0 are counted and copied into ArrayGOR. Unticked rows
-            ' leave ArrayGOR(i) at 0 from the ReDim.
+            ' Only rows ticked in column 0 are counted and copied into ArrayGOR, packed from
+            ' index 1 as AVEVAR reads it.
             If gridRsCorrelation.Item(i, 0) = True Then
                 NoCorrelation = NoCorrelation + 1
                 ' Out-of-range results are still copied into the average; they are only flagged
                 ' orange with a message.
-                ArrayGOR(i) = CalcGOR(i)
+                ArrayGOR(NoCorrelation) = CalcGOR(i)
                 CorrCellRange = gridRsCorrelation.GetCellRange(i, 4)
                 If CalcGORSuccess(i) = False Then
                     CorrCellRange.Style = gridRsCorrelation.Styles("MyStyle")

@@ -251,7 +251,7 @@ Partial Friend Class frmPVT
     ''' <summary>
     ''' Handlers must match the delegate signatures declared in DocumentInterface.
     ''' </summary>
-    Public Event DocumentCountDecrease As DocumentInterface.DocumentCountDecreaseEventHandler
-    Public Event DocumentCountIncrease As DocumentInterface.DocumentCountIncreaseEventHandler
+    Public Event DocumentCountDecrease As DocumentInterface.DocumentCountDecreaseEventHandler Implements DocumentInterface.DocumentCountDecrease
+    Public Event DocumentCountIncrease As DocumentInterface.DocumentCountIncreaseEventHandler Implements DocumentInterface.DocumentCountIncrease
 
 End Class
