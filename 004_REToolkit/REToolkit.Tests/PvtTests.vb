@@ -1,0 +1,187 @@
+Imports REToolkit
+
+' The PVT form's jobs through its own buttons, then the rules they rest on.
+Public Class PvtTests
+
+    Private Function ShownPvt() As frmPVT
+        Dim f As New frmPVT
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Sub SetText(ByVal f As frmPVT, ByVal ParamArray pairs() As String)
+        For i As Integer = 0 To pairs.Length - 1 Step 2
+            Member(f, pairs(i)).Text = pairs(i + 1)
+        Next
+    End Sub
+
+    Private Function Num(ByVal text As String) As Double
+        Return Val(text.Replace(",", ""))
+    End Function
+
+    ''' <summary>The mean of the values the grid shows in its ticked rows.</summary>
+    Private Function TickedMean(ByVal grid As Object, ByVal rows As Integer) As Double
+        Dim values As New List(Of Double)
+        For i As Integer = 1 To rows
+            If grid(i, 0) = True Then values.Add(CDbl(grid(i, 4)))
+        Next
+        Return values.Average()
+    End Function
+
+    <Fact>
+    Sub BubblePointAveragesTheTickedCorrelations()
+        Dim f As frmPVT = ShownPvt()
+        SetText(f, "txtAPIGravity1", "35", "txtGasGravity1", "0.75", "txtResT1", "200", "txtGOR1", "600")
+        Dim grid = Member(f, "gridPbCorrelation")
+        ' With the first rows unticked, the average is still that of the ticked rows.
+        grid(1, 0) = False
+        grid(2, 0) = False
+        Assert.Empty(AnswerDialogs(Sub() Press(f, "btnCalculatePb")))
+        Assert.Null(grid(1, 4))
+        Dim mean As Double = TickedMean(grid, 14)
+        Assert.InRange(mean, 1500, 4000)
+        Assert.Equal(mean, Num(Member(f, "txtAvgPb").Text), 1)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub SolutionGorAveragesTheTickedCorrelations()
+        Dim f As frmPVT = ShownPvt()
+        SetText(f, "txtAPIGravity2", "35", "txtGasGravity2", "0.75", "txtResT2", "200", "txtPb2", "2500")
+        Dim grid = Member(f, "gridRsCorrelation")
+        grid(1, 0) = False
+        Press(f, "btnCalculateGOR")
+        Dim mean As Double = TickedMean(grid, 14)
+        Assert.InRange(mean, 300, 1200)
+        Assert.Equal(mean, Num(Member(f, "txtAvgGOR").Text), 1)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub OilFvfGivesEachCorrelationAndTheAverage()
+        Dim f As frmPVT = ShownPvt()
+        SetText(f, "txtAPIGravity3", "35", "txtGasGravity3", "0.75", "txtResT3", "200", "txtGOR3", "600", "txtResP3", "3000")
+        Press(f, "btnCalculateFVF")
+        Dim avg As Double = Num(Member(f, "txtAvgBo").Text)
+        Assert.InRange(avg, 1.2, 1.5)
+        Assert.Equal(TickedMean(Member(f, "gridBoCorrelation"), 13), avg, 3)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub OilViscosityOfAnUndersaturatedOilComesFromEveryCorrelation()
+        Dim f As frmPVT = ShownPvt()
+        SetText(f, "txtAPIGravity4", "35", "txtGasGravity4", "0.75", "txtResT4", "200", "txtGOR4", "600", "txtResP4", "4000", "txtPb4", "2500")
+        Member(f, "chkUndersaturated2").Checked = True
+        Press(f, "btnCalculateUo")
+        Dim grid = Member(f, "gridUoCorrelation")
+        ' DeGhetto (row 5) needs its dead-oil viscosity under the same name.
+        For i As Integer = 1 To 6
+            Assert.InRange(Val(grid(i, 4)), 0.1, 5)
+        Next
+        Assert.InRange(Num(Member(f, "txtAvgUo").Text), 0.1, 5)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub OilCompressibilityIsShownInTheFormsUnits()
+        Dim f As frmPVT = ShownPvt()
+        SetText(f, "txtAPIGravity5", "35", "txtGasGravity5", "0.75", "txtResT5", "200", "txtGOR5", "600", "txtResP5", "3000")
+        Press(f, "btnCalculateCo")
+        Dim perPsi As Double = Val(Member(f, "txtAvgCo").Text.Split(" "c)(0))
+        Assert.InRange(perPsi, 0.000001, 0.0001)
+        ' Metric: the same oil entered in bar, deg C and sm³/sm³ gives the value per bar.
+        Member(f, "cboAppUnits").SelectedIndex = 1
+        SetText(f, "txtResT5", CStr((200 - 32) / 1.8), "txtGOR5", CStr(600 / 5.614583653707997), "txtResP5", CStr(3000 * 0.06894747))
+        Press(f, "btnCalculateCo")
+        Assert.Equal(perPsi * 14.503795425705976, Val(Member(f, "txtAvgCo").Text.Split(" "c)(0)), 6)
+        Assert.EndsWith("1/bar", Member(f, "txtAvgCo").Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub GasFromCompositionAndFromGravity()
+        Dim f As frmPVT = ShownPvt()
+        ' Methane at standard conditions is an ideal gas of gravity 16.04 / 28.97.
+        SetText(f, "txtC1", "100", "txtPressure", "14.7", "txtTemperature", "60", "txtgMinPress", "5", "txtgPSteps", "4")
+        Press(f, "btnCalculateGas")
+        Assert.Equal(1.0, Val(Member(f, "lblZfactor").Text), 2)
+        Assert.Equal(16.04 / 28.97, Val(Member(f, "lblGasGravity").Text), 3)
+        Assert.Equal(1010.0, Val(Member(f, "lblGHV").Text), 1)
+        Assert.Equal(5, Member(f, "gridGas").Rows.Count - 1)
+        ' The gravity tab, at reservoir conditions.
+        Member(f, "TabGasInput").SelectedTab = Member(f, "TabItem15")
+        SetText(f, "txtGasGravity", "0.7", "txtPressure", "3000", "txtTemperature", "200")
+        Press(f, "btnCalculateGas")
+        Assert.InRange(Val(Member(f, "lblZfactor").Text), 0.8, 0.95)
+        Assert.InRange(Val(Member(f, "lblGasFVF").Text), 0.004, 0.007)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub WaterPropertiesAndTable()
+        Dim f As frmPVT = ShownPvt()
+        SetText(f, "txtPressureW", "3000", "txtTemperatureW", "200", "txtSalinity", "30000", "txtwMinPress", "1000", "txtwPSteps", "4")
+        Press(f, "btnCalculateWater")
+        Assert.InRange(Val(Member(f, "lblBw").Text), 1.0, 1.1)
+        Assert.InRange(Val(Member(f, "lblUw").Text), 0.2, 0.5)
+        Dim grid = Member(f, "gridWater")
+        Assert.Equal(5, grid.Rows.Count - 1)
+        Assert.Equal("3000.0000", grid(5, 0))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub OilPressureTableHoldsTheGorAboveTheBubblePoint()
+        Dim f As frmPVT = ShownPvt()
+        SetText(f, "txtAPIGravity6", "35", "txtGasGravity6", "0.75", "txtResT6", "200", "txtGOR6", "600", "txtResP6", "5000", "txtMinPress", "500", "txtPSteps", "9")
+        Press(f, "btnOilCalculate")
+        Dim grid = Member(f, "gridOil")
+        Assert.Equal(10, grid.Rows.Count - 1)
+        Assert.Equal(600.0, Val(grid(10, 2)), 3)
+        Assert.True(Val(grid(1, 2)) < 600)
+        Assert.True(Member(f, "chartOil").Series(0).Points.Count = 10)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub SeparatorTemperatureIsReadFromTheBubblePointTab()
+        Dim f As frmPVT = ShownPvt()
+        SetText(f, "txtAPIGravity1", "35", "txtGasGravity1", "0.75", "txtResT1", "200", "txtGOR1", "600")
+        Press(f, "btnCalculatePb")
+        Dim plain As Double = Num(Member(f, "txtAvgPb").Text)
+        SetText(f, "txtSepP1", "300", "txtSepT1", "100")
+        Press(f, "btnCalculatePb")
+        Assert.NotEqual(plain, Num(Member(f, "txtAvgPb").Text))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub LeaveRejectsANonNumericEntryAndCopiesANumberAcrossTheTabs()
+        Dim f As frmPVT = ShownPvt()
+        Dim api1 As Control = Member(f, "txtAPIGravity1")
+        api1.Text = "3x5"
+        Assert.Equal({"Please input a numeric value"}, AnswerDialogs(Sub() LeaveBox(api1)).ToArray())
+        Assert.Equal("", Member(f, "txtAPIGravity3").Text)
+        api1.Text = "35"
+        Assert.Empty(AnswerDialogs(Sub() LeaveBox(api1)))
+        Assert.Equal("35", Member(f, "txtAPIGravity3").Text)
+        Assert.Equal("35", Member(f, "txtAPIGravity6").Text)
+        ' A composition box also brings the mole total up to date.
+        Member(f, "txtC1").Text = "90"
+        LeaveBox(Member(f, "txtC1"))
+        Assert.Equal("10.00", Member(f, "lblRemainder").Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub CalculateAsksForAnEmptyRequiredEntry()
+        Dim f As frmPVT = ShownPvt()
+        SetText(f, "txtAPIGravity5", "35", "txtGasGravity5", "0.75", "txtResT5", "200", "txtGOR5", "600")
+        Assert.Equal({"Please input a value for Reservoir Pressure"}, AnswerDialogs(Sub() Press(f, "btnCalculateCo")).ToArray())
+        Assert.Equal("", Member(f, "txtAvgCo").Text)
+        f.Close()
+    End Sub
+
+End Class
