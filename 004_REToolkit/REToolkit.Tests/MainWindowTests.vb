@@ -30,4 +30,54 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
+    <Fact>
+    Sub StartLoadsTheSavedSettingsAndTheChartOptions()
+        Dim main As frmMain = ShownMain()
+        Assert.Equal(REToolkit.MySettings.Default.AxisFont, AxisFont)
+        Assert.True(ReportFontSize > 0)
+        Assert.IsType(Of AppSettings)(Member(main, "chtPropertyGrid").SelectedObject)
+        main.Close()
+    End Sub
+
+    <Fact>
+    Sub TileAndCascadeArrangeTheChildWindows()
+        Dim main As frmMain = ShownMain()
+        Press(main, "btnConvert")
+        Press(main, "btnfwWOR")
+        Press(main, "btnTileVertical")
+        Dim a As Form = main.MdiChildren(0), b As Form = main.MdiChildren(1)
+        Assert.Equal(a.Top, b.Top)
+        Assert.NotEqual(a.Left, b.Left)
+        Press(main, "btnTileHorizontal")
+        Assert.Equal(a.Left, b.Left)
+        Assert.NotEqual(a.Top, b.Top)
+        Press(main, "btnCascade")
+        Assert.NotEqual(a.Left, b.Left)
+        Assert.NotEqual(a.Top, b.Top)
+        main.Close()
+    End Sub
+
+    <Fact>
+    Sub AColourSchemeToggleSetsAndKeepsTheVisualStyle()
+        Dim main As frmMain = ShownMain()
+        Press(main, "silver2010Button")
+        Assert.Equal("Office2010Silver", REToolkit.MySettings.Default.VisualStyle)
+        Assert.Equal(DevComponents.DotNetBar.eStyle.Office2010Silver, DevComponents.DotNetBar.StyleManager.Style)
+        Assert.False(Member(main, "windows7Button").Pressed)
+        Press(main, "windows7Button")
+        Assert.Equal("Windows7", REToolkit.MySettings.Default.VisualStyle)
+        main.Close()
+    End Sub
+
+    <Fact>
+    Sub AboutHelpAndScreenCapture()
+        Dim main As frmMain = ShownMain()
+        AnswerDialogs(Sub() Press(main, "AboutButton"))
+        ' No help program stands beside the program here, which the help button says.
+        Assert.Equal({"Error loading help file REToolkit_Help.exe"}, AnswerDialogs(Sub() Press(main, "F1HelpButton")).ToArray())
+        Assert.Equal({"Active Screen Successfully Captured to Clipboard"}, AnswerDialogs(Sub() Press(main, "btnScreenCapture")).ToArray())
+        Press(main, "ExitButton")
+        Assert.False(main.Visible)
+    End Sub
+
 End Class

@@ -129,6 +129,9 @@ Public Class PvtTests
         Dim grid = Member(f, "gridWater")
         Assert.Equal(5, grid.Rows.Count - 1)
         Assert.Equal("3000.0000", grid(5, 0))
+        ' The context menu copies the table, captions first.
+        Press(f, "mnuCopyTableWater")
+        Assert.StartsWith("Pressure" & vbTab & "Solution Gas Water Ratio", Clipboard.GetText())
         f.Close()
     End Sub
 
