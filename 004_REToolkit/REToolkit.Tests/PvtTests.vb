@@ -97,6 +97,7 @@ Public Class PvtTests
         Press(f, "btnCalculateCo")
         Assert.Equal(perPsi * 14.503795425705976, Val(Member(f, "txtAvgCo").Text.Split(" "c)(0)), 6)
         Assert.EndsWith("1/bar", Member(f, "txtAvgCo").Text)
+        Assert.Equal("Reservoir P [bar]", Member(f, "lblResP5").Text)
         f.Close()
     End Sub
 

@@ -202,6 +202,29 @@ Partial Friend Class frmPVT
     ''' <summary>Oilfield or metric entry and display for this form.</summary>
     Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboAppUnits.SelectedIndexChanged
         AppUnits = If(cboAppUnits.SelectedIndex = 1, "Metric", "Oilfield")
+        ShowUnitCaptions(Me)
+    End Sub
+
+    ''' <summary>The oilfield caption of each label that names a unit, as the designer wrote it.</summary>
+    Private ReadOnly OilfieldCaptions As New Dictionary(Of Control, String)
+
+    ''' <summary>The labels name the units the form reads and shows in.</summary>
+    Private Sub ShowUnitCaptions(ByVal parent As Control)
+        Dim metric(,) As String = {{"[psia]", "[bar]"}, {"[deg F]", "[deg C]"}, {"[scf/stb]", "[sm³/sm³]"}, {"[1/psi]", "[1/bar]"},
+                                   {"[psi/ft]", "[bar/m]"}, {"[lbs/ft³]", "[kg/m³]"}, {"[rb/stb]", "[rm³/sm³]"}, {"[rcf/scf]", "[rm³/sm³]"}, {"[scf/rcf]", "[sm³/rm³]"}}
+        For Each c As Control In parent.Controls
+            If TypeOf c Is DevComponents.DotNetBar.LabelX AndAlso c.Text.Contains("[") Then
+                If Not OilfieldCaptions.ContainsKey(c) Then OilfieldCaptions(c) = c.Text
+                Dim caption As String = OilfieldCaptions(c)
+                If AppUnits = "Metric" Then
+                    For i As Integer = 0 To metric.GetUpperBound(0)
+                        caption = caption.Replace(metric(i, 0), metric(i, 1))
+                    Next
+                End If
+                c.Text = caption
+            End If
+            ShowUnitCaptions(c)
+        Next
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click, btnExit.Click
