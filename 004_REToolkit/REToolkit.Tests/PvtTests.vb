@@ -73,7 +73,9 @@ Public Class PvtTests
     Sub OilViscosityOfAnUndersaturatedOilComesFromEveryCorrelation()
         Dim f As frmPVT = ShownPvt()
         SetText(f, "txtAPIGravity4", "35", "txtGasGravity4", "0.75", "txtResT4", "200", "txtGOR4", "600", "txtResP4", "4000", "txtPb4", "2500")
+        Assert.False(Member(f, "txtPb4").Enabled)
         Member(f, "chkUndersaturated2").Checked = True
+        Assert.True(Member(f, "txtPb4").Enabled)
         Press(f, "btnCalculateUo")
         Dim grid = Member(f, "gridUoCorrelation")
         ' DeGhetto (row 5) needs its dead-oil viscosity under the same name.

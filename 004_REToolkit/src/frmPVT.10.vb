@@ -227,6 +227,14 @@ Partial Friend Class frmPVT
         Next
     End Sub
 
+    ''' <summary>The bubble point box is used only for an undersaturated oil.</summary>
+    Private Sub chkUndersaturated_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkUndersaturated.CheckedChanged, chkUndersaturated2.CheckedChanged
+        lblPb3.Enabled = chkUndersaturated.Checked
+        txtPb3.Enabled = chkUndersaturated.Checked
+        lblPb4.Enabled = chkUndersaturated2.Checked
+        txtPb4.Enabled = chkUndersaturated2.Checked
+    End Sub
+
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click, btnExit.Click
         Me.Close()
     End Sub
