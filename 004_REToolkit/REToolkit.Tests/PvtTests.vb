@@ -190,4 +190,21 @@ Public Class PvtTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub SavedEntriesOpenAgainAndNewEmptiesThem()
+        Dim f As frmPVT = ShownPvt()
+        SetText(f, "txtAPIGravity1", "35", "txtC1", "90", "txtSalinity", "30000")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "retoolkit-test.pvt")
+        CallPrivate(f, "SavePVT", file)
+        Press(f, "btnNew")
+        Assert.Equal("", Member(f, "txtAPIGravity1").Text)
+        CallPrivate(f, "OpenPVT", file)
+        Assert.Equal("35", Member(f, "txtAPIGravity1").Text)
+        Assert.Equal("30000", Member(f, "txtSalinity").Text)
+        Assert.Equal("10.00", Member(f, "lblRemainder").Text)
+        Assert.Equal(file, f.FilePathAndOrName(DocumentInterface.FilePathAndOrNameEnum.FilePathAndName))
+        IO.File.Delete(file)
+        f.Close()
+    End Sub
+
 End Class

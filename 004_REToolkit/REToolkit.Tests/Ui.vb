@@ -27,7 +27,12 @@ Friend Module Ui
         Return owner.GetType().GetField(name, flags).GetValue(owner)
     End Function
 
-    ''' <summary>Raises the Leave of a box, as moving the focus away from it does.</summary>
+    ''' <summary>Calls a routine of the form that is not public.</summary>
+    Function CallPrivate(ByVal owner As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return owner.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(owner, args)
+    End Function
+
+    ''' <summary>Raises the Leave of a box of a box, as moving the focus away from it does.</summary>
     Sub LeaveBox(ByVal box As Control)
         GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {EventArgs.Empty})
     End Sub

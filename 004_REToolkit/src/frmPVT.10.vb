@@ -326,4 +326,68 @@ Partial Friend Class frmPVT
 
 #End Region
 
+#Region "PVT files"
+
+    ''' <summary>The entry boxes of every panel and tab (the result boxes left out), by name.</summary>
+    Private Function InputBoxes(ByVal parent As Control) As List(Of Control)
+        Dim boxes As New List(Of Control)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is DevComponents.DotNetBar.Controls.TextBoxX AndAlso Not c.Name.StartsWith("txtAvg") AndAlso Not c.Name.StartsWith("txtStd") Then boxes.Add(c)
+            boxes.AddRange(InputBoxes(c))
+        Next
+        Return boxes
+    End Function
+
+    ''' <summary>Writes the units and every entry as name=value lines.</summary>
+    Private Sub SavePVT(ByVal file As String)
+        Dim lines As New List(Of String) From {"AppUnits=" & AppUnits}
+        For Each box As Control In InputBoxes(Me)
+            lines.Add(box.Name & "=" & box.Text)
+        Next
+        System.IO.File.WriteAllLines(file, lines)
+        FileName = file
+        Me.Text = "PVT Calculations - " & System.IO.Path.GetFileName(file)
+    End Sub
+
+    ''' <summary>Reads a file that SavePVT wrote back into the form.</summary>
+    Private Sub OpenPVT(ByVal file As String)
+        Dim boxes As Dictionary(Of String, Control) = InputBoxes(Me).ToDictionary(Function(b) b.Name)
+        For Each line As String In System.IO.File.ReadAllLines(file)
+            Dim at As Integer = line.IndexOf("="c)
+            If at < 0 Then Continue For
+            Dim name As String = line.Substring(0, at), value As String = line.Substring(at + 1)
+            If name = "AppUnits" Then
+                cboAppUnits.SelectedIndex = If(value = "Metric", 1, 0)
+            ElseIf boxes.ContainsKey(name) Then
+                boxes(name).Text = value
+            End If
+        Next
+        Sum_Mole()
+        FileName = file
+        Me.Text = "PVT Calculations - " & System.IO.Path.GetFileName(file)
+    End Sub
+
+    Private Sub btnOpen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOpen.Click
+        odlgTextFile.Filter = "PVT files (*.pvt)|*.pvt|All files (*.*)|*.*"
+        If odlgTextFile.ShowDialog(Me) = DialogResult.OK Then OpenPVT(odlgTextFile.FileName)
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
+        sdlgTextFile.Filter = "PVT files (*.pvt)|*.pvt"
+        sdlgTextFile.DefaultExt = "pvt"
+        If sdlgTextFile.ShowDialog(Me) = DialogResult.OK Then SavePVT(sdlgTextFile.FileName)
+    End Sub
+
+    ''' <summary>Empties every entry for a new set of calculations.</summary>
+    Private Sub btnNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNew.Click
+        For Each box As Control In InputBoxes(Me)
+            box.Text = ""
+        Next
+        Sum_Mole()
+        FileName = ""
+        Me.Text = "PVT Calculations"
+    End Sub
+
+#End Region
+
 End Class
