@@ -70,19 +70,26 @@ Public Class PvtTests
     End Sub
 
     <Fact>
-    Sub OilViscosityOfAnUndersaturatedOilComesFromEveryCorrelation()
+    Sub OilViscosityAboveTheBubblePointRisesInEveryCorrelation()
         Dim f As frmPVT = ShownPvt()
         SetText(f, "txtAPIGravity4", "35", "txtGasGravity4", "0.75", "txtResT4", "200", "txtGOR4", "600", "txtResP4", "4000", "txtPb4", "2500")
+        Press(f, "btnCalculateUo")
+        Dim grid = Member(f, "gridUoCorrelation")
+        Dim saturated(6) As Double
+        For i As Integer = 1 To 6
+            saturated(i) = Val(grid(i, 4))
+            Assert.InRange(saturated(i), 0.1, 5)
+        Next
         Assert.False(Member(f, "txtPb4").Enabled)
         Member(f, "chkUndersaturated2").Checked = True
         Assert.True(Member(f, "txtPb4").Enabled)
         Press(f, "btnCalculateUo")
-        Dim grid = Member(f, "gridUoCorrelation")
-        ' DeGhetto (row 5) needs its dead-oil viscosity under the same name.
+        ' Compressed above its bubble point the oil is more viscous; DeGhetto (row 5) needs its
+        ' dead-oil viscosity under the same name for that.
         For i As Integer = 1 To 6
-            Assert.InRange(Val(grid(i, 4)), 0.1, 5)
+            Assert.True(Val(grid(i, 4)) > saturated(i), CStr(grid(i, 1)))
         Next
-        Assert.InRange(Num(Member(f, "txtAvgUo").Text), 0.1, 5)
+        Assert.InRange(Val(Member(f, "txtAvgUo").Text), 0.1, 5)
         f.Close()
     End Sub
 
