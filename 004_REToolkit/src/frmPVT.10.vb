@@ -8,6 +8,7 @@ Partial Friend Class frmPVT
 #Region "#DOCUMENT INTERFACE"
 
     Public Function FilePathAndOrName(ByVal pFilePathAndOrName As DocumentInterface.FilePathAndOrNameEnum) As String Implements DocumentInterface.FilePathAndOrName
+        If String.IsNullOrEmpty(FileName) Then Return ""
         Select Case pFilePathAndOrName
             Case DocumentInterface.FilePathAndOrNameEnum.FileName
                 Return System.IO.Path.GetFileName(FileName)
