@@ -26,7 +26,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Private _dragging As Boolean
 
         Public Sub New()
-            SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.UserPaint Or ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
+            ' The chart draws into its own bitmap and copies it to the screen, so it asks for no
+            ' double buffer: Mono's double buffer throws from its finalizer when a chart is never
+            ' disposed before the program ends.
+            SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint Or ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
             ChartAreas = New ChartAreaCollection(Me)
             Series = New SeriesCollection(Me)
             Legends = New LegendCollection(Me)
@@ -116,8 +119,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            If _initializing Then Return
-            LastLayout = ChartRenderer.Render(Me, e.Graphics, ClientRectangle)
+            If _initializing OrElse Width <= 0 OrElse Height <= 0 Then Return
+            Using bmp As Bitmap = RenderBitmap()
+                e.Graphics.DrawImageUnscaled(bmp, 0, 0)
+            End Using
             MyBase.OnPaint(e)
         End Sub
 
@@ -252,6 +257,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                             Dim vargs As New ViewEventArgs(ax, lo, hi - lo)
                             RaiseEvent AxisViewChanging(Me, vargs)
                             ax.ScaleView.Zoom(lo, hi)
+                            ZoomAligned(a, ax, lo, hi)
                             RaiseEvent AxisViewChanged(Me, vargs)
                         End If
                     ElseIf Not _dragging AndAlso c.IsUserEnabled Then
@@ -264,6 +270,22 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 _dragging = False
             End If
             MyBase.OnMouseUp(e)
+        End Sub
+
+        ''' <summary>Zooms the same axis of the areas aligned with this one (AxesView), along their shared direction.</summary>
+        Private Sub ZoomAligned(a As ChartArea, ax As Axis, lo As Double, hi As Double)
+            For Each o As ChartArea In ChartAreas
+                If o Is a Then Continue For
+                Dim decl As ChartArea = Nothing
+                If ChartRenderer.AlignTarget(Me, o) Is a Then decl = o
+                If ChartRenderer.AlignTarget(Me, a) Is o Then decl = a
+                If decl Is Nothing OrElse (decl.AlignmentStyle And AreaAlignmentStyles.AxesView) = 0 Then Continue For
+                Dim sideBySide As Boolean = (decl.AlignmentOrientation And AreaAlignmentOrientations.Horizontal) <> 0
+                Dim stacked As Boolean = (decl.AlignmentOrientation And AreaAlignmentOrientations.Vertical) <> 0
+                If (ax.IsVertical AndAlso sideBySide) OrElse (Not ax.IsVertical AndAlso stacked) Then
+                    o.Axes(CInt(ax.AxisName)).ScaleView.Zoom(lo, hi)
+                End If
+            Next
         End Sub
 
         ''' <summary>The value under a pixel on a cursor's axis, rounded to the cursor's interval.</summary>

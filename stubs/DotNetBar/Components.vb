@@ -306,15 +306,10 @@ Namespace DevComponents.Editors.DateTimeAdv
 
         Public Overrides Property Text As String
             Get
-                ' Mono's DateTimePicker gives no text until its window exists (a box on a tab not
-                ' yet shown), so the text is made here from the value and the chosen format.
                 If _isEmpty Then Return ""
-                Select Case _format
-                    Case eDateTimePickerFormat.Long : Return MyBase.Value.ToLongDateString()
-                    Case eDateTimePickerFormat.Time : Return MyBase.Value.ToLongTimeString()
-                    Case eDateTimePickerFormat.Custom : Return MyBase.Value.ToString(_customFormat)
-                    Case Else : Return MyBase.Value.ToShortDateString()
-                End Select
+                ' Mono's picker gives no text until it has been drawn, so the date is formatted here.
+                If MyBase.Text <> "" Then Return MyBase.Text
+                Return MyBase.Value.ToString(If(_format = eDateTimePickerFormat.Custom AndAlso Not String.IsNullOrEmpty(_customFormat), _customFormat, "d"))
             End Get
             Set(value As String)
                 If String.IsNullOrEmpty(value) Then

@@ -278,18 +278,19 @@ Namespace DevComponents.DotNetBar.Controls
         End Sub
     End Class
 
-    ''' <summary>A track bar with a text label on its left: Value, Minimum, Maximum and ValueChanged.</summary>
+    ''' <summary>A track bar with a text label on its left: Value, Minimum, Maximum and ValueChanged.
+    ''' Between BeginInit and EndInit (the designer's settings) it raises no ValueChanged.</summary>
     Public Class Slider
         Inherits Control
         Implements ISupportInitialize
 
         Private ReadOnly _label As New Label With {.Dock = DockStyle.Left, .TextAlign = ContentAlignment.MiddleLeft, .AutoSize = False, .Width = 60}
         Private ReadOnly _track As New TrackBar With {.Dock = DockStyle.Fill, .TickStyle = TickStyle.None, .AutoSize = False}
+        Private _initializing As Boolean
 
         Public Event ValueChanged As EventHandler
 
         Public Sub New()
-            ' The designers give the slider a transparent back colour.
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             Controls.Add(_track)
             Controls.Add(_label)
@@ -305,7 +306,8 @@ Namespace DevComponents.DotNetBar.Controls
                 Return _track.Value
             End Get
             Set(value As Integer)
-                _track.Value = value
+                ' A value outside the range is held at the nearer end rather than refused.
+                _track.Value = Math.Max(_track.Minimum, Math.Min(_track.Maximum, value))
             End Set
         End Property
 
@@ -357,13 +359,15 @@ Namespace DevComponents.DotNetBar.Controls
         End Property
 
         Protected Overridable Sub OnValueChanged(e As EventArgs)
-            RaiseEvent ValueChanged(Me, e)
+            If Not _initializing Then RaiseEvent ValueChanged(Me, e)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _initializing = True
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _initializing = False
         End Sub
     End Class
 

@@ -1,0 +1,249 @@
+Imports Profile
+
+' The tool forms that the main window opens, through their own handlers.
+Public Class ToolTests
+    Implements IDisposable
+
+    ' The tools open from the main window, whose Load reads the chart and report settings that
+    ' they share; it is closed after each test, so that nothing is left to the finalizers.
+    Private ReadOnly main As frmProfile = ShowProfile()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        main.Close()
+    End Sub
+
+    ''' <summary>Issue 7: the fit returns the decline of points made from a known exponential decline.</summary>
+    <Fact>
+    Sub ActualProfileDeclineFitFindsTheDeclineRate()
+        Dim f As New frmActual
+        Answer(Sub()
+                   f.Show()
+                   Application.DoEvents()
+               End Sub)
+        Dim t0 As Double = New Date(2015, 1, 1).ToOADate()
+        Dim n As Integer = 12
+        Dim times(1000) As Double, rates(1000) As Double
+        For i As Integer = 1 To n
+            times(i) = t0 + (i - 1) * 30
+            rates(i) = 1000 * Math.Exp(-0.002 * (i - 1) * 30)
+        Next
+        SetMember(f, "SelectTime", times)
+        SetMember(f, "SelectRate", rates)
+        SetMember(f, "SelectNumberPoints", n)
+        f.chkAnchor.Checked = False
+        f.rdoDecline1.Checked = True
+        Assert.Empty(Answer(Sub() CallPrivate(f, "Best_Fit")))
+        Assert.Equal(0.002, CDbl(f.txtDeclA.Text), 5)
+        Assert.Equal(1000.0, CDbl(f.txtDeclQi.Text), 1)
+        f.Close()
+    End Sub
+
+    Private Function Shown(Of T As {Form, New})() As T
+        Dim f As New T
+        Answer(Sub()
+                   f.Show()
+                   Application.DoEvents()
+               End Sub)
+        Return f
+    End Function
+
+    <Fact>
+    Sub BackCalculatedHyperbolicDeclineFindsN()
+        Dim f = Shown(Of frmBackCalcDecline)()
+        ' Qi/Qf = 4 over 100 with n = 0.5 gives Np = Qi T n (1 - 4^-0.5) / ((4^0.5 - 1)(1 - n)) = 500.
+        f.txtQi.Text = "10"
+        f.txtQf.Text = "2.5"
+        f.txtTime.Text = "100"
+        f.txtNp.Text = "0.5"
+        f.rdoDecline3.Checked = True
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculatePI_Click")))
+        Dim n() As Decimal = Member(f, "nValue")
+        Dim d() As Decimal = Member(f, "DValue")
+        Dim k As Integer = Array.FindIndex(n, Function(v) Math.Abs(v - 0.5D) < 0.001D)
+        Assert.True(k > 0)
+        Assert.Equal(0.02, CDbl(d(k)), 4)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub BackCalculateStopsAtAnEmptyInput()
+        Dim f = Shown(Of frmBackCalcDecline)()
+        f.txtQi.Text = "10"
+        f.txtQf.Text = ""
+        Assert.Equal({"Please input a value for Final Production Rate"}, Answer(Sub() Click(f, "btnCalculatePI_Click")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub RecoveryFactorFromTheCorrelation()
+        Dim f = Shown(Of frmRF)()
+        f.txtk.Text = "100" : f.txtPoro.Text = "0.25" : f.txtSw.Text = "0.25" : f.txtBo.Text = "1.2"
+        f.txtUo.Text = "2" : f.txtUw.Text = "0.5" : f.txtPi.Text = "3000" : f.txtPa.Text = "1000"
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculatePI_Click")))
+        Assert.Equal(0.39241, Double.Parse(f.lblRF.Text.TrimEnd("%"c)) / 100, 4)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub WellProductivityIndex()
+        Dim f = Shown(Of frmWellPI)()
+        f.txtk.Text = "100" : f.txth.Text = "50" : f.txtBo.Text = "1.2" : f.txtUo.Text = "2"
+        f.txtre.Text = "1000" : f.txtrw.Text = "0.3" : f.txtSkin.Text = "2"
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+        Assert.Equal(1.576, CDbl(f.txtPI.Text), 3)
+        f.txtre.Text = "0.2"
+        Assert.Single(Answer(Sub() Click(f, "btnCalculate_Click")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub QuicklookVlpAndIprMeet()
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        f.txtSepP.Text = "100" : f.txtSepT.Text = "60" : f.txtResP.Text = "4500" : f.txtResT.Text = "200"
+        f.txtAPIGravity.Text = "35" : f.txtGOR.Text = "400" : f.txtGasGravity.Text = "0.75" : f.txtSalinity.Text = "50000"
+        Assert.Empty(Answer(Sub() Click(f, "btnCalcPVT_Click")))
+        Dim rows = {New Double() {100, 100, 2.992}, New Double() {5000, 5000, 2.992}, New Double() {8000, 8000, 2.992}}
+        For r As Integer = 0 To 2
+            For c As Integer = 0 To 2
+                f.gridWellInput(r + 1, c) = rows(r)(c)
+            Next
+        Next
+        f.txtWHP.Text = "200" : f.txtWatercut.Text = "0.2" : f.txtProdGOR.Text = "400" : f.txtGeoGrad.Text = "1.5"
+        f.txtHeatTrans.Text = "2" : f.txtMinRate.Text = "200" : f.txtMaxRate.Text = "3000"
+        f.lstPoints.SelectedIndex = 4
+        Dim said = Answer(Sub() Click(f, "btnCalcVLP_Click"))
+        Assert.Equal(1, said.Count)
+        Dim pfl(,) As Double = Member(f, "Pfl")
+        Dim last As Integer = Member(f, "NumCalcPoints")
+        ' A flowing gradient between gas-cut (0.1 psi/ft) and water (0.45 psi/ft) over 7900 ft.
+        For i As Integer = 1 To 10
+            Assert.InRange(pfl(i, last), 200 + 0.1 * 7900, 200 + 0.45 * 7900)
+        Next
+        f.txtIPRPres.Text = "4500"
+        f.lstPIMethod.SelectedIndex = 0
+        f.txtConstPI.Text = "1"
+        Answer(Sub() Click(f, "btnCalcIPR_Click"))
+        ' The operating point lies on the straight-line inflow.
+        Dim q As Double = CDbl(f.txtiRate.Text), bhp As Double = CDbl(f.txtiBHP.Text)
+        Assert.Equal(4500 - q, bhp, 0)
+        Dim xls As String = Path.Combine(Path.GetTempPath(), "ProfileTests", "vlpipr.xls")
+        Directory.CreateDirectory(Path.GetDirectoryName(xls))
+        If IO.File.Exists(xls) Then IO.File.Delete(xls)
+        Assert.Empty(Answer(Sub() Click(f, "btnExcel_Click"), xls))
+        Assert.True(New FileInfo(xls).Length > 0)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub PvtGasFromComposition()
+        Dim f = Shown(Of frmPVT)()
+        f.TabControl1.SelectedTab = f.TabComposition
+        For Each box As TextBox In {f.txtC2, f.txtC3, f.txtC4, f.txtiC4, f.txtC5, f.txtiC5, f.txtC6, f.txtC7, f.txtN2, f.txtH2S, f.txtCO2}
+            box.Text = "0"
+        Next
+        f.txtC1.Text = "100"
+        f.txtPressure.Text = "2000"
+        f.txtTemperature.Text = "150"
+        f.lstPressure.SelectedIndex = 0
+        f.lstTemperature.SelectedIndex = 0
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculateGas_Click")))
+        ' Methane: gravity 16.04 / 28.97, and Z near 0.89 at Ppr 3.0, Tpr 1.78.
+        Assert.Equal(0.554, CDbl(f.lblGasGravity.Text), 2)
+        Assert.InRange(CDbl(f.lblZfactor.Text), 0.85, 0.93)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub WellSchedulerLearningCurve()
+        Dim f = Shown(Of frmWellScheduler)()
+        f.txtNoWells.Text = "3"
+        f.txtDrillFirstWell.Text = "50" : f.txtDrillLastWell.Text = "30"
+        f.txtCompFirstWell.Text = "10" : f.txtCompLastWell.Text = "10"
+        f.cboDrillPerform.SelectedIndex = 0
+        f.cboCompPerform.SelectedIndex = 0
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+        ' With no learning each well takes 50 + 10 days; the third comes online 120 days after the first.
+        Assert.Equal(120.0, CDbl(f.gridWellSched(3, 4)), 1)
+        f.cboDrillPerform.SelectedIndex = 3
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        ' Drilling days fall from the first well's towards the last well's: (50 - 30) e^-0.32 + 30 for the second.
+        Assert.Equal(44.5, CDbl(f.gridWellSched(2, 1)), 1)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Private Function ImportedHistory() As frmActual
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
+        Directory.CreateDirectory(dir)
+        Dim csv As String = Path.Combine(dir, "history.csv")
+        Dim lines As New List(Of String) From {"Month,ProdDays,Oil,Gas,Water"}
+        For m As Integer = 1 To 12
+            lines.Add(String.Format("01/{0:00}/2015,30,{1},{2},{3}", m, 3100, 1550, 310))
+        Next
+        IO.File.WriteAllLines(csv, lines)
+        Dim f = Shown(Of frmActual)()
+        Answer(Sub() Click(f, "btnImportProfile_Click"), csv)
+        Return f
+    End Function
+
+    <Fact>
+    Sub ActualProfileImportAndHistory()
+        Dim f As frmActual = ImportedHistory()
+        Assert.Equal(12, CInt(Member(f, "NoHistoryPoints")))
+        Dim cum() As Double = Member(f, "HistCumOilVolume")
+        Assert.Equal(12 * 3100.0, cum(12), 3)
+        f.txtInPlace.Text = "1000"
+        f.txtRecovery.Text = "300"
+        f.cboCalcFrequency.SelectedIndex = 0
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        ' January, calendar months: 3100 over 31 calendar days, or over 30 producing days.
+        Dim cd() As Double = Member(f, "CalcCDOilRate"), pd() As Double = Member(f, "CalcPDOilRate")
+        Assert.Equal(100.0, cd(1), 1)
+        Assert.Equal(103.33, pd(1), 1)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub IprBackCalculatedFromTestPoints()
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        f.txtIPRPres.Text = "4500"
+        f.gridRateBHP(1, 0) = 1000 : f.gridRateBHP(1, 1) = 3500
+        f.gridRateBHP(2, 0) = 2000 : f.gridRateBHP(2, 1) = 2500
+        f.lstPIMethod.SelectedIndex = 0
+        Assert.Empty(Answer(Sub() Click(f, "btnIPRBackCalculate_Click")))
+        Assert.Equal(1.0, CDbl(f.txtConstPI.Text), 4)
+        ' Fetkovich: q = C (Pr^2 - Pwf^2)^n through both points.
+        f.lstPIMethod.SelectedIndex = 2
+        Answer(Sub() Click(f, "btnIPRBackCalculate_Click"))
+        Dim c As Double = CDbl(f.txtFetC.Text), n As Double = CDbl(f.txtFetn.Text)
+        Assert.Equal(1000.0, c * (4500.0 ^ 2 - 3500.0 ^ 2) ^ n, 0)
+        Assert.Equal(2000.0, c * (4500.0 ^ 2 - 2500.0 ^ 2) ^ n, 0)
+        f.txtIPRPres.Text = ""
+        Assert.Single(Answer(Sub() Click(f, "btnIPRBackCalculate_Click")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ActualProfilePredictsUltimateAndAbandonment()
+        Dim f As frmActual = ImportedHistory()
+        Dim times(1000) As Double, rates(1000) As Double
+        For i As Integer = 1 To 12
+            times(i) = New Date(2015, 1, 1).ToOADate() + (i - 1) * 30
+            rates(i) = 1000 * Math.Exp(-0.002 * (i - 1) * 30)
+        Next
+        SetMember(f, "SelectTime", times)
+        SetMember(f, "SelectRate", rates)
+        SetMember(f, "SelectNumberPoints", 12)
+        f.chkAnchor.Checked = False
+        f.chkChart.Checked = True
+        f.rdoDecline1.Checked = True
+        Answer(Sub() CallPrivate(f, "Best_Fit"))
+        f.txtDeclQa.Text = "100"
+        Assert.Empty(Answer(Sub() Click(f, "btnPredict_Click")))
+        ' January's 3100 produced, then (1000 - 100) / 0.002 to abandonment, ln(10) / 0.002 days on.
+        Assert.Equal(0.45, CDbl(f.txtNpa.Text), 2)
+        Assert.Equal(New Date(2015, 1, 1).AddDays(1151.29).Date, Date.Parse(f.txtTa.Text).Date)
+        f.Close()
+    End Sub
+
+End Class
