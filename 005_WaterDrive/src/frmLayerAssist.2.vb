@@ -118,6 +118,13 @@ Partial Friend Class frmLayerAssist
       .SetSuperTooltip(lblNoLayers, New SuperTooltipInfo(lblNoLayers.Text, "", "Calculated number of layers", Nothing, Nothing, eTooltipColor.Lemon))
     End With
 
+    ' The log checkboxes are joined once the form is built, so that setting them up in the
+    ' designer does not redraw the input grid before its columns exist.
+    AddHandler chkGR.CheckedChanged, AddressOf chkGR_CheckedChanged
+    AddHandler chkPoro.CheckedChanged, AddressOf chkPoro_CheckedChanged
+    AddHandler chkPerm.CheckedChanged, AddressOf chkPerm_CheckedChanged
+    AddHandler chkSw.CheckedChanged, AddressOf chkSw_CheckedChanged
+
     'Default Mouse Pointer - Remove hourglass
     Me.Cursor = Cursors.Default
 

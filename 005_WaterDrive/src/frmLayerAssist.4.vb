@@ -206,24 +206,24 @@ Partial Class frmLayerAssist
 
 #Region "Input Check"
 
-    Private Sub chkGR_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGR.CheckedChanged
+    Private Sub chkGR_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The flag is read by Init_Input and TabChange_Input. Redrawing from the arrays lets a
         ' re-checked column show its earlier values.
         GRCheck = chkGR.Checked
         MoveGrid_Input()
     End Sub
 
-    Private Sub chkPoro_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPoro.CheckedChanged
+    Private Sub chkPoro_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         PoroCheck = chkPoro.Checked
         MoveGrid_Input()
     End Sub
 
-    Private Sub chkPerm_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPerm.CheckedChanged
+    Private Sub chkPerm_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         PermCheck = chkPerm.Checked
         MoveGrid_Input()
     End Sub
 
-    Private Sub chkSw_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSw.CheckedChanged
+    Private Sub chkSw_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SwCheck = chkSw.Checked
         MoveGrid_Input()
     End Sub
