@@ -1,0 +1,93 @@
+Imports System.Reflection
+
+' Drives the forms as a user does: calls the routines their buttons call and answers their
+' message boxes.
+Friend Module Ui
+
+    Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase
+
+    ''' <summary>Calls a routine of the form that is not public (a button's handler, say).</summary>
+    Function CallPrivate(ByVal owner As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Dim m As MethodInfo = owner.GetType().GetMethods(Flags).First(Function(x) String.Equals(x.Name, name, StringComparison.OrdinalIgnoreCase) AndAlso x.GetParameters().Length = args.Length)
+        Try
+            Return m.Invoke(owner, args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
+    ''' <summary>Calls a button's Click handler as the button does.</summary>
+    Sub Click(ByVal owner As Object, ByVal handler As String)
+        CallPrivate(owner, handler, owner, EventArgs.Empty)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A control or field of the form, Friend or Private included.</summary>
+    Function Member(ByVal owner As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = owner.GetType().GetProperty(name, Flags)
+        If p IsNot Nothing Then Return p.GetValue(owner, Nothing)
+        Return owner.GetType().GetField(name, Flags).GetValue(owner)
+    End Function
+
+    Sub SetMember(ByVal owner As Object, ByVal name As String, ByVal value As Object)
+        owner.GetType().GetField(name, Flags).SetValue(owner, value)
+    End Sub
+
+    Function Text(ByVal owner As Object, ByVal name As String) As String
+        Return CType(Member(owner, name), Control).Text
+    End Function
+
+    Function Number(ByVal owner As Object, ByVal name As String) As Double
+        Return Double.Parse(Text(owner, name).Replace(",", ""))
+    End Function
+
+    Sub SetText(ByVal owner As Object, ByVal name As String, ByVal value As String)
+        CType(Member(owner, name), Control).Text = value
+    End Sub
+
+    ''' <summary>The texts of the message boxes the last AnswerDialogs closed.</summary>
+    Public ReadOnly Messages As New List(Of String)
+
+    ''' <summary>Runs the action and closes each message box or other modal window it shows.</summary>
+    Function AnswerDialogs(ByVal action As Action) As List(Of String)
+        Messages.Clear()
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.Modal OrElse f.GetType().Name.Contains("MessageBox") Then
+                                       Dim msg As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       Messages.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return New List(Of String)(Messages)
+    End Function
+
+    Private MainWindow As Form
+
+    ''' <summary>
+    ''' Opens a tool as the program does: a child of the main window, whose start has copied the
+    ''' chart settings that the tools read.
+    ''' </summary>
+    Function Opened(ByVal t As Type) As Form
+        If MainWindow Is Nothing OrElse MainWindow.IsDisposed Then
+            MainWindow = New WaterDrive.frmMain
+            AnswerDialogs(Sub() MainWindow.Show())
+            Application.DoEvents()
+        End If
+        Dim f As Form = CType(Activator.CreateInstance(t), Form)
+        f.MdiParent = MainWindow
+        AnswerDialogs(Sub() f.Show())
+        Application.DoEvents()
+        Return f
+    End Function
+
+End Module
