@@ -34,7 +34,7 @@ Friend Module Ui
     End Sub
 
     Function Text(ByVal owner As Object, ByVal name As String) As String
-        Return CType(Member(owner, name), Control).Text
+        Return CStr(Member(owner, name).Text)
     End Function
 
     Function Number(ByVal owner As Object, ByVal name As String) As Double
@@ -42,7 +42,7 @@ Friend Module Ui
     End Function
 
     Sub SetText(ByVal owner As Object, ByVal name As String, ByVal value As String)
-        CType(Member(owner, name), Control).Text = value
+        Member(owner, name).Text = value
     End Sub
 
     ''' <summary>The texts of the message boxes the last AnswerDialogs closed.</summary>

@@ -1,0 +1,153 @@
+Imports WaterDrive
+
+' The waterflood tools of the first version, each through the routines its buttons call.
+Public Class ToolTests
+
+    Private Shared Function Grid(ByVal f As Form, ByVal name As String) As C1.Win.C1FlexGrid.C1FlexGrid
+        Return CType(Member(f, name), C1.Win.C1FlexGrid.C1FlexGrid)
+    End Function
+
+    <Fact>
+    Sub VerticalConingCriticalRatesAndBreakthrough()
+        Dim f As Form = Opened(GetType(frmWConing))
+        Click(f, "btnExample_Click")
+        Member(f, "optCalculate1").Checked = True
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
+        For i As Integer = 1 To 5
+            Assert.True(Number(f, "txtCritRate" & i) > 0, "critical rate " & i)
+        Next
+        Dim tSC As Double = Number(f, "txtBreakthroughSC"), tBJ As Double = Number(f, "txtBreakthroughBJ")
+        Assert.True(tSC > 0 AndAlso tBJ > 0)
+        Dim g = Grid(f, "C1FlexGridResults")
+        Assert.True(CDbl(g(40, 3)) > CDbl(g(10, 3)))
+        ' Below the critical rate the cone never breaks through.
+        SetText(f, "txtOilFlowRate", "1")
+        AnswerDialogs(Sub() Click(f, "btnCalculate_Click"))
+        Assert.Equal("", Text(f, "txtBreakthroughSC"))
+    End Sub
+
+    <Fact>
+    Sub HorizontalConingCalculatesAndKeepsItsCaseFile()
+        Dim f As Form = Opened(GetType(frmHConing))
+        Click(f, "btnExample_Click")
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
+        Assert.True(Number(f, "txtCritRate1") > 0)
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005case.cnh")
+        CallPrivate(f, "SaveData", file)
+        CallPrivate(f, "NewFile")
+        CallPrivate(f, "LoadData", file)
+        Assert.Equal(92, Number(f, "txtOilZone"))
+        Assert.Equal(0.76, Number(f, "txtOilDens"), 4)
+    End Sub
+
+    <Fact>
+    Sub CraigGeffenMorsePrediction()
+        Dim f As Form = Opened(GetType(frmCGMPreds))
+        Click(f, "btnExample_Click")
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
+        Assert.InRange(Number(f, "txtEaBT"), 0.3, 1)
+        Assert.True(Number(f, "txtNpBreakthrough") > 0)
+    End Sub
+
+    <Fact>
+    Sub DykstraParsonsRecoveryPrediction()
+        Dim f As Form = Opened(GetType(frmDPRecPreds))
+        Click(f, "btnExample_Click")
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
+        Assert.NotEqual("", Text(f, "txtBreakthoughTime"))
+    End Sub
+
+    <Fact>
+    Sub HeterogeneityCoefficientsAndTheirCaseFile()
+        Dim f As Form = Opened(GetType(frmHeterogeneity))
+        Click(f, "btnExample_Click")
+        Dim lorenz As Double = Number(f, "txtLorenz"), V As Double = Number(f, "txtDykstra")
+        Assert.InRange(lorenz, 0.1, 1)
+        Assert.InRange(V, 0.3, 1)
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005case.het")
+        CallPrivate(f, "SaveData", file)
+        Click(f, "btnNew_Click")
+        Assert.Equal(0, CInt(Member(f, "NoPoints")))
+        CallPrivate(f, "LoadData", file)
+        Assert.Equal(lorenz, Number(f, "txtLorenz"), 4)
+    End Sub
+
+    <Fact>
+    Sub LayerAssistantZonesTheExampleLog()
+        Dim f As Form = Opened(GetType(frmLayerAssist))
+        Click(f, "btnExample_Click")
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
+        Assert.True(Number(f, "txtNoLayers") >= 1)
+    End Sub
+
+    <Fact>
+    Sub VerticalSweepFallsAsHeterogeneityRises()
+        Dim f As Form = Opened(GetType(frmVertSweep))
+        SetText(f, "txtMobility", "2") : SetText(f, "txtfw", "0.8") : SetText(f, "txtSwc", "0.2")
+        SetText(f, "txtDykstra", "0.3")
+        Click(f, "btnCalculate_Click")
+        Dim evLow As Double = Number(f, "txtEv")
+        SetText(f, "txtDykstra", "0.8")
+        Click(f, "btnCalculate_Click")
+        Assert.InRange(evLow, 0.05, 1)
+        Assert.True(Number(f, "txtEv") < evLow)
+    End Sub
+
+    <Fact>
+    Sub UnitConverterMetresToFeet()
+        Dim f As Form = Opened(GetType(frmConvert))
+        Member(f, "lstLength1").SelectedIndex = 2
+        Member(f, "lstLength2").SelectedIndex = 5
+        SetText(f, "txtLength1", "1")
+        Click(f, "btnCalculate_Click")
+        Assert.Equal(3.28084, Number(f, "txtLength2"), 4)
+    End Sub
+
+    <Fact>
+    Sub LogWORHistoryAndTrendFit()
+        Dim f As Form = Opened(GetType(frmLogWOR))
+        Dim g = Grid(f, "GridHistory")
+        ' Monthly history whose WOR grows tenfold for each million barrels produced.
+        Dim cum As Double = 0
+        For i As Integer = 1 To 24
+            Dim oil As Double = 50000
+            Dim wor As Double = 10 ^ (-1 + cum / 1000000.0)
+            g(i, 0) = New Date(2010, 1, 1).AddMonths(i - 1).ToString("d")
+            g(i, 1) = oil
+            g(i, 2) = oil * wor
+            cum += oil
+        Next
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
+        Assert.Equal(24, CInt(Member(f, "NoHistoryPoints")))
+        For i As Integer = 1 To 4
+            CallPrivate(f, "AddTrendPoint", 1, i * 0.2, 10 ^ (-1 + i * 0.2))
+        Next
+        CallPrivate(f, "BestFit_MID")
+        Assert.Equal(1, Number(f, "txtMidGradient"), 4)
+        Assert.Equal(-1, Number(f, "txtMidIntercept"), 4)
+    End Sub
+
+    <Fact>
+    Sub ReverseWelgeCurveFromPickedPoints()
+        Dim f As Form = Opened(GetType(frmRevWelge))
+        SetText(f, "txtSwc", "0.2") : SetText(f, "txtSor", "0.25") : SetText(f, "txtBo", "1.2") : SetText(f, "txtBw", "1")
+        Dim Sw() As Double = CType(Member(f, "SelectSw"), Double()), fw() As Double = CType(Member(f, "Selectfw"), Double())
+        Dim pts(,) As Double = {{0.45, 0.6}, {0.55, 0.8}, {0.65, 0.92}, {0.7, 0.96}}
+        For i As Integer = 0 To 3
+            Sw(i + 1) = pts(i, 0) : fw(i + 1) = pts(i, 1)
+        Next
+        SetMember(f, "SelectNumberPoints", 4)
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnBestFit_Click")))
+        Dim Npd() As Double = CType(Member(f, "polyWelgeNpd"), Double())
+        Dim cut() As Double = CType(Member(f, "polyWelgeWatercut"), Double())
+        For j As Integer = 2 To 100
+            Assert.True(Npd(j) >= Npd(j - 1))
+        Next
+        Assert.True(cut(100) > cut(1))
+        ' Too few points: the fit is refused.
+        SetMember(f, "SelectNumberPoints", 2)
+        Assert.Single(AnswerDialogs(Sub() Click(f, "btnBestFit_Click")))
+        Assert.False(CBool(Member(f, "CalcSuccess")))
+    End Sub
+
+End Class
