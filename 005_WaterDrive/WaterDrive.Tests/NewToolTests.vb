@@ -1,6 +1,7 @@
 Imports WaterDrive
 
 ' The nine tools written for the navigation pane, each through its Calculate button.
+<Collection("Forms")>
 Public Class NewToolTests
 
     Private Shared Function Calc(ByVal t As Type, ByVal ParamArray inputs() As String) As Form

@@ -1,6 +1,7 @@
 Imports WaterDrive
 
 ' The waterflood tools of the first version, each through the routines its buttons call.
+<Collection("Forms")>
 Public Class ToolTests
 
     Private Shared Function Grid(ByVal f As Form, ByVal name As String) As C1.Win.C1FlexGrid.C1FlexGrid

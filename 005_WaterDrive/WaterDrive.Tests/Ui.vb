@@ -91,3 +91,20 @@ Friend Module Ui
     End Function
 
 End Module
+
+' All the tests share one main window on one thread; it is closed when they are done.
+<CollectionDefinition("Forms")>
+Public Class FormsCollection
+    Implements ICollectionFixture(Of FormsFixture)
+End Class
+
+Public Class FormsFixture
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        Application.DoEvents()
+    End Sub
+End Class
