@@ -20,7 +20,7 @@ Partial Friend Class frmCGMPreds
         SelectMarkerkro = My.Settings.Markerkro
         SelectMarkerkrw = My.Settings.Markerkrw
         SelectMarkerfw = My.Settings.Markerfw
-        SelectMarkerWelgeSL = My.Settings.MarkerWSL
+        SelectMarkerWelgeSL = My.Settings.MarkerWelgeSL
 
         SelectColorOilRate = My.Settings.ColorOilRate
         SelectColorWaterRate = My.Settings.ColorWaterRate
@@ -30,7 +30,7 @@ Partial Friend Class frmCGMPreds
         SelectColorkro = My.Settings.Colorkro
         SelectColorkrw = My.Settings.Colorkrw
         SelectColorfw = My.Settings.Colorfw
-        SelectColorWelgeSL = My.Settings.ColorWSL
+        SelectColorWelgeSL = My.Settings.ColorWelgeSL
 
         SeriesShadowOffset = My.Settings.SeriesShadowOffset
     End Sub

@@ -284,7 +284,7 @@ Partial Friend Class frmDPRecPreds
         SelectMarkerkro = My.Settings.Markerkro
         SelectMarkerkrw = My.Settings.Markerkrw
         SelectMarkerfw = My.Settings.Markerfw
-        SelectMarkerWelgeSL = My.Settings.MarkerWSL
+        SelectMarkerWelgeSL = My.Settings.MarkerWelgeSL
 
         SelectColorOilRate = My.Settings.ColorOilRate
         SelectColorWaterRate = My.Settings.ColorWaterRate
@@ -294,7 +294,7 @@ Partial Friend Class frmDPRecPreds
         SelectColorkro = My.Settings.Colorkro
         SelectColorkrw = My.Settings.Colorkrw
         SelectColorfw = My.Settings.Colorfw
-        SelectColorWelgeSL = My.Settings.ColorWSL
+        SelectColorWelgeSL = My.Settings.ColorWelgeSL
 
         SeriesShadowOffset = My.Settings.SeriesShadowOffset
 

@@ -78,6 +78,7 @@ Partial Public Class frmMain
         _Shared.LegendDock = My.Settings.LegendDock
         _Shared.LegendAlign = My.Settings.LegendAlign
         _Shared.LegendPlace = My.Settings.LegendPlace
+        _Shared.AxisUnits = My.Settings.AxisUnits
         _Shared.MarkerSize = My.Settings.MarkerSize
         _Shared.SelectMarkerkro = My.Settings.Markerkro
         _Shared.SelectMarkerkrw = My.Settings.Markerkrw
@@ -459,18 +460,21 @@ Partial Public Class frmMain
 
     End Sub
     Public Sub setLegendType(ByVal selected As String)
-        ' Only the saved setting changes here. The _Shared.LegendType value copied at load is left
-        ' as it was until the next load. The same applies to the dock, alignment and place setters
-        ' below.
+        ' The shared value changes with the saved setting, so charts drawn afterwards use it. The
+        ' same applies to the dock, alignment and place setters below.
+        _Shared.LegendType = selected
         My.Settings.LegendType = selected
     End Sub
     Public Sub setLegendPosition(ByVal selected As String)
+        _Shared.LegendDock = selected
         My.Settings.LegendDock = selected
     End Sub
     Public Sub setLegendAlignment(ByVal selected As String)
+        _Shared.LegendAlign = selected
         My.Settings.LegendAlign = selected
     End Sub
     Public Sub setLegendPlace(ByVal selected As String)
+        _Shared.LegendPlace = selected
         My.Settings.LegendPlace = selected
     End Sub
     Public Sub setAxisFont(ByVal fnt As Font)
