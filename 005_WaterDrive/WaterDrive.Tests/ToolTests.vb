@@ -151,4 +151,21 @@ Public Class ToolTests
         Assert.False(CBool(Member(f, "CalcSuccess")))
     End Sub
 
+    <Fact>
+    Sub SingleLayerFractionalFlowBreakthrough()
+        Dim f As Form = Opened(GetType(frmHomoFracFlow))
+        For Each kv In {"txtThickness=50", "txtLength=2000", "txtWidth=1000", "txtDip=0", "txtPorosity=0.2", "txtPermeability=200",
+                        "txtSwc=0.2", "txtSor=0.25", "txtkro=0.8", "txtkrw=0.3", "txtUo=2", "txtUw=0.5", "txtBoi=1.2", "txtBo=1.2",
+                        "txtBw=1", "txtOilDens=0.8", "txtWatDens=1.0", "txtQi=1", "txtCoreyNo=2", "txtCoreyNw=2"}
+            SetText(f, kv.Split("="c)(0), kv.Split("="c)(1))
+        Next
+        Member(f, "dtSStartDate").Value = New Date(2020, 1, 1)
+        Member(f, "dtSEndDate").Value = New Date(2030, 1, 1)
+        Dim msgs = AnswerDialogs(Sub() Click(f, "btnCalculate_Click"))
+        Assert.True(msgs.Count = 0, String.Join(" | ", msgs))
+        Assert.InRange(Number(f, "txtSwbt"), 0.2, 0.75)
+        Assert.InRange(Number(f, "txtFwbt"), 0.01, 1)
+        Assert.True(Number(f, "txtNpdbt") > 0)
+    End Sub
+
 End Class
