@@ -168,10 +168,12 @@ Namespace C1.Win.C1Ribbon
         End Property
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            If Not _initializing Then RibbonItem.EnterInit()
             _initializing = True
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            If _initializing Then RibbonItem.ExitInit()
             _initializing = False
             Rebuild()
         End Sub

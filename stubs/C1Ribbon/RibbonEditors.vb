@@ -81,7 +81,7 @@ Namespace C1.Win.C1Ribbon
                 _selectedIndex = value
                 If value >= 0 Then MyBase.Text = _items(value).Text
                 UpdateViews()
-                RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
+                If Not Initializing Then RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -255,7 +255,7 @@ Namespace C1.Win.C1Ribbon
                 Dim changed As Boolean = value <> _value
                 _value = value
                 UpdateViews()
-                If changed Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
+                If changed AndAlso Not Initializing Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -302,7 +302,7 @@ Namespace C1.Win.C1Ribbon
                 If value = _checked Then Return
                 _checked = value
                 UpdateViews()
-                RaiseEvent CheckedChanged(Me, EventArgs.Empty)
+                If Not Initializing Then RaiseEvent CheckedChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -355,7 +355,7 @@ Namespace C1.Win.C1Ribbon
                 If value = _color Then Return
                 _color = value
                 UpdateViews()
-                RaiseEvent SelectedColorChanged(Me, EventArgs.Empty)
+                If Not Initializing Then RaiseEvent SelectedColorChanged(Me, EventArgs.Empty)
             End Set
         End Property
 

@@ -87,7 +87,26 @@ Namespace C1.Win.C1Ribbon
         Private _largeImage As Image
         Friend ReadOnly Views As New List(Of ToolStripItem)
 
+        ' How many ribbons on this thread are between BeginInit and EndInit: the designer's
+        ' settings of values then raise no change events (as with the standard controls).
+        <ThreadStatic> Private Shared _initDepth As Integer
+
         Public Event Click As EventHandler
+
+        Friend Shared Sub EnterInit()
+            _initDepth += 1
+        End Sub
+
+        Friend Shared Sub ExitInit()
+            _initDepth = Math.Max(0, _initDepth - 1)
+        End Sub
+
+        ''' <summary>True while a ribbon's designer code runs; value changes then raise no events.</summary>
+        Protected Shared ReadOnly Property Initializing As Boolean
+            Get
+                Return _initDepth > 0
+            End Get
+        End Property
 
         Public Property Name As String = ""
         Public Property Tag As Object
@@ -292,7 +311,7 @@ Namespace C1.Win.C1Ribbon
                         other.Pressed = False
                     Next
                 End If
-                RaiseEvent PressedButtonChanged(Me, EventArgs.Empty)
+                If Not Initializing Then RaiseEvent PressedButtonChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
