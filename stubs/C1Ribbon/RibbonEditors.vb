@@ -16,7 +16,7 @@ Namespace C1.Win.C1Ribbon
             If label <> "" Then
                 Dim caption As New Label With {.Text = label, .AutoSize = True, .TextAlign = ContentAlignment.MiddleLeft}
                 panel.Controls.Add(caption)
-                Dim w As Integer = If(labelWidth > 0, labelWidth, TextRenderer.MeasureText(label, caption.Font).Width + 4)
+                Dim w As Integer = If(labelWidth > 0, labelWidth, TextRenderer.MeasureText(label, caption.Font).Width + 8)
                 caption.AutoSize = False
                 caption.SetBounds(0, 0, w, editor.Height)
                 x = w + 2
