@@ -52,20 +52,27 @@ Namespace C1.Win.C1Ribbon
 
         Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As RibbonItem)
             MyBase.InsertItem(index, item)
+            If item IsNot Nothing Then item.Containers.Add(Me)
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub RemoveItem(ByVal index As Integer)
+            If Me(index) IsNot Nothing Then Me(index).Containers.Remove(Me)
             MyBase.RemoveItem(index)
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub SetItem(ByVal index As Integer, ByVal item As RibbonItem)
+            If Me(index) IsNot Nothing Then Me(index).Containers.Remove(Me)
             MyBase.SetItem(index, item)
+            If item IsNot Nothing Then item.Containers.Add(Me)
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub ClearItems()
+            For Each item As RibbonItem In Me.Where(Function(x) x IsNot Nothing)
+                item.Containers.Remove(Me)
+            Next
             MyBase.ClearItems()
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
@@ -86,6 +93,8 @@ Namespace C1.Win.C1Ribbon
         Private _smallImage As Image
         Private _largeImage As Image
         Friend ReadOnly Views As New List(Of ToolStripItem)
+        ''' <summary>The item lists that hold this item.</summary>
+        Friend ReadOnly Containers As New List(Of RibbonItemCollection)
 
         ' How many ribbons on this thread are between BeginInit and EndInit: the designer's
         ' settings of values then raise no change events (as with the standard controls).
@@ -268,31 +277,17 @@ Namespace C1.Win.C1Ribbon
 
     ''' <summary>
     ''' A button that stays pressed or released; each change raises PressedButtonChanged. Buttons
-    ''' that share a ToggleGroupName act as one choice: pressing one releases the others.
+    ''' that share a ToggleGroupName act as one choice: pressing one releases the others, and each
+    ''' button of the group raises PressedButtonChanged when the group's pressed button changes.
     ''' </summary>
     Public Class RibbonToggleButton
         Inherits RibbonItem
 
-        Private Shared ReadOnly Groups As New Dictionary(Of String, List(Of WeakReference))
         Private _pressed As Boolean
-        Private _toggleGroupName As String = ""
 
         Public Event PressedButtonChanged As EventHandler
 
-        Public Property ToggleGroupName As String
-            Get
-                Return _toggleGroupName
-            End Get
-            Set(ByVal value As String)
-                SyncLock Groups
-                    If _toggleGroupName <> "" Then Groups(_toggleGroupName).RemoveAll(Function(w) w.Target Is Me OrElse Not w.IsAlive)
-                    _toggleGroupName = If(value, "")
-                    If _toggleGroupName = "" Then Return
-                    If Not Groups.ContainsKey(_toggleGroupName) Then Groups(_toggleGroupName) = New List(Of WeakReference)
-                    Groups(_toggleGroupName).Add(New WeakReference(Me))
-                End SyncLock
-            End Set
-        End Property
+        Public Property ToggleGroupName As String = ""
 
         Public Property Pressed As Boolean
             Get
@@ -302,22 +297,34 @@ Namespace C1.Win.C1Ribbon
                 If value = _pressed Then Return
                 _pressed = value
                 UpdateViews()
-                If value AndAlso _toggleGroupName <> "" Then
-                    Dim others As RibbonToggleButton()
-                    SyncLock Groups
-                        others = Groups(_toggleGroupName).Select(Function(w) TryCast(w.Target, RibbonToggleButton)).Where(Function(b) b IsNot Nothing AndAlso b IsNot Me).ToArray()
-                    End SyncLock
-                    For Each other As RibbonToggleButton In others
-                        other.Pressed = False
+                If ToggleGroupName = "" Then
+                    If Not Initializing Then RaiseEvent PressedButtonChanged(Me, EventArgs.Empty)
+                    Return
+                End If
+                ' The group's pressed button changed: every button of the group (the buttons of that
+                ' name in the lists that hold this one) reports it.
+                Dim members As RibbonToggleButton() = Containers.SelectMany(Function(c) c).OfType(Of RibbonToggleButton)().
+                    Where(Function(b) b.ToggleGroupName = ToggleGroupName).Union({Me}).ToArray()
+                If value Then
+                    For Each other As RibbonToggleButton In members.Where(Function(b) b IsNot Me AndAlso b._pressed)
+                        other._pressed = False
+                        other.UpdateViews()
                     Next
                 End If
-                If Not Initializing Then RaiseEvent PressedButtonChanged(Me, EventArgs.Empty)
+                If Initializing Then Return
+                For Each member As RibbonToggleButton In members
+                    member.OnPressedButtonChanged()
+                Next
             End Set
         End Property
 
+        Private Sub OnPressedButtonChanged()
+            RaiseEvent PressedButtonChanged(Me, EventArgs.Empty)
+        End Sub
+
         Protected Overrides Sub OnClick(ByVal e As EventArgs)
             ' In a group the pressed button stays pressed; a lone button toggles.
-            Pressed = If(_toggleGroupName = "", Not Pressed, True)
+            Pressed = If(ToggleGroupName = "", Not Pressed, True)
             MyBase.OnClick(e)
         End Sub
 
