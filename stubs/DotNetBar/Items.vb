@@ -28,7 +28,6 @@ Namespace DevComponents.DotNetBar
 
         Public Property Name As String = ""
         Public Property ThemeAware As Boolean
-        Public Property Style As eDotNetBarStyle
 
         ''' <summary>The item whose SubItems hold this one.</summary>
         Friend Property Parent As BaseItem
@@ -689,18 +688,12 @@ Namespace DevComponents.DotNetBar
         End Sub
     End Class
 
-    ''' <summary>An item that holds a control on a bar or in a menu.</summary>
+    ''' <summary>An item that holds a control on a bar or in a menu (the forms give it none: it shows its text).</summary>
     Public Class ControlContainerItem
         Inherits BaseItem
 
-        Public Property Control As Control
         Public Property AllowItemResize As Boolean
         Public Property MenuVisibility As eMenuVisibility
-
-        Protected Overrides Function NewView(inMenu As Boolean) As ToolStripItem
-            If Control Is Nothing Then Return New ToolStripLabel()
-            Return New ToolStripControlHost(Control)
-        End Function
     End Class
 
     ''' <summary>A panel of a SideBar: a caption and the buttons (SubItems) shown when it is expanded.</summary>
