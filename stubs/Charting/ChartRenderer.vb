@@ -10,6 +10,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         ''' <summary>Where the last drawing put things.</summary>
         Friend Class RenderResult
             Friend ReadOnly PointHits As New List(Of PointHit)
+            Friend ReadOnly LineHits As New List(Of LineHit)
             Friend ReadOnly PlotAreas As New List(Of KeyValuePair(Of ChartArea, RectangleF))
             Friend ReadOnly ZoomButtons As New List(Of KeyValuePair(Of Axis, RectangleF))
 
@@ -35,6 +36,20 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                         End If
                     End If
                 Next
+                If best Is Nothing Then
+                    ' Along a line between two points: the nearer of the two.
+                    For Each l As LineHit In LineHits
+                        Dim dx As Double = l.P1.X - l.P0.X, dy As Double = l.P1.Y - l.P0.Y
+                        Dim len2 As Double = dx * dx + dy * dy
+                        Dim t As Double = If(len2 = 0, 0, Math.Max(0, Math.Min(1, ((x - l.P0.X) * dx + (y - l.P0.Y) * dy) / len2)))
+                        Dim ex As Double = l.P0.X + t * dx - x, ey As Double = l.P0.Y + t * dy - y
+                        Dim d As Double = ex * ex + ey * ey
+                        If d <= l.Reach * l.Reach AndAlso d <= bestDistance Then
+                            bestDistance = d
+                            best = New PointHit() With {.Series = l.Series, .Index = If(t < 0.5, l.Index0, l.Index1), .Area = l.Area}
+                        End If
+                    Next
+                End If
                 If best IsNot Nothing Then
                     r.ChartElementType = ChartElementType.DataPoint
                     r.Series = best.Series
@@ -61,6 +76,15 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Friend Index As Integer
             Friend Area As ChartArea
             Friend Bounds As RectangleF
+        End Class
+
+        ''' <summary>A drawn line segment between two points of a series.</summary>
+        Friend Class LineHit
+            Friend Series As Series
+            Friend Index0, Index1 As Integer
+            Friend Area As ChartArea
+            Friend P0, P1 As PointF
+            Friend Reach As Single
         End Class
 
         Private Sub New()
@@ -119,16 +143,21 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Dim areas As List(Of ChartArea) = chart.ChartAreas.Where(Function(a) a.Visible).ToList()
             Dim autoCount As Integer = areas.Where(Function(a) a.Position.Auto).Count()
             Dim slot As Integer = 0
+            Dim rects As New Dictionary(Of ChartArea, RectangleF)
             For Each a As ChartArea In areas
-                Dim rect As RectangleF
                 If a.Position.Auto Then
                     Dim h As Single = inner.Height / autoCount
-                    rect = New RectangleF(inner.X, inner.Y + h * slot, inner.Width, h)
+                    rects(a) = New RectangleF(inner.X, inner.Y + h * slot, inner.Width, h)
                     slot += 1
                 Else
-                    rect = a.Position.ToRectangle(bounds)
+                    rects(a) = a.Position.ToRectangle(bounds)
                 End If
-                DrawArea(g, chart, a, rect, result)
+            Next
+            Dim aligned As Dictionary(Of ChartArea, RectangleF) = AlignedPlots(chart, areas, rects)
+            For Each a As ChartArea In areas
+                Dim forced As RectangleF = Nothing
+                aligned.TryGetValue(a, forced)
+                DrawArea(g, chart, a, rects(a), result, forced)
             Next
 
             For Each lg As Legend In inside
@@ -316,7 +345,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Private Shared Function IsLineType(t As SeriesChartType) As Boolean
             Return t = SeriesChartType.Line OrElse t = SeriesChartType.FastLine OrElse t = SeriesChartType.Spline OrElse t = SeriesChartType.StepLine OrElse
-                   t = SeriesChartType.Radar OrElse t = SeriesChartType.Polar
+                   t = SeriesChartType.Polar
         End Function
 
         Private Shared Function IsPointType(t As SeriesChartType) As Boolean
@@ -415,11 +444,12 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End If
 
             Dim mn As Double = data.Min, mx As Double = data.Max
-            If Not data.HasAny Then
+            If data.HasAny Then
+                mn -= pad : mx += pad
+            Else
                 mn = If(Double.IsNaN(setMin), 0, setMin)
                 mx = If(Double.IsNaN(setMax), mn + If(isDate, 30, 100), setMax)
             End If
-            mn -= pad : mx += pad
             If ax.IsStartedFromZero AndAlso Not isDate Then
                 If mn > 0 Then mn = 0
                 If mx < 0 Then mx = 0
@@ -610,11 +640,62 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                    t = SeriesChartType.Bar OrElse t = SeriesChartType.StackedBar OrElse t = SeriesChartType.StackedBar100
         End Function
 
-        ''' <summary>Draws one chart area in rect: background, grid, series, axes, cursors.</summary>
-        Private Shared Sub DrawArea(g As Graphics, chart As Chart, a As ChartArea, rect As RectangleF, result As RenderResult)
+        ''' <summary>The area another area aligns with (AlignWithChartArea), or Nothing.</summary>
+        Friend Shared Function AlignTarget(chart As Chart, a As ChartArea) As ChartArea
+            If String.IsNullOrEmpty(a.AlignWithChartArea) OrElse a.AlignWithChartArea = a.Name Then Return Nothing
+            Return chart.ChartAreas.FindByName(a.AlignWithChartArea)
+        End Function
+
+        ''' <summary>
+        ''' Plot rectangles of areas that align their plots with another area: side by side (Horizontal)
+        ''' they share the top and bottom of their plots, one above the other (Vertical) the left and right.
+        ''' Each area's own plot is found first by drawing on a scratch surface.
+        ''' </summary>
+        Private Shared Function AlignedPlots(chart As Chart, areas As List(Of ChartArea), rects As Dictionary(Of ChartArea, RectangleF)) As Dictionary(Of ChartArea, RectangleF)
+            Dim forced As New Dictionary(Of ChartArea, RectangleF)
+            Dim pairs As List(Of ChartArea) = areas.Where(Function(a) (a.AlignmentStyle And AreaAlignmentStyles.PlotPosition) <> 0 AndAlso
+                                                                     AlignTarget(chart, a) IsNot Nothing AndAlso rects.ContainsKey(AlignTarget(chart, a))).ToList()
+            If pairs.Count = 0 Then Return forced
+            Dim own As New RenderResult()
+            Using bmp As New Bitmap(1, 1), sg As Graphics = Graphics.FromImage(bmp)
+                For Each a As ChartArea In areas
+                    DrawArea(sg, chart, a, rects(a), own, Nothing)
+                Next
+            End Using
+            Dim natural As Dictionary(Of ChartArea, RectangleF) = own.PlotAreas.ToDictionary(Function(kv) kv.Key, Function(kv) kv.Value)
+            For Each a As ChartArea In pairs
+                Dim b As ChartArea = AlignTarget(chart, a)
+                Dim pa As RectangleF = If(forced.ContainsKey(a), forced(a), natural(a))
+                Dim pb As RectangleF = If(forced.ContainsKey(b), forced(b), natural(b))
+                If (a.AlignmentOrientation And AreaAlignmentOrientations.Horizontal) <> 0 Then
+                    Dim top As Single = Math.Max(pa.Top, pb.Top), bottom As Single = Math.Min(pa.Bottom, pb.Bottom)
+                    If bottom > top Then
+                        pa = New RectangleF(pa.X, top, pa.Width, bottom - top)
+                        pb = New RectangleF(pb.X, top, pb.Width, bottom - top)
+                    End If
+                End If
+                If (a.AlignmentOrientation And AreaAlignmentOrientations.Vertical) <> 0 Then
+                    Dim left As Single = Math.Max(pa.Left, pb.Left), right As Single = Math.Min(pa.Right, pb.Right)
+                    If right > left Then
+                        pa = New RectangleF(left, pa.Y, right - left, pa.Height)
+                        pb = New RectangleF(left, pb.Y, right - left, pb.Height)
+                    End If
+                End If
+                forced(a) = pa
+                forced(b) = pb
+            Next
+            Return forced
+        End Function
+
+        ''' <summary>Draws one chart area in rect: background, grid, series, axes, cursors. A forced plot rectangle (from alignment) replaces the area's own.</summary>
+        Private Shared Sub DrawArea(g As Graphics, chart As Chart, a As ChartArea, rect As RectangleF, result As RenderResult, forced As RectangleF)
             Dim firstArea As String = If(chart.ChartAreas.Count > 0, chart.ChartAreas(0).Name, "")
             Dim series As List(Of Series) = chart.Series.Where(Function(s) s.Enabled AndAlso
                 If(s.ChartArea.Length = 0 OrElse chart.ChartAreas.IndexOf(s.ChartArea) < 0, firstArea, s.ChartArea) = a.Name).ToList()
+            If series.Any(Function(s) s.ChartType = SeriesChartType.Radar) Then
+                DrawRadarArea(g, a, rect, series, result)
+                Return
+            End If
             Dim indexed As Dictionary(Of Series, Boolean) = series.ToDictionary(Function(s) s, Function(s) IsIndexed(s))
 
             ' Data ranges per axis.
@@ -725,6 +806,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 Next
                 plot = New RectangleF(rect.X + left, rect.Y + top, Math.Max(10, rect.Width - left - right), Math.Max(10, rect.Height - top - bottom))
             End If
+            If forced.Width > 0 AndAlso forced.Height > 0 Then plot = forced
 
             For Each ax As Axis In a.Axes
                 If ax.IsVertical Then
@@ -746,7 +828,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Dim gridX As Axis = If(a.AxisX.IsShown OrElse Not a.AxisX2.IsShown, a.AxisX, a.AxisX2)
             Dim gridY As Axis = If(a.AxisY.IsShown OrElse Not a.AxisY2.IsShown, a.AxisY, a.AxisY2)
             For Each ax As Axis In {gridX, gridY}
-                If Not ax.MajorGrid.Enabled Then Continue For
+                If Not ax.MajorGrid.Enabled OrElse ax.Enabled = AxisEnabled.False Then Continue For
                 Using pen As Pen = MakePen(ax.MajorGrid.LineColor, ax.MajorGrid.LineWidth, ax.MajorGrid.LineDashStyle)
                     If pen Is Nothing Then Continue For
                     For Each v As Double In TickValues(ax, ax.MajorGrid.Interval)
@@ -830,6 +912,132 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             result.PlotAreas.Add(New KeyValuePair(Of ChartArea, RectangleF)(a, plot))
         End Sub
 
+        ''' <summary>Draws a radar area: one spoke per point (category) from the centre, the value axis along the spokes.</summary>
+        Private Shared Sub DrawRadarArea(g As Graphics, a As ChartArea, rect As RectangleF, series As List(Of Series), result As RenderResult)
+            Dim ay As Axis = a.AxisY
+            Dim ext As New Extent()
+            Dim count As Integer = 0
+            Dim names As New List(Of String)
+            For Each s As Series In series
+                count = Math.Max(count, s.Points.Count)
+                For i As Integer = 0 To s.Points.Count - 1
+                    ext.Add(PointY(s.Points(i)))
+                    Dim name As String = s.Points(i).AxisLabel
+                    If name.Length = 0 Then name = FormatValue(a.AxisX, s.Points(i).XValue)
+                    If i >= names.Count Then names.Add(name)
+                Next
+            Next
+            a.AxisX.IsShown = False
+            a.AxisY.IsShown = True
+            ComputeScale(ay, ext, False, 0, rect.Height / 2)
+            Dim labelFont As Font = a.AxisX.LabelStyle.Font
+            If count < 3 Then count = Math.Max(count, 3)
+            ' The largest radius at which every category label still fits beside its spoke.
+            Dim lh As Single = labelFont.GetHeight(g)
+            Dim radius As Single = Math.Min(rect.Width, rect.Height) / 2 - 4
+            For i As Integer = 0 To names.Count - 1
+                Dim w As Single = g.MeasureString(names(i), labelFont).Width
+                Dim ang As Double = -Math.PI / 2 + i * 2 * Math.PI / count
+                Dim cx As Double = Math.Abs(Math.Cos(ang)), sy As Double = Math.Abs(Math.Sin(ang))
+                If cx > 0.01 Then radius = CSng(Math.Min(radius, (rect.Width / 2 - 6 - w) / cx))
+                If sy > 0.01 Then radius = CSng(Math.Min(radius, (rect.Height / 2 - 4 - lh) / sy))
+            Next
+            radius = Math.Max(10, radius)
+            Dim centre As New PointF(rect.X + rect.Width / 2, rect.Y + rect.Height / 2)
+            ay.PixelStart = centre.Y
+            ay.PixelEnd = centre.Y - radius
+            a.AxisX.PixelStart = centre.X - radius
+            a.AxisX.PixelEnd = centre.X + radius
+            Dim spoke As Func(Of Integer, Double, PointF) =
+                Function(i, v)
+                    Dim r As Double = Math.Max(0, Math.Min(radius * 1.5, centre.Y - ay.ValueToPixelPosition(v)))
+                    Dim ang As Double = -Math.PI / 2 + i * 2 * Math.PI / count
+                    Return New PointF(CSng(centre.X + r * Math.Cos(ang)), CSng(centre.Y + r * Math.Sin(ang)))
+                End Function
+            Dim plot As New RectangleF(centre.X - radius, centre.Y - radius, 2 * radius, 2 * radius)
+
+            Using path As New GraphicsPath()
+                path.AddPolygon(Enumerable.Range(0, count).Select(Function(i) spoke(i, ay.ViewHigh)).ToArray())
+                Dim state As GraphicsState = g.Save()
+                g.SetClip(path)
+                FillBack(g, plot, a.BackColor, a.BackSecondaryColor, a.BackGradientStyle)
+                g.Restore(state)
+            End Using
+            Dim ticks As List(Of Double) = TickValues(ay, ay.MajorGrid.Interval)
+            If ay.MajorGrid.Enabled Then
+                Using pen As Pen = MakePen(ay.MajorGrid.LineColor, ay.MajorGrid.LineWidth, ay.MajorGrid.LineDashStyle)
+                    If pen IsNot Nothing Then
+                        For Each v As Double In ticks
+                            g.DrawPolygon(pen, Enumerable.Range(0, count).Select(Function(i) spoke(i, v)).ToArray())
+                        Next
+                    End If
+                End Using
+            End If
+            Using pen As Pen = MakePen(If(a.AxisX.MajorGrid.Enabled, a.AxisX.MajorGrid.LineColor, ay.LineColor), 1, ChartDashStyle.Solid)
+                If pen IsNot Nothing Then
+                    For i As Integer = 0 To count - 1
+                        g.DrawLine(pen, centre, spoke(i, ay.ViewHigh))
+                    Next
+                End If
+            End Using
+            Using b As New SolidBrush(a.AxisX.LabelStyle.ForeColor)
+                For i As Integer = 0 To names.Count - 1
+                    Dim p As PointF = spoke(i, ay.ViewHigh)
+                    Dim size As SizeF = g.MeasureString(names(i), labelFont)
+                    Dim dx As Single = p.X - centre.X, dy As Single = p.Y - centre.Y
+                    Dim x As Single = If(Math.Abs(dx) < 1, p.X - size.Width / 2, If(dx > 0, p.X + 4, p.X - size.Width - 4))
+                    Dim y As Single = If(Math.Abs(dy) < 1, p.Y - size.Height / 2, If(dy > 0, p.Y + 2, p.Y - size.Height - 2))
+                    g.DrawString(names(i), labelFont, b, x, y)
+                Next
+            End Using
+
+            For Each s As Series In series
+                Dim c As Color = SeriesColor(s)
+                Dim pts As New List(Of PointF)
+                Dim idx As New List(Of Integer)
+                For i As Integer = 0 To s.Points.Count - 1
+                    Dim v As Double = PointY(s.Points(i))
+                    If Double.IsNaN(v) Then Continue For
+                    pts.Add(spoke(i, v))
+                    idx.Add(i)
+                Next
+                If pts.Count >= 2 Then
+                    ' Filled unless the series asks for a line or markers only.
+                    Dim style As String = s("RadarDrawingStyle")
+                    If s.ChartType = SeriesChartType.Radar AndAlso Not String.Equals(style, "Line", StringComparison.OrdinalIgnoreCase) AndAlso Not String.Equals(style, "Marker", StringComparison.OrdinalIgnoreCase) Then
+                        Using b As New SolidBrush(c)
+                            g.FillPolygon(b, pts.ToArray())
+                        End Using
+                    End If
+                    If Not String.Equals(style, "Marker", StringComparison.OrdinalIgnoreCase) Then
+                        Using pen As Pen = MakePen(If(s.BorderColor.IsEmpty, c, s.BorderColor), s.BorderWidth, s.BorderDashStyle)
+                            If pen IsNot Nothing Then g.DrawPolygon(pen, pts.ToArray())
+                        End Using
+                    End If
+                End If
+                For k As Integer = 0 To pts.Count - 1
+                    Dim p As DataPoint = s.Points(idx(k))
+                    Dim pc As Color = If(p.Color.IsEmpty, c, p.Color)
+                    If p.MarkerStyle <> MarkerStyle.None Then DrawMarker(g, p.MarkerStyle, pts(k).X, pts(k).Y, p.MarkerSize, MarkerFill(p, pc), MarkerEdge(p, pc))
+                    Dim half As Single = CSng(Math.Max(p.MarkerSize / 2.0, 3) + 2)
+                    result.PointHits.Add(New PointHit() With {.Series = s, .Index = idx(k), .Area = a, .Bounds = New RectangleF(pts(k).X - half, pts(k).Y - half, 2 * half, 2 * half)})
+                    DrawPointLabel(g, p, pts(k), p.MarkerSize)
+                Next
+            Next
+            ' The value labels along the first spoke, over the series.
+            Using b As New SolidBrush(ay.LabelStyle.ForeColor)
+                If ay.LabelStyle.Enabled Then
+                    For Each v As Double In ticks
+                        Dim p As PointF = spoke(0, v)
+                        Dim text As String = FormatValue(ay, v)
+                        Dim size As SizeF = g.MeasureString(text, ay.LabelStyle.Font)
+                        g.DrawString(text, ay.LabelStyle.Font, b, p.X - size.Width - 1, p.Y)
+                    Next
+                End If
+            End Using
+            result.PlotAreas.Add(New KeyValuePair(Of ChartArea, RectangleF)(a, plot))
+        End Sub
+
         Private Const TickLength As Single = 4
 
         ''' <summary>The space an axis needs beside the plot: ticks, labels and title.</summary>
@@ -884,20 +1092,28 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Dim lh As Single = font.GetHeight(g)
             Dim depth As Single = TickLength + 3
             Dim staggered As Boolean = Not ax.IsVertical AndAlso IsStaggered(g, ax, labels)
+            ' Labels too close to be read apart: only every step-th is written.
+            Dim stepEvery As Integer = 1
+            If labels.Count > 1 Then
+                Dim gap As Double = Enumerable.Range(1, labels.Count - 1).Min(Function(i) Math.Abs(ax.ValueToPixelPosition(labels(i).Key) - ax.ValueToPixelPosition(labels(i - 1).Key)))
+                Dim extent As Double = If(ax.IsVertical, lh, labels.Max(Function(kv) g.MeasureString(kv.Value, font).Width) / If(staggered, 2, 1)) + 2
+                If gap > 0 AndAlso gap < extent Then stepEvery = CInt(Math.Ceiling(extent / gap))
+            End If
             Using b As New SolidBrush(ax.LabelStyle.ForeColor)
                 Dim row As Integer = 0
                 For Each kv As KeyValuePair(Of Double, String) In labels
+                    row += 1
+                    If (row - 1) Mod stepEvery <> 0 Then Continue For
                     Dim p As Single = Clamp(ax.ValueToPixelPosition(kv.Key))
                     Dim size As SizeF = g.MeasureString(kv.Value, font)
                     If ax.IsVertical Then
                         Dim x As Single = If(outward < 0, sideX - depth - size.Width, sideX + depth)
                         g.DrawString(kv.Value, font, b, x, p - size.Height / 2)
                     Else
-                        Dim off As Single = If(staggered AndAlso row Mod 2 = 1, lh, 0)
+                        Dim off As Single = If(staggered AndAlso ((row - 1) \ stepEvery) Mod 2 = 1, lh, 0)
                         Dim y As Single = If(outward > 0, sideY + depth + off, sideY - depth - size.Height - off)
                         g.DrawString(kv.Value, font, b, p - size.Width / 2, y)
                     End If
-                    row += 1
                 Next
             End Using
             If labels.Count > 0 Then
@@ -934,7 +1150,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             For i As Integer = 0 To n - 1
                 Dim y As Double = PointY(s.Points(i))
                 Dim x As Double = PointX(s, indexed, i)
-                If Double.IsNaN(y) OrElse Double.IsInfinity(y) OrElse (ay.IsLogarithmic AndAlso y <= 0) OrElse (ax.IsLogarithmic AndAlso x <= 0) Then Continue For
+                If Double.IsNaN(y) OrElse Double.IsInfinity(y) OrElse Double.IsNaN(x) OrElse Double.IsInfinity(x) OrElse (ay.IsLogarithmic AndAlso y <= 0) OrElse (ax.IsLogarithmic AndAlso x <= 0) Then Continue For
                 pts(i) = New PointF(Clamp(ax.ValueToPixelPosition(x)), Clamp(ay.ValueToPixelPosition(y)))
                 ok(i) = True
             Next
@@ -976,6 +1192,18 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                         If pen IsNot Nothing Then pen.Dispose()
                     Next
                 End Try
+            End If
+
+            If IsLineType(s.ChartType) Then
+                Dim prev As Integer = -1
+                For i As Integer = 0 To n - 1
+                    If Not ok(i) Then
+                        prev = -1
+                        Continue For
+                    End If
+                    If prev >= 0 Then result.LineHits.Add(New LineHit() With {.Series = s, .Index0 = prev, .Index1 = i, .Area = a, .P0 = pts(prev), .P1 = pts(i), .Reach = Math.Max(3, s.BorderWidth / 2.0F + 2)})
+                    prev = i
+                Next
             End If
 
             ' Markers, hit areas and labels.
