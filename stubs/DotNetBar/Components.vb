@@ -244,6 +244,7 @@ Namespace DevComponents.Editors.DateTimeAdv
         Private _isEmpty As Boolean = True
         Private _format As eDateTimePickerFormat = eDateTimePickerFormat.Short
         Private _customFormat As String
+        Private _lastText As String = ""
 
         Public Sub New()
             ApplyFormat()
@@ -291,6 +292,7 @@ Namespace DevComponents.Editors.DateTimeAdv
             Set(value As eDateTimePickerFormat)
                 _format = value
                 ApplyFormat()
+                OnTextChanged(EventArgs.Empty)
             End Set
         End Property
 
@@ -301,6 +303,7 @@ Namespace DevComponents.Editors.DateTimeAdv
             Set(value As String)
                 _customFormat = value
                 ApplyFormat()
+                OnTextChanged(EventArgs.Empty)
             End Set
         End Property
 
@@ -308,8 +311,13 @@ Namespace DevComponents.Editors.DateTimeAdv
             Get
                 If _isEmpty Then Return ""
                 ' Mono's picker gives no text until it has been drawn, so the date is formatted here.
-                If MyBase.Text <> "" Then Return MyBase.Text
-                Return MyBase.Value.ToString(If(_format = eDateTimePickerFormat.Custom AndAlso Not String.IsNullOrEmpty(_customFormat), _customFormat, "d"))
+                Dim v = MyBase.Value
+                Select Case _format
+                    Case eDateTimePickerFormat.Long : Return v.ToLongDateString()
+                    Case eDateTimePickerFormat.Time : Return v.ToLongTimeString()
+                    Case eDateTimePickerFormat.Custom : Return If(String.IsNullOrEmpty(_customFormat), v.ToShortDateString(), v.ToString(_customFormat))
+                    Case Else : Return v.ToShortDateString()
+                End Select
             End Get
             Set(value As String)
                 If String.IsNullOrEmpty(value) Then
@@ -341,6 +349,16 @@ Namespace DevComponents.Editors.DateTimeAdv
         Protected Overrides Sub OnValueChanged(e As EventArgs)
             If _isEmpty Then IsEmpty = False
             MyBase.OnValueChanged(e)
+            OnTextChanged(EventArgs.Empty)
+        End Sub
+
+        ''' <summary>Raises TextChanged once for each change of the shown text (Mono's picker raises none
+        ''' when the date changes).</summary>
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            Dim t = Text
+            If t = _lastText Then Return
+            _lastText = t
+            MyBase.OnTextChanged(e)
         End Sub
 
         Protected Overrides Sub OnCloseUp(e As EventArgs)
