@@ -126,6 +126,11 @@ Public Class ToolTests
         ' The operating point lies on the straight-line inflow.
         Dim q As Double = CDbl(f.txtiRate.Text), bhp As Double = CDbl(f.txtiBHP.Text)
         Assert.Equal(4500 - q, bhp, 0)
+        Dim xls As String = Path.Combine(Path.GetTempPath(), "ProfileTests", "vlpipr.xls")
+        Directory.CreateDirectory(Path.GetDirectoryName(xls))
+        If IO.File.Exists(xls) Then IO.File.Delete(xls)
+        Assert.Empty(Answer(Sub() Click(f, "btnExcel_Click"), xls))
+        Assert.True(New FileInfo(xls).Length > 0)
         f.Close()
     End Sub
 
@@ -163,6 +168,81 @@ Public Class ToolTests
         Answer(Sub() Click(f, "btnCalculate_Click"))
         ' Drilling days fall from the first well's towards the last well's: (50 - 30) e^-0.32 + 30 for the second.
         Assert.Equal(44.5, CDbl(f.gridWellSched(2, 1)), 1)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Private Function ImportedHistory() As frmActual
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
+        Directory.CreateDirectory(dir)
+        Dim csv As String = Path.Combine(dir, "history.csv")
+        Dim lines As New List(Of String) From {"Month,ProdDays,Oil,Gas,Water"}
+        For m As Integer = 1 To 12
+            lines.Add(String.Format("01/{0:00}/2015,30,{1},{2},{3}", m, 3100, 1550, 310))
+        Next
+        IO.File.WriteAllLines(csv, lines)
+        Dim f = Shown(Of frmActual)()
+        Answer(Sub() Click(f, "btnImportProfile_Click"), csv)
+        Return f
+    End Function
+
+    <Fact>
+    Sub ActualProfileImportAndHistory()
+        Dim f As frmActual = ImportedHistory()
+        Assert.Equal(12, CInt(Member(f, "NoHistoryPoints")))
+        Dim cum() As Double = Member(f, "HistCumOilVolume")
+        Assert.Equal(12 * 3100.0, cum(12), 3)
+        f.txtInPlace.Text = "1000"
+        f.txtRecovery.Text = "300"
+        f.cboCalcFrequency.SelectedIndex = 0
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        ' January, calendar months: 3100 over 31 calendar days, or over 30 producing days.
+        Dim cd() As Double = Member(f, "CalcCDOilRate"), pd() As Double = Member(f, "CalcPDOilRate")
+        Assert.Equal(100.0, cd(1), 1)
+        Assert.Equal(103.33, pd(1), 1)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub IprBackCalculatedFromTestPoints()
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        f.txtIPRPres.Text = "4500"
+        f.gridRateBHP(1, 0) = 1000 : f.gridRateBHP(1, 1) = 3500
+        f.gridRateBHP(2, 0) = 2000 : f.gridRateBHP(2, 1) = 2500
+        f.lstPIMethod.SelectedIndex = 0
+        Assert.Empty(Answer(Sub() Click(f, "btnIPRBackCalculate_Click")))
+        Assert.Equal(1.0, CDbl(f.txtConstPI.Text), 4)
+        ' Fetkovich: q = C (Pr^2 - Pwf^2)^n through both points.
+        f.lstPIMethod.SelectedIndex = 2
+        Answer(Sub() Click(f, "btnIPRBackCalculate_Click"))
+        Dim c As Double = CDbl(f.txtFetC.Text), n As Double = CDbl(f.txtFetn.Text)
+        Assert.Equal(1000.0, c * (4500.0 ^ 2 - 3500.0 ^ 2) ^ n, 0)
+        Assert.Equal(2000.0, c * (4500.0 ^ 2 - 2500.0 ^ 2) ^ n, 0)
+        f.txtIPRPres.Text = ""
+        Assert.Single(Answer(Sub() Click(f, "btnIPRBackCalculate_Click")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ActualProfilePredictsUltimateAndAbandonment()
+        Dim f As frmActual = ImportedHistory()
+        Dim times(1000) As Double, rates(1000) As Double
+        For i As Integer = 1 To 12
+            times(i) = New Date(2015, 1, 1).ToOADate() + (i - 1) * 30
+            rates(i) = 1000 * Math.Exp(-0.002 * (i - 1) * 30)
+        Next
+        SetMember(f, "SelectTime", times)
+        SetMember(f, "SelectRate", rates)
+        SetMember(f, "SelectNumberPoints", 12)
+        f.chkAnchor.Checked = False
+        f.chkChart.Checked = True
+        f.rdoDecline1.Checked = True
+        Answer(Sub() CallPrivate(f, "Best_Fit"))
+        f.txtDeclQa.Text = "100"
+        Assert.Empty(Answer(Sub() Click(f, "btnPredict_Click")))
+        ' January's 3100 produced, then (1000 - 100) / 0.002 to abandonment, ln(10) / 0.002 days on.
+        Assert.Equal(0.45, CDbl(f.txtNpa.Text), 2)
+        Assert.Equal(New Date(2015, 1, 1).AddDays(1151.29).Date, Date.Parse(f.txtTa.Text).Date)
         f.Close()
     End Sub
 
