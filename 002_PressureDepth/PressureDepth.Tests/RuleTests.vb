@@ -43,4 +43,17 @@ Public Class RuleTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ExcessChart_InBarLeavesTheStoredIntersectionAlone()
+        Using f = Example()
+            f.cboUnitsPressure.SelectedIndex = 1
+            Dim x As Double = f.XInter(1)
+            f.lstWellName2.SelectedIndex = 0 : f.lstPVTName2.SelectedIndex = 0
+            f.lstPVTName2.SelectedIndex = 1
+            Assert.Equal(x, f.XInter(1))
+            Assert.True(f.chartExcess.Series(f.WellName(1)).Points.Count = 25)
+            f.cboUnitsPressure.SelectedIndex = 0
+        End Using
+    End Sub
+
 End Class

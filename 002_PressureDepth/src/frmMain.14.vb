@@ -155,10 +155,11 @@ Partial Public Class frmMain
 
         For j = 1 To Shared_Variables.NoIntersects
             Me.chartExcess.Series(IntersectName(j)).Points.Clear()
+            Dim XInterPsi As Double = XInter(j)
             If Shared_Variables.PressureUnits = 1 Then
-                XInter(j) = XInter(j) * 14.503795425705976
+                XInterPsi = XInter(j) * 14.503795425705976
             End If
-            ExcessInterPressure(j) = XInter(j) - ((YInter(j) - CConstant(ExcessGradient)) / (1 / WellPVTGradient(ExcessGradient)))
+            ExcessInterPressure(j) = XInterPsi - ((YInter(j) - CConstant(ExcessGradient)) / (1 / WellPVTGradient(ExcessGradient)))
             Me.chartExcess.Series(IntersectName(j)).Points.AddXY(ExcessInterPressure(j), YInter(j))
             Me.chartExcess.Series(IntersectName(j)).Points(0).Label = IntersectLabel(j)
             Me.chartExcess.Series(IntersectName(j)).SmartLabelStyle.Enabled = True
