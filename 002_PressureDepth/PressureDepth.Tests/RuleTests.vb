@@ -56,4 +56,31 @@ Public Class RuleTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DeleteWellGradientAndLog_EachLeavesTheCase()
+        Using f = Example()
+            f.lstPVTName.SelectedIndex = 2
+            Answer(Sub() Press(f.btnDelFluid), Clicking("Yes"))
+            Assert.Equal(2, NoPVTFluids)
+            Assert.Equal(-1, f.chartMain.Series.IndexOf(f.PVTSeriesName(3)))
+            f.lstLogName.SelectedIndex = 0
+            Answer(Sub() Press(f.btnDelLog), Clicking("Yes"))
+            Assert.Equal(0, f.NoLogs)
+            f.lstWellName.SelectedIndex = 0
+            Answer(Sub() Press(f.btnDelWell), Clicking("Yes"))
+            Assert.Equal(0, f.NoWells)
+            Assert.Equal(-1, f.chartMain.Series.IndexOf("Well A"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Delete_WithNothingLeft_SaysSo()
+        Using f = Started()
+            Answer(Sub() Press(f.btnDelWell))
+            Assert.Equal({"No Wells left to delete"}, Messages)
+            Answer(Sub() Press(f.btnDelFluid))
+            Assert.Equal({"No PVT Gradients left to delete"}, Messages)
+        End Using
+    End Sub
+
 End Class
