@@ -228,14 +228,17 @@ Public Class InputJobTests
     End Sub
 
     <Fact>
-    Public Sub SaveChart_WritesThePicture()
-        Dim png As String = Path.Combine(tmp, "main.png")
+    Public Sub SaveCharts_WriteThePictures()
         Using f = Example()
-            Answer(Sub() Press(f.btnSaveGraph1), Typing(png))
-            Assert.True(IO.File.Exists(png))
-            Using b As New Bitmap(png)
-                Assert.True(b.Width > 100)
-            End Using
+            f.lstWellName2.SelectedIndex = 0 : f.lstPVTName2.SelectedIndex = 0 : f.lstWellName3.SelectedIndex = 0
+            For Each b In {f.btnSaveGraph1, f.btnSaveGraph2, f.btnSaveGraph3}
+                Dim png As String = Path.Combine(tmp, b.Name & ".png")
+                Answer(Sub() Press(b), Typing(png))
+                Using bmp As New Bitmap(png)
+                    Assert.True(bmp.Width > 100)
+                End Using
+            Next
+            Press(f.mbtn2Unzoom) : Press(f.mbtn3Unzoom)
         End Using
     End Sub
 
