@@ -243,11 +243,14 @@ Public Class InputJobTests
     End Sub
 
     <Fact>
-    Public Sub SeriesAppearance_WellStyleSetsTheMarker()
+    Public Sub SeriesAppearance_WellStyleAndColourSetTheMarker()
         Using f = Example()
             f.cboWellAppear.SelectedIndex = 0
             f.cboWellStyle.SelectedIndex = 1
             Assert.Equal(DataVisualization.Charting.MarkerStyle.Circle, f.chartMain.Series(f.WellName(1)).MarkerStyle)
+            f.clrWellAppear.Color = Color.OrangeRed
+            Assert.Equal(Color.OrangeRed, f.chartMain.Series(f.WellName(1)).MarkerColor)
+            Assert.Equal(Color.OrangeRed, f.WellSeriesMarkerColor(1))
         End Using
     End Sub
 
