@@ -455,4 +455,33 @@ Public Class InputJobTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DisplayOptions_GradientsIntersectionsAndSeparateLogArea()
+        Using f = Example()
+            f.chkGradientsDisplay.Checked = False
+            Assert.False(f.chartMain.Series(f.PVTSeriesName(1)).Enabled)
+            f.chkIntersectionsDisplay.Checked = False
+            Assert.False(f.chartMain.Series(IntersectName(1)).Enabled)
+            f.chkSepChart.Checked = True
+            Assert.True(f.chartMain.ChartAreas("ChartArea1").Visible)
+            f.chkLogScale.Checked = True
+            f.chkSepChart.Checked = False : f.chkLogScale.Checked = False
+            Assert.False(f.chartMain.ChartAreas("ChartArea1").Visible)
+            f.chkGradientsDisplay.Checked = True : f.chkIntersectionsDisplay.Checked = True
+            Assert.True(f.chartMain.Series(f.PVTSeriesName(1)).Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GradientConverter_FromPsiPerFoot()
+        Using f = Started()
+            f.cboGradientFrom.SelectedIndex = 3 : f.cboGradientTo.SelectedIndex = 2
+            f.txtGradientValueFrom.Text = "0.433"
+            CallPrivate(f, "txtGradientValueFrom_ChangeCommitted", f.txtGradientValueFrom, EventArgs.Empty)
+            Assert.Equal(0.433 / 0.3048, Val(f.txtGradientValueTo.Text), 5)
+            f.cboGradientTo.SelectedIndex = 0
+            Assert.Equal(0.433 * 0.06894747 / 0.3048, Val(f.txtGradientValueTo.Text), 5)
+        End Using
+    End Sub
+
 End Class

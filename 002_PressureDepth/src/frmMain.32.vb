@@ -107,7 +107,7 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Index order for both combos is 0 Pa/m, 1 Pa/ft, 2 psi/m, 3 psi/ft. Whichever box or combo
+    ''' Index order for both combos is 0 bar/m, 1 bar/ft, 2 psi/m, 3 psi/ft. Whichever box or combo
     ''' changes, the result is always written to txtGradientValueTo.
     ''' </summary>
     Private Sub txtGradientValueFrom_ChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboGradientTo.SelectedIndexChanged, cboGradientFrom.SelectedIndexChanged, txtGradientValueFrom.ChangeCommitted, txtGradientValueTo.ChangeCommitted
@@ -126,50 +126,50 @@ Partial Public Class frmMain
         If (Not txtGradientValueFrom.Text = "") Then
             ' Parses with the current culture. Text that does not parse throws FormatException.
             doubleValueFrom = Double.Parse(txtGradientValueFrom.Text, styles)
-            If (cboGradientFrom.SelectedIndex = 0) Then
-                ' Pa/m
-                If (cboGradientTo.SelectedIndex = 0) Then
+            If (cboGradientTo.SelectedIndex = 0) Then
+                ' bar/m
+                If (cboGradientFrom.SelectedIndex = 0) Then
                     ' When both units match, the value is only reformatted, so 12.5 becomes
                     ' "12.500000".
                     txtGradientValueTo.Text = Format(doubleValueFrom, "F6")
-                ElseIf (cboGradientTo.SelectedIndex = 1) Then
+                ElseIf (cboGradientFrom.SelectedIndex = 1) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom / 0.3048, "F6")
-                ElseIf (cboGradientTo.SelectedIndex = 2) Then
+                ElseIf (cboGradientFrom.SelectedIndex = 2) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom * 0.06894747, "F6")
-                ElseIf (cboGradientTo.SelectedIndex = 3) Then
+                ElseIf (cboGradientFrom.SelectedIndex = 3) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom * 0.06894747 / 0.3048, "F6")
                 End If
-            ElseIf (cboGradientFrom.SelectedIndex = 1) Then
-                ' Pa/ft
-                If (cboGradientTo.SelectedIndex = 0) Then
+            ElseIf (cboGradientTo.SelectedIndex = 1) Then
+                ' bar/ft
+                If (cboGradientFrom.SelectedIndex = 0) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom / 3.280839895013123, "F6")
-                ElseIf (cboGradientTo.SelectedIndex = 1) Then
+                ElseIf (cboGradientFrom.SelectedIndex = 1) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom, "F6")
-                ElseIf (cboGradientTo.SelectedIndex = 2) Then
+                ElseIf (cboGradientFrom.SelectedIndex = 2) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom * 0.06894747 / 3.280839895013123, "F6")
-                ElseIf (cboGradientTo.SelectedIndex = 3) Then
+                ElseIf (cboGradientFrom.SelectedIndex = 3) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom * 0.06894747, "F6")
                 End If
-            ElseIf (cboGradientFrom.SelectedIndex = 2) Then
+            ElseIf (cboGradientTo.SelectedIndex = 2) Then
                 ' psi/m
-                If (cboGradientTo.SelectedIndex = 0) Then
+                If (cboGradientFrom.SelectedIndex = 0) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom * 14.503795425705976, "F6")
-                ElseIf (cboGradientTo.SelectedIndex = 1) Then
+                ElseIf (cboGradientFrom.SelectedIndex = 1) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom * 14.503795425705976 / 0.3048, "F6")
-                ElseIf (cboGradientTo.SelectedIndex = 2) Then
+                ElseIf (cboGradientFrom.SelectedIndex = 2) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom, "F6")
-                ElseIf (cboGradientTo.SelectedIndex = 3) Then
+                ElseIf (cboGradientFrom.SelectedIndex = 3) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom / 0.3048, "F6")
                 End If
-            ElseIf (cboGradientFrom.SelectedIndex = 3) Then
+            ElseIf (cboGradientTo.SelectedIndex = 3) Then
                 ' psi/ft
-                If (cboGradientTo.SelectedIndex = 0) Then
+                If (cboGradientFrom.SelectedIndex = 0) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom * 14.503795425705976 / 3.280839895013123, "F6")
-                ElseIf (cboGradientTo.SelectedIndex = 1) Then
+                ElseIf (cboGradientFrom.SelectedIndex = 1) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom * 14.503795425705976, "F6")
-                ElseIf (cboGradientTo.SelectedIndex = 2) Then
+                ElseIf (cboGradientFrom.SelectedIndex = 2) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom / 3.280839895013123, "F6")
-                ElseIf (cboGradientTo.SelectedIndex = 3) Then
+                ElseIf (cboGradientFrom.SelectedIndex = 3) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom, "F6")
                 End If
             End If

@@ -228,7 +228,7 @@ Partial Public Class frmMain
         Next c
         cboLayersPosition.Items.Add("Right") : cboLayersPosition.Items.Add("Left") : cboLayersPosition.Items.Add("None")
         VisualStyleComboBox.Items.Add("Office 2010 Black") : VisualStyleComboBox.Items.Add("Office 2010 Blue") : VisualStyleComboBox.Items.Add("Office 2010 Silver")
-        For Each n As String In New String() {"Pa/m", "Pa/ft", "psi/m", "psi/ft"}
+        For Each n As String In New String() {"bar/m", "bar/ft", "psi/m", "psi/ft"}
             cboGradientFrom.Items.Add(n) : cboGradientTo.Items.Add(n)
         Next n
         For Each n As String In New String() {"None", "Depth tvd", "Depth md", "Drawdown Mobility", "Temperature", "Hydrostatic pressure before", "Hydrostatic pressure after"}
