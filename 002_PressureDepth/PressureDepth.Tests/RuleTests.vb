@@ -83,4 +83,21 @@ Public Class RuleTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub GasCalc_InMetricStoresPressureAndTemperatureAsEntered()
+        PVTSelect = 1 : PressureUnits = 1
+        Using g As New frmGasCalc
+            g.Show() : Application.DoEvents()
+            For Each t In All(g).OfType(Of TextBox)()
+                t.Text = ""
+            Next
+            g.txtC1.Text = "100" : g.txtPressure.Text = "200" : g.txtTemperature.Text = "80"
+            Answer(Sub() Press(g.btnCalculate))
+            Assert.Equal(200.0, PressurePVT(1, 2), 6)
+            Assert.Equal(80.0, TempPVT(1), 6)
+            Assert.InRange(Zfact(1), 0.8, 1.0)
+        End Using
+        PressureUnits = 0
+    End Sub
+
 End Class

@@ -333,10 +333,10 @@ Public Class frmGasCalc
         ' chosen in the lists. The stored values are in field units only while the calculation
         ' above runs.
         If Not lstPressure.SelectedIndex = 0 Then
-            PressurePVT(n, 2) = Val(txtPressure.Text) * 0.06894747
+            PressurePVT(n, 2) = PressurePVT(n, 2) * 0.06894747
         End If
         If Not lstTemperature.SelectedIndex = 0 Then
-            TempPVT(n) = (Val(txtTemperature.Text) - 32) / 1.8
+            TempPVT(n) = (TempPVT(n) - 32) / 1.8
         End If
     End Sub
 End Class
