@@ -100,4 +100,25 @@ Public Class RuleTests
         PressureUnits = 0
     End Sub
 
+    <Fact>
+    Public Sub FitGradient_InMetresAndBar_GivesTheSameGradientAsInFeetAndPsi()
+        Dim fit = Function(metric As Boolean) As Double
+                      Using f = Example()
+                          If metric Then f.cboUnitsDepth.SelectedIndex = 1 : f.cboUnitsPressure.SelectedIndex = 1
+                          f.TabControlMain.SelectedTabIndex = 0
+                          f.chartMain.Refresh()
+                          Press(f.mbtnSelectPoints)
+                          For j = 20 To 24
+                              Mouse(f.chartMain, "OnMouseDown", f.Pressure(1, j), f.Depth(1, j))
+                              Mouse(f.chartMain, "OnMouseUp", f.Pressure(1, j), f.Depth(1, j))
+                          Next
+                          Answer(Sub() Press(f.mbtnEndSelectionFit), Typing("Fit"))
+                          Dim g As Double = f.WellPVTGradient(NoPVTFluids)
+                          f.cboUnitsDepth.SelectedIndex = 0 : f.cboUnitsPressure.SelectedIndex = 0
+                          Return g
+                      End Using
+                  End Function
+        Assert.Equal(fit(False), fit(True), 4)
+    End Sub
+
 End Class
