@@ -352,15 +352,17 @@ Public Class InputJobTests
     End Sub
 
     <Fact>
-    Public Sub CaptureAndCopy_ReachTheClipboardWithoutError()
-        ' Mono's clipboard does not hand an image back in the same process, so the tests see
-        ' the program's own confirmation (an error shows its message instead).
+    Public Sub CaptureAndCopy_PutAnImageOnTheClipboard()
         Using f = Example()
             f.TabControlMain.SelectedTabIndex = 0
+            Clipboard.Clear()
             Answer(Sub() Press(f.btnCopyGraph1))
             Assert.Equal({"Chart copied to clipboard successfully"}, Messages)
+            Assert.True(Clipboard.ContainsImage())
+            Clipboard.Clear()
             Answer(Sub() Press(f.btnScreenCapture))
             Assert.Equal({"Active Screen Successfully Captured to Clipboard"}, Messages)
+            Assert.True(Clipboard.ContainsImage())
         End Using
     End Sub
 

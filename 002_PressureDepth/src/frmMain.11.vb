@@ -149,7 +149,7 @@ Partial Public Class frmMain
 
             ' Put the  image into a clipboard and make it
             ' Available to Excel (or other applications).
-            Clipboard.SetDataObject(DepChartImage, True)
+            Clipboard.SetImage(DepChartImage)
 
             System.Windows.Forms.MessageBox.Show("Chart copied to clipboard successfully", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch e1 As Exception
@@ -173,7 +173,7 @@ Partial Public Class frmMain
 
             ' Put the  image into a clipboard and make it
             ' Available to Excel (or other applications).
-            Clipboard.SetDataObject(DepChartImage, True)
+            Clipboard.SetImage(DepChartImage)
 
             System.Windows.Forms.MessageBox.Show("Chart copied to clipboard successfully", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch e1 As Exception
@@ -196,7 +196,7 @@ Partial Public Class frmMain
 
             ' Put the  image into a clipboard and make it
             ' Available to Excel (or other applications).
-            Clipboard.SetDataObject(DepChartImage, True)
+            Clipboard.SetImage(DepChartImage)
 
             System.Windows.Forms.MessageBox.Show("Chart copied to clipboard successfully", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch e1 As Exception

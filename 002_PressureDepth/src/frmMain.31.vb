@@ -64,8 +64,7 @@ Partial Public Class frmMain
 
         Dim img As Image = ScreenCapture.GrabWindow(Me.Handle.ToInt32)
 
-        ' Passing True leaves the image on the clipboard after the application exits.
-        Clipboard.SetDataObject(img, True)
+        Clipboard.SetImage(img)
 
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
