@@ -1090,6 +1090,18 @@ Partial Friend NotInheritable Class MySettings
             Me("TVDSS") = value
         End Set
     End Property
+
+    ''' <summary>
+    ''' Mono's settings file provider writes a setting that was read but never assigned as an
+    ''' empty value, which the next start reads back as "" (fonts then fail). Each value is
+    ''' assigned back before it is saved.
+    ''' </summary>
+    Public Overrides Sub Save()
+        For Each p As Global.System.Configuration.SettingsProperty In Me.Properties
+            Me(p.Name) = Me(p.Name)
+        Next p
+        MyBase.Save()
+    End Sub
 End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
