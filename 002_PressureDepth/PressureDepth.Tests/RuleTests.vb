@@ -11,17 +11,6 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub GasCalc_FollowsTheIntegerPressureUnitCode()
-        PressureUnits = 1
-        Using g As New frmGasCalc
-            g.Show() : Application.DoEvents()
-            Assert.Equal(1, g.lstPressure.SelectedIndex)
-            Assert.Equal(1, g.lstTemperature.SelectedIndex)
-        End Using
-        PressureUnits = 0
-    End Sub
-
-    <Fact>
     Public Sub Open_BadFile_ReportsAndKeepsRunning()
         Dim file As String = Path.GetTempFileName()
         IO.File.WriteAllText(file, "<PressureDepth_Data><NoWells>x</NoWells></PressureDepth_Data>")
@@ -91,6 +80,9 @@ Public Class RuleTests
             For Each t In All(g).OfType(Of TextBox)()
                 t.Text = ""
             Next
+            ' The lists follow the Integer unit code.
+            Assert.Equal(1, g.lstPressure.SelectedIndex)
+            Assert.Equal(1, g.lstTemperature.SelectedIndex)
             g.txtC1.Text = "100" : g.txtPressure.Text = "200" : g.txtTemperature.Text = "80"
             Answer(Sub() Press(g.btnCalculate))
             Assert.Equal(200.0, PressurePVT(1, 2), 6)
