@@ -228,23 +228,29 @@ Public Class InputJobTests
     End Sub
 
     <Fact>
-    Public Sub SaveChart_WritesThePicture()
-        Dim png As String = Path.Combine(tmp, "main.png")
+    Public Sub SaveCharts_WriteThePictures()
         Using f = Example()
-            Answer(Sub() Press(f.btnSaveGraph1), Typing(png))
-            Assert.True(IO.File.Exists(png))
-            Using b As New Bitmap(png)
-                Assert.True(b.Width > 100)
-            End Using
+            f.lstWellName2.SelectedIndex = 0 : f.lstPVTName2.SelectedIndex = 0 : f.lstWellName3.SelectedIndex = 0
+            For Each b In {f.btnSaveGraph1, f.btnSaveGraph2, f.btnSaveGraph3}
+                Dim png As String = Path.Combine(tmp, b.Name & ".png")
+                Answer(Sub() Press(b), Typing(png))
+                Using bmp As New Bitmap(png)
+                    Assert.True(bmp.Width > 100)
+                End Using
+            Next
+            Press(f.mbtn2Unzoom) : Press(f.mbtn3Unzoom)
         End Using
     End Sub
 
     <Fact>
-    Public Sub SeriesAppearance_WellStyleSetsTheMarker()
+    Public Sub SeriesAppearance_WellStyleAndColourSetTheMarker()
         Using f = Example()
             f.cboWellAppear.SelectedIndex = 0
             f.cboWellStyle.SelectedIndex = 1
             Assert.Equal(DataVisualization.Charting.MarkerStyle.Circle, f.chartMain.Series(f.WellName(1)).MarkerStyle)
+            f.clrWellAppear.Color = Color.OrangeRed
+            Assert.Equal(Color.OrangeRed, f.chartMain.Series(f.WellName(1)).MarkerColor)
+            Assert.Equal(Color.OrangeRed, f.WellSeriesMarkerColor(1))
         End Using
     End Sub
 
@@ -346,15 +352,17 @@ Public Class InputJobTests
     End Sub
 
     <Fact>
-    Public Sub CaptureAndCopy_ReachTheClipboardWithoutError()
-        ' Mono's clipboard does not hand an image back in the same process, so the tests see
-        ' the program's own confirmation (an error shows its message instead).
+    Public Sub CaptureAndCopy_PutAnImageOnTheClipboard()
         Using f = Example()
             f.TabControlMain.SelectedTabIndex = 0
+            Clipboard.Clear()
             Answer(Sub() Press(f.btnCopyGraph1))
             Assert.Equal({"Chart copied to clipboard successfully"}, Messages)
+            Assert.True(Clipboard.ContainsImage())
+            Clipboard.Clear()
             Answer(Sub() Press(f.btnScreenCapture))
             Assert.Equal({"Active Screen Successfully Captured to Clipboard"}, Messages)
+            Assert.True(Clipboard.ContainsImage())
         End Using
     End Sub
 
@@ -446,6 +454,35 @@ Public Class InputJobTests
             Mouse(f.chartMain, "OnMouseMove", x, d - 60)
             Mouse(f.chartMain, "OnMouseUp", x, d - 60)
             Assert.InRange(f.DepthPVT(3, 3), d - 70, d - 50)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DisplayOptions_GradientsIntersectionsAndSeparateLogArea()
+        Using f = Example()
+            f.chkGradientsDisplay.Checked = False
+            Assert.False(f.chartMain.Series(f.PVTSeriesName(1)).Enabled)
+            f.chkIntersectionsDisplay.Checked = False
+            Assert.False(f.chartMain.Series(IntersectName(1)).Enabled)
+            f.chkSepChart.Checked = True
+            Assert.True(f.chartMain.ChartAreas("ChartArea1").Visible)
+            f.chkLogScale.Checked = True
+            f.chkSepChart.Checked = False : f.chkLogScale.Checked = False
+            Assert.False(f.chartMain.ChartAreas("ChartArea1").Visible)
+            f.chkGradientsDisplay.Checked = True : f.chkIntersectionsDisplay.Checked = True
+            Assert.True(f.chartMain.Series(f.PVTSeriesName(1)).Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GradientConverter_FromPsiPerFoot()
+        Using f = Started()
+            f.cboGradientFrom.SelectedIndex = 3 : f.cboGradientTo.SelectedIndex = 2
+            f.txtGradientValueFrom.Text = "0.433"
+            CallPrivate(f, "txtGradientValueFrom_ChangeCommitted", f.txtGradientValueFrom, EventArgs.Empty)
+            Assert.Equal(0.433 / 0.3048, Val(f.txtGradientValueTo.Text), 5)
+            f.cboGradientTo.SelectedIndex = 0
+            Assert.Equal(0.433 * 0.06894747 / 0.3048, Val(f.txtGradientValueTo.Text), 5)
         End Using
     End Sub
 
