@@ -104,4 +104,34 @@ Public Class CalculateTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub TheChartIsCopiedAndSavedAsAPicture()
+        Dim f As Form = ModelFormTests.Opened(GetType(frmCO2Flood))
+        CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        Run(f)
+        AnswerDialogs(Sub() Press(f, "ctmnuCopyChartPrediction"))
+        Assert.Equal({"Chart copied to clipboard successfully"}, Messages.ToArray)
+        Dim file As String = Path.Combine(Path.GetTempPath(), "p001chart.png")
+        IO.File.Delete(file)
+        AnswerFileDialog(CType(Member(f, "sdlgTextFile"), FileDialog), file, Sub() Press(f, "ctmnuSaveChartPrediction"))
+        Assert.Equal({"Saved Chart successfully"}, Messages.ToArray)
+        Using img As Image = Image.FromFile(file)
+            Assert.Equal(Imaging.ImageFormat.Png.Guid, img.RawFormat.Guid)
+        End Using
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub TheEconomicTablesAreCopiedAsText()
+        Dim f As Form = ModelFormTests.Opened(GetType(frmChemicalFlood))
+        CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        Run(f)
+        For Each kv In New Dictionary(Of String, String) From {{"ctmnuCopyEconomics1", "gridEconomicResults"}, {"ctmnuCopyEconomics2", "gridEconomicSummary"}}
+            Clipboard.Clear()
+            AnswerDialogs(Sub() Press(f, kv.Key))
+            Assert.Contains(CStr(Member(f, kv.Value)(1, 2)), Clipboard.GetText())
+        Next
+        f.Close()
+    End Sub
+
 End Class

@@ -103,4 +103,14 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
+    <Fact>
+    Sub ExitClosesTheMainWindowAndItsModels()
+        Dim main As frmMain = ShownMain()
+        Press(main, "mnuC02Execute")
+        Dim child As Form = main.ActiveMdiChild
+        Press(main, "ExitButton")
+        Assert.True(main.IsDisposed)
+        Assert.True(child.IsDisposed)
+    End Sub
+
 End Class

@@ -176,7 +176,7 @@ Partial Friend Class frmChemicalFlood
 
     End Sub
 
-    Private Sub ctmnuCopyEconomics1_Click(sender As Object, e As EventArgs)    'Copy the contents of the EconomicResults grid to the clipboard
+    Private Sub ctmnuCopyEconomics1_Click(sender As Object, e As EventArgs) Handles ctmnuCopyEconomics1.Click    'Copy the contents of the EconomicResults grid to the clipboard
         Dim i As Integer
         Dim j As Integer
         Dim myCopiedText As String = ""
