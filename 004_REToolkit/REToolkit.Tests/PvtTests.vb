@@ -139,6 +139,8 @@ Public Class PvtTests
         Dim grid = Member(f, "gridWater")
         Assert.Equal(5, grid.Rows.Count - 1)
         Assert.Equal("3000.0000", grid(5, 0))
+        ' More gas dissolves in the water at a higher pressure.
+        Assert.True(Val(grid(5, 1)) > Val(grid(1, 1)) + 5)
         ' The context menu copies the table, captions first.
         Press(f, "mnuCopyTableWater")
         Assert.StartsWith("Pressure" & vbTab & "Solution Gas Water Ratio", Clipboard.GetText())

@@ -306,8 +306,8 @@ NoSuchFile:
 
         x1 = 8.15839 - 0.0612265 * ResT + 0.000191663 * ResT ^ 2 - 0.000000216540 * ResT ^ 3
         x2 = 0.0101021 - 0.0000744241 * ResT + 3.05553 * 10 ^ -7 * ResT ^ 2 - 2.94883 * 10 ^ -10 * ResT ^ 3
-        xw = -1 * 10 ^ -7 * (9.02505 - 0.130237 * ResT + 0.000853425 * ResT ^ 2 - 0.00000234122 * ResT ^ 2 + 2.37049 * 10 ^ -9 * ResT ^ 4)
-        GWRCalc = (x1 + x2 + xw ^ 2) * 10 ^ (-0.0840655 * Salinity * ResT ^ -0.285854)
+        xw = -1 * 10 ^ -7 * (9.02505 - 0.130237 * ResT + 0.000853425 * ResT ^ 2 - 0.00000234122 * ResT ^ 3 + 2.37049 * 10 ^ -9 * ResT ^ 4)
+        GWRCalc = (x1 + x2 * ResP + xw * ResP ^ 2) * 10 ^ (-0.0840655 * Salinity * ResT ^ -0.285854)
         Return GWRCalc
     End Function
     Public Function BwCalc(ByVal ResP As Double, ByVal ResT As Double, ByVal Salinity As Double) As Double
