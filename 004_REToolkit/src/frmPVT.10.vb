@@ -125,6 +125,11 @@ Partial Friend Class frmPVT
         ShowPanel(PanelGas)
         lstPressureW.SelectedIndex = cboAppUnits.SelectedIndex
         lstTemperatureW.SelectedIndex = cboAppUnits.SelectedIndex
+        RaiseEvent DocumentCountIncrease(Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub frmPVT_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        RaiseEvent DocumentCountDecrease(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>Shared by the Rs and Pb grids: both list the same fourteen authors.</summary>
