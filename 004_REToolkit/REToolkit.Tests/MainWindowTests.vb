@@ -40,6 +40,22 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Sub AnOptionChangedInTheChartOptionsGridIsKeptAndUsed()
+        Dim main As frmMain = ShownMain()
+        Dim options As AppSettings = Member(main, "chtPropertyGrid").SelectedObject
+        Dim before As Color = SelectResultBoxColor
+        options.pgXAxisStyle = "Dash"
+        Assert.Equal(1, REToolkit.MySettings.Default.XAxisStyle)
+        ' A tool opened afterwards shows its results in the colour picked.
+        options.pgResultBoxColor = Color.Khaki
+        Press(main, "btnPVTCorrelate")
+        Assert.Equal(Color.Khaki, Member(main.ActiveMdiChild, "lblBw").BackColor)
+        options.pgResultBoxColor = before
+        options.pgXAxisStyle = "Solid"
+        main.Close()
+    End Sub
+
+    <Fact>
     Sub TileAndCascadeArrangeTheChildWindows()
         Dim main As frmMain = ShownMain()
         Press(main, "btnConvert")

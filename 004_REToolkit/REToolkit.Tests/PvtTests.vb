@@ -120,6 +120,10 @@ Public Class PvtTests
         Assert.Equal(16.04 / 28.97, Val(Member(f, "lblGasGravity").Text), 3)
         Assert.Equal(1010.0, Val(Member(f, "lblGHV").Text), 1)
         Assert.Equal(5, Member(f, "gridGas").Rows.Count - 1)
+        ' The context menu copies the chart as a picture.
+        Clipboard.Clear()
+        Press(f, "mnuCopyChartGas")
+        Assert.True(Clipboard.ContainsImage())
         ' The gravity tab, at reservoir conditions.
         Member(f, "TabGasInput").SelectedTab = Member(f, "TabItem15")
         SetText(f, "txtGasGravity", "0.7", "txtPressure", "3000", "txtTemperature", "200")
