@@ -24,8 +24,7 @@ Public Class ConvertTests
             Member(f, "lst" & c.Item1 & "2").SelectedIndex = c.Item4
             Press(f, "btnCalculate")
             Dim result As Double = Double.Parse(Member(f, "txt" & c.Item1 & "2").Text, NumberStyles.Any, CultureInfo.CurrentCulture)
-            ' Density gives the reciprocal (005 frmConvert.3.vb Density, reported), so it is not asserted.
-            If c.Item1 <> "Density" Then Assert.InRange(result, c.Item5 * 0.995, c.Item5 * 1.005)
+            Assert.InRange(result, c.Item5 * 0.995, c.Item5 * 1.005)
         Next
         f.Close()
     End Sub

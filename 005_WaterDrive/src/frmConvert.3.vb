@@ -378,20 +378,21 @@ Partial Friend Class frmConvert
     End Sub
 
     ''' <summary>
-    ''' Converts a density value between six list positions, using the same factor scheme:
-    ''' ConvertNum1 * factor(ConvertTo) / factor(ConvertFrom). Example: 1 from position 4 to
-    ''' position 0 gives 1 * 1 / 16.018... ≈ 0.0624. Unlike Volume and Mass, the inner Selects have
+    ''' Converts a density value between six list positions. Its factors are kg/m³ per unit, the
+    ''' inverse of the Volume and Mass scheme, so the caller's source index is taken as the outer
+    ''' Select's ConvertTo: ConvertNum1 * factor(source) / factor(target). Example: 1 from position
+    ''' 4 to position 0 gives 1 * 16.018... / 1 ≈ 16.018. Unlike Volume and Mass, the inner Selects have
     ''' no Case Else. A source index outside 0 to 5 therefore matches nothing, Convert is not
     ''' assigned, and the caller's variable keeps whatever value it held before the call.
     ''' </summary>
-    Public Sub Density(ByVal ConvertFrom As Integer, ByVal ConvertTo As Integer, ByVal ConvertNum1 As Double, ByRef Convert As Double)
+    Public Sub Density(ByVal ConvertTo As Integer, ByVal ConvertFrom As Integer, ByVal ConvertNum1 As Double, ByRef Convert As Double)
 
         Select Case (ConvertTo)
-            ' A target index below 0 or above 5 falls into this branch and is treated as position
-            ' 0. The source index gets no such mapping, so only the target argument has a
+            ' A source index below 0 or above 5 falls into this branch and is treated as position
+            ' 0. The target index gets no such mapping, so only the source argument has a
             ' fallback.
             Case 0, Is < 0, Is > 5
-                ' Position 0 has factor 1 here, so this branch is a plain division by the source
+                ' Position 0 has factor 1 here, so this branch is a plain division by the target
                 ' factor.
                 Select Case (ConvertFrom)
                     Case 0
@@ -413,8 +414,8 @@ Partial Friend Class frmConvert
             Case 1
                 Select Case (ConvertFrom)
                     Case 0
-                        ' A target factor of 1000 over a source factor of 1 scales up by exactly
-                        ' 1000. For example, 0.85 from position 0 to position 1 gives 850.
+                        ' A source factor of 1000 over a target factor of 1 scales up by exactly
+                        ' 1000. For example, 0.85 from position 1 to position 0 gives 850.
                         Convert = ConvertNum1 * 1000 / 1
                     Case 1
                         Convert = ConvertNum1 * 1000 / 1000
@@ -427,7 +428,7 @@ Partial Friend Class frmConvert
                     Case 5
                         Convert = ConvertNum1 * 1000 / 1000
                 End Select
-            ' This row repeats the position 1 row because both targets share factor 1000. Changing
+            ' This row repeats the position 1 row because both sources share factor 1000. Changing
             ' one factor without the other would make the two positions disagree.
             Case 2
                 Select Case (ConvertFrom)
@@ -456,7 +457,7 @@ Partial Friend Class frmConvert
                         Convert = ConvertNum1 * 119.82634765697553 / 119.82634765697553
                     Case 4
                         ' The ratio between positions 3 and 4 is 119.826... / 16.018... ≈ 7.4805.
-                        ' For example, 1 from position 4 to position 3 gives about 7.48.
+                        ' For example, 1 from position 3 to position 4 gives about 7.48.
                         Convert = ConvertNum1 * 119.82634765697553 / 16.018453258153393
                     Case 5
                         Convert = ConvertNum1 * 119.82634765697553 / 1000
