@@ -168,4 +168,14 @@ Public Class ToolTests
         Assert.True(Number(f, "txtNpdbt") > 0)
     End Sub
 
+    <Fact>
+    Sub LayeredFractionalFlowWritesItsPdfReport()
+        Dim f As Form = Opened(GetType(frmLayeredFracFlow))
+        SetText(f, "txtMuo", "2")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005layered.pdf")
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        CallPrivate(f, "WriteReport", file)
+        Assert.StartsWith("%PDF", IO.File.ReadAllText(file).Substring(0, 4))
+    End Sub
+
 End Class
