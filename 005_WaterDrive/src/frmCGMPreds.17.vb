@@ -419,7 +419,7 @@ Partial Friend Class frmCGMPreds
     ''' The main and "C" button pairs always end in the same state, and YAxisType holds the choice
     ''' as the text "Log" or "Linear".
     ''' </summary>
-    Private Sub btnYAxisLinear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYAxisLinear.Click
+    Private Sub btnYAxisLinear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYAxisLinear.Click, btnYAxisLog.Click
         If btnYAxisLinear.Checked Then
             btnYAxisLinear.Checked = False
             btnYAxisLinearC.Checked = False
@@ -441,7 +441,7 @@ Partial Friend Class frmCGMPreds
     ''' Mirror of btnYAxisLinear_Click. Both handlers must keep the four buttons and YAxisType in
     ''' agreement.
     ''' </summary>
-    Private Sub btnYAxisLinearC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYAxisLinearC.Click
+    Private Sub btnYAxisLinearC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYAxisLinearC.Click, btnYAxisLogC.Click
         If btnYAxisLinearC.Checked Then
             btnYAxisLinearC.Checked = False
             btnYAxisLinear.Checked = False

@@ -301,7 +301,7 @@ Partial Friend Class frmCGMPreds
     ''' <summary>
     ''' Serves both marker-size buttons and applies one size to every chart.
     ''' </summary>
-    Private Sub btnMarkerSizeRates_Click(sender As Object, e As System.EventArgs) Handles btnMarkerSizeRates.Click, btnMarkerSizeWOR.Click
+    Private Sub btnMarkerSizeRates_Click(sender As Object, e As System.EventArgs) Handles btnMarkerSizeRates.Click, btnMarkerSizeWOR.Click, btnMarkerSizeCRates.Click, btnMarkerSizeCWOR.Click
         MarkerSize = My.Settings.MarkerSize
         Dim aInputVals As String = InputBox("Please input Marker Size", "Change Series Marker Size", CStr(MarkerSize))
         ' InputBox returns an empty string on Cancel, so nothing changes.

@@ -21,7 +21,7 @@ Partial Class frmCGMPreds
     ''' There is no Handles clause, so this runs only if it is attached to a click event with
     ''' AddHandler.
     ''' </summary>
-    Private Sub btnClose_Click(sender As System.Object, e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(sender As System.Object, e As System.EventArgs) Handles btnClose.Click, btnExit.Click
         Me.Close()
     End Sub
 

@@ -12,7 +12,7 @@ Partial Friend Class frmDPRecPreds
     ''' All three buttons share this handler and update every chart, not only the one next to the
     ''' clicked button.
     ''' </summary>
-    Private Sub btnMarkerSizeWOR_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMarkerSizeWOR.Click, btnMarkerSizeWORE.Click, btnMarkerSizeERates.Click
+    Private Sub btnMarkerSizeWOR_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMarkerSizeWOR.Click, btnMarkerSizeWORE.Click, btnMarkerSizeERates.Click, btnMarkerSizeRates.Click
 
         ' Starting from the saved setting means a zero or negative entry still resets all series
         ' to the stored size.

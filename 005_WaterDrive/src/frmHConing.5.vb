@@ -653,7 +653,7 @@ Partial Friend Class frmHConing
         z_val(4, 41) = 2.393373429
     End Sub
 
-    Private Sub btnExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnExit.Click
+    Private Sub btnExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnExit.Click, btnClose.Click
         Me.Close()
     End Sub
 

@@ -305,7 +305,7 @@ Partial Class frmHeterogeneity
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnMarkerSizeInput_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMarkerSizeInput.Click
+    Private Sub btnMarkerSizeInput_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMarkerSizeInput.Click, btnMarkerSizeDykstra.Click, btnMarkerSizeLorenz.Click
         ' The saved setting is read first so the prompt shows the current size as its default.
         MarkerSize = My.Settings.MarkerSize
         Dim SizeOfMarker As String
@@ -339,7 +339,7 @@ Partial Class frmHeterogeneity
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnYAxisLinear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnYAxisLinear.Click
+    Private Sub btnYAxisLinear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnYAxisLinear.Click, btnYAxisLog.Click
         ' The Linear and Log buttons act as a pair, and each click flips both buttons and the
         ' axis. A logarithmic axis cannot plot zero or negative values.
         If btnYAxisLinear.Checked Then

@@ -260,7 +260,7 @@ Partial Friend Class frmHomoFracFlow
         End With
 
     End Sub
-    Private Sub btnExit_Activate(ByVal sender As System.Object, e As System.EventArgs) Handles btnExit.Click
+    Private Sub btnExit_Activate(ByVal sender As System.Object, e As System.EventArgs) Handles btnExit.Click, btnClose.Click
         Close()
     End Sub
     Private Sub chartDiffuseWelge_AxisScrollBarClicked(ByVal sender As Object, _

@@ -238,7 +238,7 @@ Partial Friend Class frmHomoFracFlow
 
 #Region "Help Menu Icons"
 
-    Private Sub btnMarkerSizeWelge_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnMarkerSizeWelge.Click
+    Private Sub btnMarkerSizeWelge_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnMarkerSizeWelge.Click, btnMarkerSizeRates.Click
         ' The stored setting is shown as the default value in the input box.
         _Shared.MarkerSize = My.Settings.MarkerSize
         Dim m As String = InputBox("Please input Marker Size", "Change Series Marker Size", _Shared.MarkerSize)

@@ -81,7 +81,7 @@ Partial Friend Class frmLayerAssist
         SaveChart(chartSummaryLayers)
     End Sub
 
-    Private Sub btnMarkerSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMarkerSize.Click
+    Private Sub btnMarkerSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMarkerSize.Click, btnMarkerSizeL.Click
         ' Starts from the saved size, so an entry of zero or less reapplies the saved size to the
         ' series below.
         MarkerSize = My.Settings.MarkerSize

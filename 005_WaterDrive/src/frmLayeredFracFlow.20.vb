@@ -57,7 +57,7 @@ Partial Friend Class frmLayeredFracFlow
     ''' </summary>
     Private Sub btnMarkerSizeFFlow_Click(sender As Object, e As EventArgs) _
             Handles btnMarkerSizeFFlow.Click,
-                    btnMarkerSizePLT.Click, btnMarkerSizeWelge.Click, btnMarkerSizeHistFw.Click
+                    btnMarkerSizePLT.Click, btnMarkerSizeWelge.Click, btnMarkerSizeHistFw.Click, btnMarkerSizeRates.Click, btnMarkerSizePWelge.Click
 
         ' Reload the saved size so the prompt defaults to the last stored value.
         _Shared.MarkerSize = My.Settings.MarkerSize

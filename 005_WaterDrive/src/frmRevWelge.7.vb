@@ -355,7 +355,7 @@ Partial Friend Class frmRevWelge
     ''' Shared by both marker size buttons. It resizes every marker series present on the three
     ''' charts.
     ''' </summary>
-    Private Sub btnPMarkerSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWMarkerSize.Click, btnRMarkerSize.Click
+    Private Sub btnPMarkerSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWMarkerSize.Click, btnRMarkerSize.Click, btnPMarkerSize.Click
         ' The saved size is reloaded first. A non-positive entry therefore leaves the setting as
         ' it was and reapplies the saved size to the charts.
         MarkerSize = My.Settings.MarkerSize
