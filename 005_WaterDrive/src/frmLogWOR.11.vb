@@ -372,4 +372,19 @@ Partial Friend Class frmLogWOR
         RaiseEvent DocumentCountIncrease(Me, EventArgs.Empty)
     End Sub
 
+    ' Marker size of the history and prediction charts, kept in the settings.
+    Private Sub btnMarkerSize_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnMarkerSize.Click, btnPredMarkerSize.Click
+        Dim s As String = InputBox("Please input Marker Size", "Change Series Marker Size", CStr(My.Settings.MarkerSize))
+        Dim size As Double
+        If s = "" OrElse Not Double.TryParse(s, size) OrElse size <= 0 Then Exit Sub
+        _Shared.MarkerSize = CSng(size)
+        My.Settings.MarkerSize = _Shared.MarkerSize
+        For Each ch As Chart In {chartMain, ChartPrediction}
+            For Each sr As Series In ch.Series
+                sr.MarkerSize = CInt(size) + If(sr.Name.EndsWith("Trend"), 5, 0)
+            Next
+            ch.Invalidate()
+        Next
+    End Sub
+
 End Class

@@ -158,6 +158,7 @@ Partial Friend Class frmRevWelge
             .Series("Rate").Color = SelectColorPRate
             .Series("Capacity").Color = SelectColorCapacity
             .Series("History").Enabled = DispHRate
+            .Series("Rate").Enabled = DispPRate
             For i As Integer = 1 To NoHistoryPoints
                 .Series("History").Points.AddXY(HistMonth(i), hist(i))
             Next
@@ -262,6 +263,21 @@ Partial Friend Class frmRevWelge
 
     Private Sub frmRevWelge_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
         RaiseEvent DocumentCountDecrease(Me, EventArgs.Empty)
+    End Sub
+
+    ' Show or hide the history and the predicted rate on the prediction chart; the choice is kept.
+    Private Sub btnHRate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnHRate.Click
+        DispHRate = Not DispHRate
+        btnHRate.Checked = DispHRate
+        My.Settings.DispHRate = DispHRate
+        If ChartPrediction.Series.IndexOf("History") > -1 Then ChartPrediction.Series("History").Enabled = DispHRate
+    End Sub
+
+    Private Sub btnPRate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPRate.Click
+        DispPRate = Not DispPRate
+        btnPRate.Checked = DispPRate
+        My.Settings.DispPRate = DispPRate
+        If ChartPrediction.Series.IndexOf("Rate") > -1 Then ChartPrediction.Series("Rate").Enabled = DispPRate
     End Sub
 
 End Class
