@@ -166,6 +166,7 @@ Public Class ToolTests
         Assert.InRange(Number(f, "txtSwbt"), 0.2, 0.75)
         Assert.InRange(Number(f, "txtFwbt"), 0.01, 1)
         Assert.True(Number(f, "txtNpdbt") > 0)
+        Assert.True(Member(f, "chartProductionProfile").Series("Diffuse Y1").Points.Count > 0)
     End Sub
 
     <Fact>
