@@ -486,4 +486,14 @@ Public Class InputJobTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AboutAndHelp_ShowTheProgramsNameAndTheHelpFileMessage()
+        Using f = Started()
+            Dim seen = Answer(Sub() Press(f.AboutButton))
+            Assert.Equal({"About PDPlot Pressure v's Depth Analysis"}, seen)
+            Answer(Sub() Press(f.F1HelpButton))
+            Assert.Equal({"Error loading help file PDPlotHelp.chm"}, Messages)
+        End Using
+    End Sub
+
 End Class

@@ -117,6 +117,9 @@ Friend Module Ui
     ''' </summary>
     Function Started() As PressureDepth.frmMain
         PressureDepth.NoPVTFluids = 0 : PressureDepth.NoLayers = 0 : PressureDepth.NoIntersects = 0
+        ' The last test's fonts are finalized now, while nothing else draws: libgdiplus frees a
+        ' font through fontconfig, which crashes if the UI thread uses fontconfig at that moment.
+        GC.Collect() : GC.WaitForPendingFinalizers()
         Dim f As New PressureDepth.frmMain
         f.Show()
         Application.DoEvents()
