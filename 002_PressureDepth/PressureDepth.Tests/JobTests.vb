@@ -329,6 +329,12 @@ Public Class InputJobTests
             Assert.Equal(7020.0, f.Depth(1, 2))
             Assert.Equal(3012.0, f.Pressure(1, 3))
             Assert.Equal(3, f.chartMain.Series("W1").Points.Count)
+
+            ' The grid's context menu disables and enables every point.
+            Press(f.btnDisableAllPoints)
+            Assert.False(f.Checked(1, 1) OrElse f.Checked(1, 2) OrElse f.Checked(1, 3))
+            Press(f.btnEnableAllPoints)
+            Assert.True(f.Checked(1, 1) AndAlso f.Checked(1, 2) AndAlso f.Checked(1, 3))
         End Using
     End Sub
 
