@@ -120,6 +120,10 @@ Public Class PvtTests
         Assert.Equal(16.04 / 28.97, Val(Member(f, "lblGasGravity").Text), 3)
         Assert.Equal(1010.0, Val(Member(f, "lblGHV").Text), 1)
         Assert.Equal(5, Member(f, "gridGas").Rows.Count - 1)
+        ' The context menu copies the chart as a picture.
+        Clipboard.Clear()
+        Press(f, "mnuCopyChartGas")
+        Assert.True(Clipboard.ContainsImage())
         ' The gravity tab, at reservoir conditions.
         Member(f, "TabGasInput").SelectedTab = Member(f, "TabItem15")
         SetText(f, "txtGasGravity", "0.7", "txtPressure", "3000", "txtTemperature", "200")
@@ -139,6 +143,8 @@ Public Class PvtTests
         Dim grid = Member(f, "gridWater")
         Assert.Equal(5, grid.Rows.Count - 1)
         Assert.Equal("3000.0000", grid(5, 0))
+        ' More gas dissolves in the water at a higher pressure.
+        Assert.True(Val(grid(5, 1)) > Val(grid(1, 1)) + 5)
         ' The context menu copies the table, captions first.
         Press(f, "mnuCopyTableWater")
         Assert.StartsWith("Pressure" & vbTab & "Solution Gas Water Ratio", Clipboard.GetText())
