@@ -329,6 +329,12 @@ Public Class InputJobTests
             Assert.Equal(7020.0, f.Depth(1, 2))
             Assert.Equal(3012.0, f.Pressure(1, 3))
             Assert.Equal(3, f.chartMain.Series("W1").Points.Count)
+
+            ' The grid's context menu disables and enables every point.
+            Press(f.btnDisableAllPoints)
+            Assert.False(f.Checked(1, 1) OrElse f.Checked(1, 2) OrElse f.Checked(1, 3))
+            Press(f.btnEnableAllPoints)
+            Assert.True(f.Checked(1, 1) AndAlso f.Checked(1, 2) AndAlso f.Checked(1, 3))
         End Using
     End Sub
 
@@ -483,6 +489,16 @@ Public Class InputJobTests
             Assert.Equal(0.433 / 0.3048, Val(f.txtGradientValueTo.Text), 5)
             f.cboGradientTo.SelectedIndex = 0
             Assert.Equal(0.433 * 0.06894747 / 0.3048, Val(f.txtGradientValueTo.Text), 5)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AboutAndHelp_ShowTheProgramsNameAndTheHelpFileMessage()
+        Using f = Started()
+            Dim seen = Answer(Sub() Press(f.AboutButton))
+            Assert.Equal({"About PDPlot Pressure v's Depth Analysis"}, seen)
+            Answer(Sub() Press(f.F1HelpButton))
+            Assert.Equal({"Error loading help file PDPlotHelp.chm"}, Messages)
         End Using
     End Sub
 
