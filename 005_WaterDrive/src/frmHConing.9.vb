@@ -103,4 +103,17 @@ Partial Friend Class frmHConing
         End Try
     End Sub
 
+    ' Units: the same choice and conversion as the vertical coning tool.
+    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboAppUnits.SelectedIndexChanged
+        If cboAppUnits.SelectedIndex = 0 And AppUnits <> "Oilfield" Then
+            AppUnits = "Oilfield"
+            My.Settings.AppUnits = AppUnits
+            ConingUnits(AppUnits)
+        ElseIf cboAppUnits.SelectedIndex = 1 And AppUnits <> "Metric" Then
+            AppUnits = "Metric"
+            My.Settings.AppUnits = AppUnits
+            ConingUnits(AppUnits)
+        End If
+    End Sub
+
 End Class
