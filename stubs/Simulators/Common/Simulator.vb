@@ -336,7 +336,7 @@ Public Module Simulator
             Loop
             Dim payout As Double = N
             For y As Integer = 1 To N
-                If S("ccfat")(y) >= 0 And total("tc") + total("ic") > 0 Then payout = y : Exit For
+                If S("ccfat")(y) >= 0 Then payout = y : Exit For
             Next
             Dim dcf As Double = pv("atcf"), cap As Double = pv("tc") + pv("ic"), exps As Double = pv("toc") + cap
             Summary("life") = life
@@ -370,7 +370,8 @@ Public Module Simulator
             Summary("ppb") = If(pv("osold") > 0, dcf * 1000 / pv("osold"), 0)
             Summary("eff") = If(cap > 0, (dcf + cap) / cap, 0)
             Summary("oilprice") = e.OilPrice
-            Summary("ror") = 100 * RateOfReturn(S("atcf"), N)
+            ' Up to the economic life: the losing years after it would give the rate a second root.
+            Summary("ror") = 100 * RateOfReturn(S("atcf"), life)
         End Sub
 
         ''' <summary>The discount rate at which the after-tax cash flows sum to zero, by bisection.</summary>

@@ -25,6 +25,7 @@ Module Program
         Dim poly As Double() = d.Rec(r), kr As Double() = d.Rec(r + 2), pat As Double() = d.Rec(r + 3)
         Dim vpmb As Double = Pos(poly(5), 0.3), rrf As Double = Pos(poly(4), 1), qres As Double = pat(4)
         Dim pv As Double = 7758 * Pos(pat(1), 20) * Pos(pay, 20) * Pos(phi, 0.2)
+        qres = Pos(qres, pv / 3650)         ' none given: a tenth of the pore volume a year
         Dim life As Double = Math.Min(50, (1 + vpmb) * pv / (Pos(qres, pv / 3650) * 365))
         Dim soi As Double = 1 - If(swi > 0, swi, kr(0))
         ' Polymer improves the sweep of a varied reservoir: more so the more the water is slowed.
