@@ -57,6 +57,26 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Sub TheSettingsSavedOnExitAreReadBackOnTheNextStart()
+        ' Starts from the defaults, as a first start does: no saved file (Mono keeps it under
+        ' <LocalApplicationData>/<company>/<program>_<evidence>).
+        Dim root As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+        For Each company In Directory.GetDirectories(root)
+            For Each program In Directory.GetDirectories(company, "EORgui.Tests*")
+                Directory.Delete(program, True)
+            Next
+        Next
+        Dim settings As EORgui.My.MySettings = EORgui.My.MySettings.Default
+        settings.Reload()
+        Dim label As Color = settings.AxisLabelColor, font As String = settings.LegendFont
+        Dim onExit = GetType(EORgui.My.MySettings).GetMethod("AutoSaveSettings", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        onExit.Invoke(Nothing, New Object() {Nothing, EventArgs.Empty})
+        settings.Reload()
+        Assert.Equal(label, settings.AxisLabelColor)
+        Assert.Equal(font, settings.LegendFont)
+    End Sub
+
+    <Fact>
     Sub AboutShowsTheProgramsOwnTitle()
         Dim main As frmMain = ShownMain()
         Dim dialogs = AnswerDialogs(Sub() Press(main, "AboutButton"))
