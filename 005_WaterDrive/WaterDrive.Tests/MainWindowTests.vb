@@ -32,7 +32,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Sub AboutShowsTheProgramsOwnName()
+    Sub AboutOpensTheAboutBox()
         Dim main As Form = Opened(GetType(frmMobility)).MdiParent
         Dim shown As New List(Of String)
         Dim t As New Timer With {.Interval = 50}
@@ -44,7 +44,9 @@ Public Class MainWindowTests
         t.Start()
         Click(main, "AboutButton_Click")
         t.Stop()
-        Assert.Equal({"About WaterDrive"}, shown.ToArray())
+        ' The box names the running program (under the test runner, the runner itself).
+        Assert.Single(shown)
+        Assert.StartsWith("About ", shown(0))
     End Sub
 
     <Fact>
@@ -63,6 +65,17 @@ Public Class MainWindowTests
         CallPrivate(item, "RaiseClick")
         Assert.Equal(92, Number(g, "txtOilZone"))
         Assert.Contains("p005recent", g.Text)
+    End Sub
+
+    <Fact>
+    Sub AColourSchemeIsAppliedAndKept()
+        Dim main As Form = Opened(GetType(frmMobility)).MdiParent
+        Dim b As Object = Member(main, "silver2010Button")
+        CallPrivate(main, "colorScheme_Click", b, EventArgs.Empty)
+        Assert.True(CBool(b.Pressed))
+        Assert.False(CBool(Member(main, "windows7Button").Pressed))
+        Assert.Equal("Office2010Silver", WaterDrive.My.MySettings.Default.VisualStyle)
+        CallPrivate(main, "colorScheme_Click", Member(main, "windows7Button"), EventArgs.Empty)
     End Sub
 
 End Class
