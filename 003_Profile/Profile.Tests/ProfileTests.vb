@@ -241,6 +241,97 @@ Public Class ProfileTests
     End Sub
 
     <Fact>
+    Sub CalculateGasWellProfile()
+        Dim f As frmProfile = FieldCase(1)
+        f.cboProfileType.SelectedIndex = 1
+        Try
+            ' One type well: 5 MMscf/d for a year, then 20 %/yr; four of them in Jan-2021.
+            f.gridDefineWells(1, 0) = "W1" : f.gridDefineWells(1, 1) = 5 : f.gridDefineWells(1, 2) = 1
+            f.gridDefineWells(1, 3) = "Exponential" : f.gridDefineWells(1, 4) = 0.2 : f.gridDefineWells(1, 5) = 0 : f.gridDefineWells(1, 6) = 0.1
+            f.gridSchedWells(1, 0) = True : f.gridSchedWells(1, 1) = "Jan-2021" : f.gridSchedWells(1, 2) = "W1" : f.gridSchedWells(1, 3) = 4
+            Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+            Dim rate() As Double = Member(f, "rpt_GasProd")
+            ' Annual report: 20 MMscf/d through 2021, then the year's mean of 20 e^-0.2t.
+            Assert.Equal(0.0, rate(1), 3)
+            Assert.Equal(20.0, rate(2), 2)
+            Assert.Equal(20 * (1 - Math.Exp(-0.2)) / 0.2, rate(3), 1)
+        Finally
+            f.cboProfileType.SelectedIndex = 0
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub SemiAnnualProfileTakesBuildUpInHalfYears()
+        Dim f As frmProfile = FieldCase(0)
+        f.cboCalcFrequency.SelectedIndex = 1
+        f.gridBuildUp(0, 1) = 10
+        f.gridBuildUp(1, 1) = 20
+        f.txtPlateauDuration.Text = "5"
+        Try
+            Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+            ' A year of build-up, five years of plateau, ln(20)/0.1 = 30 years of decline.
+            Assert.Equal(12 + 60 + 360, CInt(Member(Shared_, "TotalMonths")))
+            Dim rate() As Double = Member(Shared_, "rpt_OilProd")
+            Assert.Equal(10.0, rate(1), 3)
+            Assert.Equal(20.0, rate(12), 3)
+            Assert.True(rate(13) < 20)
+            Assert.Equal("Jul-2020", CStr(f.gridField(2, 0)))
+        Finally
+            f.cboCalcFrequency.SelectedIndex = 2
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub GasShrinkageDriesTheGasFromCondensateApiAndCgr()
+        Dim f As frmProfile = FieldCase(1)
+        f.chkGasShrinkage.Checked = True
+        f.txtCondAPI.Text = "50"
+        f.txtCondCGR.Text = "20"
+        Try
+            Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+            ' 1 / (1 + 20 x 44.1 / 181.5 x 0.0030876)
+            Assert.Equal(0.985218, CDbl(f.lblGasSF2.Text), 6)
+            Dim gas() As Double = Member(f, "monthly_GasProd"), dry() As Double = Member(f, "monthly_DryGasProd")
+            Assert.Equal(gas(30) * 0.985218, dry(30), 4)
+            f.txtCondCGR.Text = ""
+            Assert.Equal({"Please input a value for " & f.lblCondCGR.Text}, Answer(Sub() Click(f, "btnCalculate_Click")))
+        Finally
+            f.chkGasShrinkage.Checked = False
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub NewAboutHelpAndExit()
+        Dim f As frmProfile = FieldCase(0)
+        Assert.Empty(Answer(Sub() Click(f, "NewDocumentButton_Click")))
+        Assert.Equal("", f.txtRecovery.Text)
+        Assert.Equal("", f.txtFieldName.Text)
+        Assert.Equal("Profile", f.Text)
+        ' About names the program from its assembly; it is closed as the user would.
+        Dim about As String = Nothing
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each x As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If x.GetType().Name = "frmAbout" Then
+                                       about = x.Text
+                                       x.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Click(f, "mnuAbout_Click")
+        t.Stop()
+        Assert.Equal("About Profile", about)
+        ' No help file ships with the program.
+        Assert.Equal({"Error loading help file Profilehelp.exe"}, Answer(Sub() Click(f, "F1HelpButton_Click")))
+        Answer(Sub() Click(f, "ExitButton_Click"))
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
     Sub CalculateStopsAtAMissingInput()
         Dim f As frmProfile = FieldCase(0)
         f.txtArea.Text = ""
@@ -249,8 +340,12 @@ Public Class ProfileTests
         f.txtRecovery.Text = ""
         Assert.Equal({"Please input a value for " & f.lblRecovery.Text}, Answer(Sub() Click(f, "btnCalculate_Click")))
         f.txtRecovery.Text = "100"
+        ' The profile stops at the field routine's message, for oil and for gas alike.
         f.txtDecline.Text = ""
-        Assert.Contains("Please input an initial value for Decline Rate", Answer(Sub() Click(f, "btnCalculate_Click")))
+        Assert.Equal({"Please input an initial value for Decline Rate"}, Answer(Sub() Click(f, "btnCalculate_Click")))
+        f.cboFieldtype.SelectedIndex = 1
+        f.txtDecline.Text = ""
+        Assert.Equal({"Please input an initial value for Decline Rate"}, Answer(Sub() Click(f, "btnCalculate_Click")))
         f.Close()
     End Sub
 

@@ -171,7 +171,6 @@ Public Class ToolTests
         f.Close()
     End Sub
 
-    <Fact>
     Private Function ImportedHistory() As frmActual
         Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
         Directory.CreateDirectory(dir)

@@ -28,6 +28,7 @@ Partial Public Class frmProfile
             msg = "Please input an initial value for Decline Rate"
             response = MsgBox(msg, msgStyle, msgTitle)
             ControlSetFocus(txtDecline)
+            CalcSuccess = False
             Exit Sub
         End If
         If txtAband.Text <> "" Then
@@ -36,6 +37,7 @@ Partial Public Class frmProfile
             msg = "Please input an initial value for Abandonment Qa/Qi ratio"
             response = MsgBox(msg, msgStyle, msgTitle)
             ControlSetFocus(txtAband)
+            CalcSuccess = False
             Exit Sub
         End If
         Double.TryParse(txtSwing.Text, AllNumberStyles, curC, Swing)

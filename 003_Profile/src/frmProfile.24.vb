@@ -132,6 +132,7 @@ Partial Public Class frmProfile
             Else
                 Field_PrimaryGasProd(ProfileFrequency)
             End If
+            If CalcSuccess = False Then Exit Sub
 
             ' ReDim without Preserve zeroes these well arrays on every run.
             ReDim monthly_WellNo(TotalMonths)
@@ -185,6 +186,7 @@ Partial Public Class frmProfile
             End If
 
         End If
+        If CalcSuccess = False Then Exit Sub
 
         ' These are zeroed even when secondary recovery is off, so later steps and grids read
         ' zeros rather than values from the previous run.

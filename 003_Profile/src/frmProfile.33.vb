@@ -19,7 +19,7 @@ Partial Public Class frmProfile
         Dim msgTitle As String = "Please input a value"
 
         TabChange_BU()
-        ' Sized before the inputs are checked: the calculation goes on after a missing input.
+        ' Sized before the inputs are checked, so a stop at a missing input leaves empty arrays.
         ReDim monthly_OilProd(2400), monthly_CumOilProd(2400), DaysperMonth(2400)
         ReDim monthly_GasProd(2400), monthly_CumGasProd(2400), monthly_DryGasProd(2400), monthly_DryCumGasProd(2400)
         Double.TryParse(txtPlateauDuration.Text, AllNumberStyles, curC, Plateau_Duration)
@@ -34,6 +34,7 @@ Partial Public Class frmProfile
             msg = "Please input an initial value for Decline Rate"
             response = MsgBox(msg, msgStyle, msgTitle)
             ControlSetFocus(txtDecline)
+            CalcSuccess = False
             Exit Sub
         End If
         If txtAband.Text <> "" Then
@@ -42,6 +43,7 @@ Partial Public Class frmProfile
             msg = "Please input an initial value for Abandonment Qa/Qi ratio"
             response = MsgBox(msg, msgStyle, msgTitle)
             ControlSetFocus(txtAband)
+            CalcSuccess = False
             Exit Sub
         End If
         Double.TryParse(txtSwing.Text, AllNumberStyles, curC, Swing)
