@@ -203,6 +203,75 @@ Public Class ToolTests
     End Sub
 
     <Fact>
+    Sub ActualProfilePdRateColourIsPickedAndKept()
+        Dim f As frmActual = ImportedHistory()
+        f.txtInPlace.Text = "1000"
+        f.txtRecovery.Text = "300"
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        Dim old As Color = Profile.My.MySettings.Default.PDRateColor
+        ' The colour form's OK opens the colour dialog, where red is chosen.
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each x As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If TypeOf x Is frmColorPDRate AndAlso x.Tag Is Nothing Then
+                                       x.Tag = "clicked"
+                                       Dim ok As Button = DirectCast(x, frmColorPDRate).btnOK
+                                       x.BeginInvoke(New Action(Sub() ok.PerformClick()))
+                                   ElseIf x.Text = "Color" Then
+                                       Dim dlg As ColorDialog = x.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(x)
+                                       dlg.Color = Color.Red
+                                       Dim buttons As New List(Of Button)
+                                       Dim walk As Action(Of Control) = Sub(c)
+                                                                            If TypeOf c Is Button Then buttons.Add(c)
+                                                                            For Each k As Control In c.Controls
+                                                                                walk(k)
+                                                                            Next
+                                                                        End Sub
+                                       walk(x)
+                                       buttons.First(Function(b) b.Text = "OK").PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            Click(f, "mnuColorPDRate_Click")
+            Assert.Equal(Color.Red.ToArgb(), f.chartMain.Series("PD Rate").Color.ToArgb())
+            Assert.Equal(Color.Red.ToArgb(), Profile.My.MySettings.Default.PDRateColor.ToArgb())
+        Finally
+            t.Stop()
+            Profile.My.MySettings.Default.PDRateColor = old
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub QuicklookHeatTransferCoefficientIsHandedBack()
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        Dim said As List(Of String) = Nothing
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each x As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If TypeOf x Is frmHTCCalculations Then
+                                       t.Stop()
+                                       Dim h = DirectCast(x, frmHTCCalculations)
+                                       ' Tubing flow, gas in the annulus: 8.5" hole, 7" x 5.969" casing, 5.5" x 4.545" tubing.
+                                       h.txtrbw.Text = "8.5" : h.txtCasingOD.Text = "7" : h.txtCasingID.Text = "5.969"
+                                       h.txtTubingOD.Text = "5.5" : h.txtTubingID.Text = "4.545"
+                                       said = Answer(Sub() Click(h, "btnCalcHTC_Click"))
+                                       h.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Click(f, "btnCalcHTC_Click")
+        t.Stop()
+        Assert.Empty(said)
+        ' 12 / 2.2725 / (ln(3.5 / 2.9845) / 0.504 + ln(4.25 / 3.5) / 96.5)
+        Assert.Equal(32.1247, CDbl(f.txtHeatTrans.Text), 3)
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub IprBackCalculatedFromTestPoints()
         Dim f = Shown(Of frmQuickVLPIPR)()
         f.txtIPRPres.Text = "4500"

@@ -276,6 +276,7 @@ Partial Public Class frmActual
     Private Sub mnuColorPDRate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuColorPDRate.Click
         Dim NewfrmColorPDRate As New frmColorPDRate
         If NewfrmColorPDRate.ShowDialog(Me) = DialogResult.OK Then
+            If CalcPoints > 0 Then chartMain_AddXY(CalcPoints, CalcFrequency)
         End If
     End Sub
     Private Sub ChartMain_AxisScrollBarClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ScrollBarEventArgs) Handles chartMain.AxisScrollBarClicked

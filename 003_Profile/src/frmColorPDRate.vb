@@ -14,6 +14,12 @@ Public Class frmColorPDRate
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-
+        ' The colour is picked here and kept for the PD Rate series of the actual profile chart.
+        Using dlg As New ColorDialog With {.Color = Shared_Variables.SelectPDRateColor}
+            If dlg.ShowDialog(Me) = DialogResult.OK Then
+                Shared_Variables.SelectPDRateColor = dlg.Color
+                My.Settings.PDRateColor = dlg.Color
+            End If
+        End Using
     End Sub
 End Class
