@@ -272,6 +272,27 @@ Public Class ToolTests
     End Sub
 
     <Fact>
+    Sub QuicklookCaseSavedAndOpened()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "ProfileTests", "case.ipr")
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        f.txtResP.Text = "4500" : f.txtWHP.Text = "200" : f.txtConstPI.Text = "1.5"
+        f.gridWellInput(1, 0) = 100 : f.gridWellInput(1, 1) = 100 : f.gridWellInput(1, 2) = 2.992
+        f.gridWellInput(2, 0) = 8000 : f.gridWellInput(2, 1) = 7500 : f.gridWellInput(2, 2) = 2.992
+        CallPrivate(f, "C1FlexGridWellInput_Leave", Nothing, EventArgs.Empty)
+        Assert.Empty(Answer(Sub() Click(f, "btnSave_Click"), file))
+        Assert.Equal("Quicklook VLP/IPR [case.ipr]", f.Text)
+        Answer(Sub() Click(f, "btnNew_Click"))
+        Assert.Equal("", f.txtResP.Text)
+        Assert.Empty(Answer(Sub() Click(f, "btnOpen_Click"), file))
+        Assert.Equal(4500.0, CDbl(f.txtResP.Text))
+        Assert.Equal(1.5, CDbl(f.txtConstPI.Text))
+        Assert.Equal(7500.0, CDbl(f.gridWellInput(2, 1)))
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub IprBackCalculatedFromTestPoints()
         Dim f = Shown(Of frmQuickVLPIPR)()
         f.txtIPRPres.Text = "4500"
