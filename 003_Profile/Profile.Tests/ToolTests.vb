@@ -171,7 +171,6 @@ Public Class ToolTests
         f.Close()
     End Sub
 
-    <Fact>
     Private Function ImportedHistory() As frmActual
         Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
         Directory.CreateDirectory(dir)
@@ -200,6 +199,96 @@ Public Class ToolTests
         Dim cd() As Double = Member(f, "CalcCDOilRate"), pd() As Double = Member(f, "CalcPDOilRate")
         Assert.Equal(100.0, cd(1), 1)
         Assert.Equal(103.33, pd(1), 1)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ActualProfilePdRateColourIsPickedAndKept()
+        Dim f As frmActual = ImportedHistory()
+        f.txtInPlace.Text = "1000"
+        f.txtRecovery.Text = "300"
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        Dim old As Color = Profile.My.MySettings.Default.PDRateColor
+        ' The colour form's OK opens the colour dialog, where red is chosen.
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each x As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If TypeOf x Is frmColorPDRate AndAlso x.Tag Is Nothing Then
+                                       x.Tag = "clicked"
+                                       Dim ok As Button = DirectCast(x, frmColorPDRate).btnOK
+                                       x.BeginInvoke(New Action(Sub() ok.PerformClick()))
+                                   ElseIf x.Text = "Color" Then
+                                       Dim dlg As ColorDialog = x.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(x)
+                                       dlg.Color = Color.Red
+                                       Dim buttons As New List(Of Button)
+                                       Dim walk As Action(Of Control) = Sub(c)
+                                                                            If TypeOf c Is Button Then buttons.Add(c)
+                                                                            For Each k As Control In c.Controls
+                                                                                walk(k)
+                                                                            Next
+                                                                        End Sub
+                                       walk(x)
+                                       buttons.First(Function(b) b.Text = "OK").PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            Click(f, "mnuColorPDRate_Click")
+            Assert.Equal(Color.Red.ToArgb(), f.chartMain.Series("PD Rate").Color.ToArgb())
+            Assert.Equal(Color.Red.ToArgb(), Profile.My.MySettings.Default.PDRateColor.ToArgb())
+        Finally
+            t.Stop()
+            Profile.My.MySettings.Default.PDRateColor = old
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub QuicklookHeatTransferCoefficientIsHandedBack()
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        Dim said As List(Of String) = Nothing
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each x As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If TypeOf x Is frmHTCCalculations Then
+                                       t.Stop()
+                                       Dim h = DirectCast(x, frmHTCCalculations)
+                                       ' Tubing flow, gas in the annulus: 8.5" hole, 7" x 5.969" casing, 5.5" x 4.545" tubing.
+                                       h.txtrbw.Text = "8.5" : h.txtCasingOD.Text = "7" : h.txtCasingID.Text = "5.969"
+                                       h.txtTubingOD.Text = "5.5" : h.txtTubingID.Text = "4.545"
+                                       said = Answer(Sub() Click(h, "btnCalcHTC_Click"))
+                                       h.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Click(f, "btnCalcHTC_Click")
+        t.Stop()
+        Assert.Empty(said)
+        ' 12 / 2.2725 / (ln(3.5 / 2.9845) / 0.504 + ln(4.25 / 3.5) / 96.5)
+        Assert.Equal(32.1247, CDbl(f.txtHeatTrans.Text), 3)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub QuicklookCaseSavedAndOpened()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "ProfileTests", "case.ipr")
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        f.txtResP.Text = "4500" : f.txtWHP.Text = "200" : f.txtConstPI.Text = "1.5"
+        f.gridWellInput(1, 0) = 100 : f.gridWellInput(1, 1) = 100 : f.gridWellInput(1, 2) = 2.992
+        f.gridWellInput(2, 0) = 8000 : f.gridWellInput(2, 1) = 7500 : f.gridWellInput(2, 2) = 2.992
+        CallPrivate(f, "C1FlexGridWellInput_Leave", Nothing, EventArgs.Empty)
+        Assert.Empty(Answer(Sub() Click(f, "btnSave_Click"), file))
+        Assert.Equal("Quicklook VLP/IPR [case.ipr]", f.Text)
+        Answer(Sub() Click(f, "btnNew_Click"))
+        Assert.Equal("", f.txtResP.Text)
+        Assert.Empty(Answer(Sub() Click(f, "btnOpen_Click"), file))
+        Assert.Equal(4500.0, CDbl(f.txtResP.Text))
+        Assert.Equal(1.5, CDbl(f.txtConstPI.Text))
+        Assert.Equal(7500.0, CDbl(f.gridWellInput(2, 1)))
         f.Close()
     End Sub
 
