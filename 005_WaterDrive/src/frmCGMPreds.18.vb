@@ -20,7 +20,7 @@ Partial Friend Class frmCGMPreds
         SelectMarkerkro = My.Settings.Markerkro
         SelectMarkerkrw = My.Settings.Markerkrw
         SelectMarkerfw = My.Settings.Markerfw
-        SelectMarkerWelgeSL = My.Settings.MarkerWSL
+        SelectMarkerWelgeSL = My.Settings.MarkerWelgeSL
 
         SelectColorOilRate = My.Settings.ColorOilRate
         SelectColorWaterRate = My.Settings.ColorWaterRate
@@ -30,7 +30,7 @@ Partial Friend Class frmCGMPreds
         SelectColorkro = My.Settings.Colorkro
         SelectColorkrw = My.Settings.Colorkrw
         SelectColorfw = My.Settings.Colorfw
-        SelectColorWelgeSL = My.Settings.ColorWSL
+        SelectColorWelgeSL = My.Settings.ColorWelgeSL
 
         SeriesShadowOffset = My.Settings.SeriesShadowOffset
     End Sub
@@ -301,7 +301,7 @@ Partial Friend Class frmCGMPreds
     ''' <summary>
     ''' Serves both marker-size buttons and applies one size to every chart.
     ''' </summary>
-    Private Sub btnMarkerSizeRates_Click(sender As Object, e As System.EventArgs) Handles btnMarkerSizeRates.Click, btnMarkerSizeWOR.Click
+    Private Sub btnMarkerSizeRates_Click(sender As Object, e As System.EventArgs) Handles btnMarkerSizeRates.Click, btnMarkerSizeWOR.Click, btnMarkerSizeCRates.Click, btnMarkerSizeCWOR.Click
         MarkerSize = My.Settings.MarkerSize
         Dim aInputVals As String = InputBox("Please input Marker Size", "Change Series Marker Size", CStr(MarkerSize))
         ' InputBox returns an empty string on Cancel, so nothing changes.
