@@ -167,6 +167,46 @@ Public Class ProfileTests
     End Sub
 
     <Fact>
+    Sub DepletionOkHandsTheGorToAMetricProfile()
+        Dim f As frmProfile = FieldCase(0)
+        CallPrivate(f, "gridBuildUp_Leave", Nothing, EventArgs.Empty)
+        f.cboUnits.SelectedIndex = 1
+        Try
+            Answer(Sub() Click(f, "btnCalculate_Click"))
+            ' The depletion inputs are oilfield; OK hands the result back in the profile's units.
+            Dim t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each x As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If TypeOf x Is frmDepletion AndAlso x.Tag Is Nothing Then
+                                           x.Tag = "filled"
+                                           Dim d = DirectCast(x, frmDepletion)
+                                           d.txtResPi.Text = "4000" : d.txtResPa.Text = "500" : d.txtResTi.Text = "200" : d.txtAPI.Text = "35"
+                                           d.txtGasGravity.Text = "0.75" : d.txtGOR.Text = "600" : d.txtCw.Text = "0.000003" : d.txtCf.Text = "0.000004"
+                                           d.txtSwc.Text = "0.2" : d.txtSor.Text = "0.25" : d.txtSgc.Text = "0.05" : d.txtkrgep.Text = "0.8"
+                                           d.BeginInvoke(New Action(Sub() d.btnOK.PerformClick()))
+                                       End If
+                                   Next
+                               End Sub
+            t.Start()
+            Dim said = Answer(Sub() Click(f, "btnDepletionGOR_Click"))
+            t.Stop()
+            Assert.Empty(said)
+            ' 600 scf/stb is 106.86 sm3/sm3.
+            Assert.Equal(600 / 5.614583653707997, CDbl(f.txtRsi.Text), 2)
+            Assert.True(CDbl(f.txtRsf.Text) > CDbl(f.txtRsi.Text))
+            f.rdoGasProd2.Checked = True
+            Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+            ' The material balance option produces the solution GOR until the bubble point.
+            Dim gas() As Double = Member(f, "monthly_GasProd"), oil() As Double = Member(Shared_, "monthly_OilProd")
+            Assert.Equal(600 / 5.614583653707997, gas(12) / oil(12) * 1000, 2)
+        Finally
+            f.rdoGasProd1.Checked = True
+            f.cboUnits.SelectedIndex = 0
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Sub ExcelAndPdfReportsOfACalculatedProfile()
         Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
         Directory.CreateDirectory(dir)
