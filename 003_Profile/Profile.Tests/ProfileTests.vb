@@ -344,6 +344,22 @@ Public Class ProfileTests
     End Sub
 
     <Fact>
+    Sub ColourSchemeFollowsThePressedButton()
+        Dim f As frmProfile = ShowProfile()
+        Dim ribbon As C1.Win.C1Ribbon.C1Ribbon = Member(f, "c1Ribbon1")
+        Try
+            f.silver2007Button.PerformClick()
+            Assert.Equal(C1.Win.C1Ribbon.VisualStyle.Office2007Silver, ribbon.VisualStyle)
+            f.blue2010Button.PerformClick()
+            Assert.Equal(C1.Win.C1Ribbon.VisualStyle.Office2010Blue, ribbon.VisualStyle)
+            Assert.Equal("Office2010Blue", Profile.My.MySettings.Default.UserVisualStyle)
+        Finally
+            f.windows7Button.PerformClick()
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Sub NewAboutHelpAndExit()
         Dim f As frmProfile = FieldCase(0)
         Assert.Empty(Answer(Sub() Click(f, "NewDocumentButton_Click")))

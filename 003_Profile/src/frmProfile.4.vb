@@ -274,7 +274,7 @@ Partial Public Class frmProfile
     ''' must exactly match a name tested in frmProfile_Load, or the style won't be restored at the
     ''' next start.
     ''' </summary>
-    Private Sub visualStyle_PressedButtonChanged(ByVal sender As Object, ByVal e As EventArgs) Handles black2007Button.PressedButtonChanged
+    Private Sub visualStyle_PressedButtonChanged(ByVal sender As Object, ByVal e As EventArgs) Handles black2007Button.PressedButtonChanged, blue2007Button.PressedButtonChanged, silver2007Button.PressedButtonChanged, blue2010Button.PressedButtonChanged, silver2010Button.PressedButtonChanged, black2010Button.PressedButtonChanged, windows7Button.PressedButtonChanged
         If blue2007Button.Pressed Then
             c1Ribbon1.VisualStyle = C1.Win.C1Ribbon.VisualStyle.Office2007Blue
             ' Both the ribbon and the DotNetBar StyleManager are switched here, so both control
