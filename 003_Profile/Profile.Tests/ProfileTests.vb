@@ -98,6 +98,11 @@ Public Class ProfileTests
         Assert.Equal("5", g.txtPlateauDuration.Text)
         Assert.Equal(20.0, CDbl(g.gridBuildUp(1, 1)))
         Assert.Equal(0.4, CDbl(g.txtRF.Text))
+        ' The case opened is saved over its own file (the reader has let it go).
+        g.txtRecovery.Text = "110"
+        SetMember(g, "documentPath", dir)
+        SetMember(g, "documentName", "case.ppd")
+        Assert.Empty(Answer(Sub() CallPrivate(g, "SaveDocumentAs")))
         g.Close()
 
         ' The next start lists the case in the application menu, and a click on it opens it.
@@ -105,7 +110,7 @@ Public Class ProfileTests
         Dim ribbon As C1.Win.C1Ribbon.C1Ribbon = Member(h, "c1Ribbon1")
         Dim item = ribbon.ApplicationMenu.RightPaneItems.OfType(Of RecentDocumentList.RecentDocumentItem)().First(Function(i) i.FullFileName = New FileInfo(file).FullName)
         Answer(Sub() item.PerformClick())
-        Assert.Equal("100", h.txtRecovery.Text)
+        Assert.Equal("110", h.txtRecovery.Text)
         h.Close()
     End Sub
 

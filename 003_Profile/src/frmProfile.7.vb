@@ -728,6 +728,7 @@ Partial Public Class frmProfile
                 End If
             Loop
         End With
+        m.Close()
 #End Region
 
 #Region "Transfert string arrays results to vectors"
