@@ -365,6 +365,35 @@ Public Class ProfileTests
     End Sub
 
     <Fact>
+    Sub GlobalQaQiSetsBothAbandonmentRatios()
+        Dim f As frmProfile = FieldCase(0)
+        Dim old As Double = Profile.My.MySettings.Default.GlobalQaQi
+        ' The value is typed in the input box and OK pressed.
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each x As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If x.Text = "Set Global Qa/Qi" AndAlso x.Tag Is Nothing Then
+                                       x.Tag = "typed"
+                                       x.Controls.OfType(Of TextBox)().First().Text = "0.08"
+                                       Dim ok As Button = x.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK")
+                                       x.BeginInvoke(New Action(Sub() ok.PerformClick()))
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            Click(f, "btnGlobalQaQi_Click")
+            Assert.Equal(0.08, CDbl(f.txtAband.Text))
+            Assert.Equal(0.08, CDbl(f.txtFWQa.Text))
+            Assert.Equal(0.08, Profile.My.MySettings.Default.GlobalQaQi)
+        Finally
+            t.Stop()
+            Profile.My.MySettings.Default.GlobalQaQi = old
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Sub NewAboutHelpAndExit()
         Dim f As frmProfile = FieldCase(0)
         Assert.Empty(Answer(Sub() Click(f, "NewDocumentButton_Click")))
