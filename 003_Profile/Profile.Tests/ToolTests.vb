@@ -203,6 +203,24 @@ Public Class ToolTests
     End Sub
 
     <Fact>
+    Sub ActualProfileCaseSavedClearedAndOpened()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "ProfileTests", "actual.prd")
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        Dim f As frmActual = ImportedHistory()
+        f.txtInPlace.Text = "1000"
+        Assert.Empty(Answer(Sub() Click(f, "btnSave_Click"), file))
+        Assert.Equal("Analyse Actual Profile [actual.prd]", f.Text)
+        Answer(Sub() Click(f, "btnNew_Click"))
+        Assert.Equal(0, CInt(Member(f, "NoHistoryPoints")))
+        Assert.Empty(Answer(Sub() Click(f, "btnOpen_Click"), file))
+        Assert.Equal(12, CInt(Member(f, "NoHistoryPoints")))
+        Assert.Equal("1000", f.txtInPlace.Text)
+        Dim cum() As Double = Member(f, "HistCumOilVolume")
+        Assert.Equal(12 * 3100.0, cum(12), 3)
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub ActualProfilePdRateColourIsPickedAndKept()
         Dim f As frmActual = ImportedHistory()
         f.txtInPlace.Text = "1000"
