@@ -98,6 +98,11 @@ Public Class ProfileTests
         Assert.Equal("5", g.txtPlateauDuration.Text)
         Assert.Equal(20.0, CDbl(g.gridBuildUp(1, 1)))
         Assert.Equal(0.4, CDbl(g.txtRF.Text))
+        ' The case opened is saved over its own file (the reader has let it go).
+        g.txtRecovery.Text = "110"
+        SetMember(g, "documentPath", dir)
+        SetMember(g, "documentName", "case.ppd")
+        Assert.Empty(Answer(Sub() CallPrivate(g, "SaveDocumentAs")))
         g.Close()
 
         ' The next start lists the case in the application menu, and a click on it opens it.
@@ -105,7 +110,7 @@ Public Class ProfileTests
         Dim ribbon As C1.Win.C1Ribbon.C1Ribbon = Member(h, "c1Ribbon1")
         Dim item = ribbon.ApplicationMenu.RightPaneItems.OfType(Of RecentDocumentList.RecentDocumentItem)().First(Function(i) i.FullFileName = New FileInfo(file).FullName)
         Answer(Sub() item.PerformClick())
-        Assert.Equal("100", h.txtRecovery.Text)
+        Assert.Equal("110", h.txtRecovery.Text)
         h.Close()
     End Sub
 
@@ -355,6 +360,35 @@ Public Class ProfileTests
             Assert.Equal("Office2010Blue", Profile.My.MySettings.Default.UserVisualStyle)
         Finally
             f.windows7Button.PerformClick()
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub GlobalQaQiSetsBothAbandonmentRatios()
+        Dim f As frmProfile = FieldCase(0)
+        Dim old As Double = Profile.My.MySettings.Default.GlobalQaQi
+        ' The value is typed in the input box and OK pressed.
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each x As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If x.Text = "Set Global Qa/Qi" AndAlso x.Tag Is Nothing Then
+                                       x.Tag = "typed"
+                                       x.Controls.OfType(Of TextBox)().First().Text = "0.08"
+                                       Dim ok As Button = x.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK")
+                                       x.BeginInvoke(New Action(Sub() ok.PerformClick()))
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            Click(f, "btnGlobalQaQi_Click")
+            Assert.Equal(0.08, CDbl(f.txtAband.Text))
+            Assert.Equal(0.08, CDbl(f.txtFWQa.Text))
+            Assert.Equal(0.08, Profile.My.MySettings.Default.GlobalQaQi)
+        Finally
+            t.Stop()
+            Profile.My.MySettings.Default.GlobalQaQi = old
             f.Close()
         End Try
     End Sub
