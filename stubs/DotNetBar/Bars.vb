@@ -22,6 +22,21 @@ Namespace DevComponents.DotNetBar
             Strip.Font = Font
             Controls.Add(Strip)
             AddHandler Container.ItemsChanged, Sub(s, e) Rebuild()
+            AddHandler Strip.LayoutCompleted, AddressOf StripLayoutCompleted
+        End Sub
+
+        Private _relayout As Boolean
+
+        ' Mono, taking an item back from the overflow menu onto the bar, lays that menu out with the item
+        ' still in it, which moves the item off its place on the bar: one more layout, once this one is
+        ' over, puts it back.
+        Private Sub StripLayoutCompleted(sender As Object, e As EventArgs)
+            If _relayout OrElse Not Strip.IsHandleCreated Then Return
+            _relayout = True
+            Strip.BeginInvoke(New Action(Sub()
+                                             Strip.PerformLayout()
+                                             _relayout = False
+                                         End Sub))
         End Sub
 
         Public ReadOnly Property Items As SubItemsCollection
@@ -192,7 +207,9 @@ Namespace DevComponents.DotNetBar
                 header.Font = New Font(Font, If(p.FontBold, FontStyle.Bold, FontStyle.Regular))
                 header.Checked = (p Is _expanded)
                 Dim panel = p
-                AddHandler header.Click, Sub(s, e) ExpandedPanel = panel
+                ' Shown afresh once the click is over: a strip cleared inside its own item's Click
+                ' takes the next click on an item as a mere highlight.
+                AddHandler header.Click, Sub(s, e) BeginInvoke(New Action(Sub() ExpandedPanel = panel))
                 _strip.Items.Add(header)
                 If p Is _expanded Then
                     For Each it In p.SubItems

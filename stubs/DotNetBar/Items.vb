@@ -383,6 +383,8 @@ Namespace DevComponents.DotNetBar
                 v = New ToolStripButton()
             End If
             AddHandler v.Click, Sub(s, e) RaiseClick()
+            ' An ImageIndex points into the owner's ImageList: shown afresh once the view has an owner.
+            AddHandler v.OwnerChanged, Sub(s, e) If v.Owner IsNot Nothing Then SyncView(v)
             Return v
         End Function
 
@@ -400,7 +402,10 @@ Namespace DevComponents.DotNetBar
             ElseIf _imageIndex >= 0 Then
                 v.ImageIndex = _imageIndex
             End If
-            Dim hasImage = img IsNot Nothing OrElse _imageIndex >= 0
+            ' A blank placeholder counts as no image: the button then shows its text, or its tooltip where
+            ' the text is empty or only the designer's default name (such as "ButtonItem1").
+            Dim hasImage = Not IsBlank(v.Image)
+            If Not hasImage AndAlso Tooltip <> "" AndAlso (Text = "" OrElse Text Like Me.GetType().Name & "#*") Then v.Text = Tooltip
             If TypeOf v Is ToolStripMenuItem OrElse (v.Owner IsNot Nothing AndAlso TypeOf v.Owner.Parent Is NavigationPane) Then
                 v.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
             ElseIf _buttonStyle = eButtonStyle.TextOnlyAlways OrElse Not hasImage Then
@@ -417,6 +422,19 @@ Namespace DevComponents.DotNetBar
             Dim bi = TryCast(v, ToolStripButton)
             If bi IsNot Nothing Then bi.Checked = _checked
         End Sub
+
+        ''' <summary>Whether an image is missing or a blank placeholder (every pixel alike).</summary>
+        Private Shared Function IsBlank(image As Image) As Boolean
+            Dim bmp = TryCast(image, Bitmap)
+            If bmp Is Nothing OrElse bmp.Width * bmp.Height > 4096 Then Return image Is Nothing
+            Dim first = bmp.GetPixel(0, 0)
+            For y = 0 To bmp.Height - 1
+                For x = 0 To bmp.Width - 1
+                    If bmp.GetPixel(x, y) <> first Then Return False
+                Next
+            Next
+            Return True
+        End Function
     End Class
 
     ''' <summary>A button that picks a colour.</summary>
