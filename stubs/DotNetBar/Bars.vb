@@ -31,7 +31,7 @@ Namespace DevComponents.DotNetBar
         ' still in it, which moves the item off its place on the bar: one more layout, once this one is
         ' over, puts it back.
         Private Sub StripLayoutCompleted(sender As Object, e As EventArgs)
-            If _relayout OrElse Not Strip.IsHandleCreated Then Return
+            If _relayout OrElse Not Strip.IsHandleCreated OrElse Strip.InvokeRequired Then Return
             _relayout = True
             Strip.BeginInvoke(New Action(Sub()
                                              Strip.PerformLayout()
