@@ -203,8 +203,9 @@ Partial Friend Class frmLayeredFracFlow
                         For Counter = 1 To NoLayers + 1
                             ' These parses use the default styles (Float plus thousands)
                             ' instead of NumberStyle, so a trailing sign is rejected here but
-                            ' accepted on the other sheets.
-                            sh2(3 + Counter, 2).Value = Double.Parse(gridRelPerm(Counter, 0).Replace(vbCrLf, " "))
+                            ' accepted on the other sheets. The layer number of the first row (the
+                            ' start at Swc) is blank and is written as 0.
+                            sh2(3 + Counter, 2).Value = Val(gridRelPerm(Counter, 0))
                             sh2(3 + Counter, 3).Value = Double.Parse(gridRelPerm(Counter, 1).Replace(vbCrLf, " "))
                             sh2(3 + Counter, 4).Value = Double.Parse(gridRelPerm(Counter, 2).Replace(vbCrLf, " "))
                             sh2(3 + Counter, 5).Value = Double.Parse(gridRelPerm(Counter, 3).Replace(vbCrLf, " "))
@@ -320,14 +321,13 @@ Partial Friend Class frmLayeredFracFlow
                     sh4.Columns(4).Width = 390
 
                     ' Both history tables share NoHistoryPoints and start at sheet row 5. The
-                    ' measured table takes columns 5 to 9, and the calculated table takes
+                    ' measured table takes columns 5 to 8, and the calculated table takes
                     ' columns 11 to 23 after spacer column 10.
                     If NoHistoryPoints > 0 Then
                         sh4(4, 5).Value = gridHistory(0, 0).Replace(vbCrLf, " ")
                         sh4(4, 6).Value = gridHistory(0, 1).Replace(vbCrLf, " ")
                         sh4(4, 7).Value = gridHistory(0, 2).Replace(vbCrLf, " ")
                         sh4(4, 8).Value = gridHistory(0, 3).Replace(vbCrLf, " ")
-                        sh4(4, 9).Value = gridHistory(0, 4).Replace(vbCrLf, " ")
                         For Counter = 1 To NoHistoryPoints
                             ' Column 0 is copied as text, not parsed. Only the remaining
                             ' columns must be numeric.
@@ -335,7 +335,6 @@ Partial Friend Class frmLayeredFracFlow
                             sh4(4 + Counter, 6).Value = Double.Parse(gridHistory(Counter, 1), NumberStyle)
                             sh4(4 + Counter, 7).Value = Double.Parse(gridHistory(Counter, 2), NumberStyle)
                             sh4(4 + Counter, 8).Value = Double.Parse(gridHistory(Counter, 3), NumberStyle)
-                            sh4(4 + Counter, 9).Value = Double.Parse(gridHistory(Counter, 4), NumberStyle)
                         Next
 
                         sh4(4, 11).Value = gridHistoryCalc(0, 0).Replace(vbCrLf, " ")

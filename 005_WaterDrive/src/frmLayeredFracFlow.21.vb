@@ -64,6 +64,18 @@ Partial Friend Class frmLayeredFracFlow
     End Sub
 
     ' The unit captions of the inputs for the chosen units.
+    ' Units: the labels and the grid captions follow the choice; the calculation reads the combo.
+    Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboAppUnits.SelectedIndexChanged
+        AppUnits = If(cboAppUnits.SelectedIndex = 1, "Metric", "Oilfield")
+        LayeredUnits(AppUnits)
+        Dim units() As String = If(AppUnits = "Metric", {"[ft]", "[m]", "[bbls", "[m³"}, {"[m]", "[ft]", "[m³", "[bbls"})
+        For Each g As C1.Win.C1FlexGrid.C1FlexGrid In {gridLayerProps, gridHistory, gridFacCon}
+            For c As Integer = 0 To g.Cols.Count - 1
+                g.Cols(c).Caption = CStr(g.Cols(c).Caption).Replace(units(0), units(1)).Replace(units(2), units(3))
+            Next
+        Next
+    End Sub
+
     Private Sub LayeredUnits(ByVal AppUnits As String)
         Dim Metric As Boolean = (AppUnits = "Metric")
         lblLength.Text = If(Metric, "Reservoir Length [m]", "Reservoir Length [ft]")

@@ -314,7 +314,7 @@ Partial Friend Class frmLayeredFracFlow
         AvgPoro = SumhPhi(NoLayers) / Sumh(NoLayers)
         AvgPerm = SumhPerm(NoLayers) / Sumh(NoLayers)
         AvgSwc = SumhSwc(NoLayers) / Sumh(NoLayers)
-        AvgSor = 1 - SumhSor(NoLayers) / Sumh(NoLayers)
+        AvgSor = SumhSor(NoLayers) / Sumh(NoLayers)
         Avgkro = Sumhkro(NoLayers) / SumhPerm(NoLayers)
         Avgkrw = Sumhkrw(NoLayers) / SumhPerm(NoLayers)
         AvgMobility = Avgkrw / Muw / (Avgkro / Muo)

@@ -463,6 +463,7 @@ Partial Friend Class frmLayeredFracFlow
 
                 ' These parses use the current culture, unlike the text boxes, which use styles
                 ' and curC. A non-numeric cell throws.
+                LayerNo(R) = CInt(gridLayerProps.Item(R, 0))
                 Thickness(R) = Double.Parse(CStr(gridLayerProps.Item(R, 1)))
                 Porosity(R) = Double.Parse(CStr(gridLayerProps.Item(R, 2)))
                 Permeability(R) = Double.Parse(CStr(gridLayerProps.Item(R, 3)))
