@@ -85,6 +85,68 @@ Partial Friend Class frmLogWOR
         If NumCalcPeriods > 0 Then chartPrediction_AddXY(NoHistoryPoints, NumCalcPeriods)
     End Sub
 
+    ''' <summary>
+    ''' Quick Calculate: the ultimate and remaining recovery of each checked trend, from the
+    ''' intersection of its trend line (history match, or moved through the last history point)
+    ''' with the abandonment WOR, as the full prediction fills those boxes, without the monthly run.
+    ''' The trends go in the prediction's order (Mid, Low, High), with its checks and messages for
+    ''' the inputs used here.
+    ''' </summary>
+    Private Sub btnQuickPrediction_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnQuickPrediction.Click
+        Dim style As Globalization.NumberStyles = Globalization.NumberStyles.AllowLeadingWhite Or Globalization.NumberStyles.AllowTrailingWhite Or Globalization.NumberStyles.AllowLeadingSign Or Globalization.NumberStyles.AllowTrailingSign Or Globalization.NumberStyles.AllowDecimalPoint Or Globalization.NumberStyles.AllowThousands Or Globalization.NumberStyles.AllowExponent
+        Dim Message As String = "Please input a value"
+        CalcSuccess = True
+        For Each t As Integer In {1, 0, 2}
+            Dim chk As CheckBox = {chkLowPrediction, chkMidPrediction, chkHighPrediction}(t)
+            If Not chk.Checked Then Continue For
+            Dim name As String = {"Low", "Mid", "High"}(t)
+            Dim cboInit As ComboBox = {cboLowInitialValue, cboMidInitialValue, cboHighInitialValue}(t)
+            Dim txtFinal As TextBox = {txtLowFinalValue, txtMidFinalValue, txtHighFinalValue}(t)
+            Dim txtGradient As TextBox = {txtLowGradient, txtMidGradient, txtHighGradient}(t)
+            Dim txtIntercept As TextBox = {txtLowIntercept, txtMidIntercept, txtHighIntercept}(t)
+            Dim txtUlt As TextBox = {txtLow_UltRec, txtMid_UltRec, txtHigh_UltRec}(t)
+            Dim txtRem As TextBox = {txtLow_RemRec, txtMid_RemRec, txtHigh_RemRec}(t)
+            Dim caseName As String = {"Low Case ", "MID Case ", "High Case "}(t)
+            Dim missing As Control = Nothing, sPrompt As String = ""
+            If cboInit.SelectedIndex = -1 Then
+                missing = cboInit : sPrompt = "Please select a value for Initial Value " & name & " Trend"
+            ElseIf txtFinal.Text = "" Then
+                missing = txtFinal : sPrompt = "Please input a value for " & name & " " & lblFinalValue.Text
+            ElseIf txtGradient.Text = "" Then
+                missing = txtGradient : sPrompt = "Please input a value for " & caseName & lblGradient.Text
+            ElseIf txtIntercept.Text = "" Then
+                missing = txtIntercept : sPrompt = "Please input a value for " & caseName & lblIntercept.Text
+            End If
+            If missing IsNot Nothing Then
+                MsgBox(sPrompt, MsgBoxStyle.Critical, Message)
+                CalcSuccess = False
+                ControlSetFocus(missing)
+                Exit Sub
+            End If
+            Dim initValue As Integer = cboInit.SelectedIndex
+            Dim finalWOR As Double = Double.Parse(txtFinal.Text, style)
+            Dim slope As Double = {LOW_Slope, MID_Slope, HIGH_Slope}(t)
+            Dim inter As Double = {LOW_Inter, MID_Inter, HIGH_Inter}(t)
+            Dim ultimate As Double
+            If initValue = 0 Then
+                ultimate = (Math.Log10(finalWOR) - inter) / slope
+            ElseIf initValue = 1 Then
+                inter = Math.Log10(HistWOR(NoHistoryPoints)) - (slope * HistCumOilVolume(NoHistoryPoints) / 1000000)
+                ultimate = (Math.Log10(finalWOR) - inter) / slope
+            End If
+            Select Case t
+                Case 0 : Low_InitValue = initValue : Low_FinalWOR = finalWOR : If initValue = 1 Then LOW_Inter_mod = inter
+                Case 1 : Mid_InitValue = initValue : Mid_FinalWOR = finalWOR : If initValue = 1 Then MID_Inter_mod = inter
+                Case 2 : High_InitValue = initValue : High_FinalWOR = finalWOR : If initValue = 1 Then HIGH_Inter_mod = inter
+            End Select
+            txtUlt.Text = Format(ultimate, "F4")
+            txtRem.Text = Format(ultimate - (HistCumOilVolume(NoHistoryPoints) / 1000000), "F4")
+            If STOOIP > 0 Then
+                txtUlt.Text = txtUlt.Text & ", " & Format(ultimate / STOOIP, "P2")
+            End If
+        Next
+    End Sub
+
     ' Selected points of a trend, by reference to the form's arrays.
     Private Sub TrendArrays(ByVal trend As Integer, ByRef Np() As Double, ByRef WOR() As Double, ByRef LogWOR() As Double, ByRef n As Integer)
         Select Case trend
