@@ -379,14 +379,14 @@ Module _Shared
 
 #Region "File 获取文件名"
     ''' <summary>
-    ''' Only a backslash counts as a separator. Comparing a String to Nothing is also true for "",
+    ''' A backslash or a slash (the paths Mono's dialogs give) counts as a separator. Comparing a String to Nothing is also true for "",
     ''' so empty input returns "".
     ''' </summary>
     Function FileTitle(ByVal file_name As String) As String
         ' Remove the path.
         If file_name = Nothing Then Return ""
 
-        Dim pos As Integer = file_name.LastIndexOf("\")
+        Dim pos As Integer = file_name.LastIndexOfAny({"\"c, "/"c})
         If pos >= 0 Then Return file_name.Substring(pos + 1)
 
         Return file_name

@@ -168,9 +168,10 @@ Partial Class frmLogWOR
                 ' The label shown on the form is reused as the row caption. Renaming the label on
                 ' the form changes the report text.
                 Sheet1(5, 2).Value = Me.lblSTOOIP.Text + " : "
-                ' Every Double.Parse in this block throws on empty or non-numeric text. Any such
-                ' failure ends the export before the file is saved.
-                Sheet1(5, 3).Value = Double.Parse(Me.txtSTOOIP.Text, MyStyle, _
+                ' STOOIP is optional (the prediction runs without it), so an empty box leaves the
+                ' cell empty. Every other Double.Parse in this block throws on empty or
+                ' non-numeric text, which ends the export before the file is saved.
+                If Me.txtSTOOIP.Text <> "" Then Sheet1(5, 3).Value = Double.Parse(Me.txtSTOOIP.Text, MyStyle, _
                                                     curC)
                 Sheet1(6, 2).Value = Me.lblStartDate.Text + " : "
                 ' Dates are written as the control's display text, not as Excel date values.
@@ -345,12 +346,11 @@ Partial Class frmLogWOR
                         For ColNum = 0 To Me.gridHistoryCalc.Cols.Count - 1
                             If ColNum = 0 Then
                                 Sheet2(RowNum, ColNum + 1).Value = Me.gridHistoryCalc.Item(RowCounter, ColNum)
-                            Else
+                            ElseIf CStr(Me.gridHistoryCalc.Item(RowCounter, ColNum)) <> "" Then
                                 ' Only the first grid column is copied unchanged. Every other
-                                ' column is stored as a number. An empty or non-numeric cell makes
-                                ' Double.Parse throw, which ends the handler before WB.Save, so no
-                                ' file is written. This overload reads separators from the current
-                                ' thread culture.
+                                ' column is stored as a number; an empty cell (Npn without
+                                ' STOOIP) stays empty. This overload reads separators from the
+                                ' current thread culture.
                                 Sheet2(RowNum, ColNum + 1).Value = _
                                     Double.Parse(Me.gridHistoryCalc.Item(RowCounter, ColNum), MyStyle)
                             End If
