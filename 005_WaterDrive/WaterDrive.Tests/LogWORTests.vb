@@ -7,7 +7,7 @@ Public Class LogWORTests
     ' A typed history whose WOR grows tenfold for each million barrels, its Mid trend fitted on it
     ' (gradient 1, intercept -1) and a flatter Low trend, both checked for prediction (High not), the
     ' Low one anchored at the last history point.
-    Private Shared Function Prepared() As Form
+    Private Shared Function Prepared(Optional ByVal stooip As String = "10") As Form
         Dim f As Form = Opened(GetType(frmLogWOR))
         Dim g = CType(Member(f, "GridHistory"), C1.Win.C1FlexGrid.C1FlexGrid)
         Dim cum As Double = 0
@@ -17,7 +17,7 @@ Public Class LogWORTests
             g(i, 2) = 50000 * 10 ^ (-1 + cum / 1000000.0)
             cum += 50000
         Next
-        SetText(f, "txtSTOOIP", "10")
+        SetText(f, "txtSTOOIP", stooip)
         Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
         For i As Integer = 1 To 4
             CallPrivate(f, "AddTrendPoint", 1, i * 0.2, 10 ^ (-1 + i * 0.2))
@@ -78,10 +78,14 @@ Public Class LogWORTests
     Sub CaseFileKeepsHistoryTrendsAndSettings()
         Dim f As Form = Prepared()
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005case.wor")
-        CallPrivate(f, "SaveData", file)
-        CallPrivate(f, "NewFile")
+        Dim save As FileDialog = CType(Member(f, "sdlgTextFile"), FileDialog)
+        Dim open As FileDialog = CType(Member(f, "odlgTextFile"), FileDialog)
+        Assert.Empty(AnswerFileDialog(save, file, Sub() Click(f, "btnSave_Click")))
+        Assert.Equal("Log WOR [p005case.wor]", f.Text)
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnNew_Click")))
         Assert.Equal(0, CInt(Member(f, "NoHistoryPoints")))
-        Assert.Empty(AnswerDialogs(Sub() CallPrivate(f, "LoadData", file)))
+        Assert.Equal("", Text(f, "txtMidGradient"))
+        Assert.Empty(AnswerFileDialog(open, file, Sub() Click(f, "btnOpen_Click")))
         Assert.Equal(24, CInt(Member(f, "NoHistoryPoints")))
         Assert.Equal(10, Number(f, "txtSTOOIP"))
         Assert.Equal(1, Number(f, "txtMidGradient"), 4)
@@ -90,9 +94,22 @@ Public Class LogWORTests
         Assert.Equal("20", Text(f, "txtLowFinalValue"))
         Assert.True(CBool(Member(f, "chkMidPrediction").Checked))
         Assert.Equal(New Date(2016, 12, 31), CDate(Member(f, "dtSEndDate").Value).Date)
-        ' The reloaded case predicts the same recovery.
+        Dim recent = CType(Member(f, "btnRecentFile"), DevComponents.DotNetBar.ButtonItem)
+        Assert.Contains(recent.SubItems.Cast(Of DevComponents.DotNetBar.ButtonItem), Function(b) b.Text.EndsWith(file))
+        ' The reopened case predicts the same recovery.
         Assert.Empty(AnswerDialogs(Sub() Click(f, "btnQuickPrediction_Click")))
         Assert.StartsWith("2.0000", Text(f, "txtMid_UltRec"))
+    End Sub
+
+    <Fact>
+    Sub ExcelReportWithoutStooip()
+        ' STOOIP is optional: the prediction runs without it and leaves the Npn column empty.
+        Dim f As Form = Prepared("")
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalcPred_Click")))
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005logwor.xls")
+        Dim msgs = AnswerFileDialog(CType(Member(f, "sdlgTextFile"), FileDialog), file, Sub() Click(f, "btnExcel_Click"))
+        Assert.Equal({"Microsoft Excel Report saved successfully"}, msgs)
+        Assert.True(New IO.FileInfo(file).Length > 0)
     End Sub
 
     <Fact>
