@@ -9,7 +9,8 @@ Friend Module ChartFiles
         Try
             Using aMS As New System.IO.MemoryStream
                 ChartName.SaveImage(aMS, ChartImageFormat.Bmp)
-                Clipboard.SetDataObject(New Bitmap(aMS), True)
+                ' SetImage: Mono's clipboard holds no image for a Bitmap given to SetDataObject.
+                Clipboard.SetImage(New Bitmap(aMS))
             End Using
             MessageBox.Show("Copied Chart successfully", Title)
         Catch ex As Exception

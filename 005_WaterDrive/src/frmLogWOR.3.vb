@@ -565,8 +565,8 @@ Partial Class frmLogWOR
     Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         'captures the form  
         Dim bmp As Bitmap = captureForm(Me, area.clientRectangle)
-        ' Passing True keeps the image on the clipboard after the application exits.
-        Clipboard.SetDataObject(bmp, True)
+        ' SetImage: Mono's clipboard holds no image for a Bitmap given to SetDataObject.
+        Clipboard.SetImage(bmp)
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, _
                         MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
