@@ -176,16 +176,16 @@ Partial Friend Class frmHConing
                     Next I
 
                     SheetInputs(30, 2).Value = lblCritRate1.Text
-                    SheetInputs(30, 3).Value = Double.Parse(txtCritRate1.Text, StyleNumber, curC)
+                    SheetInputs(30, 3).Value = ResultCell(txtCritRate1)
 
                     SheetInputs(31, 2).Value = lblCritRate2.Text
-                    SheetInputs(31, 3).Value = Double.Parse(txtCritRate2.Text, StyleNumber, curC)
+                    SheetInputs(31, 3).Value = ResultCell(txtCritRate2)
 
                     SheetInputs(32, 2).Value = lblCritRate3.Text
-                    SheetInputs(32, 3).Value = Double.Parse(txtCritRate3.Text, StyleNumber, curC)
+                    SheetInputs(32, 3).Value = ResultCell(txtCritRate3)
 
                     SheetInputs(33, 2).Value = lblCritRate4.Text
-                    SheetInputs(33, 3).Value = Double.Parse(txtCritRate4.Text, StyleNumber, curC)
+                    SheetInputs(33, 3).Value = ResultCell(txtCritRate4)
 
                     SheetInputs(35, 2).Value = "Method"
                     SheetInputs(35, 3).Value = grpTimeBT.Text
@@ -194,10 +194,10 @@ Partial Friend Class frmHConing
                     Next I
 
                     SheetInputs(36, 2).Value = lblTimeBT1.Text
-                    SheetInputs(36, 3).Value = Double.Parse(txtTimeBT1.Text, StyleNumber, curC)
+                    SheetInputs(36, 3).Value = ResultCell(txtTimeBT1)
 
                     SheetInputs(37, 2).Value = lblTimeBT2.Text
-                    SheetInputs(37, 3).Value = Double.Parse(txtTimeBT2.Text, StyleNumber, curC)
+                    SheetInputs(37, 3).Value = ResultCell(txtTimeBT2)
 
                     SheetInputs(39, 2).Value = "Method"
                     SheetInputs(39, 3).Value = grpOptHeight.Text
@@ -206,7 +206,7 @@ Partial Friend Class frmHConing
                     Next I
 
                     SheetInputs(40, 2).Value = lblOptHeight.Text
-                    SheetInputs(40, 3).Value = Double.Parse(txtOptHeight.Text, StyleNumber, curC)
+                    SheetInputs(40, 3).Value = ResultCell(txtOptHeight)
 
                     ' Column 1 is left narrow as a margin, and columns 2 and 3 hold the labels and
                     ' the values.
@@ -245,6 +245,13 @@ Partial Friend Class frmHConing
 
     End Sub
 #End Region
+
+    ' Each calculation mode fills only its own result boxes; a box it leaves empty is written as
+    ' an empty cell.
+    Private Function ResultCell(ByVal box As Control) As Object
+        If box.Text.Trim() = "" Then Return ""
+        Return Double.Parse(box.Text, styles, curC)
+    End Function
 
 #Region "Open Raw ASCII File"
     '========================

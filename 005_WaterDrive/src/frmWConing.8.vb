@@ -74,7 +74,7 @@ Partial Friend Class frmWConing
                     sheet(12, 2).Value = lblVertPerm.Text
                     sheet(12, 3).Value = Double.Parse(Me.txtVertPerm.Text, parseStyle, _Shared.curC)
                     sheet(13, 2).Value = lblkvkh.Text
-                    sheet(13, 3).Value = Double.Parse(Me.txtkvkh.Text, parseStyle, _Shared.curC)
+                    sheet(13, 3).Value = ResultCell(txtkvkh)
                     sheet(14, 2).Value = lblEPkro.Text
                     sheet(14, 3).Value = Double.Parse(Me.txtEPkro.Text, parseStyle, _Shared.curC)
                     sheet(15, 2).Value = lblEPkrw.Text
@@ -101,29 +101,29 @@ Partial Friend Class frmWConing
                     sheet(24, 2).Style = styleHdr
 
                     sheet(25, 2).Value = lblCritRate1.Text
-                    sheet(25, 3).Value = Double.Parse(Me.txtCritRate1.Text, parseStyle, _Shared.curC)
+                    sheet(25, 3).Value = ResultCell(txtCritRate1)
                     sheet(26, 2).Value = lblCritRate2.Text
-                    sheet(26, 3).Value = Double.Parse(Me.txtCritRate2.Text, parseStyle, _Shared.curC)
+                    sheet(26, 3).Value = ResultCell(txtCritRate2)
                     sheet(27, 2).Value = lblCritRate3.Text
-                    sheet(27, 3).Value = Double.Parse(Me.txtCritRate3.Text, parseStyle, _Shared.curC)
+                    sheet(27, 3).Value = ResultCell(txtCritRate3)
                     sheet(28, 2).Value = lblCritRate4.Text
-                    sheet(28, 3).Value = Double.Parse(Me.txtCritRate4.Text, parseStyle, _Shared.curC)
+                    sheet(28, 3).Value = ResultCell(txtCritRate4)
                     sheet(29, 2).Value = lblCritRate5.Text
-                    sheet(29, 3).Value = Double.Parse(Me.txtCritRate5.Text, parseStyle, _Shared.curC)
+                    sheet(29, 3).Value = ResultCell(txtCritRate5)
 
                     sheet(31, 2).Value = "Results for Production above Critical Rate"
                     sheet(31, 2).Style = styleHdr
                     sheet(32, 3).Value = Me.lblCritRate.Text
                     sheet(32, 4).Value = Me.lblBreakthrough.Text
                     sheet(33, 2).Value = Me.lblSC.Text
-                    sheet(33, 3).Value = Double.Parse(Me.txtCritRateSC.Text, parseStyle, _Shared.curC)
-                    sheet(33, 4).Value = Double.Parse(Me.txtBreakthroughSC.Text, parseStyle, _Shared.curC)
+                    sheet(33, 3).Value = ResultCell(txtCritRateSC)
+                    sheet(33, 4).Value = ResultCell(txtBreakthroughSC)
 
                     sheet(34, 2).Value = Me.lblBJ.Text
-                    sheet(34, 3).Value = Double.Parse(Me.txtCritRateBJ.Text, parseStyle, _Shared.curC)
-                    sheet(34, 4).Value = Double.Parse(Me.txtBreakthroughBJ.Text, parseStyle, _Shared.curC)
+                    sheet(34, 3).Value = ResultCell(txtCritRateBJ)
+                    sheet(34, 4).Value = ResultCell(txtBreakthroughBJ)
                     sheet(35, 2).Value = "Actual"
-                    sheet(35, 4).Value = Double.Parse(Me.txtBreakthroughAct.Text, parseStyle, _Shared.curC)
+                    sheet(35, 4).Value = ResultCell(txtBreakthroughAct)
 
                     'column sizing
                     sheet.Columns(2).Width = 3510
@@ -171,6 +171,14 @@ Partial Friend Class frmWConing
             MessageBox.Show(ex.Message, Me.Text)
         End Try
     End Sub
+
+    ' The critical-rate option leaves the results for production above the critical rate empty,
+    ' and the actual breakthrough and kv/kh (set by the history match's kv) stay empty until a
+    ' history is matched: an empty result box is written as an empty cell.
+    Private Function ResultCell(ByVal box As Control) As Object
+        If box.Text.Trim() = "" Then Return ""
+        Return Double.Parse(box.Text, _Shared.styles, _Shared.curC)
+    End Function
 
     'BUTTON - Copy Grid to Clipboard
     Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
