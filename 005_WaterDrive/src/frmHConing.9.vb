@@ -103,6 +103,24 @@ Partial Friend Class frmHConing
         End Try
     End Sub
 
+    ' Density units: the value shown is converted into the unit chosen, as the vertical coning tool
+    ' does, and the calculation reads it in that unit (OLDxxxDensity). Units per g/cc: lb/ft3,
+    ' kg/m3, g/cc, psi/ft, bar/m.
+    Private Shared ReadOnly DensityPerGcc() As Double = {62.428, 1000.0, 1.0, 0.43352777777777774, 0.0980665}
+
+    Private Sub cboDensityRC_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboGasDensityRC.SelectedIndexChanged, cboOilDensityRC.SelectedIndexChanged, cboWatDensityRC.SelectedIndexChanged
+        ConvertDensity(cboGasDensityRC, txtGasDens, OLDGasDensity)
+        ConvertDensity(cboOilDensityRC, txtOilDens, OLDOilDensity)
+        ConvertDensity(cboWatDensityRC, txtWatDens, OLDWatDensity)
+    End Sub
+
+    Private Sub ConvertDensity(ByVal combo As DevComponents.DotNetBar.Controls.ComboBoxEx, ByVal box As Control, ByRef unit As Integer)
+        If combo.SelectedIndex < 0 OrElse combo.SelectedIndex = unit Then Return
+        Dim value As Double
+        If Double.TryParse(box.Text, styles, curC, value) Then box.Text = (value / DensityPerGcc(unit) * DensityPerGcc(combo.SelectedIndex)).ToString(curC)
+        unit = combo.SelectedIndex
+    End Sub
+
     ' Units: the same choice and conversion as the vertical coning tool.
     Private Sub cboAppUnits_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboAppUnits.SelectedIndexChanged
         If cboAppUnits.SelectedIndex = 0 And AppUnits <> "Oilfield" Then
