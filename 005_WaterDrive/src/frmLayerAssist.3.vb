@@ -90,9 +90,9 @@ Partial Friend Class frmLayerAssist
             End If
             If (PermCheck) Then
                 If (DeltaLayer2(i) = 1) Then
-                    TempPERM(i) = impPerm(i) * impThickness(i)
+                    TempPERM(i) = PermTerm(i)
                 Else
-                    TempPERM(i) = TempPERM(i - 1) + impPerm(i) * impThickness(i)
+                    TempPERM(i) = TempPERM(i - 1) + PermTerm(i)
                 End If
             End If
             If SwCheck Then
@@ -145,7 +145,7 @@ Partial Friend Class frmLayerAssist
                 If PoroCheck Then
                     PORO(k) = TempPORO(i) / TempThickness(i)
                 End If
-                If PermCheck Then PERM(k) = TempPERM(i) / TempThickness(i)
+                If PermCheck Then PERM(k) = PermAverage(TempPERM(i), TempThickness(i))
                 If SwCheck Then
                     If (SwAvg = 1) Then
                         SWAT(k) = TempSwat(i) / TempThickness(i)
@@ -167,6 +167,25 @@ Partial Friend Class frmLayerAssist
 
     End Sub
 #End Region
+
+    ' The permeability average chosen in the menu (PermAvg: 1 arithmetic, 2 geometric, 3
+    ' harmonic), thickness weighted: the term a point adds to its layer's sum, and the layer's
+    ' average from that sum and the layer thickness.
+    Private Function PermTerm(ByVal i As Integer) As Double
+        Select Case PermAvg
+            Case 2 : Return Math.Log(impPerm(i)) * impThickness(i)
+            Case 3 : Return impThickness(i) / impPerm(i)
+            Case Else : Return impPerm(i) * impThickness(i)
+        End Select
+    End Function
+
+    Private Function PermAverage(ByVal sum As Double, ByVal thickness As Double) As Double
+        Select Case PermAvg
+            Case 2 : Return Math.Exp(sum / thickness)
+            Case 3 : Return thickness / sum
+            Case Else : Return sum / thickness
+        End Select
+    End Function
 
 #Region "MDI Functions"
 

@@ -158,7 +158,7 @@ Partial Friend Class frmLayerAssist
 #End Region
 
 #Region "Average Selection"
-    Private Sub btnPermArithmetic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)    'DevComponents.DotNetBar.ButtonItem Handles btnPermArithmetic.Click
+    Private Sub btnPermArithmetic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPermArithmetic.Click   'DevComponents.DotNetBar.ButtonItem
 
         ' Clicking an already checked item does nothing, so exactly one permeability method stays
         ' checked. PermAvg codes: 1 arithmetic, 2 geometric, 3 harmonic.
@@ -170,7 +170,7 @@ Partial Friend Class frmLayerAssist
         End If
     End Sub
 
-    Private Sub btnPermGeometric_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 'DevComponents.DotNetBar.ButtonItem Handles btnPermGeometric.Click
+    Private Sub btnPermGeometric_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPermGeometric.Click   'DevComponents.DotNetBar.ButtonItem
         If Not (btnPermGeometric.Checked) Then
             PermAvg = 2
             btnPermGeometric.Checked = True
