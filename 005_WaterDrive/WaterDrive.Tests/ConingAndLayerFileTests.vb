@@ -169,6 +169,19 @@ Public Class ConingAndLayerFileTests
     End Sub
 
     <Fact>
+    Sub HeterogeneityPermeabilityAxisTurnsLogarithmicAndBack()
+        Dim f As Form = Opened(GetType(frmHeterogeneity))
+        Click(f, "btnExample_Click")
+        Dim axis As Object = Member(f, "chartInput").ChartAreas("ChartArea2").AxisX
+        ' The Log and Linear buttons share the handler that toggles the axis.
+        Click(f, "btnYAxisLinear_Click")
+        Assert.True(CBool(axis.IsLogarithmic))
+        Click(f, "btnYAxisLinear_Click")
+        Assert.False(CBool(axis.IsLogarithmic))
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub LayerAssistantCaseFileReportsAndRecentFiles()
         Dim f As Form = Opened(GetType(frmLayerAssist))
         Click(f, "btnExample_Click")

@@ -8,6 +8,8 @@ Partial Friend Class frmHeterogeneity
         AppUnits = My.Settings.AppUnits
         cboAppUnits.SelectedIndex = If(AppUnits = "Metric", 1, 0)
         InitChartInputXYScales()
+        ' The permeability axis starts linear; the axis buttons toggle from the one checked.
+        btnYAxisLinear.Checked = True
         FileNew()
         RaiseEvent DocumentCountIncrease(Me, EventArgs.Empty)
     End Sub
