@@ -18,12 +18,7 @@ Public Class ConingAndLayerFileTests
     ' thumbnails of the pictures in the folder it opens, on a thread that a closing dialog can
     ' deadlock with: it opens here on a folder that holds none.
     Private Shared Function Answer(ByVal f As Form, ByVal dialog As String, ByVal file As String, ByVal handler As String) As List(Of String)
-        Dim d As FileDialog = CType(Member(f, dialog), FileDialog)
-        Dim start As String = Path.Combine(Folder, "start")
-        Directory.CreateDirectory(start)
-        d.InitialDirectory = start
-        d.FileName = ""
-        Return AnswerFileDialog(d, file, Sub() Click(f, handler))
+        Return AnswerFileDialog(CType(Member(f, dialog), FileDialog), file, Sub() Click(f, handler))
     End Function
 
     Private Shared Function Book(ByVal file As String) As HSSFWorkbook

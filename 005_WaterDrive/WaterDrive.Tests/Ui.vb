@@ -76,11 +76,16 @@ Friend Module Ui
     ''' Runs the action and answers the file dialog it shows with the file name given, as a user
     ''' types it and presses Save or Open (Mono's own dialog fields); returns the texts of the
     ''' other windows it closes. A file to be saved is removed first, so that no overwrite question
-    ''' keeps the dialog open.
+    ''' keeps the dialog open. The dialog opens in an empty folder: in a folder holding pictures,
+    ''' Mono's dialog makes thumbnails on a thread that deadlocks with the Save press.
     ''' </summary>
     Function AnswerFileDialog(ByVal dialog As FileDialog, ByVal fileName As String, ByVal action As Action) As List(Of String)
         Const flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
         If TypeOf dialog Is SaveFileDialog AndAlso IO.File.Exists(fileName) Then IO.File.Delete(fileName)
+        Dim start As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005dialog")
+        IO.Directory.CreateDirectory(start)
+        dialog.InitialDirectory = start
+        dialog.FileName = ""
         Dim answered As Boolean = False
         Dim form As Form = CType(GetType(FileDialog).GetField("form", flags).GetValue(dialog), Form)
         Dim t As New Timer With {.Interval = 50}
