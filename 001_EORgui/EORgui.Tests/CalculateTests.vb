@@ -105,12 +105,19 @@ Public Class CalculateTests
     End Sub
 
     <Fact>
-    Sub TheChartIsCopiedAsAPicture()
+    Sub TheChartIsCopiedAndSavedAsAPicture()
         Dim f As Form = ModelFormTests.Opened(GetType(frmCO2Flood))
         CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
         Run(f)
         AnswerDialogs(Sub() Press(f, "ctmnuCopyChartPrediction"))
         Assert.Equal({"Chart copied to clipboard successfully"}, Messages.ToArray)
+        Dim file As String = Path.Combine(Path.GetTempPath(), "p001chart.png")
+        IO.File.Delete(file)
+        AnswerFileDialog(CType(Member(f, "sdlgTextFile"), FileDialog), file, Sub() Press(f, "ctmnuSaveChartPrediction"))
+        Assert.Equal({"Saved Chart successfully"}, Messages.ToArray)
+        Using img As Image = Image.FromFile(file)
+            Assert.Equal(Imaging.ImageFormat.Png.Guid, img.RawFormat.Guid)
+        End Using
         f.Close()
     End Sub
 

@@ -54,6 +54,7 @@ Friend Module Ui
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f Is Awaited Then Continue For
                                    If f.Modal OrElse f.GetType().Name.Contains("MessageBox") Then
                                        captions.Add(f.Text)
                                        Dim msg As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -71,6 +72,40 @@ Friend Module Ui
         End Try
         Return captions
     End Function
+
+    ''' <summary>
+    ''' Runs the action and answers the file dialog it shows with the file name given, as a user
+    ''' types it and presses Save or Open (Mono's own dialog fields); returns the captions of the
+    ''' other windows it closes. The dialog opens in an empty folder: in a folder holding pictures,
+    ''' Mono's dialog makes thumbnails on a thread that deadlocks with the Save press.
+    ''' </summary>
+    Function AnswerFileDialog(ByVal dialog As FileDialog, ByVal fileName As String, ByVal action As Action) As List(Of String)
+        Const flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim start As String = IO.Path.Combine(IO.Path.GetTempPath(), "p001dialog")
+        IO.Directory.CreateDirectory(start)
+        dialog.InitialDirectory = start
+        Dim answered As Boolean = False
+        Dim form As Form = CType(GetType(FileDialog).GetField("form", flags).GetValue(dialog), Form)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               If answered OrElse Not form.Visible Then Return
+                               answered = True
+                               CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = fileName
+                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                           End Sub
+        t.Start()
+        Awaited = form
+        Try
+            Return AnswerDialogs(action)
+        Finally
+            Awaited = Nothing
+            t.Stop()
+            t.Dispose()
+        End Try
+    End Function
+
+    ''' <summary>The file dialog AnswerFileDialog answers, which AnswerDialogs leaves open.</summary>
+    Private Awaited As Form
 
     ''' <summary>The texts of the message boxes the last AnswerDialogs closed (Mono's own field).</summary>
     Public ReadOnly Messages As New List(Of String)
