@@ -162,8 +162,9 @@ Partial Friend Class frmHomoFracFlow
 
                     ' Row 0 of each grid is its header and rows 1 to NoPoints are data. The grid
                     ' must hold at least NoPoints + 1 rows, or Item fails. Line breaks in the
-                    ' headers are flattened so each title fits on one line.
-                    If NoPoints > 0 Then
+                    ' headers are flattened so each title fits on one line. With Corey exponents
+                    ' the table is not the input (it stays empty) and is left out.
+                    If NoPoints > 0 AndAlso rdoRelPerm2.Checked Then
                         sheet1(5, 6).Value = gridRelPerms.Item(0, 0).Replace(vbCrLf, " ")
                         sheet1(5, 7).Value = gridRelPerms.Item(0, 1).Replace(vbCrLf, " ")
                         sheet1(5, 8).Value = gridRelPerms.Item(0, 2).Replace(vbCrLf, " ")
