@@ -282,6 +282,17 @@ Public Class FracFlowFileTests
     End Sub
 
     <Fact>
+    Sub UnitListsConvertOnDoubleClick()
+        Dim f As Form = Opened(GetType(frmConvert))
+        SetText(f, "txtTemp1", "100")
+        Member(f, "lstTemp1").SelectedIndex = 0
+        Member(f, "lstTemp2").SelectedIndex = 1
+        ' The list raises DoubleClick as a double click on it does.
+        CallPrivate(Member(f, "lstTemp2"), "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal(212, Number(f, "txtTemp2"), 6)
+    End Sub
+
+    <Fact>
     Sub HelpKeyWithoutTheHelpFileSaysSo()
         Dim tool As Form = Opened(GetType(frmHomoFracFlow))
         Dim msgs = AnswerDialogs(Sub() CallPrivate(tool, "ProcessCmdKey", New Message(), Keys.F1))

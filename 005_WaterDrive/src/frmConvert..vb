@@ -297,7 +297,7 @@ Partial Friend Class frmConvert
         End If
     End Sub
 
-    Private Sub lstLength_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lstLength_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstLength2.DoubleClick, lstLength1.DoubleClick
         Dim dbl2 As Double
 
         ' Double.Parse throws a FormatException when txtLength1 is empty or not a number under
@@ -314,7 +314,7 @@ Partial Friend Class frmConvert
     ''' Same flow as lstLength_DoubleClick. Empty or non-numeric txtArea1 text throws from
     ''' Double.Parse.
     ''' </summary>
-    Private Sub lstArea_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lstArea_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstArea2.DoubleClick, lstArea1.DoubleClick
         Dim dbl2 As Double
 
         Call Area(lstArea1.SelectedIndex, lstArea2.SelectedIndex, Double.Parse(txtArea1.Text, styles, curC), dbl2)
@@ -324,35 +324,35 @@ Partial Friend Class frmConvert
     ''' <summary>
     ''' Same flow as lstLength_DoubleClick, using the ten volume indexes.
     ''' </summary>
-    Private Sub lstVolume_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lstVolume_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstVolume2.DoubleClick, lstVolume1.DoubleClick
         Dim dbl2 As Double
 
         Call Volume(lstVolume1.SelectedIndex, lstVolume2.SelectedIndex, Double.Parse(txtVolume1.Text, styles, curC), dbl2)
         txtVolume2.Text = dbl2
     End Sub
 
-    Private Sub lstMass_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lstMass_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMass2.DoubleClick, lstMass1.DoubleClick
         Dim dbl2 As Double
 
         Call Mass(lstMass1.SelectedIndex, lstMass2.SelectedIndex, Double.Parse(txtMass1.Text, styles, curC), dbl2)
         txtMass2.Text = dbl2
     End Sub
 
-    Private Sub lstDensity_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lstDensity_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstDensity2.DoubleClick, lstDensity1.DoubleClick
         Dim dbl2 As Double
 
         Call Density(lstDensity1.SelectedIndex, lstDensity2.SelectedIndex, Double.Parse(txtDensity1.Text, styles, curC), dbl2)
         txtDensity2.Text = dbl2
     End Sub
 
-    Private Sub lstVelocity_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lstVelocity_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstVelocity2.DoubleClick, lstVelocity1.DoubleClick
         Dim dbl2 As Double
 
         Call Velocity(lstVelocity1.SelectedIndex, lstVelocity2.SelectedIndex, Double.Parse(txtVelocity1.Text, styles, curC), dbl2)
         txtVelocity2.Text = dbl2
     End Sub
 
-    Private Sub lstPressure_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lstPressure_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstPressure2.DoubleClick, lstPressure1.DoubleClick
         Dim dbl2 As Double
 
         Call Pressure(lstPressure1.SelectedIndex, lstPressure2.SelectedIndex, Double.Parse(txtPressure1.Text, styles, curC), dbl2)
@@ -363,7 +363,7 @@ Partial Friend Class frmConvert
     ''' Same flow as the other handlers. Temperature receives the Celsius, Fahrenheit, Kelvin or
     ''' Rankin index from each list.
     ''' </summary>
-    Private Sub lstTemp_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lstTemp_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstTemp2.DoubleClick, lstTemp1.DoubleClick
         Dim dbl2 As Double
 
         Call Temperature(lstTemp1.SelectedIndex, lstTemp2.SelectedIndex, Double.Parse(txtTemp1.Text, styles, curC), dbl2)
