@@ -270,6 +270,23 @@ Public Class FracFlowFileTests
     End Sub
 
     <Fact>
+    Sub LayeredMarkerSizeReachesEveryChart()
+        Dim f As Form = Layered(2, UniformLayers)
+        ImportHistory(f)
+        Predict(f)
+        Dim before As Integer = WaterDrive.My.MySettings.Default.MarkerSize
+        Try
+            AnswerInputBox("11", Sub() CallPrivate(f, "btnMarkerSizeFFlow_Click", Member(f, "btnMarkerSizePWelge"), EventArgs.Empty))
+            Assert.Equal(11, Series(f, "chartRelPerm", "kro").MarkerSize)
+            Assert.Equal(11, Series(f, "ChartPrediction", "Rate").MarkerSize)
+            Assert.All(CType(Member(f, "chartPredNpN").Series, IEnumerable).Cast(Of Object), Sub(sr) Assert.Equal(11, sr.MarkerSize))
+        Finally
+            WaterDrive.My.MySettings.Default.MarkerSize = before
+            _Shared.MarkerSize = before
+        End Try
+    End Sub
+
+    <Fact>
     Sub LayeredUnitsRelabelInputsAndTables()
         Dim f As Form = Layered(0, UniformLayers)
         Member(f, "cboAppUnits").SelectedIndex = 1

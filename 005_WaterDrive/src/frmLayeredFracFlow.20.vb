@@ -52,8 +52,8 @@ Partial Friend Class frmLayeredFracFlow
     End Sub
 
     ''' <summary>
-    ''' Shared by four buttons. Whichever button is pressed, every chart on the form gets the same
-    ''' marker size.
+    ''' Shared by the six marker size buttons. Whichever is pressed, every chart on the form gets
+    ''' the same marker size.
     ''' </summary>
     Private Sub btnMarkerSizeFFlow_Click(sender As Object, e As EventArgs) _
             Handles btnMarkerSizeFFlow.Click,
@@ -107,6 +107,10 @@ Partial Friend Class frmLayeredFracFlow
             If .Series.IndexOf("Rate") > -1 Then .Series("Rate").MarkerSize = CInt(_Shared.MarkerSize)
             If .Series.IndexOf("Cumulative") > -1 Then .Series("Cumulative").MarkerSize = CInt(_Shared.MarkerSize)
         End With
+        ' The prediction Welge chart, whose bar's button shares this handler.
+        For Each sr As System.Windows.Forms.DataVisualization.Charting.Series In chartPredNpN.Series
+            sr.MarkerSize = CInt(_Shared.MarkerSize)
+        Next
     End Sub
 
 
