@@ -18,7 +18,7 @@ Partial Friend Class frmLayeredFracFlow
     ' Load: recent files, units, the lists of the combos, the charts and an empty case.
     Private Sub frmLayeredFracFlow_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         m_MruList = New MruList("WaterDrive Layered Fractional Flow Model", btnRecentFile, 10)
-        FillList(cboLayerMethod, "Heterogeneous", "Homogeneous", "Stiles", "Dykstra-Parsons")
+        FillList(cboLayerMethod, "Heterogeneous", "Homogeneous", "Stiles", "DykstraParsons")
         FillList(lstFrequency, "Monthly", "Semi-Annual", "Annual")
         Dim Ea() As String = {"Vertical fracture, radial flow (Honarpour et al.)", "Perpendicular bisector (Habermann)", "Line drive (Koederitz and Harmon)"}
         FillList(lstPEaMethod, Ea)
