@@ -401,18 +401,22 @@ Partial Friend Class frmCGMPreds
 #Region "Control Events"
 
     ''' <summary>
-    ''' This parses on every keystroke, so a blank or partly typed value such as "-" throws.
+    ''' The base layer's row of the layer grid follows its three boxes as they are typed; a blank or
+    ''' partly typed value (New clears the boxes) leaves the row as it is until Calculate sets it.
     ''' </summary>
     Private Sub txtThickness_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtThickness.TextChanged
-        gridLayerInput(1, 1) = Double.Parse(txtThickness.Text, styles, curC)
+        Dim v As Double
+        If Double.TryParse(txtThickness.Text, styles, curC, v) Then gridLayerInput(1, 1) = v
     End Sub
 
     Private Sub txtPermeability_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPermeability.TextChanged
-        gridLayerInput(1, 2) = Double.Parse(txtPermeability.Text, styles, curC)
+        Dim v As Double
+        If Double.TryParse(txtPermeability.Text, styles, curC, v) Then gridLayerInput(1, 2) = v
     End Sub
 
     Private Sub txtPorosity_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPorosity.TextChanged
-        gridLayerInput(1, 3) = Double.Parse(txtPorosity.Text, styles, curC)
+        Dim v As Double
+        If Double.TryParse(txtPorosity.Text, styles, curC, v) Then gridLayerInput(1, 3) = v
     End Sub
 
     ''' <summary>

@@ -185,8 +185,8 @@ Partial Class frmRevWelge
             clnRectF.Height = namRectF.Height - clnRectF.Y
 
 
-            ' Only the first three title slots are filled, one per polynomial term.
-            Dim aryRowTitles(5) As String
+            ' One title slot per polynomial term, as many as the row below has values.
+            Dim aryRowTitles(2) As String
             Dim aryRowValues(0) As String
 
             aryRowTitles(0) = lblTerm1.Text

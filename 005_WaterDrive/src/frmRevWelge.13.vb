@@ -261,7 +261,7 @@ Partial Friend Class frmRevWelge
 #End Region
 
 #Region "Form Footer Elements"
-    Private Sub cboWYaxis_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboWYaxis.SelectedIndexChanged
+    Private Sub cboWYaxis_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboWYaxis.SelectedIndexChanged, cboWXaxis.SelectedIndexChanged
 
         ' The chart is rebuilt first, and every series is then refilled for the newly chosen axes.
         Call InitChartMain()
