@@ -292,8 +292,8 @@ Partial Friend Class frmCGMPreds
         'capture the active form and put it on the clipboard
 
         Dim bmp As Bitmap = captureForm(Me, area.clientRectangle)
-        ' Passing True keeps the bitmap on the clipboard after the application exits.
-        Clipboard.SetDataObject(bmp, True)
+        ' SetImage: Mono's clipboard holds no image for a Bitmap given to SetDataObject.
+        Clipboard.SetImage(bmp)
 
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub

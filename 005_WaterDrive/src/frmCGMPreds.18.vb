@@ -416,8 +416,8 @@ Partial Friend Class frmCGMPreds
             ' clipboard takes an image object rather than a stream.
             ChartName.SaveImage(aMS, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
             aBitMap = New Bitmap(aMS)
-            ' Passing True leaves the image on the clipboard after the application closes.
-            Clipboard.SetDataObject(aBitMap, True)
+            ' SetImage: Mono's clipboard holds no image for a Bitmap given to SetDataObject.
+            Clipboard.SetImage(aBitMap)
             MessageBox.Show("Copied Chart successfully", APP_NAME)
         Catch ex As Exception
             MessageBox.Show(ex.Message, APP_NAME)

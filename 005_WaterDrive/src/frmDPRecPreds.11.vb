@@ -452,8 +452,8 @@ Partial Friend Class frmDPRecPreds
         Dim FormBitmap As Bitmap
         ' Copies the form's client area as a bitmap.
         FormBitmap = captureForm(Me, area.clientRectangle)
-        'Use Clipboard
-        Clipboard.SetDataObject(FormBitmap, True)
+        ' SetImage: Mono's clipboard holds no image for a Bitmap given to SetDataObject.
+        Clipboard.SetImage(FormBitmap)
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, _
                         MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
     End Sub

@@ -106,8 +106,8 @@ Partial Friend Class frmDPRecPreds
             ChartName.SaveImage(InputStream, DataVisualization.Charting.ChartImageFormat.Bmp)
             Dim bmp As New Bitmap(InputStream)
 
-            ' True keeps the data on the clipboard after the application exits.
-            Clipboard.SetDataObject(bmp, True)
+            ' SetImage: Mono's clipboard holds no image for a Bitmap given to SetDataObject.
+            Clipboard.SetImage(bmp)
 
             MessageBox.Show("Copied Chart successfully", APP_NAME)
 

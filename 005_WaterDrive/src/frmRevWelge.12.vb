@@ -539,8 +539,8 @@ Partial Class frmRevWelge
 
     Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         Dim bmpScreen As Bitmap = captureForm(Me, area.clientRectangle)
-        ' Passing True keeps the image on the clipboard after the application exits.
-        Clipboard.SetDataObject(bmpScreen, True)
+        ' SetImage: Mono's clipboard holds no image for a Bitmap given to SetDataObject.
+        Clipboard.SetImage(bmpScreen)
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
     End Sub
