@@ -54,8 +54,9 @@ Public Class PredictionFileTests
         check()
     End Sub
 
-    ' Each chart saved as a PNG picture and copied; each table copied as tab-separated text with
-    ' a caption line and one line per grid row.
+    ' Each chart saved as a PNG picture and copied as a picture; each table copied as
+    ' tab-separated text with a caption line and one line per grid row; the window captured as a
+    ' picture. (Mono's clipboard offers the picture to other programs, not back to this one.)
     Private Shared Sub ChartsAndTables(ByVal f As Form, ByVal charts() As String, ByVal tables As Dictionary(Of String, String))
         For Each c As String In charts
             Dim png As String = TempFile(f.GetType().Name & c & ".png")
@@ -63,7 +64,9 @@ Public Class PredictionFileTests
             Using img As Image = Image.FromFile(png)
                 Assert.Equal(Imaging.ImageFormat.Png.Guid, img.RawFormat.Guid)
             End Using
+            Clipboard.Clear()
             Assert.Equal({"Copied Chart successfully"}, AnswerDialogs(Sub() Click(f, "btnCopyChart" & c & "_Click")).ToArray())
+            Assert.True(Clipboard.ContainsImage(), c)
         Next
         For Each t In tables
             Assert.Single(AnswerDialogs(Sub() Click(f, t.Key)))
@@ -73,7 +76,9 @@ Public Class PredictionFileTests
             Assert.Equal(grid.Cols.Count, lines(1).Split(ControlChars.Tab).Length)
             Assert.Equal(CStr(grid(1, 1)), lines(1).Split(ControlChars.Tab)(1))
         Next
+        Clipboard.Clear()
         Assert.Equal({"Active Screen Successfully Captured to Clipboard"}, AnswerDialogs(Sub() Click(f, "btnScreen_Click")).ToArray())
+        Assert.True(Clipboard.ContainsImage())
     End Sub
 
     ' Answers the marker-size box the handler asks with the size given.
