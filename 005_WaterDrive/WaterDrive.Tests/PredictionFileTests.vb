@@ -332,4 +332,34 @@ Public Class PredictionFileTests
         f.Close()
     End Sub
 
+    '----------------------------------------------------------------- rules and error paths
+
+    <Fact>
+    Sub ACaseFileThatNoLongerLoadsLeavesTheRecentFiles()
+        For Each t In {GetType(frmCGMPreds), GetType(frmDPRecPreds), GetType(frmRevWelge)}
+            Dim f As Form = Opened(t)
+            Dim file As String = TempFile("damaged" & t.Name & ".xml")
+            IO.File.WriteAllText(file, "<not a case")
+            Member(f, "m_MruList").Add(file)
+            Dim recent As Object = Member(f, "btnRecentFile")
+            Dim n As Integer = CInt(recent.SubItems.Count)
+            Assert.Single(AnswerDialogs(Sub() CallPrivate(recent.SubItems(0), "RaiseClick")))
+            Assert.Equal(n - 1, CInt(recent.SubItems.Count))
+            f.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Sub ReverseWelgeImportKeepsOnlyDatedRowsOfFourValues()
+        Dim f As Form = Opened(GetType(frmRevWelge))
+        Dim csv As String = TempFile("mixed.csv")
+        IO.File.WriteAllLines(csv, {"Month,Oil,Water,WI", "01/01/2005,1000,100,1200", "01/02/2005,900,200,1200", "01/03/2005,800,300",
+                                    "", "01/04/2005,700,400,1200"})
+        Assert.Empty(Answer(f, "odlgTextFile", csv, "btnImportCSVH_Click"))
+        Assert.Equal(3, CInt(Member(f, "NoHistoryPoints")))
+        Dim month() As Date = CType(Member(f, "HistMonth"), Date())
+        Assert.Equal(New Date(2005, 4, 1), month(3))
+        f.Close()
+    End Sub
+
 End Class
