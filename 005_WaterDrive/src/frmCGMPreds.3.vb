@@ -18,8 +18,7 @@ Partial Class frmCGMPreds
 #Region " DocumentInterface implementation not fully supported "
 
     ''' <summary>
-    ''' There is no Handles clause, so this runs only if it is attached to a click event with
-    ''' AddHandler.
+    ''' Closes the window, from its Close button or from Exit on the menu bar.
     ''' </summary>
     Private Sub btnClose_Click(sender As System.Object, e As System.EventArgs) Handles btnClose.Click, btnExit.Click
         Me.Close()
