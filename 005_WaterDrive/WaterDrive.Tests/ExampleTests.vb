@@ -35,7 +35,7 @@ Public Class ExampleTests
         Assert.Equal(36, CInt(Member(f, "NoHistoryPoints")))
         Dim swe() As Double = CType(Member(f, "HistSwe"), Double()), fwe() As Double = CType(Member(f, "Histfwe"), Double())
         Assert.Equal(0.2, swe(1), 3)
-        Assert.InRange(swe(36), 0.4, 0.5)
+        Assert.InRange(swe(36), 0.3, 0.4)
         Assert.True(fwe(36) > fwe(1))
         ' Points picked along the history on the Welge chart, then the forecast on the example's
         ' dates and liquid constraint.
@@ -48,7 +48,8 @@ Public Class ExampleTests
         Assert.Equal(6000, CType(Member(f, "LiquidRate"), Double())(1), 0)
         Dim g = CType(Member(f, "gridWelgePrediction"), C1.Win.C1FlexGrid.C1FlexGrid)
         Assert.Equal(61, g.Rows.Count)
-        Assert.True(CDbl(g(60, 10)) > CDbl(g(1, 10)))
+        ' Oil goes on being produced, short of the movable oil (1 - Swc - Sor) / (1 - Swc) of 8 MMstb.
+        Assert.InRange(CDbl(g(60, 10)), CDbl(g(1, 10)) + 1, 8 * 0.55 / 0.8)
         f.Close()
     End Sub
 

@@ -3,7 +3,7 @@ Partial Friend Class frmRevWelge
     Implements DocumentInterface
 
     ''' <summary>
-    ''' Loads a worked case: a 5 MMstb pattern, three years of monthly oil, water and water
+    ''' Loads a worked case: an 8 MMstb pattern, three years of monthly oil, water and water
     ''' injection volumes (bbls) at a steady liquid rate with the watercut rising from 5 to 82 %,
     ''' entered as the history import enters them, and a five-year monthly forecast from January
     ''' 2008 under one facility constraint (6,000 bbls/d of liquid), set as a case file sets them.
@@ -23,7 +23,7 @@ Partial Friend Class frmRevWelge
         NewFile()
         ' On a change of units the form relabels itself; the data below are in oilfield units.
         cboAppUnits.SelectedIndex = 0
-        STOOIP = 5
+        STOOIP = 8
         txtSTOOIP.Text = STOOIP
         Boi = 1.2
         txtBoi.Text = Boi
