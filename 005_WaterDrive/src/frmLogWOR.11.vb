@@ -274,6 +274,15 @@ Partial Friend Class frmLogWOR
         EndSelect() : BestFit_HIGH()
     End Sub
 
+    ' The zoom-reset button of a scroll bar restores both axes of the history chart.
+    Private Sub chartMain_AxisScrollBarClicked(ByVal sender As Object, ByVal e As ScrollBarEventArgs) Handles chartMain.AxisScrollBarClicked
+        If e.ButtonType = ScrollBarButtonType.ZoomReset Then
+            e.IsHandled = True
+            chartMain.ChartAreas("ChartArea1").AxisX.ScaleView.ZoomReset()
+            chartMain.ChartAreas("ChartArea1").AxisY.ScaleView.ZoomReset()
+        End If
+    End Sub
+
     ' A click on a history point of the WOR chart adds it to the trend being selected.
     Private Sub chartMain_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles chartMain.MouseDown
         If Not (SelectLOW Or SelectMID Or SelectHIGH) OrElse cboHistoryChart.SelectedIndex <> 0 Then Exit Sub
