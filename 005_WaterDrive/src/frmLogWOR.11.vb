@@ -127,13 +127,9 @@ Partial Friend Class frmLogWOR
             Dim finalWOR As Double = Double.Parse(txtFinal.Text, style)
             Dim slope As Double = {LOW_Slope, MID_Slope, HIGH_Slope}(t)
             Dim inter As Double = {LOW_Inter, MID_Inter, HIGH_Inter}(t)
-            Dim ultimate As Double
-            If initValue = 0 Then
-                ultimate = (Math.Log10(finalWOR) - inter) / slope
-            ElseIf initValue = 1 Then
-                inter = Math.Log10(HistWOR(NoHistoryPoints)) - (slope * HistCumOilVolume(NoHistoryPoints) / 1000000)
-                ultimate = (Math.Log10(finalWOR) - inter) / slope
-            End If
+            ' "Use last value" (1) moves the line through the last history point; the list holds two items.
+            If initValue = 1 Then inter = Math.Log10(HistWOR(NoHistoryPoints)) - (slope * HistCumOilVolume(NoHistoryPoints) / 1000000)
+            Dim ultimate As Double = (Math.Log10(finalWOR) - inter) / slope
             Select Case t
                 Case 0 : Low_InitValue = initValue : Low_FinalWOR = finalWOR : If initValue = 1 Then LOW_Inter_mod = inter
                 Case 1 : Mid_InitValue = initValue : Mid_FinalWOR = finalWOR : If initValue = 1 Then MID_Inter_mod = inter
