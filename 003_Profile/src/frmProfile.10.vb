@@ -57,11 +57,11 @@ Partial Public Class frmProfile
             'Recovery
             If lblPRecovery.Text <> "" Then lblPRecovery.Text = Format(If(Double.TryParse(lblPRecovery.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 0.15898730400000016, "F6")
 
-            If txtSRecovery.Text <> "" Then txtSRecovery.Text = Format(If(Double.TryParse(txtSRecovery.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 0.15898730400000016, "F6")
+            If txtSRecovery.Text <> "" Then txtSRecovery.Text = Format(If(Double.TryParse(txtSRecovery.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 0.028316846591999994, "F6")
 
-            If txtRsi.Text <> "" Then txtRsi.Text = Format(If(Double.TryParse(txtRsi.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 35.3146667214886 / 6.2898104115282, "F6")
+            If txtRsi.Text <> "" Then txtRsi.Text = Format(If(Double.TryParse(txtRsi.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 6.2898104115282 / 35.3146667214886, "F6")
 
-            If txtRsf.Text <> "" Then txtRsf.Text = Format(If(Double.TryParse(txtRsf.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 35.3146667214886 / 6.2898104115282, "F6")
+            If txtRsf.Text <> "" Then txtRsf.Text = Format(If(Double.TryParse(txtRsf.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 6.2898104115282 / 35.3146667214886, "F6")
 
             ' Barrels per million standard cubic feet to m³/m³: ×0.158987 / (0.0283168 ×
             ' 1,000,000). For example, 100 becomes about 0.00056146. F8 keeps digits that F6 would
@@ -125,7 +125,7 @@ Partial Public Class frmProfile
             'Recovery
             If lblPRecovery.Text <> "" Then lblPRecovery.Text = Format(If(Double.TryParse(lblPRecovery.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 0.028316846591999994, "F6")
 
-            ' SRecovery uses the barrel factor in this branch as well.
+            ' SRecovery is condensate here and uses the barrel factor.
             If txtSRecovery.Text <> "" Then txtSRecovery.Text = Format(If(Double.TryParse(txtSRecovery.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 0.15898730400000016, "F6")
 
             If txtRsi.Text <> "" Then txtRsi.Text = Format(If(Double.TryParse(txtRsi.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 0.15898730400000016 / 0.028316846591999994, "F6")

@@ -112,6 +112,7 @@ Partial Public Class frmProfile
         ' values are in.
         OldUnits = cboUnits.SelectedIndex
         My.Settings.ProfileUnits = ProfileUnits
+        FieldUnits(FieldType, ProfileUnits)
 
     End Sub
 
