@@ -34,6 +34,7 @@ Partial Public Class frmProfile
         Dim calcDateString As String
         Dim calcWellNameString As String
         Dim calcNoWellsString As String
+        Dim FrequencyString As String
 
         Dim TotLiqString As String
         Dim WatProdString As String
@@ -134,6 +135,7 @@ Partial Public Class frmProfile
                 ElseIf .Name.Equals("ProfileFrequency") AndAlso .IsStartElement Then
                     .Read()
                     ProfileFrequency = .Value
+                    FrequencyString = .Value
 
                 ElseIf .Name.Equals("InPlace") AndAlso .IsStartElement Then
                     .Read()
@@ -774,11 +776,13 @@ Partial Public Class frmProfile
         ' Called only after both FieldType and ProfileUnits have their final values.
         FieldUnits(FieldType, ProfileUnits)
 
-        If ProfileFrequency = "Monthly" Then
+        ' The file's frequency is applied from FrequencyString, since the StartDate read above
+        ' may have reset ProfileFrequency from the combo (a well form's Wells_DateFill).
+        If FrequencyString = "Monthly" Then
             cboCalcFrequency.SelectedIndex = 0
-        ElseIf ProfileFrequency = "Semi-Annual" Then
+        ElseIf FrequencyString = "Semi-Annual" Then
             cboCalcFrequency.SelectedIndex = 1
-        ElseIf ProfileFrequency = "Annual" Then
+        ElseIf FrequencyString = "Annual" Then
             cboCalcFrequency.SelectedIndex = 2
         End If
 
