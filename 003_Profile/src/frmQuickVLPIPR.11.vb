@@ -208,7 +208,7 @@ Partial Public Class frmQuickVLPIPR
             lblProdGOR.Text = "Producing GOR [scf/stb]"
             txtProdGOR.Text = Val(txtProdGOR.Text) * 35.3146667214886 / 6.2898104115282
             lblGeoGrad.Text = "Geothermal gradient [deg F/100ft]"
-            txtGeoGrad.Text = Val(txtGeoGrad.Text) * 3.280839895013123 * 1.8
+            txtGeoGrad.Text = Val(txtGeoGrad.Text) / 3.280839895013123 * 1.8
 
             lblMinRate.Text = "Minimum Liquid Rate [stb/d]"
             txtMinRate.Text = Val(txtMinRate.Text) * 6.2898104115282
@@ -267,7 +267,7 @@ Partial Public Class frmQuickVLPIPR
             lblProdGOR.Text = "Producing GOR [sm³/sm³]"
             txtProdGOR.Text = Val(txtProdGOR.Text) / 35.3146667214886 * 6.2898104115282
             lblGeoGrad.Text = "Geothermal gradient [deg C/100m]"
-            txtGeoGrad.Text = Val(txtGeoGrad.Text) / 3.280839895013123 / 1.8
+            txtGeoGrad.Text = Val(txtGeoGrad.Text) * 3.280839895013123 / 1.8
 
 
             lblMinRate.Text = "Minimum Liquid Rate [sm³/d]"
