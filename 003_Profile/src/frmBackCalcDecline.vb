@@ -153,77 +153,77 @@ Public Class frmBackCalcDecline
                     Drawing.FontStyle.Italic)
             ' SelectionFont and SelectionColor must be set before SelectedText, because inserted
             ' text takes the current selection formatting.
-            txtSummary.SelectedText = "Decline Type = " & DecType & vbCr & vbCr
+            txtSummary.SelectedText = "Decline Type = " & DecType & vbLf & vbLf
 
             txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, _
                     SeriesFontSize, Drawing.FontStyle.Regular)
             txtSummary.SelectionColor = Drawing.Color.Blue
-            txtSummary.SelectedText = "Decline Constant [a] : " & Format(DValue(1), "0.000000") & "/day" & vbCr
+            txtSummary.SelectedText = "Decline Constant [a] : " & Format(DValue(1), "0.000000") & "/day" & vbLf
 
             txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, _
                     SeriesFontSize, Drawing.FontStyle.Regular)
             txtSummary.SelectionColor = Drawing.Color.Blue
             ' The yearly figure is the six-decimal daily text parsed back and multiplied by 365,
             ' so it carries the daily rounding, e.g. 0.001899 × 365 = 0.693135.
-            txtSummary.SelectedText = "Decline Constant [a] : " & CType(Format(DValue(1), "0.000000"), Double) * 365 & "/year" & vbCr
+            txtSummary.SelectedText = "Decline Constant [a] : " & CType(Format(DValue(1), "0.000000"), Double) * 365 & "/year" & vbLf
 
             txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, _
                     SeriesFontSize, Drawing.FontStyle.Regular)
             txtSummary.SelectionColor = Drawing.Color.Blue
-            txtSummary.SelectedText = "Decline Constant [n] : " & Format(nValue(1), "0.000000") & vbCr
+            txtSummary.SelectedText = "Decline Constant [n] : " & Format(nValue(1), "0.000000") & vbLf
 
         ElseIf DecType = "Harmonic" Then
             txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, SeriesFontSize + 2, _
                     Drawing.FontStyle.Italic)
-            txtSummary.SelectedText = "Decline Type = " & DecType & vbCr & vbCr
+            txtSummary.SelectedText = "Decline Type = " & DecType & vbLf & vbLf
 
             txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, _
                     SeriesFontSize, Drawing.FontStyle.Regular)
             txtSummary.SelectionColor = Drawing.Color.Blue
-            txtSummary.SelectedText = "Decline Constant [a] : " & Format(DValue(1), "0.000000") & "/day" & vbCr
+            txtSummary.SelectedText = "Decline Constant [a] : " & Format(DValue(1), "0.000000") & "/day" & vbLf
 
             txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, _
                     SeriesFontSize, Drawing.FontStyle.Regular)
             txtSummary.SelectionColor = Drawing.Color.Blue
-            txtSummary.SelectedText = "Decline Constant [a] : " & CType(Format(DValue(1), "0.000000"), Double) * 365 & "/year" & vbCr
+            txtSummary.SelectedText = "Decline Constant [a] : " & CType(Format(DValue(1), "0.000000"), Double) * 365 & "/year" & vbLf
 
             txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, _
                     SeriesFontSize, Drawing.FontStyle.Regular)
             txtSummary.SelectionColor = Drawing.Color.Blue
-            txtSummary.SelectedText = "Decline Constant [n] : " & Format(nValue(1), "0.000000") & vbCr
+            txtSummary.SelectedText = "Decline Constant [n] : " & Format(nValue(1), "0.000000") & vbLf
 
         ElseIf DecType = "Hyperbolic" Then
 
             Dim I As Integer
             txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, SeriesFontSize + 2, _
                   Drawing.FontStyle.Italic)
-            txtSummary.SelectedText = "Decline Type = " & DecType & vbCr & vbCr
+            txtSummary.SelectedText = "Decline Type = " & DecType & vbLf & vbLf
 
             txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, _
                     SeriesFontSize + 2, Drawing.FontStyle.Regular)
-            txtSummary.SelectedText = "The number of roots are : " & NB & vbCr & vbCr
+            txtSummary.SelectedText = "The number of roots are : " & NB & vbLf & vbLf
             For I = 1 To NB
                 txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, _
                     SeriesFontSize + 2, Drawing.FontStyle.Regular)
                 txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, _
                     SeriesFontSize + 2, Drawing.FontStyle.Underline)
 
-                txtSummary.SelectedText = "Root : " & I & vbCr
+                txtSummary.SelectedText = "Root : " & I & vbLf
                 txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, _
                     SeriesFontSize, Drawing.FontStyle.Regular)
                 txtSummary.SelectionColor = Drawing.Color.Blue
-                txtSummary.SelectedText = "Decline Constant [a] : " & Format(DValue(I), "0.000000") & "/day" & vbCr
+                txtSummary.SelectedText = "Decline Constant [a] : " & Format(DValue(I), "0.000000") & "/day" & vbLf
 
                 txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, _
                     SeriesFontSize, Drawing.FontStyle.Regular)
                 txtSummary.SelectionColor = Drawing.Color.Blue
-                txtSummary.SelectedText = "Decline Constant [a] : " & CType(Format(DValue(I), "0.000000"), Double) * 365 & "/year" & vbCr
+                txtSummary.SelectedText = "Decline Constant [a] : " & CType(Format(DValue(I), "0.000000"), Double) * 365 & "/year" & vbLf
 
                 txtSummary.SelectionFont = New System.Drawing.Font(SeriesFont, _
                     SeriesFontSize, Drawing.FontStyle.Regular)
                 txtSummary.SelectionColor = Drawing.Color.Blue
-                txtSummary.SelectedText = "Decline Constant [n] : " & Format(nValue(I), "0.000000") & vbCr
-                txtSummary.SelectedText = vbCr
+                txtSummary.SelectedText = "Decline Constant [n] : " & Format(nValue(I), "0.000000") & vbLf
+                txtSummary.SelectedText = vbLf
 
             Next
         End If
