@@ -14,11 +14,10 @@ Public Class MainWindowTests
     <Fact>
     Sub EachWiredSideBarButtonOpensItsToolAsAChildWindow()
         Dim main As frmMain = ShownMain()
+        ' Area/Radius, Waterdrive RF, Decline Exponents and Oil Well PI open as dialogs (DialogToolAndChartSettingsTests).
         Dim expected As New Dictionary(Of String, Type) From {
-            {"btnConvert", GetType(frmConvert)}, {"btnPVTCorrelate", GetType(frmPVT)}, {"btnAreaRadius", GetType(frmAreaRadius)},
-            {"btnWDRFs", GetType(frmRF)}, {"btnRFs", GetType(frmRFs)}, {"btnDeclineExponents", GetType(frmBackCalcDecline)},
-            {"btnMobility", GetType(frmMobility)}, {"btnArealSweep", GetType(frmArealSweep)}, {"btnfwWOR", GetType(frmFwWOR)},
-            {"btnOilWellPI", GetType(frmWellPI)}}
+            {"btnConvert", GetType(frmConvert)}, {"btnPVTCorrelate", GetType(frmPVT)}, {"btnRFs", GetType(frmRFs)},
+            {"btnMobility", GetType(frmMobility)}, {"btnArealSweep", GetType(frmArealSweep)}, {"btnfwWOR", GetType(frmFwWOR)}}
         For Each kv In expected
             Dim dialogs = AnswerDialogs(Sub() Press(main, kv.Key))
             Assert.Empty(dialogs)

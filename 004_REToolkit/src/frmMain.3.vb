@@ -69,6 +69,13 @@ Partial Public Class frmMain
         ShowChild(CType(ChildForm, Form))
     End Sub
 
+    ''' <summary>Shows a tool as a dialog, which its OK, Cancel or Close button closes, as 003 shows it.</summary>
+    Private Sub ShowTool(ByVal ToolForm As Form)
+        ToolForm.ShowDialog(Me)
+        ' A form shown with ShowDialog is not disposed when it closes, so it is released here.
+        ToolForm.Dispose()
+    End Sub
+
     Private Sub btnConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConvert.Click
         ShowDocument(New frmConvert)
     End Sub
@@ -96,19 +103,19 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnAreaRadius_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAreaRadius.Click
-        ShowChild(New frmAreaRadius)
+        ShowTool(New frmAreaRadius)
     End Sub
 
     Private Sub btnWDRFs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWDRFs.Click
-        ShowChild(New frmRF)
+        ShowTool(New frmRF)
     End Sub
 
     Private Sub btnDeclineExponents_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeclineExponents.Click
-        ShowChild(New frmBackCalcDecline)
+        ShowTool(New frmBackCalcDecline)
     End Sub
 
     Private Sub btnOilWellPI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOilWellPI.Click
-        ShowChild(New frmWellPI)
+        ShowTool(New frmWellPI)
     End Sub
 
     ''' <summary>Copies the picture of the main window to the clipboard.</summary>
