@@ -3,11 +3,17 @@ Imports REToolkit
 ' The PVT form's jobs through its own buttons, then the rules they rest on.
 Public Class PvtTests
 
+    ''' <summary>The main window, whose start copies the saved chart settings the charts are drawn with.</summary>
+    Private Shared Main As frmMain
+
+    ''' <summary>The form as the side bar opens it, a child of the main window.</summary>
     Private Function ShownPvt() As frmPVT
-        Dim f As New frmPVT
-        f.Show()
-        Application.DoEvents()
-        Return f
+        If Main Is Nothing OrElse Main.IsDisposed Then
+            Main = New frmMain
+            Main.Show()
+        End If
+        Press(Main, "btnPVTCorrelate")
+        Return Main.ActiveMdiChild
     End Function
 
     Private Sub SetText(ByVal f As frmPVT, ByVal ParamArray pairs() As String)

@@ -408,7 +408,53 @@ Partial Friend Class frmPVT
         chart.Series.Add(s)
         chart.ChartAreas(0).AxisX.Title = "Pressure [" & If(AppUnits = "Metric", "bar", "psia") & "]"
         chart.ChartAreas(0).AxisY.Title = title
+        InitChartSettings(chart)
         chart.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' Applies the options of the chart settings grid (SharedModule's fields, which frmMain loads
+    ''' at start and AppSettings changes) to a chart, as the sibling tools' InitChartSettings do.
+    ''' </summary>
+    Private Sub InitChartSettings(ByVal chart As Chart)
+        With chart
+            .BackColor = ChartBackColor
+            .BackSecondaryColor = ChartBackGradientEndColor
+            .BackGradientStyle = ChartBackGradientType
+            .BorderColor = ChartBorderColor
+            .BorderlineDashStyle = ChartBorderStyle
+            .BorderWidth = ChartBorderWidth
+        End With
+        With chart.ChartAreas(0)
+            If Transparent = True Then
+                .BackColor = Color.Transparent
+                .BackSecondaryColor = Color.Transparent
+                .BackGradientStyle = GradientStyle.None
+            Else
+                .BackColor = ChartChartBackColor
+                .BackSecondaryColor = ChartChartBackGradientEndColor
+                .BackGradientStyle = ChartChartBackGradientType
+            End If
+            .ShadowOffset = ChartShadowOffset
+            .AxisX.LineColor = ChartAxisXLineColor
+            .AxisX.LineDashStyle = ChartAxisXLineStyle
+            .AxisX.LineWidth = ChartAxisXLineWidth
+            .AxisX.MajorGrid.LineColor = ChartAxisXMajorGridLineColor
+            .AxisX.MajorGrid.LineDashStyle = ChartAxisXMajorGridLineStyle
+            .AxisX.MajorGrid.LineWidth = ChartAxisXMajorGridLineWidth
+            .AxisY.LineColor = ChartAxisYLineColor
+            .AxisY.LineDashStyle = ChartAxisYLineStyle
+            .AxisY.LineWidth = ChartAxisYLineWidth
+            .AxisY.MajorGrid.LineColor = ChartAxisYMajorGridLineColor
+            .AxisY.MajorGrid.LineDashStyle = ChartAxisYMajorGridLineStyle
+            .AxisY.MajorGrid.LineWidth = ChartAxisYMajorGridLineWidth
+            For Each ax As Axis In New Axis() {.AxisX, .AxisY}
+                ax.TitleForeColor = ChartAxisLabelColor
+                ax.LabelStyle.ForeColor = ChartAxisLabelColor
+                ax.TitleFont = New Font(AxisFont, AxisFontSize)
+                ax.LabelStyle.Font = New Font(AxisFont, AxisFontSize)
+            Next
+        End With
     End Sub
 
     ''' <summary>The table as tab-separated lines, captions first, for the clipboard.</summary>
