@@ -170,6 +170,8 @@ Partial Public Class frmMain
         '
         '  Process Log Chart
         '
+        ChartLog.Series.Clear()
+
         With ChartLog
 
             ' The log chart's base series is rebuilt with its legend hidden, a line type and width
@@ -319,8 +321,6 @@ Partial Public Class frmMain
         chkListPVTDisplay.Items.Clear()
         chkListLogDisplay.Items.Clear()
         chkListIntersections.Items.Clear()
-
-        ChartLog.Series.Clear()
 
         cboWellAppear.Items.Clear()
         cboLayerAppear.Items.Clear()
