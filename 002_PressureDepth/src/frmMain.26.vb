@@ -196,6 +196,9 @@ Partial Public Class frmMain
             'Remove LogName from cboLogAppear (Charts tab ribbon)
             cboLogAppear.Items.Remove(lstLogName.SelectedItem)
 
+            ' Remove Log Values from Combo-boxes
+            lstLogName2.Items.Remove(lstLogName.SelectedItem)
+
             ' *** WELL LOGS ***
             ' Remove Log from graph
             If Not chartMain.Series.IndexOf(LogSeriesName(intLogNumber + 1)) = -1 Then
@@ -208,8 +211,6 @@ Partial Public Class frmMain
                 chartExcess.Series.RemoveAt(chartExcess.Series.IndexOf(LogSeriesName(intLogNumber + 1)))
             End If
 
-            ' Remove Log Values from Combo-boxes
-            lstLogName2.Items.Remove(lstLogName.SelectedItem)
             ' lstLogName is emptied last because every removal above looks up the item through
             ' lstLogName.SelectedItem, and removing it changes the selection.
             lstLogName.Items.Remove(lstLogName.SelectedItem)
