@@ -445,13 +445,10 @@ Partial Public Class frmMain
                         .Series(LayerSeriesName(i, NoLayers)).Font = New System.Drawing.Font(LabelFont, LabelFontSize)
                         .Series(LayerSeriesName(i, NoLayers)).ChartType = SeriesChartType.Line
 
-                        If i = 1 Then
-                            ' Only the first well's series gets the random color; the others keep
-                            ' their default. NextDouble is in [0, 1), so CInt gives 28 to 167. For
-                            ' example, numD = 0.5 gives 97.5, which CInt's banker's rounding turns
-                            ' into 98.
-                            .Series(LayerSeriesName(i, NoLayers)).Color = Color.FromKnownColor(CInt(28 + (numD * 139)))
-                        End If
+                        ' Every well's series of the layer gets the layer's random color.
+                        ' NextDouble is in [0, 1), so CInt gives 28 to 167. For example, numD =
+                        ' 0.5 gives 97.5, which CInt's banker's rounding turns into 98.
+                        .Series(LayerSeriesName(i, NoLayers)).Color = Color.FromKnownColor(CInt(28 + (numD * 139)))
 
                         .Series(LayerSeriesName(i, NoLayers)).BorderColor = .Series(LayerSeriesName(i, NoLayers)).Color
                         .Series(LayerSeriesName(i, NoLayers)).BorderDashStyle = ChartDashStyle.Solid
