@@ -529,7 +529,7 @@ Partial Public Class frmMain
             frmRef.Text = "Calculate Pressure Difference between Two Fluid Gradients at Depth"
             If frmRef.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
                 If SelectGradient1 <> SelectGradient2 Then
-                    DepthText = InputBox("Please input a Depth value in " & DepthUnits, _
+                    DepthText = InputBox("Please input a Depth value in " & If(DepthUnits = 0, "feet", "metres"), _
               "Input Depth to Calculate Pressure Difference", "")
                     ' An empty or cancelled depth entry ends the calculation without a message.
                     If DepthText = "" Then

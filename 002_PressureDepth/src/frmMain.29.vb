@@ -315,7 +315,7 @@ Partial Public Class frmMain
                     chartMain.Series(IntersectName(i)).Points.AddXY(XInter(i), YInter(i))
                     ' The label is rebuilt from the converted values, so it must come after the
                     ' conversion above.
-                    IntersectLabel(i) = Format(XInter(i), "0.0000") & " " & PressureUnits & " " & Format(YInter(i), "0.0000") & " " & DepthUnits
+                    IntersectLabel(i) = Format(XInter(i), "0.0000") & " " & If(PressureUnits = 0, "psi", "bar") & " " & Format(YInter(i), "0.0000") & " " & If(DepthUnits = 0, "feet", "metres")
                     chartMain.Series(IntersectName(i)).Points(0).Label = IntersectLabel(i)
                 Next i
             End If
@@ -387,7 +387,7 @@ Partial Public Class frmMain
                     YInter(j) = YInter(j) * 0.3048
                     chartMain.Series(IntersectName(j)).Points.Clear()
                     chartMain.Series(IntersectName(j)).Points.AddXY(XInter(j), YInter(j))
-                    IntersectLabel(j) = Format(XInter(j), "0.0000") & " " & PressureUnits & " " & Format(YInter(j), "0.0000") & " " & DepthUnits
+                    IntersectLabel(j) = Format(XInter(j), "0.0000") & " " & If(PressureUnits = 0, "psi", "bar") & " " & Format(YInter(j), "0.0000") & " " & If(DepthUnits = 0, "feet", "metres")
                     chartMain.Series(IntersectName(j)).Points(0).Label = IntersectLabel(j)
                 Next j
             End If
@@ -528,7 +528,7 @@ Partial Public Class frmMain
                     XInter(o) = XInter(o) * 14.503795425705976
                     chartMain.Series(IntersectName(o)).Points.Clear()
                     chartMain.Series(IntersectName(o)).Points.AddXY(XInter(o), YInter(o))
-                    IntersectLabel(o) = Format(XInter(o), "0.0000") & " " & PressureUnits & " " & Format(YInter(o), "0.0000") & " " & DepthUnits
+                    IntersectLabel(o) = Format(XInter(o), "0.0000") & " " & If(PressureUnits = 0, "psi", "bar") & " " & Format(YInter(o), "0.0000") & " " & If(DepthUnits = 0, "feet", "metres")
                     chartMain.Series(IntersectName(o)).Points(0).Label = IntersectLabel(o)
                 Next o
             End If
@@ -590,7 +590,7 @@ Partial Public Class frmMain
                     XInter(m) = XInter(m) * 0.06894747
                     chartMain.Series(IntersectName(m)).Points.Clear()
                     chartMain.Series(IntersectName(m)).Points.AddXY(XInter(m), YInter(m))
-                    IntersectLabel(m) = Format(XInter(m), "0.0000") & " " & PressureUnits & " " & Format(YInter(m), "0.0000") & " " & DepthUnits
+                    IntersectLabel(m) = Format(XInter(m), "0.0000") & " " & If(PressureUnits = 0, "psi", "bar") & " " & Format(YInter(m), "0.0000") & " " & If(DepthUnits = 0, "feet", "metres")
                     chartMain.Series(IntersectName(m)).Points(0).Label = IntersectLabel(m)
                 Next m
             End If
