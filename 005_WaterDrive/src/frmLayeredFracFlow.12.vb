@@ -111,7 +111,7 @@ Partial Friend Class frmLayeredFracFlow
         Dim i As Integer
         For i = 1 To NumRows
 
-            If IsDate(gridFacCon(i, 0)) And CStr(gridFacCon(i, 1)) <> "" And CStr(gridFacCon(i, 2)) <> "" And CStr(gridFacCon(i, 3)) <> "" Then
+            If IsDate(gridFacCon(i, 0)) And CStr(gridFacCon(i, 1)) <> "" And CStr(gridFacCon(i, 2)) <> "" And CStr(gridFacCon(i, 3)) <> "" And CStr(gridFacCon(i, 4)) <> "" Then
 
                 ' FacConPoints becomes the highest valid row index, not a count, and a skipped row
                 ' in between keeps its old array values.
