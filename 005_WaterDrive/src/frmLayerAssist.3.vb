@@ -30,9 +30,9 @@ Partial Friend Class frmLayerAssist
             TempSwat() As Double, TempSQRTPOROPERM() As Double
 
         For i = 1 To NumPoints - 1
-            ' A point is a break when its StdDeviation column 7 differs from the next point's by
-            ' more than Threshold.
-            If (Abs(StdDeviation(i, 7) - StdDeviation(i + 1, 7)) > Threshold) Then
+            ' A point is a break when its StdDeviation column VarianceLag + 1 (the average that
+            ' CalculateSTDEV leaves there) differs from the next point's by more than Threshold.
+            If (Abs(StdDeviation(i, VarianceLag + 1) - StdDeviation(i + 1, VarianceLag + 1)) > Threshold) Then
                 DeltaLayer1(i) = 1.0
             Else
                 DeltaLayer1(i) = 0.0
