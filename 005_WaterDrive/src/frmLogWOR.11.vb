@@ -125,8 +125,8 @@ Partial Friend Class frmLogWOR
             End If
             Dim initValue As Integer = cboInit.SelectedIndex
             Dim finalWOR As Double = Double.Parse(txtFinal.Text, style)
-            Dim slope As Double = {LOW_Slope, MID_Slope, HIGH_Slope}(t)
-            Dim inter As Double = {LOW_Inter, MID_Inter, HIGH_Inter}(t)
+            Dim slope As Double = Double.Parse(txtGradient.Text, style)
+            Dim inter As Double = Double.Parse(txtIntercept.Text, style)
             ' "Use last value" (1) moves the line through the last history point; the list holds two items.
             If initValue = 1 Then inter = Math.Log10(HistWOR(NoHistoryPoints)) - (slope * HistCumOilVolume(NoHistoryPoints) / 1000000)
             Dim ultimate As Double = (Math.Log10(finalWOR) - inter) / slope

@@ -156,6 +156,8 @@ Partial Friend Class frmLogWOR
                 ControlSetFocus(txtMidIntercept)
                 Exit Sub
             End If
+            MID_Slope = Double.Parse(txtMidGradient.Text, style)
+            MID_Inter = Double.Parse(txtMidIntercept.Text, style)
 
             ' Establish the time of intersection of WOR trend with calcMid_FinalWOR value predicted Date
             If Mid_InitValue = 0 Then 'Use Trend from History Match and adjust days forward to allow for the final WOR value predicted Date
@@ -451,6 +453,8 @@ Partial Friend Class frmLogWOR
                 ControlSetFocus(txtLowIntercept)
                 Exit Sub
             End If
+            LOW_Slope = Double.Parse(txtLowGradient.Text, style)
+            LOW_Inter = Double.Parse(txtLowIntercept.Text, style)
 
             ' Establish the time of intersection of WOR trend with calcLow_FinalWOR value predicted Date
             If Low_InitValue = 0 Then 'Use Trend from History Match and adjust days forward to allow for the final WOR value predicted Date
@@ -695,6 +699,8 @@ Partial Friend Class frmLogWOR
                 ControlSetFocus(txtHighIntercept)
                 Exit Sub
             End If
+            HIGH_Slope = Double.Parse(txtHighGradient.Text, style)
+            HIGH_Inter = Double.Parse(txtHighIntercept.Text, style)
 
             ' Establish the time of intersection of WOR trend with calcHigh_FinalWOR value predicted Date
             If High_InitValue = 0 Then 'Use Trend from History Match and adjust days forward to allow for the final WOR value predicted Date
