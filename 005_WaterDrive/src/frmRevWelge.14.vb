@@ -27,6 +27,9 @@ Partial Friend Class frmRevWelge
             MsgBox("The picked points do not define a curve", MsgBoxStyle.Exclamation, "Reverse Welge")
             Exit Sub
         End If
+        txtSwea.Text = Format(LS_Solution(0), "N6")
+        txtSweb.Text = Format(LS_Solution(1), "N6")
+        txtSwec.Text = Format(LS_Solution(2), "N6")
         Dim SweStart As Double = SelectSw(1)
         For i As Integer = 2 To SelectNumberPoints
             SweStart = Math.Min(SweStart, SelectSw(i))
