@@ -29,14 +29,18 @@ Partial Friend Class frmLayeredFracFlow
         Next
 
         ' One entry a layer, top to bottom: thickness [ft], porosity, permeability [mD], Swc, Sor
-        ' and the end points of kro and krw.
+        ' and the end points of kro and krw. The method floods the bottom layer first; here the
+        ' permeability falls upward, so each flooded layer adds less water than the last, fw rises
+        ' with Sw at a falling rate and the Welge Npd grows layer by layer below 1. The more
+        ' porous layers hold more residual oil, so the flooded Sw (weighted by pore volume) stays
+        ' below 1 - Sor averaged by thickness, the end of the range that Best Fit scales to.
         Dim h() As Double = {12, 8, 15, 10, 6}
-        Dim phi() As Double = {0.22, 0.18, 0.25, 0.2, 0.15}
-        Dim k() As Double = {150, 40, 420, 90, 15}
-        Dim swci() As Double = {0.2, 0.25, 0.15, 0.22, 0.3}
-        Dim sori() As Double = {0.25, 0.3, 0.2, 0.25, 0.32}
-        Dim kroi() As Double = {0.8, 0.75, 0.85, 0.8, 0.7}
-        Dim krwi() As Double = {0.3, 0.25, 0.35, 0.3, 0.2}
+        Dim phi() As Double = {0.15, 0.18, 0.2, 0.22, 0.25}
+        Dim k() As Double = {15, 40, 90, 150, 420}
+        Dim swci() As Double = {0.3, 0.25, 0.22, 0.2, 0.15}
+        Dim sori() As Double = {0.22, 0.24, 0.25, 0.27, 0.3}
+        Dim kroi() As Double = {0.8, 0.8, 0.8, 0.8, 0.8}
+        Dim krwi() As Double = {0.3, 0.3, 0.3, 0.3, 0.3}
         NoLayers = h.Length
         For i As Integer = 1 To NoLayers
             Thickness(i) = h(i - 1)
