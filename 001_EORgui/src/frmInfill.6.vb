@@ -112,9 +112,9 @@ Partial Class frmInfill
     'Save grid layers in global variables (VPHI, VKX, VH1) when changing tab
     Private Sub TabChange_gridLayers()
         For i As Integer = 1 To gridLayers.Rows.Count() - 1
-            ' A row is stored only if thickness, porosity or permeability is positive. All-zero
-            ' rows keep whatever the arrays held before.
-            If CDbl(gridLayers.Item(i, 1)) > 0 Or CDbl(gridLayers.Item(i, 2)) > 0 Or CDbl(gridLayers.Item(i, 3)) > 0 Then
+            ' A row is stored only when thickness, porosity and permeability are all positive.
+            ' Partly filled rows keep whatever the arrays held before.
+            If CDbl(gridLayers.Item(i, 1)) > 0 And CDbl(gridLayers.Item(i, 2)) > 0 And CDbl(gridLayers.Item(i, 3)) > 0 Then
                 VH1(i) = Double.Parse(gridLayers.Item(i, 1))
                 VPHI(i) = Double.Parse(gridLayers.Item(i, 2))
                 VKX(i) = Double.Parse(gridLayers.Item(i, 3))

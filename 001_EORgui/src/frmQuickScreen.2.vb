@@ -307,9 +307,9 @@ Partial Friend Class frmQuickScreen
                 If reader.NodeType = XmlNodeType.Element AndAlso Not reader.IsEmptyElement Then
                     Dim name As String = reader.Name
                     If Boxes.ContainsKey(name) Then
-                        Boxes(name).Text = reader.ReadElementContentAsString()
+                        Boxes(name).Text = reader.ReadString()
                     ElseIf Lists.ContainsKey(name) Then
-                        Lists(name).SelectedIndex = CInt(reader.ReadElementContentAsString())
+                        Lists(name).SelectedIndex = CInt(reader.ReadString())
                     End If
                 End If
             Loop
