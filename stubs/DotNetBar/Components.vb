@@ -361,6 +361,34 @@ Namespace DevComponents.Editors.DateTimeAdv
             MyBase.OnTextChanged(e)
         End Sub
 
+        ''' <summary>An empty box has no field to edit: a click or an editing key (digits, arrows) first shows its
+        ''' date with the first field selected, then acts on it as on a filled box.</summary>
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            Select Case e.KeyCode
+                Case Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.D0 To Keys.D9, Keys.NumPad0 To Keys.NumPad9
+                    If _isEmpty Then LeaveEmpty()
+            End Select
+            MyBase.OnKeyDown(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If _isEmpty AndAlso e.Button = MouseButtons.Left Then LeaveEmpty()
+            MyBase.OnMouseDown(e)
+        End Sub
+
+        ''' <summary>The drop-down shortcut (ButtonDropDown.Shortcut, Alt+Down) opens the calendar, as F4 does.</summary>
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+            If Not ButtonDropDown.Visible OrElse keyData <> CType(ButtonDropDown.Shortcut, Keys) Then Return MyBase.ProcessCmdKey(msg, keyData)
+            MyBase.OnKeyDown(New KeyEventArgs(Keys.F4)) ' Mono's picker drops its calendar down on F4
+            Return True
+        End Function
+
+        Private Sub LeaveEmpty()
+            IsEmpty = False
+            MyBase.OnKeyDown(New KeyEventArgs(Keys.Right)) ' Mono's picker selects its first field on Right
+            Update() ' draws the fields, so that a click finds the one under it
+        End Sub
+
         Protected Overrides Sub OnCloseUp(e As EventArgs)
             If _isEmpty Then IsEmpty = False
             MyBase.OnCloseUp(e)
