@@ -120,13 +120,16 @@ Namespace C1.C1Excel
         Friend Sub WriteTo(ByVal wb As HSSFWorkbook, ByVal sheetName As String, ByVal styles As Dictionary(Of XLStyle, ICellStyle))
             Dim sh As ISheet = wb.CreateSheet(sheetName)
             Dim patriarch As IDrawing = Nothing
+            ' An .xls sheet holds columns A to IV (0 to 255): cells and widths past IV are left out.
+            Dim lastCol As Integer = NPOI.SS.SpreadsheetVersion.EXCEL97.LastColumnIndex
 
             For Each col In _columns.Items
                 ' Twips to characters of the default font, about 7 pixels (105 twips) each.
-                If col.Value.Width > 0 Then sh.SetColumnWidth(col.Key, Math.Min(255 * 256, CInt(col.Value.Width / 105.0 * 256)))
+                If col.Key <= lastCol AndAlso col.Value.Width > 0 Then sh.SetColumnWidth(col.Key, Math.Min(255 * 256, CInt(col.Value.Width / 105.0 * 256)))
             Next
 
             For Each cell As XLCell In _cells.Values
+                If cell.Col > lastCol Then Continue For
                 Dim v As Object = cell.Value
                 If TypeOf v Is XLPictureShape Then
                     If patriarch Is Nothing Then patriarch = sh.CreateDrawingPatriarch()
