@@ -230,6 +230,29 @@ Public Class ProfileTests
     End Sub
 
     <Fact>
+    Sub ExcelReportOfAMonthlyProfileWithWellsIsWritten()
+        Dim xls As String = Path.Combine(Path.GetTempPath(), "ProfileTests", "monthly-wells.xls")
+        Directory.CreateDirectory(Path.GetDirectoryName(xls))
+        If IO.File.Exists(xls) Then IO.File.Delete(xls)
+        Dim f As frmProfile = FieldCase(0)
+        f.cboCalcFrequency.SelectedIndex = 0
+        f.gridBuildUp(0, 1) = 10
+        f.gridBuildUp(1, 1) = 20
+        f.txtPlateauDuration.Text = "5"
+        Try
+            Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+            ' The field's wells table (date, field rate, wells sum, one column a month) starts at sheet
+            ' column 27 and runs past the 256 columns of an .xls sheet.
+            Assert.True(27 + f.gridWells.Cols.Count > 256)
+            Assert.Equal({"Microsoft Excel Report saved successfully"}, Answer(Sub() Click(f, "btnExcel_Click"), xls))
+            Assert.True(New FileInfo(xls).Length > 0)
+        Finally
+            f.cboCalcFrequency.SelectedIndex = 2
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Sub ChartPropertyGridSetsTheMainWindowsChartTitle()
         ' The property grid's settings object drives the main window, the program's default form.
         Dim f As frmProfile = Profile.My.MyProject.Forms.frmProfile
