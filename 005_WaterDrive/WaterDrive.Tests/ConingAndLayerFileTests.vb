@@ -14,19 +14,6 @@ Public Class ConingAndLayerFileTests
         Return Path.Combine(Folder, name)
     End Function
 
-    ' Answers the dialog the handler shows with the file given. Mono's file dialog makes
-    ' thumbnails of the pictures in the folder it opens, on a thread that a closing dialog can
-    ' deadlock with: it opens here on a folder that holds none.
-    Private Shared Function Answer(ByVal f As Form, ByVal dialog As String, ByVal file As String, ByVal handler As String) As List(Of String)
-        Return AnswerFileDialog(CType(Member(f, dialog), FileDialog), file, Sub() Click(f, handler))
-    End Function
-
-    Private Shared Function Book(ByVal file As String) As HSSFWorkbook
-        Using s As New FileStream(file, FileMode.Open, FileAccess.Read)
-            Return New HSSFWorkbook(s)
-        End Using
-    End Function
-
     Private Shared Function Cell(ByVal book As HSSFWorkbook, ByVal r As Integer, ByVal c As Integer) As NPOI.SS.UserModel.ICell
         Return book.GetSheetAt(0).GetRow(r).GetCell(c)
     End Function

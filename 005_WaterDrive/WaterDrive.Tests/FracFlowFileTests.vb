@@ -15,20 +15,10 @@ Public Class FracFlowFileTests
         Return Path.Combine(Folder, name)
     End Function
 
-    Private Shared Function Answer(ByVal f As Form, ByVal dialog As String, ByVal file As String, ByVal handler As String) As List(Of String)
-        Return AnswerFileDialog(CType(Member(f, dialog), FileDialog), file, Sub() Click(f, handler))
-    End Function
-
     Private Shared Function Csv(ByVal name As String, ByVal ParamArray lines() As String) As String
         Dim file As String = TempFile(name)
         IO.File.WriteAllLines(file, lines)
         Return file
-    End Function
-
-    Private Shared Function Book(ByVal file As String) As HSSFWorkbook
-        Using s As New FileStream(file, FileMode.Open, FileAccess.Read)
-            Return New HSSFWorkbook(s)
-        End Using
     End Function
 
     Private Shared Function Series(ByVal f As Form, ByVal chart As String, ByVal name As String) As Object

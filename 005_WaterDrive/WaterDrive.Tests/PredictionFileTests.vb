@@ -13,16 +13,6 @@ Public Class PredictionFileTests
         Return Path.Combine(Folder, name)
     End Function
 
-    Private Shared Function Answer(ByVal f As Form, ByVal dialog As String, ByVal file As String, ByVal handler As String) As List(Of String)
-        Return AnswerFileDialog(CType(Member(f, dialog), FileDialog), file, Sub() Click(f, handler))
-    End Function
-
-    Private Shared Function Book(ByVal file As String) As HSSFWorkbook
-        Using s As New FileStream(file, FileMode.Open, FileAccess.Read)
-            Return New HSSFWorkbook(s)
-        End Using
-    End Function
-
     Private Shared Function Cell(ByVal book As HSSFWorkbook, ByVal sheet As Integer, ByVal r As Integer, ByVal c As Integer) As String
         Return book.GetSheetAt(sheet).GetRow(r).GetCell(c).ToString()
     End Function

@@ -106,6 +106,18 @@ Friend Module Ui
         End Try
     End Function
 
+    ''' <summary>Answers the file dialog (a field of the form) that the handler shows with the file given.</summary>
+    Function Answer(ByVal f As Form, ByVal dialog As String, ByVal file As String, ByVal handler As String) As List(Of String)
+        Return AnswerFileDialog(CType(Member(f, dialog), FileDialog), file, Sub() Click(f, handler))
+    End Function
+
+    ''' <summary>An .xls file read back.</summary>
+    Function Book(ByVal file As String) As NPOI.HSSF.UserModel.HSSFWorkbook
+        Using s As New IO.FileStream(file, IO.FileMode.Open, IO.FileAccess.Read)
+            Return New NPOI.HSSF.UserModel.HSSFWorkbook(s)
+        End Using
+    End Function
+
     ''' <summary>The file dialog AnswerFileDialog answers, which AnswerDialogs leaves open.</summary>
     Private Awaited As Form
 
