@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports EORgui
 
 ' Quick Screen rates the eight methods against the reservoir and oil entered.
@@ -41,6 +42,31 @@ Public Class QuickScreenTests
         Assert.Equal({"Please input a value"}, AnswerDialogs(Sub() Press(f, "btnCalculate")).ToArray)
         Assert.Equal("", CType(Member(f, "lblNitrogen0"), TextBox).Text)
         Assert.False(Member(f, "chartRadar").Visible)
+        f.Close()
+    End Sub
+
+    ''' <summary>Hands a key message to the control's window procedure, as the window system does.</summary>
+    Private Shared Sub Send(ByVal c As Control, ByVal msg As Integer, ByVal k As Keys)
+        Dim m As Message = Message.Create(c.Handle, msg, New IntPtr(CInt(k)), IntPtr.Zero)
+        c.GetType().GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {m})
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Sub ACompositionPickedWithTheKeysInTheOpenListIsRated()
+        Const WM_KEYDOWN As Integer = &H100, WM_CHAR As Integer = &H102
+        Dim f As Form = Filled()
+        Dim box As ComboBox = CType(Member(f, "cboComposition"), ComboBox)
+        box.Focus()
+        box.DroppedDown = True                          ' Alt+Down
+        Send(box, WM_KEYDOWN, Keys.Down)
+        Send(box, WM_KEYDOWN, Keys.Down)
+        Send(box, WM_KEYDOWN, Keys.Enter)
+        Send(box, WM_CHAR, Keys.Enter)
+        Assert.Equal("High % C5-C12", box.Text)
+        Press(f, "btnCalculate")
+        ' CO2 wants its light ends, C5-C12, on this light oil: every criterion met.
+        Assert.Equal("100 %", CType(Member(f, "lblCarbonDioxide0"), TextBox).Text)
         f.Close()
     End Sub
 
