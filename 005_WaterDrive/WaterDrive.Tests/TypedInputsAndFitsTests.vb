@@ -22,6 +22,23 @@ Public Class TypedInputsAndFitsTests
     End Sub
 
     <Fact>
+    Sub LayeredNewCaseRepaintsTheDateBoxItEmpties()
+        Dim f As Form = Opened(GetType(frmLayeredFracFlow))
+        Member(f, "TabControl1").SelectedTabIndex = 4          ' Prediction, its setup in front
+        Member(f, "dtSStartDate").Value = New Date(2018, 1, 1)
+        Member(f, "dtSEndDate").Value = New Date(2020, 12, 1)
+        Dim box As Control = CType(Member(f, "dtSEndDate"), Control)
+        box.Focus()
+        Application.DoEvents()
+        Dim painted As Boolean = False
+        AddHandler box.Paint, Sub() painted = True
+        Click(f, "btnNew_Click")
+        Assert.Equal("", box.Text)
+        Assert.True(painted, "the emptied box still shows its old date")
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub LayerAssistantCalculatesWithTheSmallestLag()
         Dim f As Form = Opened(GetType(frmLayerAssist))
         Click(f, "btnExample_Click")

@@ -267,6 +267,7 @@ Namespace DevComponents.Editors.DateTimeAdv
                 If _isEmpty = value Then Return
                 _isEmpty = value
                 ApplyFormat()
+                Invalidate() ' Mono's picker does not repaint when only its CustomFormat changes
                 OnTextChanged(EventArgs.Empty)
             End Set
         End Property
