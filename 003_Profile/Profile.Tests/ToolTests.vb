@@ -96,6 +96,18 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    ''' <summary>Issue 28 item 5: the surface row (MD and TVD of 0) is converted with the others.</summary>
+    <Fact>
+    Sub QuicklookSurfaceRowConvertsToMetric()
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        f.gridWellInput(1, 0) = 0 : f.gridWellInput(1, 1) = 0 : f.gridWellInput(1, 2) = 2.992
+        f.gridWellInput(2, 0) = 5000 : f.gridWellInput(2, 1) = 5000 : f.gridWellInput(2, 2) = 2.992
+        Click(f, "C1FlexGridWellInput_Leave")
+        f.cboUnits.SelectedIndex = 1
+        Assert.Equal(2.992 * 2.54, CDbl(f.gridWellInput(1, 2)), 6)
+        f.Close()
+    End Sub
+
     <Fact>
     Sub QuicklookVlpAndIprMeet()
         Dim f = Shown(Of frmQuickVLPIPR)()

@@ -217,11 +217,11 @@ Partial Public Class frmQuickVLPIPR
         Dim il As Integer
         NoNodePoints = 0
         For il = 1 To gridWellInput.Rows.Count - 1
-            ' Empty cells convert to 0 and fail the test, while non-numeric text makes CDbl throw.
-            ' NoNodePoints becomes the highest row index whose three cells are all positive, not a
-            ' count of valid rows. Rows that fail the test keep whatever MD, TVD and ID held
-            ' before.
-            If CDbl(gridWellInput.Item(il, 0)) > 0 And CDbl(gridWellInput.Item(il, 1)) > 0 And CDbl(gridWellInput.Item(il, 2)) > 0 Then
+            ' Empty cells convert to 0, while non-numeric text makes CDbl throw. The surface row
+            ' (MD and TVD of 0) is read like the others; a row without a positive ID is skipped.
+            ' NoNodePoints becomes the highest row index read, not a count of valid rows. Rows
+            ' that fail the test keep whatever MD, TVD and ID held before.
+            If CDbl(gridWellInput.Item(il, 0)) >= 0 And CDbl(gridWellInput.Item(il, 1)) >= 0 And CDbl(gridWellInput.Item(il, 2)) > 0 Then
                 If NoNodePoints < il Then
                     NoNodePoints = il
                 End If
