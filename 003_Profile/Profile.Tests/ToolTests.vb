@@ -96,6 +96,31 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    ''' <summary>Issue 28 item 6: OK with an empty box leaves the dialog open with its inputs.</summary>
+    <Fact>
+    Sub WellPIOkWithAnEmptyBoxKeepsTheDialog()
+        Dim f As New frmWellPI
+        f.txtk.Text = "100"
+        Dim said As List(Of String) = Nothing, open As Boolean
+        ' OK on the first tick; on the next, the dialog is still shown and Cancel closes it.
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               If said Is Nothing Then
+                                   said = Answer(Sub() f.btnOK.PerformClick())
+                               Else
+                                   t.Stop()
+                                   open = f.Visible
+                                   f.btnCancel.PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+        f.ShowDialog(main)
+        t.Dispose()
+        Assert.Equal({"Please input a value for Net Pay Thickness, h [ft]"}, said)
+        Assert.True(open)
+        f.Dispose()
+    End Sub
+
     ''' <summary>Issue 28 item 5: the surface row (MD and TVD of 0) is converted with the others.</summary>
     <Fact>
     Sub QuicklookSurfaceRowConvertsToMetric()

@@ -11,7 +11,7 @@ Public Class frmWellPI
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' OK closes the form only with a result.
-        If Not Calculate() Then Me.DialogResult = Windows.Forms.DialogResult.None
+        If Calculate() Then Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     ''' <summary>
