@@ -156,10 +156,17 @@ Partial Public Class frmMain
         For j = 1 To Shared_Variables.NoIntersects
             Me.chartExcess.Series(IntersectName(j)).Points.Clear()
             Dim XInterPsi As Double = XInter(j)
+            Dim YInterFt As Double = YInter(j)
             If Shared_Variables.PressureUnits = 1 Then
                 XInterPsi = XInter(j) * 14.503795425705976
             End If
-            ExcessInterPressure(j) = XInterPsi - ((YInter(j) - CConstant(ExcessGradient)) / (1 / WellPVTGradient(ExcessGradient)))
+            If Shared_Variables.DepthUnits = 1 Then
+                YInterFt = YInter(j) * 3.280839895013123
+            End If
+            ExcessInterPressure(j) = XInterPsi - ((YInterFt - CConstant(ExcessGradient)) / (1 / WellPVTGradient(ExcessGradient)))
+            If Shared_Variables.PressureUnits = 1 Then
+                ExcessInterPressure(j) = ExcessInterPressure(j) * 0.06894747
+            End If
             Me.chartExcess.Series(IntersectName(j)).Points.AddXY(ExcessInterPressure(j), YInter(j))
             Me.chartExcess.Series(IntersectName(j)).Points(0).Label = IntersectLabel(j)
             Me.chartExcess.Series(IntersectName(j)).SmartLabelStyle.Enabled = True
