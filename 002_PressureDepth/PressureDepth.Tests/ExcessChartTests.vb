@@ -22,4 +22,20 @@ Public Class ExcessChartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ImportThenDeleteLog_ExcessChartDrawsTheRemainingLogFromItsOwnValues()
+        Dim file As String = Path.Combine(tmp, "log.las")
+        IO.File.WriteAllLines(file, Enumerable.Range(0, 50).Select(Function(i) (7400 + i).ToString() & " " & (50 + i Mod 30).ToString()))
+        Using f = Example()
+            Answer(Sub() Press(f.btnAddLog), Steps(Clicking("Yes"), Typing("GR2")))
+            f.lstWellName2.SelectedIndex = 0 : f.lstPVTName2.SelectedIndex = 0 : f.lstLogName2.SelectedIndex = 1
+            Answer(Sub() Press(f.btnImportCSV3), Typing(file))
+            Dim drawn = f.chartExcess.Series(f.LogSeriesName(2)).Points.Select(Function(p) p.XValue).ToArray()
+            Assert.True(drawn.Distinct().Count() > 1)
+            f.lstLogName.SelectedIndex = 0
+            Answer(Sub() Press(f.btnDelLog), Clicking("Yes"))
+            Assert.Equal(drawn, f.chartExcess.Series(f.LogSeriesName(1)).Points.Select(Function(p) p.XValue).ToArray())
+        End Using
+    End Sub
+
 End Class

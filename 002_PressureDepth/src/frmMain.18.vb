@@ -187,6 +187,7 @@ Partial Public Class frmMain
                     ' The display uses the well recorded for this log in LogWell, which may not be
                     ' the well selected above.
                     Call Display_Log_Data(LogWell(LogSelect), LogSelect)
+                    Call lstWellName2_SelectedIndexChanged(lstWellName2, New System.EventArgs())
 
                 End If
 

@@ -319,6 +319,7 @@ Partial Public Class frmMain
 
                 'Display the log properties in the groupboxes and comboboxes on the form
                 Display_Log_Data(LogWell(LogSelect), LogSelect)
+                lstWellName2_SelectedIndexChanged(lstWellName2, New System.EventArgs())
 
             Else
 
