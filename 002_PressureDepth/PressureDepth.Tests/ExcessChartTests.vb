@@ -38,4 +38,16 @@ Public Class ExcessChartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DepthInMetres_GhostSeriesHoldOnlyTheMetrePoints()
+        Using f = Example()
+            f.lstWellName2.SelectedIndex = 0 : f.lstPVTName2.SelectedIndex = 0
+            f.cboUnitsDepth.SelectedIndex = 1
+            Dim ghost = f.chartExcess.Series("Ghost" & f.PVTSeriesName(1)).Points.Select(Function(p) p.YValues(0)).ToArray()
+            Dim metres = Enumerable.Range(1, 3).Select(Function(i) f.DepthPVT(1, i)).ToArray()
+            f.cboUnitsDepth.SelectedIndex = 0
+            Assert.Equal(metres, ghost)
+        End Using
+    End Sub
+
 End Class

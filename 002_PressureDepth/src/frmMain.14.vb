@@ -128,6 +128,7 @@ Partial Public Class frmMain
         ReDim ExcessPVTPressureCalc(Shared_Variables.NoPVTFluids, 3)
         For j = 1 To Shared_Variables.NoPVTFluids
             Me.chartExcess.Series(PVTSeriesName(j)).Points.Clear()
+            Me.chartExcess.Series("Ghost" + PVTSeriesName(j)).Points.Clear()
             For i = 1 To 3
                 If Shared_Variables.DepthUnits = 1 Then
                     DepthPVT(j, i) = DepthPVT(j, i) * 3.280839895013123
