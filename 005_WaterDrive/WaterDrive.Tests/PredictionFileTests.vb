@@ -66,6 +66,9 @@ Public Class PredictionFileTests
             Assert.Equal(grid.Cols.Count, lines(1).Split(ControlChars.Tab).Length)
             Assert.Equal(CStr(grid(1, 1)), lines(1).Split(ControlChars.Tab)(1))
         Next
+        ' The capture reads the screen: the tool goes to the main window's top left, so that none of
+        ' it lies off the screen wherever the cascade of the tools opened before left it.
+        f.Location = Point.Empty
         Clipboard.Clear()
         Assert.Equal({"Active Screen Successfully Captured to Clipboard"}, AnswerDialogs(Sub() Click(f, "btnScreen_Click")).ToArray())
         Assert.True(Clipboard.ContainsImage())
