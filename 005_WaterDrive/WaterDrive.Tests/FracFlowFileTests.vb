@@ -203,6 +203,17 @@ Public Class FracFlowFileTests
     End Sub
 
     <Fact>
+    Sub LayeredGravityMethodGivesEachLayerItsOwnEndPoints()
+        Dim f As Form = Layered(0, "10,0.2,100,0.2,0.25,0.8,0.2", "10,0.2,100,0.2,0.25,0.8,0.4")
+        Dim g As Object = Member(f, "gridRelPerm")
+        ' Layer 2 floods first: krw 0.4 · 1/2 = 0.2, kro 0.8 · 1/2 = 0.4, fw 1 / (1 + 0.25 · 0.4 / 0.2).
+        Assert.Equal("2", CStr(g(2, 0)))
+        Assert.Equal(0.2, Double.Parse(CStr(g(2, 3))), 6)
+        Assert.Equal(2 / 3, Double.Parse(CStr(g(2, 4))), 6)
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub LayeredHistoryMatchThenPrediction()
         Dim f As Form = Layered(2, UniformLayers)
         Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalcWelgeDisp_Click")))

@@ -331,8 +331,8 @@ Partial Friend Class frmLayeredFracFlow
             Sw(i) = (SumPhiSor(i) + SumPhiSwc2(i)) / SumhPhi(NoLayers)
             ' Water flows in swept layers 1..i and oil in unswept layers i+1..NoLayers, each
             ' weighted by k*h.
-            krw(i) = SumhPerm(i) * krwep(i) / SumhPerm(NoLayers)
-            kro(i) = SumhPerm2(i) * kroep(i) / SumhPerm(NoLayers)
+            krw(i) = SumhPerm(i) * skrwep(i) / SumhPerm(NoLayers)
+            kro(i) = SumhPerm2(i) * skroep(i) / SumhPerm(NoLayers)
             GravNo(i) = 0.0004886 * (AvgPerm * kro(i) * Sumh(NoLayers) * ResWidth * (WaterDensity - OilDensity) * Sin(Dip * (PI / 180))) / (Qwi * Muo)
             ' When krw is 0, 1 is used in its place to avoid dividing by zero. A negative krw
             ' matches neither branch, and fwe(i) keeps its earlier value.
