@@ -102,6 +102,21 @@ Public Class LogWORTests
     End Sub
 
     <Fact>
+    Sub CaseFileKeepsATypedTrend()
+        Dim f As Form = Opened(GetType(frmLogWOR))
+        Click(f, "btnExample_Click")
+        SetText(f, "txtMidGradient", "1.0")
+        SetText(f, "txtMidIntercept", "-1.0")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005typed.wor")
+        Assert.Empty(Answer(f, "sdlgTextFile", file, "btnSave_Click"))
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnNew_Click")))
+        Assert.Empty(Answer(f, "odlgTextFile", file, "btnOpen_Click"))
+        Assert.Equal(1, Number(f, "txtMidGradient"), 6)
+        Assert.Equal(-1, Number(f, "txtMidIntercept"), 6)
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub ExcelReportWithoutStooip()
         ' STOOIP is optional: the prediction runs without it and leaves the Npn column empty.
         Dim f As Form = Prepared("")

@@ -349,15 +349,17 @@ Partial Friend Class frmLogWOR
                 w.WriteElementString("WOR" & tags(t) & "String", String.Join(",", Enumerable.Range(1, n).Select(Function(i) WOR(i).ToString(inv))))
             Next
             Dim boxes()() As Object = {
-                New Object() {"LOW", chkLowPrediction, LOW_Slope, LOW_Inter, cboLowInitialValue, txtLowFinalValue, cboLowConvertTime, txtLowPredRate},
-                New Object() {"MID", chkMidPrediction, MID_Slope, MID_Inter, cboMidInitialValue, txtMidFinalValue, cboMidConvertTime, txtMidPredRate},
-                New Object() {"HIGH", chkHighPrediction, HIGH_Slope, HIGH_Inter, cboHighInitialValue, txtHighFinalValue, cboHighConvertTime, txtHighPredRate}}
+                New Object() {"LOW", chkLowPrediction, txtLowGradient, txtLowIntercept, cboLowInitialValue, txtLowFinalValue, cboLowConvertTime, txtLowPredRate},
+                New Object() {"MID", chkMidPrediction, txtMidGradient, txtMidIntercept, cboMidInitialValue, txtMidFinalValue, cboMidConvertTime, txtMidPredRate},
+                New Object() {"HIGH", chkHighPrediction, txtHighGradient, txtHighIntercept, cboHighInitialValue, txtHighFinalValue, cboHighConvertTime, txtHighPredRate}}
             For Each b As Object() In boxes
                 Dim tag As String = CStr(b(0))
                 Dim v As Double
                 w.WriteElementString("Calc_" & tag, CType(b(1), CheckBox).Checked.ToString())
-                w.WriteElementString(tag & "_Slope", CDbl(b(2)).ToString(inv))
-                w.WriteElementString(tag & "_Inter", CDbl(b(3)).ToString(inv))
+                Double.TryParse(CType(b(2), TextBox).Text, _Shared.styles, _Shared.curC, v)
+                w.WriteElementString(tag & "_Slope", v.ToString(inv))
+                Double.TryParse(CType(b(3), TextBox).Text, _Shared.styles, _Shared.curC, v)
+                w.WriteElementString(tag & "_Inter", v.ToString(inv))
                 w.WriteElementString(tag & "_InitValue", CType(b(4), ComboBox).SelectedIndex.ToString(inv))
                 Double.TryParse(CType(b(5), TextBox).Text, _Shared.styles, _Shared.curC, v)
                 w.WriteElementString(tag & "_FinalWOR", v.ToString(inv))
