@@ -6,7 +6,7 @@ Imports Profile
 Public Class ProfileTests
 
     ''' <summary>A field case: 10 then 20 mstb/d build-up, 5 years plateau, 10 %/yr to Qa/Qi 0.05.</summary>
-    Private Function FieldCase(ByVal fieldType As Integer) As frmProfile
+    Friend Shared Function FieldCase(ByVal fieldType As Integer) As frmProfile
         Dim f As frmProfile = ShowProfile()
         f.cboFieldtype.SelectedIndex = fieldType
         f.cboCalcFrequency.SelectedIndex = 2

@@ -767,12 +767,17 @@ Partial Public Class frmProfile
         End If
 
         ' Any other ProfileUnits value leaves cboUnits unchanged; ProfileFrequency below behaves
-        ' the same way.
+        ' the same way. The values read are already in the file's units, so OldUnits names them
+        ' first and the units handler converts nothing; the units are kept as the handler keeps
+        ' them.
         If ProfileUnits = "Metric" Then
+            OldUnits = 1
             cboUnits.SelectedIndex = 1
         ElseIf ProfileUnits = "Oilfield" Then
+            OldUnits = 0
             cboUnits.SelectedIndex = 0
         End If
+        My.Settings.ProfileUnits = ProfileUnits
         ' Called only after both FieldType and ProfileUnits have their final values.
         FieldUnits(FieldType, ProfileUnits)
 

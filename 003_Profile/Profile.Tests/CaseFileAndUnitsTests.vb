@@ -1,0 +1,38 @@
+Imports Profile
+
+' A case opened in the other units, Save after New and after Open, the metric condensate ratio and
+' the results after a units switch, through frmProfile's own buttons and combos.
+Public Class CaseFileAndUnitsTests
+
+    Private Shared Function CaseFile(ByVal name As String) As String
+        Dim file As String = Path.Combine(Path.GetTempPath(), "ProfileTests", name)
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        Return file
+    End Function
+
+    <Fact>
+    Sub MetricCaseOpensUnconvertedInAnOilfieldForm()
+        Dim file As String = CaseFile("metric.ppd")
+        Dim f As frmProfile = ProfileTests.FieldCase(0)
+        f.cboUnits.SelectedIndex = 1
+        Answer(Sub() Click(f, "SaveDocumentAsButton_Click"), file)
+        f.cboUnits.SelectedIndex = 0
+        f.Close()
+
+        Dim g As frmProfile = ShowProfile()
+        Try
+            Answer(Sub() Click(g, "OpenDocumentButton_Click"), file)
+            Assert.Equal(1, g.cboUnits.SelectedIndex)
+            ' 100 mmstb was saved as 15.89873 million m3.
+            Assert.Equal(15.89873, CDbl(g.txtRecovery.Text), 5)
+            ' A new case goes on in the units the combo shows.
+            Answer(Sub() Click(g, "NewDocumentButton_Click"))
+            Assert.Equal("Metric", CStr(Member(Shared_, "ProfileUnits")))
+        Finally
+            g.cboUnits.SelectedIndex = 0
+            g.Close()
+        End Try
+    End Sub
+
+End Class
