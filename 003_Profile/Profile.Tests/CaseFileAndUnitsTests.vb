@@ -35,4 +35,22 @@ Public Class CaseFileAndUnitsTests
         End Try
     End Sub
 
+    <Fact>
+    Sub SaveAfterNewAsksAndSaveAfterOpenWritesTheOpenedFile()
+        Dim a As String = CaseFile("a.ppd"), b As String = CaseFile("b.ppd"), c As String = CaseFile("c.ppd")
+        Dim f As frmProfile = ProfileTests.FieldCase(0)
+        Answer(Sub() Click(f, "SaveDocumentAsButton_Click"), a)
+        Answer(Sub() Click(f, "NewDocumentButton_Click"))
+        Answer(Sub() Click(f, "SaveDocumentButton_Click"), b)
+        Assert.True(IO.File.Exists(b))
+        Answer(Sub() Click(f, "OpenDocumentButton_Click"), a)
+        Assert.Equal("100", f.txtRecovery.Text)
+        f.txtRecovery.Text = "120"
+        ' Saved over the file opened, with no dialog (c would be named only by one).
+        Answer(Sub() Click(f, "SaveDocumentButton_Click"), c)
+        Assert.False(IO.File.Exists(c))
+        Assert.Contains("<Reserve>120</Reserve>", IO.File.ReadAllText(a))
+        f.Close()
+    End Sub
+
 End Class

@@ -18,6 +18,7 @@ Partial Public Class frmProfile
         btnExcel.Enabled = False
         ' The title drops any case name and shows only the application name.
         Me.Text = APP_NAME
+        CreateNewDocument()
 
         ' Each loop visits only the direct children of its container. Controls nested inside a
         ' further panel are not reached, so a container placed inside one of these needs its own

@@ -69,9 +69,10 @@ Partial Public Class frmProfile
         Dim nrow As Integer = 1
         Dim BUrow As Integer = 1
 
-        ' The file name and title are set before parsing, so they already name the new file if
-        ' reading fails part way through.
+        ' The file name, the name and folder Save writes to, and the title are set before parsing,
+        ' so they already name the new file if reading fails part way through.
         m_FileName = file_name
+        documentName = IO.Path.GetFileName(file_name) : documentPath = IO.Path.GetDirectoryName(file_name)
         Text = "Profile [" & FileStuff.FileTitle(m_FileName) & "]"
 
 #Region "Read the data from the XML file"
