@@ -53,4 +53,35 @@ Public Class CaseFileAndUnitsTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub MetricCondensateRatioIsSavedCaptionedAndConvertedForGas()
+        Dim file As String = CaseFile("condensate.ppd")
+        Dim f As frmProfile = ProfileTests.FieldCase(0)
+        f.chkGasShrinkage.Checked = True
+        f.txtCondAPI.Text = "50"
+        f.txtCondCGR.Text = "20"
+        CallPrivate(f, "gridBuildUp_Leave", Nothing, EventArgs.Empty)
+        Try
+            f.cboUnits.SelectedIndex = 1
+            Assert.Equal("Condensate / Gas Ratio [ sm³ / sm³ ]", f.lblCondCGR.Text)
+            Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+            f.txtCondAPI.Text = "45"
+            Answer(Sub() Click(f, "SaveDocumentAsButton_Click"), file)
+            Answer(Sub() Click(f, "OpenDocumentButton_Click"), file)
+            Assert.Equal("45", f.txtCondAPI.Text)
+            ' 20 bbl/MMscf is 0.00011229 sm3/sm3.
+            Assert.Equal(0.00011229, CDbl(f.txtCondCGR.Text), 8)
+            ' A gas case reads the box too.
+            f.cboFieldtype.SelectedIndex = 1
+            f.cboUnits.SelectedIndex = 0
+            Assert.Equal(20.0, CDbl(f.txtCondCGR.Text), 2)
+            f.cboUnits.SelectedIndex = 1
+            Assert.Equal(0.00011229, CDbl(f.txtCondCGR.Text), 8)
+        Finally
+            f.cboUnits.SelectedIndex = 0
+            f.chkGasShrinkage.Checked = False
+            f.Close()
+        End Try
+    End Sub
+
 End Class

@@ -131,6 +131,7 @@ Partial Public Class frmProfile
             If txtRsi.Text <> "" Then txtRsi.Text = Format(If(Double.TryParse(txtRsi.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 0.15898730400000016 / 0.028316846591999994, "F6")
 
             If txtRsf.Text <> "" Then txtRsf.Text = Format(If(Double.TryParse(txtRsf.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 0.15898730400000016 / 0.028316846591999994, "F6")
+            If txtCondCGR.Text <> "" Then txtCondCGR.Text = Format(If(Double.TryParse(txtCondCGR.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 0.15898730400000016 / 0.028316846591999994 / 1000000.0, "F8")
 
             ' Water quantities use the barrel factor in both branches.
             If txtWInj.Text <> "" Then txtWInj.Text = Format(If(Double.TryParse(txtWInj.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 0.15898730400000016, "F6")

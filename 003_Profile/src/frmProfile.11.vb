@@ -36,6 +36,7 @@ Partial Public Class frmProfile
                 lblSRecovery.Text = "Recoverable Gas [bcf]"
                 lblRsi.Text = "Initial GOR [scf/stb]"
                 lblRsf.Text = "Final GOR [scf/stb]"
+                lblCondCGR.Text = "Condensate / Gas Ratio [ bbl / MMscf ]"
                 lblFwNp.Text = "Predefined fw v's Np/N"
                 lblAbandfw.Text = "Abandonment Watercut [%]"
                 chkWInj.Enabled = True
@@ -90,6 +91,7 @@ Partial Public Class frmProfile
                 lblSRecovery.Text = "Recoverable Cond. [mmstb]"
                 lblRsi.Text = "Initial CGR [bbl/MMscf]"
                 lblRsf.Text = "Final CGR [bbl/MMscf]"
+                lblCondCGR.Text = "Condensate / Gas Ratio [ bbl / MMscf ]"
                 lblFwNp.Text = "Predefined WGR v's Np/N"
                 lblAbandfw.Text = "Abandonment WGR [bbl/MMscf]"
                 ' Gas fields disable water injection, water-injection workover frequency and
@@ -146,6 +148,7 @@ Partial Public Class frmProfile
                 lblSRecovery.Text = "Recoverable Gas [Gsm³]"
                 lblRsi.Text = "Initial GOR [sm³/sm³]"
                 lblRsf.Text = "Final GOR [sm³/sm³]"
+                lblCondCGR.Text = "Condensate / Gas Ratio [ sm³ / sm³ ]"
                 lblFwNp.Text = "Predefined fw v's Np/N"
                 lblAbandfw.Text = "Abandonment Watercut [%]"
                 chkWInj.Enabled = True
@@ -196,6 +199,7 @@ Partial Public Class frmProfile
                 lblSRecovery.Text = "Recoverable Cond. [Msm³]"
                 lblRsi.Text = "Initial CGR [sm³/Msm³]"
                 lblRsf.Text = "Final CGR [sm³/Msm³]"
+                lblCondCGR.Text = "Condensate / Gas Ratio [ sm³ / sm³ ]"
                 lblFwNp.Text = "Predefined WGR v's Np/N"
                 lblAbandfw.Text = "Abandonment WGR [sm³/Msm³]"
                 chkWInj.Enabled = False

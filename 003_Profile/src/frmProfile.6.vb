@@ -279,8 +279,12 @@ Partial Public Class frmProfile
                     .WriteElementString("UoCorrelation", UoCorrelation)
                     '(19) Shrinkage
                     .WriteElementString("CalcGasShrinkage", CalcGasShrinkage.ToString(invC))
+                    Double.TryParse(txtCondAPI.Text, AllNumberStyles, curC, CondensateAPI)
                     .WriteElementString("CondensateAPI", CondensateAPI.ToString(invC))
-                    .WriteElementString("CondensateCGR", CondensateCGR.ToString(invC))
+                    ' The ratio in the case's units, as the box holds it (a metric Calculate leaves
+                    ' CondensateCGR in bbl/MMscf).
+                    Double.TryParse(txtCondCGR.Text, AllNumberStyles, curC, k)
+                    .WriteElementString("CondensateCGR", k.ToString(invC))
                 End If
 
                 'Associated Water

@@ -108,6 +108,7 @@ Partial Public Class frmProfile
             ' becomes 17.8108.
             If txtRsi.Text <> "" AndAlso Double.TryParse(txtRsi.Text, AllNumberStyles, curC, dubRsi) Then txtRsi.Text = Format(dubRsi * 6.2898104115282D / 35.3146667214886D, "F4")
             If txtRsf.Text <> "" AndAlso Double.TryParse(txtRsf.Text, AllNumberStyles, curC, dubRsf) Then txtRsf.Text = Format(dubRsf * 6.2898104115282D / 35.3146667214886D, "F4")
+            If txtCondCGR.Text <> "" AndAlso Double.TryParse(txtCondCGR.Text, AllNumberStyles, curC, dubCondCGR) Then txtCondCGR.Text = Format(dubCondCGR / 0.1589873040000001529501109027D * 0.028316846591999992182374157D * 1000000.0, "F4")
             If txtWInj.Text <> "" AndAlso Double.TryParse(txtWInj.Text, AllNumberStyles, curC, dubWInj) Then txtWInj.Text = Format(dubWInj * 6.2898104115282D, "F4")
             If txtWInjRate.Text <> "" AndAlso Double.TryParse(txtWInjRate.Text, AllNumberStyles, curC, dubWinjRate) Then txtWInjRate.Text = Format(dubWinjRate * 6.2898104115282D, "F4")
             If txtGInjWRate.Text <> "" AndAlso Double.TryParse(txtGInjWRate.Text, AllNumberStyles, curC, dubGinjWRate) Then txtGInjWRate.Text = Format(dubGinjWRate * 35.3146667214886D, "F4")
