@@ -84,4 +84,19 @@ Public Class CaseFileAndUnitsTests
         End Try
     End Sub
 
+    <Fact>
+    Sub ResultsFollowAUnitsSwitch()
+        Dim f As frmProfile = ProfileTests.FieldCase(0)
+        Try
+            Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+            Dim oilfield As Double = CDbl(f.lblTotalProduction.Text)
+            f.cboUnits.SelectedIndex = 1
+            Assert.Equal("Total Production [Msm³]", f.lblTotalProduction1.Text)
+            Assert.Equal(oilfield * 0.158987304, CDbl(f.lblTotalProduction.Text), 2)
+        Finally
+            f.cboUnits.SelectedIndex = 0
+            f.Close()
+        End Try
+    End Sub
+
 End Class

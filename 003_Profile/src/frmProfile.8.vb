@@ -113,6 +113,8 @@ Partial Public Class frmProfile
         OldUnits = cboUnits.SelectedIndex
         My.Settings.ProfileUnits = ProfileUnits
         FieldUnits(FieldType, ProfileUnits)
+        ' Results shown are recalculated from the converted inputs, to agree with the new captions.
+        If lblTotalProduction.Text <> "" Then btnCalculate_Click(btnCalculate, New System.EventArgs())
 
     End Sub
 
