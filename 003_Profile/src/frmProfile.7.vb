@@ -69,9 +69,10 @@ Partial Public Class frmProfile
         Dim nrow As Integer = 1
         Dim BUrow As Integer = 1
 
-        ' The file name and title are set before parsing, so they already name the new file if
-        ' reading fails part way through.
+        ' The file name, the name and folder Save writes to, and the title are set before parsing,
+        ' so they already name the new file if reading fails part way through.
         m_FileName = file_name
+        documentName = IO.Path.GetFileName(file_name) : documentPath = IO.Path.GetDirectoryName(file_name)
         Text = "Profile [" & FileStuff.FileTitle(m_FileName) & "]"
 
 #Region "Read the data from the XML file"
@@ -767,12 +768,17 @@ Partial Public Class frmProfile
         End If
 
         ' Any other ProfileUnits value leaves cboUnits unchanged; ProfileFrequency below behaves
-        ' the same way.
+        ' the same way. The values read are already in the file's units, so OldUnits names them
+        ' first and the units handler converts nothing; the units are kept as the handler keeps
+        ' them.
         If ProfileUnits = "Metric" Then
+            OldUnits = 1
             cboUnits.SelectedIndex = 1
         ElseIf ProfileUnits = "Oilfield" Then
+            OldUnits = 0
             cboUnits.SelectedIndex = 0
         End If
+        My.Settings.ProfileUnits = ProfileUnits
         ' Called only after both FieldType and ProfileUnits have their final values.
         FieldUnits(FieldType, ProfileUnits)
 
