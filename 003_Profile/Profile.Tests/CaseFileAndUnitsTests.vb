@@ -1,7 +1,8 @@
 Imports Profile
 
 ' A case opened in the other units, Save after New and after Open, the metric condensate ratio and
-' the results after a units switch, through frmProfile's own buttons and combos.
+' the results after a units switch, and a gas case's shrinkage through Save and Open, through frmProfile's
+' own buttons and combos.
 Public Class CaseFileAndUnitsTests
 
     Private Shared Function CaseFile(ByVal name As String) As String
@@ -96,6 +97,31 @@ Public Class CaseFileAndUnitsTests
         Finally
             f.cboUnits.SelectedIndex = 0
             f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub GasCaseKeepsItsShrinkageThroughSaveAndOpen()
+        Dim file As String = CaseFile("shrinkage.ppd")
+        Dim f As frmProfile = ProfileTests.FieldCase(1)
+        f.chkGasShrinkage.Checked = True
+        f.txtCondAPI.Text = "55"
+        f.txtCondCGR.Text = "30"
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+        Dim dry As Double = CDbl(f.gridField(3, f.gridField.Cols("DryGasProduction").Index))
+        Answer(Sub() Click(f, "SaveDocumentAsButton_Click"), file)
+        f.Close()
+
+        Dim g As frmProfile = ShowProfile()
+        Try
+            Answer(Sub() Click(g, "OpenDocumentButton_Click"), file)
+            Assert.Empty(Answer(Sub() Click(g, "btnCalculate_Click")))
+            ' 20 mmscf/d x 1 / (1 + 30 x 49.1 / 186.5 x 0.0030876), as before the save.
+            Assert.Equal(19.5239, dry, 4)
+            Assert.Equal(dry, CDbl(g.gridField(3, g.gridField.Cols("DryGasProduction").Index)), 4)
+        Finally
+            g.chkGasShrinkage.Checked = False
+            g.Close()
         End Try
     End Sub
 

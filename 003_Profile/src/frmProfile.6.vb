@@ -216,8 +216,8 @@ Partial Public Class frmProfile
                 .WriteStartElement("Associated_Production")
 
                 ' Gas fields store only the recovery and Rs curve values. Oil fields also store
-                ' SRecoveryType, the reservoir, PVT and saturation inputs, and the condensate
-                ' values. A reader should expect those only when FieldType is "Oil".
+                ' SRecoveryType and the reservoir, PVT and saturation inputs. A reader should expect
+                ' those only when FieldType is "Oil". Both store the shrinkage and condensate values.
                 If FieldType <> "Oil" Then
                     'Result
                     Double.TryParse(txtSRecovery.Text, AllNumberStyles, curC, SRecovery)
@@ -277,15 +277,16 @@ Partial Public Class frmProfile
                     .WriteElementString("BoCorrelation", BoCorrelation)
                     '(18) Selected Oil Viscosity ( Uo ) Correlations
                     .WriteElementString("UoCorrelation", UoCorrelation)
-                    '(19) Shrinkage
-                    .WriteElementString("CalcGasShrinkage", CalcGasShrinkage.ToString(invC))
-                    Double.TryParse(txtCondAPI.Text, AllNumberStyles, curC, CondensateAPI)
-                    .WriteElementString("CondensateAPI", CondensateAPI.ToString(invC))
-                    ' The ratio in the case's units, as the box holds it (a metric Calculate leaves
-                    ' CondensateCGR in bbl/MMscf).
-                    Double.TryParse(txtCondCGR.Text, AllNumberStyles, curC, k)
-                    .WriteElementString("CondensateCGR", k.ToString(invC))
                 End If
+                'Shrinkage
+                CalcGasShrinkage = chkGasShrinkage.Checked
+                .WriteElementString("CalcGasShrinkage", CalcGasShrinkage.ToString(invC))
+                Double.TryParse(txtCondAPI.Text, AllNumberStyles, curC, CondensateAPI)
+                .WriteElementString("CondensateAPI", CondensateAPI.ToString(invC))
+                ' The ratio in the case's units, as the box holds it (a metric Calculate leaves
+                ' CondensateCGR in bbl/MMscf).
+                Double.TryParse(txtCondCGR.Text, AllNumberStyles, curC, k)
+                .WriteElementString("CondensateCGR", k.ToString(invC))
 
                 'Associated Water
                 If chkAssocWaterProd.Checked = True Then CalcAssocWatProd = True Else CalcAssocWatProd = False
