@@ -102,4 +102,19 @@ Public Class UnitsFrequencyAndSummaryTests
         main.Close()
     End Sub
 
+    <Fact>
+    Sub NoResultStandsUnderTheOtherUnitsWhenTheRecalculationStops()
+        Dim f As frmProfile = ProfileTests.FieldCase(1)
+        Try
+            Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+            f.txtRecovery.Text = ""
+            Assert.Equal({"Please input a value for Recoverable Gas [Gsm³]"}, Answer(Sub() f.cboUnits.SelectedIndex = 1))
+            Assert.Equal("Total Production [Gsm³]", f.lblTotalProduction1.Text)
+            Assert.Equal("", f.lblTotalProduction.Text)
+        Finally
+            Answer(Sub() f.cboUnits.SelectedIndex = 0)
+            f.Close()
+        End Try
+    End Sub
+
 End Class

@@ -174,6 +174,12 @@ Partial Public Class frmProfile
         chkGInj_CheckedChanged(chkGInj, New System.EventArgs)
 
         'charts
+        Clear_Results()
+
+    End Sub
+
+    ' Empties the results shown (summary labels, facility check colours and capacities).
+    Private Sub Clear_Results()
         lblBUProduction.Text = ""
         lblOfftakeRate.Text = ""
         lblPlatEnd.Text = ""
@@ -202,7 +208,6 @@ Partial Public Class frmProfile
         lblFWatInj2.Text = ""
         lblFGasInj2.Text = ""
         lblFGasComp2.Text = ""
-
     End Sub
 
 End Class

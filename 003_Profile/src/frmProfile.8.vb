@@ -113,8 +113,12 @@ Partial Public Class frmProfile
         OldUnits = cboUnits.SelectedIndex
         My.Settings.ProfileUnits = ProfileUnits
         FieldUnits(FieldType, ProfileUnits)
-        ' Results shown are recalculated from the converted inputs, to agree with the new captions.
-        If lblTotalProduction.Text <> "" Then btnCalculate_Click(btnCalculate, New System.EventArgs())
+        ' Results shown are cleared, then recalculated from the converted inputs, so none stands
+        ' under the new captions even when the recalculation stops at an input message.
+        If lblTotalProduction.Text <> "" Then
+            Clear_Results()
+            btnCalculate_Click(btnCalculate, New System.EventArgs())
+        End If
 
     End Sub
 
