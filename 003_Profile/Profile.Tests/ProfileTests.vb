@@ -482,4 +482,18 @@ Public Class ProfileTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub GasCaseCondensateChartShowsTheCondensateRates()
+        Dim f As frmProfile = FieldCase(1)
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+        ' The "Condensate Production v's Time" chart shows the table's condensate column.
+        Dim points = f.chartGpTime.Series("Series1").Points
+        Dim col As Integer = f.gridField.Cols("OilProduction").Index
+        Assert.Equal(CInt(Member(f, "ReportPoints")), points.Count)
+        For i = 1 To points.Count
+            Assert.Equal(CDbl(f.gridField(i, col)), points(i - 1).YValues(0), 6)
+        Next
+        f.Close()
+    End Sub
+
 End Class

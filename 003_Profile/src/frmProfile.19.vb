@@ -50,7 +50,7 @@ Partial Public Class frmProfile
             For i = 1 To CInt(TotalLife)
                 ' The values are 1-based, and each one is plotted at the start date of its period,
                 ' rpt_Dates(i - 1).
-                .Series("Series1").Points.AddXY(rpt_Dates(i - 1), rpt_GasProd(i))
+                .Series("Series1").Points.AddXY(rpt_Dates(i - 1), If(FieldType = "Oil", rpt_GasProd(i), rpt_OilProd(i)))
             Next
             .Invalidate()
             .ResetAutoValues()
