@@ -125,4 +125,69 @@ Public Class CaseFileAndUnitsTests
         End Try
     End Sub
 
+    <Fact>
+    Sub WellRatesAndTotalFollowAUnitsSwitch()
+        Dim f As frmProfile = ProfileTests.FieldCase(0)
+        f.cboProfileType.SelectedIndex = 1
+        Try
+            f.gridDefineWells(1, 0) = "W1" : f.gridDefineWells(1, 1) = 1 : f.gridDefineWells(1, 2) = 1
+            f.gridDefineWells(1, 3) = "Exponential" : f.gridDefineWells(1, 4) = 0.2 : f.gridDefineWells(1, 5) = 0 : f.gridDefineWells(1, 6) = 0.1
+            f.gridSchedWells(1, 0) = True : f.gridSchedWells(1, 1) = "Jan-2021" : f.gridSchedWells(1, 2) = "W1" : f.gridSchedWells(1, 3) = 4
+            Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+            Dim oilfield As Double = CDbl(f.lblTotalProduction.Text)
+            Assert.Empty(Answer(Sub() f.cboUnits.SelectedIndex = 1))
+            Assert.Equal(0.158987, CDbl(f.gridDefineWells(1, 1)), 6)
+            Assert.Equal(oilfield * 0.158987304, CDbl(f.lblTotalProduction.Text), 2)
+            Assert.Empty(Answer(Sub() f.cboUnits.SelectedIndex = 0))
+            Assert.Equal(1.0, CDbl(f.gridDefineWells(1, 1)), 3)
+        Finally
+            Answer(Sub() f.cboUnits.SelectedIndex = 0)
+            f.cboProfileType.SelectedIndex = 0
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub BuildUpAndWellsConvertAfterAStoppedCalculate()
+        Dim f As frmProfile = ProfileTests.FieldCase(0)
+        Try
+            f.gridDefineWells(1, 0) = "W1" : f.gridDefineWells(1, 1) = 1 : f.gridDefineWells(1, 2) = 1
+            f.txtArea.Text = ""
+            Assert.Equal({"Please input a value for " & f.lblFieldArea.Text}, Answer(Sub() Click(f, "btnCalculate_Click")))
+            Assert.Empty(Answer(Sub() f.cboUnits.SelectedIndex = 1))
+            ' 10 and 20 mstb/d are 1.589873 and 3.179746 ksm3/d; the well's 1 mstb/d 0.158987.
+            Assert.Equal(1.589873, CDbl(f.gridBuildUp(0, 1)), 6)
+            Assert.Equal(3.179746, CDbl(f.gridBuildUp(1, 1)), 6)
+            Assert.Equal(0.158987, CDbl(f.gridDefineWells(1, 1)), 6)
+        Finally
+            Answer(Sub() f.cboUnits.SelectedIndex = 0)
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub NewGasCaseShowsNoOldShrinkageAndConvertsAsGas()
+        Dim f As frmProfile = ProfileTests.FieldCase(1)
+        f.chkGasShrinkage.Checked = True
+        f.txtCondAPI.Text = "55"
+        f.txtCondCGR.Text = "30"
+        Try
+            Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+            Assert.NotEqual("", f.lblGasSF2.Text)
+            Assert.Empty(Answer(Sub() Click(f, "NewDocumentButton_Click")))
+            Assert.Equal("", f.lblGasSF2.Text)
+            f.txtFSTOOIP.Text = "300"
+            f.txtRecovery.Text = "200"
+            Assert.Empty(Answer(Sub() f.cboUnits.SelectedIndex = 1))
+            ' 300 and 200 bcf are 8.495054 and 5.663369 Gsm3, under gas captions.
+            Assert.Equal(8.495054, CDbl(f.txtFSTOOIP.Text), 6)
+            Assert.Equal(5.663369, CDbl(f.txtRecovery.Text), 6)
+            Assert.Equal("Recoverable Gas [Gsm³]", f.lblRecovery.Text)
+        Finally
+            Answer(Sub() f.cboUnits.SelectedIndex = 0)
+            f.chkGasShrinkage.Checked = False
+            f.Close()
+        End Try
+    End Sub
+
 End Class

@@ -48,8 +48,8 @@ Partial Public Class frmProfile
             For i = 1 To NoWell
                 monthly_WWellQi(i) = Format(monthly_WWellQi(i) * 0.15898730400000016, "F6")
             Next
-            TabChange_Wells1()
             GridFill_Wells1()
+            TabChange_Wells1()
 
             'Facility Shutin Rate
             If txtFacAbandRate.Text <> "" Then txtFacAbandRate.Text = Format(If(Double.TryParse(txtFacAbandRate.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 0.15898730400000016, "F6")
@@ -116,8 +116,8 @@ Partial Public Class frmProfile
             For i = 1 To NoWell
                 monthly_WWellQi(i) = Format(monthly_WWellQi(i) * 0.028316846591999994, "F6")
             Next
-            TabChange_Wells1()
             GridFill_Wells1()
+            TabChange_Wells1()
 
             'Facility Shutin Rate
             If txtFacAbandRate.Text <> "" Then txtFacAbandRate.Text = Format(If(Double.TryParse(txtFacAbandRate.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 0.028316846591999994, "F6")

@@ -195,6 +195,7 @@ Partial Public Class frmProfile
         lblResPerWell.Text = ""
         lblNoWorkovers.Text = ""
         lblResPerWO.Text = ""
+        lblGasSF2.Text = ""
         ' Transparent removes any colour left by a previous facility constraint check.
         lblFacConChk1.BackColor = Color.Transparent
         lblFacConChk2.BackColor = Color.Transparent

@@ -101,6 +101,17 @@ Partial Public Class frmProfile
         ' picking Oilfield first converts nothing, and re-selecting the same units can't convert
         ' values twice.
         If OldUnits = cboUnits.SelectedIndex Then Exit Sub
+        ' The field type comes from its combo, and the build-up and wells from their grids, as
+        ' Calculate takes them, so arrays a stopped Calculate cleared are not converted over the
+        ' rates shown. TabChange_BU runs only on a first rate, as it prompts on an empty grid.
+        If cboFieldtype.SelectedIndex = 0 Then
+            FieldType = "Oil"
+        Else
+            FieldType = "Gas/Gas Condensate"
+        End If
+        Dim firstBURate As Double
+        If Double.TryParse(gridBuildUp.Item(0, 1), AllNumberStyles, curC, firstBURate) AndAlso firstBURate <> 0 Then TabChange_BU()
+        TabChange_Wells1()
         If cboUnits.SelectedIndex = 1 Then
             ProfileUnits = "Metric"
             Oilfield_to_Metric()

@@ -40,10 +40,11 @@ Partial Public Class frmProfile
                 monthly_WWellQi(i) = Format(monthly_WWellQi(i) * 6.2898104115282, "F4")
             Next i
 
-            ' The tab state is refreshed before the wells grid is filled from the converted array.
-            Call TabChange_Wells1()
-
+            ' The wells grid is filled from the converted array before it is read back, so its
+            ' rates, cumulative and life columns are in the new units.
             Call GridFill_Wells1()
+
+            Call TabChange_Wells1()
 
             If txtFacAbandRate.Text <> "" AndAlso Double.TryParse(txtFacAbandRate.Text, AllNumberStyles, curC, dblIndWellR) Then txtFacAbandRate.Text = Format(dblIndWellR * 6.2898104115282D, "F4")
             If lblPRecovery.Text <> "" AndAlso Double.TryParse(lblPRecovery.Text, AllNumberStyles, curC, dubRecovery) Then lblPRecovery.Text = Format(dubRecovery * 6.2898104115282D, "F4")
@@ -96,9 +97,9 @@ Partial Public Class frmProfile
                 monthly_WWellQi(i) = Format(monthly_WWellQi(i) * 35.3146667214886, "F4")
             Next i
 
-            Call TabChange_Wells1()
-
             Call GridFill_Wells1()
+
+            Call TabChange_Wells1()
 
             If txtFacAbandRate.Text <> "" AndAlso Double.TryParse(txtFacAbandRate.Text, AllNumberStyles, curC, dblIndWellR) Then txtFacAbandRate.Text = Format(dblIndWellR * 35.3146667214886D, "F4")
             If lblPRecovery.Text <> "" AndAlso Double.TryParse(lblPRecovery.Text, AllNumberStyles, curC, dubRecovery) Then lblPRecovery.Text = Format(dubRecovery * 35.3146667214886D, "F4")
