@@ -39,8 +39,8 @@ Public Class ProfileTests
         Dim said = Answer(Sub() Click(f, "btnCalculate_Click"))
         Assert.Empty(said)
         Dim months As Integer = Member(Shared_, "TotalMonths")
-        ' Two build-up years, five plateau years and ln(20)/0.1 = 30 years of decline.
-        Assert.Equal(24 + 60 + 360, months)
+        ' One build-up year at 10, five plateau years at 20 and ln(20)/0.1 = 30 years of decline.
+        Assert.Equal(12 + 60 + 360, months)
         Assert.Equal(10.0, CDbl(f.gridField(1, f.gridField.Cols("OilProduction").Index)), 3)
         Assert.Equal(20.0, CDbl(f.gridField(3, f.gridField.Cols("OilProduction").Index)), 3)
         ' 20 mstb/d from wells of 2 mstb/d needs at least ten producers.
@@ -55,7 +55,7 @@ Public Class ProfileTests
         Assert.Empty(said)
         Dim gasCum() As Double = Member(f, "monthly_CumGasProd")
         Dim months As Integer = Member(Shared_, "TotalMonths")
-        Assert.Equal(24 + 60 + 360, months)
+        Assert.Equal(12 + 60 + 360, months)
         Assert.Equal(20.0, CDbl(f.gridField(3, f.gridField.Cols("GasProduction").Index)), 3)
         Assert.Equal(gasCum(months) / 1000, CDbl(f.lblTotalProduction.Text), 3)
         f.Close()
@@ -338,17 +338,34 @@ Public Class ProfileTests
         f.txtPlateauDuration.Text = "5"
         Try
             Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
-            ' A year of build-up, five years of plateau, ln(20)/0.1 = 30 years of decline.
-            Assert.Equal(12 + 60 + 360, CInt(Member(Shared_, "TotalMonths")))
+            ' Half a year of build-up, five years of plateau, ln(20)/0.1 = 30 years of decline.
+            Assert.Equal(6 + 60 + 360, CInt(Member(Shared_, "TotalMonths")))
             Dim rate() As Double = Member(Shared_, "rpt_OilProd")
             Assert.Equal(10.0, rate(1), 3)
-            Assert.Equal(20.0, rate(12), 3)
-            Assert.True(rate(13) < 20)
+            Assert.Equal(20.0, rate(11), 3)
+            Assert.True(rate(12) < 20)
             Assert.Equal("Jul-2020", CStr(f.gridField(2, 0)))
         Finally
             f.cboCalcFrequency.SelectedIndex = 2
             f.Close()
         End Try
+    End Sub
+
+    <Fact>
+    Sub FourBuildUpRatesGiveThreeBuildUpYearsAndTheTypedPlateau()
+        Dim f As frmProfile = FieldCase(0)
+        f.gridBuildUp(0, 1) = 5
+        f.gridBuildUp(1, 1) = 10
+        f.gridBuildUp(2, 1) = 15
+        f.gridBuildUp(3, 1) = 20
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+        ' 2020 to 2022 build up, 2023 to 2027 hold 20 mstb/d, then ln(20)/0.1 = 30 years of decline.
+        Assert.Equal(36 + 60 + 360, CInt(Member(Shared_, "TotalMonths")))
+        Dim col As Integer = f.gridField.Cols("OilProduction").Index
+        Assert.Equal(15.0, CDbl(f.gridField(3, col)), 3)
+        Assert.Equal(20.0, CDbl(f.gridField(8, col)), 3)
+        Assert.True(CDbl(f.gridField(9, col)) < 20)
+        f.Close()
     End Sub
 
     <Fact>

@@ -256,14 +256,14 @@ Partial Public Class frmProfile
             MsgBox(strMsg, style, title)
             ControlSetFocus(gridBuildUp)
         Else
-            ' Grid row i is stored in BU(i + 1), so BU is 1-based. BUPeriods becomes one more than
-            ' the last positive row after row 0, e.g. rows 0 to 2 positive gives 3. Row 0 alone
-            ' positive leaves it at 0. Plateau_Rate ends as the value of the last positive row.
+            ' Grid row i is stored in BU(i + 1), so BU is 1-based. BUPeriods becomes the last
+            ' positive row, e.g. rows 0 to 2 positive gives 2 build-up periods and the plateau in
+            ' row 2. Row 0 alone positive leaves it at 0. Plateau_Rate ends as the value of the last positive row.
             For iLastBURate = 0 To gridBuildUp.Rows.Count - 1
                 Double.TryParse(gridBuildUp.Item(iLastBURate, 1), AllNumberStyles, curC, dBURate)
                 If dBURate > 0 Then
                     If BUPeriods < iLastBURate Then
-                        BUPeriods = iLastBURate + 1
+                        BUPeriods = iLastBURate
                     End If
                     Double.TryParse(gridBuildUp.Item(iLastBURate, 1), AllNumberStyles, curC, BU(iLastBURate + 1))
                     Plateau_Rate = BU(iLastBURate + 1)
