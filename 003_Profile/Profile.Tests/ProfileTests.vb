@@ -369,6 +369,26 @@ Public Class ProfileTests
     End Sub
 
     <Fact>
+    Sub MonthlyPlateauEndsInTheYearOfItsLastMonth()
+        Dim f As frmProfile = FieldCase(0)
+        f.cboCalcFrequency.SelectedIndex = 0
+        f.dtStart.Value = New Date(2026, 12, 1)
+        f.txtPlateauDuration.Text = "24"
+        Try
+            Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+            ' Dec-2026 builds up, Jan-2027 to Dec-2028 hold 20 mstb/d.
+            Dim col As Integer = f.gridField.Cols("OilProduction").Index
+            Assert.Equal("Dec-2028", CStr(f.gridField(25, 0)))
+            Assert.Equal(20.0, CDbl(f.gridField(25, col)), 3)
+            Assert.True(CDbl(f.gridField(26, col)) < 20)
+            Assert.Equal("2028", f.lblPlatEnd.Text)
+        Finally
+            f.cboCalcFrequency.SelectedIndex = 2
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Sub GasShrinkageDriesTheGasFromCondensateApiAndCgr()
         Dim f As frmProfile = FieldCase(1)
         f.chkGasShrinkage.Checked = True
@@ -470,6 +490,11 @@ Public Class ProfileTests
         f.txtRecovery.Text = ""
         Assert.Equal({"Please input a value for " & f.lblRecovery.Text}, Answer(Sub() Click(f, "btnCalculate_Click")))
         f.txtRecovery.Text = "100"
+        ' A rejected first build-up rate is said once and computes no panel.
+        f.gridBuildUp(0, 1) = ""
+        Assert.Equal({"Please input a number greater than 0 for the 1st Buildup to Plateau value"}, Answer(Sub() Click(f, "btnCalculate_Click")))
+        Assert.Equal("", f.lblPlatEnd.Text)
+        f.gridBuildUp(0, 1) = 10
         ' The profile stops at the field routine's message, for oil and for gas alike.
         f.txtDecline.Text = ""
         Assert.Equal({"Please input an initial value for Decline Rate"}, Answer(Sub() Click(f, "btnCalculate_Click")))

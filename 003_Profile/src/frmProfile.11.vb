@@ -247,7 +247,7 @@ Partial Public Class frmProfile
         Dim title As String = "Please input a value"
 
         ' A blank or unparsable first row leaves dBURate at 0, so it is rejected like an entered
-        ' 0. On rejection BUPeriods stays 0 and Months_BU is not changed.
+        ' 0. On rejection BUPeriods stays 0, Months_BU is not changed and CalcSuccess is cleared.
         Double.TryParse(gridBuildUp.Item(0, 1), AllNumberStyles, curC, dBURate)
 
 
@@ -255,6 +255,7 @@ Partial Public Class frmProfile
             strMsg = "Please input a number greater than 0 for the 1st Buildup to Plateau value"
             MsgBox(strMsg, style, title)
             ControlSetFocus(gridBuildUp)
+            CalcSuccess = False
         Else
             ' Grid row i is stored in BU(i + 1), so BU is 1-based. BUPeriods becomes the last
             ' positive row, e.g. rows 0 to 2 positive gives 2 build-up periods and the plateau in

@@ -126,6 +126,7 @@ Partial Public Class frmProfile
             StartDate = dtStart.Value
 
             TabChange_BU()
+            If CalcSuccess = False Then Exit Sub
 
             If FieldType = "Oil" Then
                 Field_PrimaryOilProd(ProfileFrequency)

@@ -106,7 +106,7 @@ Partial Public Class frmProfile
         TotalMonths = Months_BU + Months_Plateau + Months_Decline
         lblBUProduction.Text = Format((monthly_CumOilProd(Months_BU) / 1000), "0.0000")
         lblOfftakeRate.Text = Format((Plateau_Rate * 0.365) / Reserve, "0.00%")
-        lblPlatEnd.Text = Format(Year(StartDate) + (Months_BU + Months_Plateau) / 12 - 1, "####")
+        lblPlatEnd.Text = Format(DateAdd(DateInterval.Month, Months_BU + Months_Plateau - 1, FindSOCM(StartDate)), "yyyy")
         lblPlatEndProd.Text = Format(monthly_CumOilProd(Months_BU + Months_Plateau) / 1000, "0.0000")
         lblPlatEndProdPercent.Text = Format(monthly_CumOilProd(Months_BU + Months_Plateau) / (Reserve * 1000), "0.00%")
         lblDeclineDuration.Text = Format(Months_Decline / 12, "####.00")
