@@ -141,11 +141,11 @@ Partial Friend Class frmCO2Flood
                 .FileName = ""
                 If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                     ' The image format follows the ending of the chosen file name.
-                    If .FileName.EndsWith("png") Then
+                    If .FileName.ToLowerInvariant().EndsWith("png") Then
                         ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf .FileName.EndsWith("bmp") Then
+                    ElseIf .FileName.ToLowerInvariant().EndsWith("bmp") Then
                         ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf .FileName.EndsWith("jpg") Then
+                    ElseIf .FileName.ToLowerInvariant().EndsWith("jpg") Then
                         ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
                     Windows.Forms.MessageBox.Show("Saved Chart successfully", APP_NAME)
@@ -161,20 +161,22 @@ Partial Friend Class frmCO2Flood
 
     Private Sub CopyChart(ByVal ChartName As System.Windows.Forms.DataVisualization.Charting.Chart)
         Dim oStream As New System.IO.MemoryStream
+        Dim imgStream As Drawing.Bitmap = Nothing
 
         Try
             ' The chart is rendered to memory as a bitmap and read back as an image for the
             ' clipboard. A GDI+ bitmap built from a stream needs that stream to stay open while it
             ' is in use.
             ChartName.SaveImage(oStream, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
-            Dim imgStream As New Drawing.Bitmap(oStream)
+            imgStream = New Drawing.Bitmap(oStream)
 
             Clipboard.SetDataObject(imgStream, True)
             Windows.Forms.MessageBox.Show("Chart copied to clipboard successfully", APP_NAME)
         Catch ex As Exception
             MessageBox.Show(ex.Message, APP_NAME)
         Finally
-
+            If imgStream IsNot Nothing Then imgStream.Dispose()
+            oStream.Dispose()
         End Try
     End Sub
 
@@ -204,6 +206,7 @@ Partial Friend Class frmCO2Flood
             If ss * xarg(i) - ss * xval < 0 Then
                 jerr = 1
             ElseIf ss * xarg(i) - ss * xval = 0 Then
+                jerr = 0
                 SDINT = yarg(j)
                 Exit Function
             ElseIf ss * xarg(i) - ss * xval > 0 Then
@@ -214,6 +217,7 @@ Partial Friend Class frmCO2Flood
                     SDINT = yarg(j)
                     Exit Function
                 Else
+                    jerr = 0
                     slope = (yarg(j) - yarg(j - 1)) / (xarg(j) - xarg(j - 1))
                     ' Linear interpolation back from entry j. With x of 10 and 20, y of 100 and
                     ' 200 and xval 15, the slope is 10, giving 200 - 10*5 = 150.
@@ -224,6 +228,7 @@ Partial Friend Class frmCO2Flood
             End If
         Next i
 
+        SDINT = yarg(n)
         Return SDINT
 
     End Function
@@ -278,7 +283,7 @@ Partial Friend Class frmCO2Flood
                             DELTAX = (xarg - xs(xj - 1)) / (xs(xj) - xs(xj - 1))
                             intValue = f(xj - 1, 1) + DELTAX * (f(xj, 1) - f(xj - 1, 1))
                             Exit Function
-                        ElseIf xd >= nx Then
+                        ElseIf xd > nx Then
                             intValue = f(nx, ny)
                             If yj >= ny Then
                                 Exit Function
@@ -287,7 +292,7 @@ Partial Friend Class frmCO2Flood
                             DELTAY = (yarg - ys(yj - 1)) / (ys(yj) - ys(yj - 1))
                             intValue = f(nx, yj - 1) + DELTAY * (f(nx, yj) - f(nx, yj - 1))
                             Exit Function
-                        ElseIf yj >= ny Then
+                        ElseIf yj > ny Then
                             Dim DELTAX As Double
                             DELTAX = (xarg - xs(xj - 1)) / (xs(xj) - xs(xj - 1))
                             intValue = f(xj - 1, ny) + DELTAX * (f(xj, ny) - f(xj - 1, ny))
