@@ -204,6 +204,10 @@ Partial Friend Class frmCO2Flood
             ' Writes the cap back so the box shows 50 and not the typed value.
             txtM.Text = MYears
         End If
+        If MYears < 0 Then
+            MYears = 0
+            txtM.Text = MYears
+        End If
         ' One row per year plus the header row.
         tblPatternPerYear.Rows.Count = MYears + 1
 
@@ -216,6 +220,10 @@ Partial Friend Class frmCO2Flood
         MYears = Val(txtM.Text)
         If MYears > 50 Then
             MYears = 50
+            txtM.Text = MYears
+        End If
+        If MYears < 0 Then
+            MYears = 0
             txtM.Text = MYears
         End If
         tblPatternPerYear.Rows.Count = MYears + 1
