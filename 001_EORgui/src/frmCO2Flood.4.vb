@@ -5,6 +5,7 @@ Imports VB = Microsoft.VisualBasic
 Imports System
 Imports System.Xml
 Imports System.Globalization
+Imports System.Text.RegularExpressions
 
 Partial Friend Class frmCO2Flood
     Inherits System.Windows.Forms.Form
@@ -37,7 +38,7 @@ Partial Friend Class frmCO2Flood
                     'Interpret the Xml using standard .Net Xml methods
                     'Heriarchy is not interogated , simple a read exercise
                     If .Name.Equals("Title") AndAlso .IsStartElement Then
-                        .Read()
+                        If Not .IsEmptyElement Then .Read()
                         CaseTitle = .Value
                         If CaseTitle <> "" Then txtTitle.Text = CaseTitle
                     ElseIf .Name.Equals("IRES") AndAlso .IsStartElement Then
@@ -236,10 +237,10 @@ Partial Friend Class frmCO2Flood
                         If PVMAX <> 0 Then txtPVMAX.Text = PVMAX
                     ElseIf .Name.Equals("StartDate") AndAlso .IsStartElement Then
                         .Read()
-                        ' The text must match day/month/four-digit-year exactly. Because
-                        ' CurrentCulture is passed, the "/" in the pattern stands for the current
-                        ' culture's date separator, so the file text must use that separator.
-                        StartDate = DateTime.ParseExact(.Value, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                        ' The text must match day/month/four-digit-year exactly. Any run of
+                        ' non-digit characters between the parts is read as the date separator,
+                        ' so the file text may use whichever separator it was saved with.
+                        StartDate = DateTime.ParseExact(Regex.Replace(.Value, "\D+", "/"), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                         dtSStartDate.Value = StartDate
                     ElseIf .Name.Equals("CalcFrequency") AndAlso .IsStartElement Then
                         .Read()
@@ -283,25 +284,22 @@ Partial Friend Class frmCO2Flood
                             IDEBT = .Value
                             ' IDEBT is used directly as the list index.
                             cboIDEBT.SelectedIndex = IDEBT
-                            If IDEBT = 1 Then
-                                If .Name.Equals("PCTDBT") AndAlso .IsStartElement Then
-                                    .Read()
-                                    PCTDBT = Double.Parse(.Value, styles, invC)
-                                    If PCTDBT <> 0 Then txtPCTDBT.Text = PCTDBT
-                                ElseIf .Name.Equals("DBTINT") AndAlso .IsStartElement Then
-                                    .Read()
-                                    DBTINT = Double.Parse(.Value, styles, invC)
-                                    If DBTINT <> 0 Then txtDBTINT.Text = DBTINT
-                                ElseIf .Name.Equals("NYRRPY") AndAlso .IsStartElement Then
-                                    .Read()
-                                    NYRRPY = Double.Parse(.Value, styles, invC)
-                                    If NYRRPY <> 0 Then txtNYRRPY.Text = NYRRPY
-                                ElseIf .Name.Equals("NYPAID") AndAlso .IsStartElement Then
-                                    .Read()
-                                    NYPAID = Double.Parse(.Value, styles, invC)
-                                    If NYPAID <> 0 Then txtNYPAID.Text = NYPAID
-                                End If
-                            End If
+                        ElseIf IDEBT = 1 AndAlso .Name.Equals("PCTDBT") AndAlso .IsStartElement Then
+                            .Read()
+                            PCTDBT = Double.Parse(.Value, styles, invC)
+                            If PCTDBT <> 0 Then txtPCTDBT.Text = PCTDBT
+                        ElseIf IDEBT = 1 AndAlso .Name.Equals("DBTINT") AndAlso .IsStartElement Then
+                            .Read()
+                            DBTINT = Double.Parse(.Value, styles, invC)
+                            If DBTINT <> 0 Then txtDBTINT.Text = DBTINT
+                        ElseIf IDEBT = 1 AndAlso .Name.Equals("NYRRPY") AndAlso .IsStartElement Then
+                            .Read()
+                            NYRRPY = Double.Parse(.Value, styles, invC)
+                            If NYRRPY <> 0 Then txtNYRRPY.Text = NYRRPY
+                        ElseIf IDEBT = 1 AndAlso .Name.Equals("NYPAID") AndAlso .IsStartElement Then
+                            .Read()
+                            NYPAID = Double.Parse(.Value, styles, invC)
+                            If NYPAID <> 0 Then txtNYPAID.Text = NYPAID
                         ElseIf .Name.Equals("CSEP") AndAlso .IsStartElement Then
                             .Read()
                             CSEP = Double.Parse(.Value, styles, invC)
