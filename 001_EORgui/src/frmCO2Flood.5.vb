@@ -29,9 +29,10 @@ Partial Friend Class frmCO2Flood
         Me.Text = "CO2 Miscible Flood Predictive Model" & " [" & FileTitle(file_name) & "]"
 
         ' Use indenting for readability.
-        writer = New XmlTextWriter(file_name, System.Text.Encoding.UTF8)
-        ' The writer is created before the Try. A bad path or a locked file throws here to the
-        ' caller instead of reaching the MsgBox handler.
+        Dim tmp_name As String = Path.GetTempFileName()
+        writer = New XmlTextWriter(tmp_name, System.Text.Encoding.UTF8)
+        ' The writer is created on a temporary file before the Try, and that file is copied over
+        ' file_name only after the whole case is written.
         writer.Formatting = System.Xml.Formatting.Indented
 
         ' Use automatic indentation for the output file.
@@ -467,30 +468,29 @@ Partial Friend Class frmCO2Flood
                 ' but never written.
                 For i = 1 To MYears
                     PATI(i) = Val(tblPatternPerYear(i, 2))
-                    ' Values are joined with ", ". Groups 1–4 drop the separator only at years 10,
-                    ' 20, 30 and 40, so a group cut short by MYears ends in ", ". For example,
-                    ' MYears = 12 gives PATI_String2 = "a11, a12, ". Only group 5 compares against
-                    ' MYears. A reader of the file must accept a trailing separator.
+                    ' Values are joined with ", ". The separator is dropped at years 10, 20, 30
+                    ' and 40 and after the last year, so MYears = 12 gives PATI_String2 =
+                    ' "a11, a12".
                     If i > 0 And i <= 10 Then
-                        If i < 10 Then
+                        If i < 10 And i < MYears Then
                             PATI_String1 = PATI_String1 & CStr(PATI(i).ToString(invC)) & ", "
                         Else
                             PATI_String1 = PATI_String1 & CStr(PATI(i).ToString(invC))
                         End If
                     ElseIf i > 10 And i <= 20 Then
-                        If i < 20 Then
+                        If i < 20 And i < MYears Then
                             PATI_String2 = PATI_String2 & CStr(PATI(i).ToString(invC)) & ", "
                         Else
                             PATI_String2 = PATI_String2 & CStr(PATI(i).ToString(invC))
                         End If
                     ElseIf i > 20 And i <= 30 Then
-                        If i < 30 Then
+                        If i < 30 And i < MYears Then
                             PATI_String3 = PATI_String3 & CStr(PATI(i).ToString(invC)) & ", "
                         Else
                             PATI_String3 = PATI_String3 & CStr(PATI(i).ToString(invC))
                         End If
                     ElseIf i > 30 And i <= 40 Then
-                        If i < 40 Then
+                        If i < 40 And i < MYears Then
                             PATI_String4 = PATI_String4 & CStr(PATI(i).ToString(invC)) & ", "
                         Else
                             PATI_String4 = PATI_String4 & CStr(PATI(i).ToString(invC))
@@ -517,6 +517,7 @@ Partial Friend Class frmCO2Flood
             ' Close the root element.
             writer.WriteEndElement()
             writer.Close()
+            File.Copy(tmp_name, file_name, True)
 
         Catch ex As Exception
             ' Handle the exception.
@@ -525,6 +526,7 @@ Partial Friend Class frmCO2Flood
         Finally
             ' Close the XmlTextWriter.
             writer.Close()
+            File.Delete(tmp_name)
         End Try
 
     End Sub
