@@ -67,6 +67,7 @@ Partial Class frmCO2Flood
         IECON = cboIECON.SelectedIndex
         ' The economics inputs are checked before any reservoir field. This routine reads no
         ' result from that check.
+        Try
         If IECON = 1 Then Economics_Validation()
 
 
@@ -135,7 +136,7 @@ Partial Class frmCO2Flood
         If txtPERM.Text <> "" Then
             PERM = Double.Parse(txtPERM.Text, styles, curC)
         Else
-            strMess = "Please input a value for " & txtSORW.Text
+            strMess = "Please input a value for " & lblPERM.Text
             MsgBox(strMess, style, Title)
             Call ControlSetFocus(txtPERM)
             Exit Sub
@@ -375,6 +376,10 @@ Partial Class frmCO2Flood
             Call ControlSetFocus(txtSORW)
             Exit Sub
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text)
+            Exit Sub
+        End Try
 
         ' Failures inside this block, including the simulator run and the file imports, reset the
         ' cursor and show the exception text instead of leaving the wait cursor on.
@@ -423,6 +428,7 @@ Partial Class frmCO2Flood
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             MessageBox.Show(ex.Message, Me.Text)
+            Exit Sub
         Finally
         End Try
 
