@@ -194,12 +194,20 @@ Partial Friend Class frmCO2Flood
 				ReportWIRate(N1) = cWIRate(N1)
 				ReportCO2IRate(N1) = cCO2IRate(N1)
 				
-				ReportWOR(N1) = ReportWaterRate(N1) / ReportOilRate(N1)
+				If ReportOilRate(N1) <> 0 Then
+					ReportWOR(N1) = ReportWaterRate(N1) / ReportOilRate(N1)
+				Else
+					ReportWOR(N1) = 0
+				End If
 				' 1 / (1 + 1 / WOR) equals WOR / (1 + WOR): a WOR of 3 gives 0.75.
-				Reportfw(N1) = 1 / (1 + 1 / ReportWOR(N1))
-				' The test reads the first period's oil rate, so GOR is filled for every period or
-				' for none.
-				If ReportOilRate(1) > 0 Then ReportGOR(N1) = ReportGasRate(N1) / ReportOilRate(N1)
+				If ReportWOR(N1) <> 0 Then
+					Reportfw(N1) = 1 / (1 + 1 / ReportWOR(N1))
+				Else
+					Reportfw(N1) = 0
+				End If
+				' The test reads each period's own oil rate, so GOR is filled only for periods
+				' with oil.
+				If ReportOilRate(N1) > 0 Then ReportGOR(N1) = ReportGasRate(N1) / ReportOilRate(N1)
 			Next N1
 		ElseIf CalcFrequency = 1 Then 
 			' Create Semi-Annual Reporting Dates
@@ -332,7 +340,7 @@ Partial Friend Class frmCO2Flood
 				Else
 					Reportfw(N1) = 0
 				End If
-				If ReportOilRate(1) > 0 Then ReportGOR(N1) = ReportGasRate(N1) / ReportOilRate(N1)
+				If ReportOilRate(N1) > 0 Then ReportGOR(N1) = ReportGasRate(N1) / ReportOilRate(N1)
 			Next N1
 		ElseIf CalcFrequency = 2 Then 
 			ReportPoints = NumCalcPeriods / 12
@@ -376,9 +384,9 @@ Partial Friend Class frmCO2Flood
 			
 			For N1 = 1 To ReportPoints
 				For n = 1 To NumCalcPeriods
-					' Months on or after ReportDates(ReportPoints + 1) fall in no period, and this
-					' branch copies no final month into the last point.
-					If CalcDates(n) >= ReportDates(N1) And CalcDates(n) < ReportDates(N1 + 1) Then
+					' Months on or after ReportDates(ReportPoints + 1) fall in the last period, so
+					' the last point holds the final month.
+					If CalcDates(n) >= ReportDates(N1) And (CalcDates(n) < ReportDates(N1 + 1) Or N1 = ReportPoints) Then
 						ReportDays(N1) = ReportDays(N1) + CalcDays(n)
 						ReportDimTime(N1) = cDimTime(n)
 						ReportOilCum(N1) = cCumOil(n)
@@ -437,7 +445,7 @@ Partial Friend Class frmCO2Flood
 				Else
 					Reportfw(N1) = 0
 				End If
-				If ReportOilRate(1) > 0 Then ReportGOR(N1) = ReportGasRate(N1) / ReportOilRate(N1)
+				If ReportOilRate(N1) > 0 Then ReportGOR(N1) = ReportGasRate(N1) / ReportOilRate(N1)
 			Next N1
 		End If
 	End Sub
