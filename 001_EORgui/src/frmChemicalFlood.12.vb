@@ -98,10 +98,10 @@ Partial Friend Class frmChemicalFlood
         txtFBW.Text = FBW
         FGC = 0
         txtFGC.Text = FGC
-        ' DSIN, EDIN, CWAT and CWCAP are zero in this case. Because of the guard, their boxes keep
-        ' whatever the user typed earlier instead of being cleared.
+        ' DSIN, EDIN, CWAT and CWCAP are zero in this case. Their boxes are written unconditionally
+        ' so whatever the user typed earlier is replaced; DSIN and EDIN are left empty for 0.
         DSIN = 0
-        If Not DSIN = 0 Then txtDSIN.Text = DSIN
+        txtDSIN.Text = ""
         WCLAY = 0.1
         If Not WCLAY = 0 Then txtWCLAY.Text = WCLAY
         RHOR = 2.68
@@ -113,7 +113,7 @@ Partial Friend Class frmChemicalFlood
         VPSDS = 1.3
         If Not VPSDS = 0 Then txtVPSDS.Text = VPSDS
         EDIN = 0
-        If Not EDIN = 0 Then txtEDIN.Text = EDIN
+        txtEDIN.Text = ""
         QSS = 540.04
         If Not QSS = 0 Then txtQSS.Text = QSS
         CP = 0.3
@@ -140,9 +140,9 @@ Partial Friend Class frmChemicalFlood
         CSCAP = 0
         txtCSCAP.Text = CSCAP
         CWAT = 0
-        If Not CWAT = 0 Then txtCWAT.Text = CWAT
+        txtCWAT.Text = CWAT
         CWCAP = 0
-        If Not CWCAP = 0 Then txtCWCAP.Text = CWCAP
+        txtCWCAP.Text = CWCAP
         WOCOST = 5.704
         txtWOCOST.Text = WOCOST
         WTCOST = 0.03
@@ -191,12 +191,15 @@ Partial Friend Class frmChemicalFlood
 
         ' PATI is only ever indexed from 1 here, so index 0 is untouched. The array must already
         ' hold at least 19 elements, or this line throws IndexOutOfRangeException. Years 1 to 17
-        ' get 50 patterns and year 18 gets 4, for 17 × 50 + 4 = 854 in all. Years 19 to 40 keep
-        ' their earlier values.
+        ' get 50 patterns and year 18 gets 4, for 17 × 50 + 4 = 854 in all. Later years are set
+        ' to zero.
         For n = 1 To 17 Step 1
             PATI(n) = 50
         Next
         PATI(18) = 4
+        For n = 19 To UBound(PATI) Step 1
+            PATI(n) = 0
+        Next
         ' Runs after PATI is filled so the grid shows the sample schedule. Calling it earlier
         ' would display the previous pattern counts.
         gridfill_gridPatternsPerYear(MYears)
