@@ -1,5 +1,6 @@
 Imports System.Xml
 Imports System.Globalization
+Imports System.Text.RegularExpressions
 
 
 Partial Friend Class frmChemicalFlood
@@ -36,10 +37,9 @@ Partial Friend Class frmChemicalFlood
 
                     If .Name.Equals("Title") AndAlso .IsStartElement Then
                         ' This moves from the start tag onto its text node, whose Value is the
-                        ' element's content. An empty element has no text node, so this Read goes
-                        ' on to the following node instead, and Value is then not the element's
-                        ' content.
-                        .Read()
+                        ' element's content. A self-closing element has no text node, so it is not
+                        ' read past, and its Value is "".
+                        If Not .IsEmptyElement Then .Read()
                         CaseTitle = .Value
                         ' An empty title still clears CaseTitle, but the text box keeps its
                         ' previous text.
@@ -285,10 +285,10 @@ Partial Friend Class frmChemicalFlood
                     ElseIf .Name.Equals("StartDate") AndAlso .IsStartElement Then
                         .Read()
                         ' ParseExact requires exactly two-digit day, two-digit month and
-                        ' four-digit year. The "/" in the pattern stands for the current culture's
-                        ' date separator, so a file saved under a culture with a different
-                        ' separator fails here and is reported by the Catch.
-                        StartDate = Date.ParseExact(.Value, "dd/MM/yyyy", CultureInfo.CurrentCulture)
+                        ' four-digit year. Whatever separator the saving machine's culture used is
+                        ' turned into "/" first and parsed with the invariant culture, so files
+                        ' saved under any date separator are read the same way.
+                        StartDate = Date.ParseExact(Regex.Replace(.Value, "\D+", "/"), "dd/MM/yyyy", CultureInfo.InvariantCulture)
                         dtSStartDate.Value = StartDate
 
                     ElseIf .Name.Equals("CalcFrequency") AndAlso .IsStartElement Then
