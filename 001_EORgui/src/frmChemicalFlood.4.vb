@@ -17,8 +17,9 @@ Partial Friend Class frmChemicalFlood
 	''' only when IECON is 1, so a reader must treat those elements as optional.
 	''' </summary>
 	Private Sub SaveData(file_name As String)
-		' The title shows the new file name before anything is written, so it changes even if
-		' the save then fails.
+		' The title shows the new file name before anything is written, and the previous title
+		' is put back if writing then fails.
+		Dim oldTitle As String = Me.Text
 		Me.Text = "Chemical Flood Predictive Model [" + _Shared.FileTitle(file_name) + "]"
 
 		Dim chemFile As XmlTextWriter = Nothing
@@ -137,9 +138,9 @@ Partial Friend Class frmChemicalFlood
 			' after the date returned by _Shared.FindEOPM.
 			If dtSStartDate.Text.Length > 0 Then
 				StartDate = DateAdd(DateInterval.Day, 1, _Shared.FindEOPM(dtSStartDate.Value))
-				' The date is written day first. Format replaces "/" with the current
-				' culture's date separator.
-				chemFile.WriteElementString("StartDate", Format(StartDate, "dd/MM/yyyy"))
+				' The date is written day first with the invariant culture, so "/" is
+				' always the separator.
+				chemFile.WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy", invC))
 			End If
 
 			CalcFrequency = lstFrequency.SelectedIndex
@@ -148,8 +149,7 @@ Partial Friend Class frmChemicalFlood
 			' Nothing in this block is written unless IECON is 1.
 			If IECON = 1 Then
 				' Unlike the TryParse fields, CInt throws on text that is not numeric. The
-				' Catch below then shows the error, and only the elements written before that
-				' point stay in the file.
+				' Catch below then shows the error and removes the partly written file.
 				MYears = CInt(txtM.Text)
 				chemFile.WriteElementString("MYears", MYears)
 				IDISC = cboIDISC.SelectedIndex
@@ -276,25 +276,25 @@ Partial Friend Class frmChemicalFlood
 					PATI(i) = tblPatternPerYear(i, 2)
 
 					If i > 0 And i <= 10 Then
-						If i < 10 Then
+						If i < 10 And i < MYears Then
 							PATI_String1 = PATI_String1 & PATI(i).ToString(invC) & ", "
 						Else
 							PATI_String1 = PATI_String1 & PATI(i).ToString(invC)
 						End If
 					ElseIf i > 10 And i <= 20 Then
-						If i < 20 Then
+						If i < 20 And i < MYears Then
 							PATI_String2 = PATI_String2 & PATI(i).ToString(invC) & ", "
 						Else
 							PATI_String2 = PATI_String2 & PATI(i).ToString(invC)
 						End If
 					ElseIf i > 20 And i <= 30 Then
-						If i < 30 Then
+						If i < 30 And i < MYears Then
 							PATI_String3 = PATI_String3 & PATI(i).ToString(invC) & ", "
 						Else
 							PATI_String3 = PATI_String3 & PATI(i).ToString(invC)
 						End If
 					ElseIf i > 30 And i <= 40 Then
-						If i < 40 Then
+						If i < 40 And i < MYears Then
 							PATI_String4 = PATI_String4 & PATI(i).ToString(invC) & ", "
 						Else
 							PATI_String4 = PATI_String4 & PATI(i).ToString(invC)
@@ -324,6 +324,9 @@ Partial Friend Class frmChemicalFlood
 
 		Catch ex As Exception
 			MsgBox(ex.Message)
+			chemFile.Close()
+			File.Delete(file_name)
+			Me.Text = oldTitle
 		Finally
 			' This runs after the Catch as well, so the file is closed even when an error
 			' stopped the save partway.
