@@ -203,6 +203,12 @@ Partial Friend Class frmChemicalFlood
                         ReportPolyCum(m) = cCumPoly(n)
                     End If
                 Next
+                ' The last report point always carries the final monthly cumulative.
+                ReportOilCum(ReportPoints) = cCumOil(NumCalcPeriods)
+                ReportGasCum(ReportPoints) = cCumGas(NumCalcPeriods)
+                ReportWaterCum(ReportPoints) = cCumWater(NumCalcPeriods)
+                ReportSurfCum(ReportPoints) = cCumSurf(NumCalcPeriods)
+                ReportPolyCum(ReportPoints) = cCumPoly(NumCalcPeriods)
 
                 If ReportOilCum(m) <> ReportOilCum(m - 1) Then
                     ReportOilRate(m) = (ReportOilCum(m) - ReportOilCum(m - 1)) / ReportDays(m) * 1000
@@ -312,14 +318,14 @@ Partial Friend Class frmChemicalFlood
             End If
 
             If TimeYRS(k) > 0 Then
-                ' The change in cumulative is divided by the step in years. Rows whose time is not
-                ' positive show 0.
-                gridProfiles.Item(k, 9) = Format((CumSurf(k) - CumSurf(k - 1)) / (TimeYRS(k) - TimeYRS(k - 1)), "N1")
+                ' The change in cumulative is divided by the step in days and scaled from thousands.
+                ' Rows whose time is not positive show 0.
+                gridProfiles.Item(k, 9) = Format((CumSurf(k) - CumSurf(k - 1)) / ((TimeYRS(k) - TimeYRS(k - 1)) * 365.25) * 1000, "N1")
             Else : gridProfiles(k, 9) = 0
             End If
 
             If TimeYRS(k) > 0 Then
-                gridProfiles.Item(k, 10) = Format((CumPoly(k) - CumPoly(k - 1)) / (TimeYRS(k) - TimeYRS(k - 1)), "N1")
+                gridProfiles.Item(k, 10) = Format((CumPoly(k) - CumPoly(k - 1)) / ((TimeYRS(k) - TimeYRS(k - 1)) * 365.25) * 1000, "N1")
             Else : gridProfiles(k, 10) = 0
             End If
 
@@ -371,14 +377,13 @@ Partial Friend Class frmChemicalFlood
     ''' <summary>
     ''' This is linear interpolation of yarg at xval. With xarg 1,2 and yarg 10,20, xval 1.5 gives
     ''' 20 - 10*0.5 = 15. An xval before the first point returns yarg(1). An xval past every point
-    ''' leaves sdint_ as Nothing, which reaches Double callers as 0. j and jerr are ByVal, so
-    ''' callers never see them change.
+    ''' returns yarg(n). j and jerr are ByVal, so callers never see them change.
     ''' </summary>
     Function SDINT(ByVal xarg() As Double, ByVal yarg() As Double, ByVal n As Double, ByVal xval As Double, ByVal j As Double, ByVal jerr As Double)
         jerr = 0
         ' determine if xarg is increasing or decreasing
         Dim jinc, dydx As Double
-        Dim sdint_ As Object
+        Dim sdint_ As Object = yarg(n)
         jinc = 1
         ' jinc flips the sign of every comparison, so one search works for both rising and falling
         ' xarg.
