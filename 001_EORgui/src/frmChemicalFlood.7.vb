@@ -69,11 +69,11 @@ Partial Friend Class frmChemicalFlood
                             Exit Function '60
                         End If
 
-                        ' Reached when the match is at i = nx, that is, when xarg lies between
-                        ' xs(nx-1) and xs(nx). Here x is taken as xs(nx) and only y is
-                        ' interpolated along row nx. This test comes after the mm <= 1 case, so
+                        ' Reached only if nn were past nx, which the loop never gives, so a match
+                        ' at i = nx goes on to the interpolation below. Here x would be taken as
+                        ' xs(nx) and only y interpolated along row nx. This test comes after the mm <= 1 case, so
                         ' when yarg is before ys(1) the x interpolation above is used instead.
-                        If (nn >= nx) Then
+                        If (nn > nx) Then
                             intValue = f(nx, ny)
                             If (mm >= ny) Then
                                 Exit Function '60
@@ -84,9 +84,9 @@ Partial Friend Class frmChemicalFlood
                             Exit Function '60
                         End If
 
-                        ' The match is at j = ny, so y is taken as ys(ny) and only x is
-                        ' interpolated along column ny.
-                        If (mm >= ny) Then
+                        ' Reached only if mm were past ny, which the loop never gives; y would then
+                        ' be taken as ys(ny) and only x interpolated along column ny.
+                        If (mm > ny) Then
                             alp1 = (xarg - xs(CInt(i - 1))) / (xs(i) - xs(CInt(i - 1)))
                             intValue = f(CInt(i - 1), ny) + alp1 * (f(i, ny) - f(CInt(i - 1), ny))
                             Exit Function '60
