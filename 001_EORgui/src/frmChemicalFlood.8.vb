@@ -186,8 +186,8 @@ Partial Friend Class frmChemicalFlood
                             If TimeYRS(tmpHitTestResult.PointIndex + 1) > 0 Then sToolTip = sToolTip & "Surfactant Injection Rate : " & Format((CumSurf(k) - CumSurf(k - 1)) / (TimeYRS(k) - TimeYRS(k - 1)), "0.0") & vbCrLf
                             If TimeYRS(tmpHitTestResult.PointIndex + 1) > 0 Then sToolTip = sToolTip & "Polymer Injection Rate : " & Format((CumPoly(k) - CumPoly(k - 1)) / (TimeYRS(k) - TimeYRS(k - 1)), "0.0") & vbCrLf
                             sToolTip = sToolTip & "Cumulative Oil : " & Format(CumOil(tmpHitTestResult.PointIndex + 1), "0.00") & vbCrLf
-                            sToolTip = sToolTip & "Cumulative Water : " & Format(ReportWaterCum(tmpHitTestResult.PointIndex + 1), "0.00") & vbCrLf
-                            sToolTip = sToolTip & "Cumulative Gas : " & Format(ReportGasCum(tmpHitTestResult.PointIndex + 1), "0.00") & vbCrLf
+                            sToolTip = sToolTip & "Cumulative Water : " & Format(CumWater(tmpHitTestResult.PointIndex + 1), "0.00") & vbCrLf
+                            sToolTip = sToolTip & "Cumulative Gas : " & Format(CumGas(tmpHitTestResult.PointIndex + 1), "0.00") & vbCrLf
                             sToolTip = sToolTip & "Cumulative Surfactant : " & Format(CumSurf(tmpHitTestResult.PointIndex + 1), "0.00") & vbCrLf
                             sToolTip = sToolTip & "Cumulative Polymer : " & Format(CumPoly(tmpHitTestResult.PointIndex + 1), "0.00") & vbCrLf
                             sToolTip = sToolTip & "Water-Oil Ratio : " & Format(WaterRate(tmpHitTestResult.PointIndex + 1) / OilRate(tmpHitTestResult.PointIndex + 1), "0.00") & vbCrLf
@@ -300,13 +300,13 @@ Partial Friend Class frmChemicalFlood
                 .Filter = "PNG (Portable Network Graphics) file (*.png)|*.png|Bitmap file (*.bmp)|*.bmp|JPEG file (*.jpg)|*.jpg"
                 .FileName = ""
                 If .ShowDialog() = DialogResult.OK Then
-                    ' The image format is chosen by the ending of the chosen file name, which the
-                    ' filter options limit to png, bmp or jpg.
-                    If .FileName.EndsWith("png") Then
+                    ' The image format is chosen by the ending of the chosen file name, compared
+                    ' without regard to case: png, bmp, jpg or jpeg.
+                    If .FileName.ToLower().EndsWith("png") Then
                         ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf .FileName.EndsWith("bmp") Then
+                    ElseIf .FileName.ToLower().EndsWith("bmp") Then
                         ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf .FileName.EndsWith("jpg") Then
+                    ElseIf .FileName.ToLower().EndsWith("jpg") Or .FileName.ToLower().EndsWith("jpeg") Then
                         ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
                     MessageBox.Show("Saved Chart successfully", APP_NAME)
@@ -328,18 +328,21 @@ Partial Friend Class frmChemicalFlood
     ''' </summary>
     Private Sub CopyChart(ByVal ChartName As System.Windows.Forms.DataVisualization.Charting.Chart)
         Dim strm As New System.IO.MemoryStream()
-        Dim Image As Bitmap
+        Dim Image As Bitmap = Nothing
 
         Try
             ' The chart is rendered as a bitmap into memory and rebuilt as a Bitmap for the
-            ' clipboard. The stream stays open because a Bitmap created from a stream needs that
-            ' stream for as long as the bitmap exists.
+            ' clipboard. The stream stays open until the bitmap is released, because a Bitmap
+            ' created from a stream needs that stream for as long as the bitmap exists.
             ChartName.SaveImage(strm, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
             Image = New Bitmap(strm)
             Clipboard.SetDataObject(Image, True)
             MessageBox.Show("Chart copied to clipboard successfully", APP_NAME)
         Catch ex As Exception
             MessageBox.Show(ex.Message, APP_NAME)
+        Finally
+            If Image IsNot Nothing Then Image.Dispose()
+            strm.Dispose()
         End Try
     End Sub
 
