@@ -38,10 +38,13 @@ Partial Friend Class frmCombustion
 			With XmlReader
 				Do While .Read()
 					If .Name.Equals("Title") AndAlso .IsStartElement Then
-                        ' This moves to the element's text node. For an empty element such as
-                        ' <DEPTH/>, it moves to the next tag instead, .Value is "", and a numeric
-                        ' parse throws into the Catch.
-                        .Read()
+                        ' This moves to the element's text node. A self-closing title is not read
+                        ' past, and its .Value is "". For an empty element such as <DEPTH/>, the
+                        ' read moves to the next tag instead, .Value is "", and a numeric parse
+                        ' throws into the Catch.
+                        If Not .IsEmptyElement Then
+                            .Read()
+                        End If
 						TITLE = .Value
 						' An empty or missing title leaves txtTitle showing its current text, but
 						' the global TITLE is still overwritten.
@@ -186,10 +189,10 @@ Partial Friend Class frmCombustion
 						End If
 					ElseIf .Name.Equals("StartDate") AndAlso .IsStartElement Then
                         .Read()
-                        ' The "/" in a custom format matches the current culture's date separator,
-                        ' so the saved date must use that separator. Under this pattern,
+                        ' Any run of non-digits between the parts is read as the date separator,
+                        ' so the date reads the same under every culture. Under this pattern,
                         ' "05/03/2010" is 5 March.
-                        StartDate = DateTime.ParseExact(.Value, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                        StartDate = DateTime.ParseExact(System.Text.RegularExpressions.Regex.Replace(.Value, "\D+", "/"), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                         dtSStartDate.Value = StartDate
 					ElseIf .Name.Equals("CalcFrequency") AndAlso .IsStartElement Then
                         .Read()
