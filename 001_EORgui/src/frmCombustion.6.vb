@@ -325,8 +325,7 @@ Partial Friend Class frmCombustion
 
     Private Sub cboArea_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboArea.SelectedIndexChanged
 
-        ' A conversion runs only when the box has text and the unit really changed. With an empty
-        ' box OldArea keeps the earlier unit, so the next conversion is made from that unit.
+        ' A conversion runs only when the box has text and the unit really changed.
         If txtArea.Text <> "" And OldArea <> cboArea.SelectedIndex Then
 
             'Covert from Area to new selection
@@ -350,12 +349,12 @@ Partial Friend Class frmCombustion
                 End If
             End If
 
-            ' This must follow the conversion, because the branches above read OldArea as the unit
-            ' the text is in. A unit outside the three still updates OldArea but leaves the text
-            ' unchanged.
-            OldArea = cboArea.SelectedIndex
-
         End If
+
+        ' This must follow the conversion, because the branches above read OldArea as the unit
+        ' the text is in. A unit outside the three still updates OldArea but leaves the text
+        ' unchanged.
+        OldArea = cboArea.SelectedIndex
 
     End Sub
 
