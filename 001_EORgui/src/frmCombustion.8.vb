@@ -313,8 +313,10 @@ Partial Friend Class frmCombustion
 
             'Half-yearly report
             ReportPoints = CInt(NumCalcPeriods / 6)
+            If ReportPoints < 1 Then ReportPoints = 1
             ' One extra date is kept because each period is bounded by the next entry. Period n1
-            ' runs from ReportDates(n1) up to, but not including, ReportDates(n1 + 1).
+            ' runs from ReportDates(n1) up to, but not including, ReportDates(n1 + 1); the last
+            ' period also takes any later months.
             ReDim ReportDates(ReportPoints + 1)
             ReDim ReportDays(ReportPoints)
             ReDim ReportOilRate(ReportPoints)
@@ -345,7 +347,7 @@ Partial Friend Class frmCombustion
                     ' A month belongs to the period containing its start date. Because k1 rises,
                     ' the cumulative columns end up holding the last matching month's values,
                     ' while the days add up.
-                    If (DateTime.Compare(CalcDates(k1), ReportDates(n1)) >= 0) And (DateTime.Compare(CalcDates(k1), ReportDates(n1 + 1)) < 0) Then
+                    If (DateTime.Compare(CalcDates(k1), ReportDates(n1)) >= 0) And (n1 = ReportPoints Or DateTime.Compare(CalcDates(k1), ReportDates(n1 + 1)) < 0) Then
                         ReportDays(n1) += CalcDays(k1)
                         ReportCumOil(n1) = cCumOil(k1)
                         ReportCumWasteGas(n1) = cCumWasteGas(k1)
@@ -360,8 +362,7 @@ Partial Friend Class frmCombustion
                 'Add another entry to the report
                 ReportCumOil(ReportPoints) = cCumOil(NumCalcPeriods)
                 ' This sits inside the loop, so the last report point always carries the final
-                ' month's totals, even for months past its end date. The yearly branch has no such
-                ' step.
+                ' month's totals.
                 ReportCumWasteGas(ReportPoints) = cCumWasteGas(NumCalcPeriods)
                 ReportCumWater(ReportPoints) = cCumWater(NumCalcPeriods)
                 ReportCumAirInj(ReportPoints) = cCumAirInj(NumCalcPeriods)
@@ -408,6 +409,7 @@ Partial Friend Class frmCombustion
             'Yearly report
 
             ReportPoints = CInt(NumCalcPeriods / 12)
+            If ReportPoints < 1 Then ReportPoints = 1
             ' CInt rounds to nearest with ties to even. Example: 89 months gives 7 points, 90
             ' months gives 8.
             ReDim ReportDates(ReportPoints + 1)
@@ -437,7 +439,8 @@ Partial Friend Class frmCombustion
             'Set the Report days by summing the Calc days
             For n1 = 1 To ReportPoints
                 For k1 = 1 To NumCalcPeriods
-                    If (DateTime.Compare(CalcDates(k1), ReportDates(n1)) >= 0) And (DateTime.Compare(CalcDates(k1), ReportDates(n1 + 1)) < 0) Then
+                    ' The last period also takes any later months.
+                    If (DateTime.Compare(CalcDates(k1), ReportDates(n1)) >= 0) And (n1 = ReportPoints Or DateTime.Compare(CalcDates(k1), ReportDates(n1 + 1)) < 0) Then
                         ReportDays(n1) += CalcDays(k1)
                         ReportCumOil(n1) = cCumOil(k1)
                         ReportCumWasteGas(n1) = cCumWasteGas(k1)
