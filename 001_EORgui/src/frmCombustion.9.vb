@@ -102,12 +102,12 @@ Partial Friend Class frmCombustion
                 .Filter = "PNG (Portable Network Graphics) file (*.png)|*.png|Bitmap file (*.bmp)|*.bmp|JPEG file (*.jpg)|*.jpg"
                 .FileName = ""
                 If .ShowDialog() = Windows.Forms.DialogResult.OK Then
-                    ' The image format follows the file name ending, compared case-sensitively.
-                    If .FileName.EndsWith("png") Then
+                    ' The image format follows the file name ending, compared without regard to case.
+                    If .FileName.EndsWith("png", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf .FileName.EndsWith("bmp") Then
+                    ElseIf .FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf .FileName.EndsWith("jpg") Then
+                    ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, Windows.Forms.DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
                     MessageBox.Show("Saved Chart successfully", APP_NAME)
@@ -211,16 +211,13 @@ Partial Friend Class frmCombustion
                             hslope = (xarg - xs(j - 1)) / (xs(j) - xs(j - 1))
                             intValue = f(j - 1, 1) + hslope * (f(j, 1) - f(j - 1, 1))
                         ElseIf j >= nx Then
-                            intValue = f(nx, ny)
-                            If i >= ny Then
-                                Exit Function
-                            Else
-                                vslope = (yarg - ys(i - 1)) / (ys(i) - ys(i - 1))
-                                intValue = f(nx, i - 1) + vslope * (f(nx, i) - f(nx, i - 1))
-                            End If
+                            hslope = (xarg - xs(nx - 1)) / (xs(nx) - xs(nx - 1))
+                            vslope = (yarg - ys(i - 1)) / (ys(i) - ys(i - 1))
+                            intValue = (1 - hslope) * (1 - vslope) * f(nx - 1, i - 1) + vslope * (1 - hslope) * f(nx - 1, i) + hslope * (1 - vslope) * f(nx, i - 1) + hslope * vslope * f(nx, i)
                         ElseIf i >= ny Then
                             hslope = (xarg - xs(j - 1)) / (xs(j) - xs(j - 1))
-                            intValue = f(j - 1, ny) + hslope * (f(j, ny) - f(j - 1, ny))
+                            vslope = (yarg - ys(ny - 1)) / (ys(ny) - ys(ny - 1))
+                            intValue = (1 - hslope) * (1 - vslope) * f(j - 1, ny - 1) + vslope * (1 - hslope) * f(j - 1, ny) + hslope * (1 - vslope) * f(j, ny - 1) + hslope * vslope * f(j, ny)
                         Else
                             hslope = (xarg - xs(j - 1)) / (xs(j) - xs(j - 1))
                             vslope = (yarg - ys(i - 1)) / (ys(i) - ys(i - 1))
