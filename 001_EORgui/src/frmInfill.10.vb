@@ -91,11 +91,11 @@ Partial Friend Class frmInfill
                 If .ShowDialog = System.Windows.Forms.DialogResult.OK Then
                     ' The image format is chosen from the file name's ending, not from the chosen
                     ' filter.
-                    If .FileName.EndsWith("png") = True Then
+                    If .FileName.EndsWith("png", System.StringComparison.OrdinalIgnoreCase) = True Then
                         ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf .FileName.EndsWith("bmp") = True Then
+                    ElseIf .FileName.EndsWith("bmp", System.StringComparison.OrdinalIgnoreCase) = True Then
                         ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf .FileName.EndsWith("jpg") = True Then
+                    ElseIf .FileName.EndsWith("jpg", System.StringComparison.OrdinalIgnoreCase) = True Then
                         ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
                     Call MessageBox.Show("Saved Chart successfully", APP_NAME)
@@ -117,18 +117,20 @@ Partial Friend Class frmInfill
             ' than the control. A Bitmap built from a stream needs that stream to stay open while
             ' the Bitmap is used.
             ChartName.SaveImage(strm, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
-            Dim bmp As New Bitmap(strm)
-            ' Passing True keeps the image on the clipboard after the program exits.
-            Clipboard.SetDataObject(bmp, True)
+            Using bmp As New Bitmap(strm)
+                ' Passing True keeps the image on the clipboard after the program exits.
+                Clipboard.SetDataObject(bmp, True)
+            End Using
             Call MessageBox.Show("Chart copied to clipboard successfully", APP_NAME)
         Catch excep As Exception
             MessageBox.Show(excep.Message, APP_NAME)
         Finally
+            strm.Dispose()
         End Try
 
 
     End Sub
-    Public Function SDINT(ByVal xarg() As Double, ByVal yarg() As Double, ByVal n As Double, ByVal xval As Double, ByVal j As Double, ByVal jerr As Double)
+    Public Function SDINT(ByVal xarg() As Double, ByVal yarg() As Double, ByVal n As Double, ByVal xval As Double, ByRef j As Double, ByRef jerr As Double)
 
         '********************************************************
         '*                                                      *
@@ -250,25 +252,28 @@ Partial Friend Class frmInfill
                                 intValue = f(jx - 1, 1) + dx * (f(jx, 1) - f(jx - 1, 1))
                                 Exit Function
                             Else
-                                ' When the bracketing index reaches nx, only column nx is used and
-                                ' there is no x weighting.
+                                ' When the bracketing index reaches nx, the cell between columns
+                                ' nx - 1 and nx is used.
                                 If jx >= nx Then
-                                    intValue = f(nx, ny)
+                                    dx = (xarg - xs(jx - 1)) / (xs(jx) - xs(jx - 1))
                                     If jy >= ny Then
+                                        dy = (yarg - ys(jy - 1)) / (ys(jy) - ys(jy - 1))
+                                        intValue = (1 - dx) * (1 - dy) * f(jx - 1, jy - 1) + dy * (1 - dx) * f(jx - 1, jy) + dx * (1 - dy) * f(jx, jy - 1) + dx * dy * f(jx, jy)
                                         Exit Function
                                     Else
-                                        '       interp in y only
+                                        '       interp in x and y
                                         dy = (yarg - ys(jy - 1)) / (ys(jy) - ys(jy - 1))
-                                        intValue = f(nx, jy - 1) + dy * (f(nx, jy) - f(nx, jy - 1))
+                                        intValue = (1 - dx) * (1 - dy) * f(jx - 1, jy - 1) + dy * (1 - dx) * f(jx - 1, jy) + dx * (1 - dy) * f(jx, jy - 1) + dx * dy * f(jx, jy)
                                         Exit Function
                                     End If
                                 Else
 
-                                    ' When the bracketing index reaches ny, only row ny is used
-                                    ' and there is no y weighting.
+                                    ' When the bracketing index reaches ny, the cell between rows
+                                    ' ny - 1 and ny is used.
                                     If jy >= ny Then
                                         dx = (xarg - xs(jx - 1)) / (xs(jx) - xs(jx - 1))
-                                        intValue = f(jx - 1, ny) + dx * (f(jx, ny) - f(jx - 1, ny))
+                                        dy = (yarg - ys(jy - 1)) / (ys(jy) - ys(jy - 1))
+                                        intValue = (1 - dx) * (1 - dy) * f(jx - 1, jy - 1) + dy * (1 - dx) * f(jx - 1, jy) + dx * (1 - dy) * f(jx, jy - 1) + dx * dy * f(jx, jy)
                                         Exit Function
                                     Else
                                         '       interpolate all the way 4 pts
