@@ -6,9 +6,7 @@ Partial Class frmInfill
 
     Private Sub SaveData(ByVal file_name As String)
 
-        ' The caption changes to the new file name before anything is written. It keeps that name
-        ' even if the write fails.
-        Me.Text = APP_NAME & " [" & FileTitle(file_name) & "]"
+        ' The caption changes to the new file name only after the data has been written.
         Dim textWriter As Xml.XmlTextWriter = Nothing
 
         ' The writer is created outside the Try block. A failure to open the file, such as a bad
@@ -174,7 +172,7 @@ Partial Class frmInfill
                 ' ILAYER + 1 elements. Index 0 is never written. Example: three layers with
                 ' thicknesses 10, 20 and 30 give "10,20,30".
                 For J = 1 To ILAYER
-                    If J = 1 Then
+                    If J = 1 And J < ILAYER Then
                         ' Layer values use the invariant culture so the decimal separator is
                         ' always a point. A culture that writes decimals with a comma would
                         ' otherwise be impossible to split from the comma that separates layers.
@@ -213,6 +211,7 @@ Partial Class frmInfill
             textWriter.WriteEndElement()
 
             textWriter.Close()
+            Me.Text = APP_NAME & " [" & FileTitle(file_name) & "]"
 
         Catch ex As Exception
             MsgBox(ex.Message)
