@@ -172,9 +172,9 @@ Partial Class frmInfill
                     txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / 10.7639104167097
                 End If
             End If
-            ' OldArea records the unit the text is now in, so the next switch converts from it.
-            OldArea = cboArea.SelectedIndex
         End If
+        ' OldArea records the unit the text is now in, so the next switch converts from it.
+        OldArea = cboArea.SelectedIndex
     End Sub
 
 #End Region
