@@ -9,8 +9,7 @@ Partial Friend Class frmInfill
     ''' <summary>
     ''' Inputs are read in a fixed order because later defaults depend on earlier ones. A blank
     ''' required field shows a message, focuses the box and exits before any file is written.
-    ''' Double.Parse on non-numeric text throws before the Try below, so nothing here catches
-    ''' it.
+    ''' Double.Parse on non-numeric text throws into the Catch below, which shows its message.
     ''' </summary>
     Private Sub btnCalculate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCalculate.Click
 
@@ -28,6 +27,7 @@ Partial Friend Class frmInfill
         'ISTRMP*
         ISTRMP = cboISTRMP.SelectedIndex
 
+        Try
         'NUMTUB*
         If txtVANIS.Text <> "" Then
             VANIS = Double.Parse(txtVANIS.Text, styles, curC)
@@ -252,7 +252,7 @@ Partial Friend Class frmInfill
         Else
             ' The log of a number below 1 is negative, so for positive APIV and VTEMP this is
             ' below 0.8.
-            SGGV = 0.8 * (1 + 0.00005915 * APIV * VTEMP * Math.Log(0.5640802092414996))
+            SGGV = 0.8 * (1 + 0.00005912 * APIV * VTEMP * Math.Log(0.5640802092414996) / Math.Log(10))
         End If
 
         'CmpOil*
@@ -373,7 +373,12 @@ Partial Friend Class frmInfill
         If cboLayerCalc.SelectedIndex = 0 Or cboLayerCalc.SelectedIndex = 1 Then
             IDYST = cboLayerCalc.SelectedIndex + 1
             ILAYER = cboLayers.SelectedIndex + 1           'Just set layer
-            DYKST = Double.Parse(txtDYKST.Text, styles, curC)
+            If Not Double.TryParse(txtDYKST.Text, styles, curC, DYKST) Then
+                SCREEN = "Please input a value for the variation coefficient"
+                MsgBox(SCREEN, ERRTYP, HLP)
+                ControlSetFocus(txtDYKST)
+                Exit Sub
+            End If
             VPHIL = VPHI(1)                         'Always set VPHIL
             VKXL = VKX(1)                           'Always set VKXL
             VHL = VH1(1)                            'Always set VHL
@@ -386,7 +391,6 @@ Partial Friend Class frmInfill
 
         ' Errors from writing the file, running IDPM.EXE or reading its output reset the
         ' cursor and show a message.
-        Try
             Me.Cursor = Cursors.WaitCursor
 
             '*************************************
