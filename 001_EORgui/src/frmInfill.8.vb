@@ -324,7 +324,11 @@ Partial Friend Class frmInfill
                 ReportOilRec(j) = cOilRec(j)
                 ReportOilRate(j) = cOilRate(j)
                 ReportWaterRate(j) = cWaterRate(j)
-                ReportWOR(j) = ReportWaterRate(j) / ReportOilRate(j)
+                If ReportOilRate(j) <> 0 Then
+                    ReportWOR(j) = ReportWaterRate(j) / ReportOilRate(j)
+                Else
+                    ReportWOR(j) = 0
+                End If
                 ' Water cut from WOR: 1/(1+1/WOR) equals water/(water+oil). A WOR of 3 gives 0.75.
                 Reportfw(j) = 1 / (1 + 1 / ReportWOR(j))
 
@@ -334,15 +338,18 @@ Partial Friend Class frmInfill
                 ReportinfOilRec(j) = cinfOilRec(j)
                 ReportinfOilRate(j) = cinfOilRate(j)
                 ReportinfWaterRate(j) = cinfWaterRate(j)
-                ReportinfWOR(j) = ReportinfWaterRate(j) / ReportinfOilRate(j)
+                If ReportinfOilRate(j) <> 0 Then
+                    ReportinfWOR(j) = ReportinfWaterRate(j) / ReportinfOilRate(j)
+                Else
+                    ReportinfWOR(j) = 0
+                End If
                 Reportinffw(j) = 1 / (1 + 1 / ReportinfWOR(j))
             Next
         ElseIf CalcFrequency = 1 Then
             'Semi-annual calculations
-            ReportPoints = (NumCalcPeriods / 6)
-            ' The Double quotient goes into an Integer, which rounds to nearest with ties to even.
-            ' 15 months gives 2 points, 21 gives 4, and 5 gives 1. ReportDates has one more slot
-            ' so ReportDates(j+1) can close the last period.
+            ReportPoints = CInt(DateDiff(DateInterval.Month, FindSOCSY(CalcDates(1)), CalcDates(NumCalcPeriods)) \ 6) + 1
+            ' One point for each half year from the first boundary through the last month.
+            ' ReportDates has one more slot so ReportDates(j+1) can close the last period.
             ReDim ReportDates(ReportPoints + 1)
             ReDim ReportDays(ReportPoints)
             ReDim ReportOilCum(ReportPoints)
@@ -444,8 +451,8 @@ Partial Friend Class frmInfill
 
         ElseIf CalcFrequency = 2 Then
             'Yearly calculations
-            ReportPoints = (NumCalcPeriods / 12)
-            ' Same rounding as the half-year case. 18 months gives 2 points and 30 gives 2.
+            ReportPoints = CInt(DateDiff(DateInterval.Month, FindSOCY(CalcDates(1)), CalcDates(NumCalcPeriods)) \ 12) + 1
+            ' One point for each year from the first boundary through the last month.
             ReDim ReportDates(ReportPoints + 1)
             ReDim ReportDays(ReportPoints)
             ReDim ReportOilCum(ReportPoints)
@@ -488,15 +495,23 @@ Partial Friend Class frmInfill
                         ReportinfOilRec(j) = cinfOilRec(k)
                     End If
                 Next
-                ' Unlike the half-year branch, these divisions are not guarded against zero.
+                ' Unlike the half-year branch, only the water-oil ratios are guarded against zero.
                 ReportOilRate(j) = ((ReportOilCum(j) - ReportOilCum(j - 1)) / ReportDays(j)) * 1000
                 ReportWaterRate(j) = ((ReportWaterCum(j) - ReportWaterCum(j - 1)) / ReportDays(j)) * 1000
-                ReportWOR(j) = ReportWaterRate(j) / ReportOilRate(j)
+                If ReportOilRate(j) <> 0 Then
+                    ReportWOR(j) = ReportWaterRate(j) / ReportOilRate(j)
+                Else
+                    ReportWOR(j) = 0
+                End If
                 Reportfw(j) = 1 / (1 + 1 / ReportWOR(j))
 
                 ReportinfOilRate(j) = ((ReportinfOilCum(j) - ReportinfOilCum(j - 1)) / ReportDays(j)) * 1000
                 ReportinfWaterRate(j) = ((ReportinfWaterCum(j) - ReportinfWaterCum(j - 1)) / ReportDays(j)) * 1000
-                ReportinfWOR(j) = ReportinfWaterRate(j) / ReportinfOilRate(j)
+                If ReportinfOilRate(j) <> 0 Then
+                    ReportinfWOR(j) = ReportinfWaterRate(j) / ReportinfOilRate(j)
+                Else
+                    ReportinfWOR(j) = 0
+                End If
                 Reportinffw(j) = 1 / (1 + 1 / ReportinfWOR(j))
             Next
         End If
