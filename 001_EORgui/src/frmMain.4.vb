@@ -404,7 +404,9 @@ Partial Public Class frmMain
     Private Sub btnScreenCapture_Click(sender As System.Object, e As System.EventArgs) Handles btnScreenCapture.Click
 
         ' Passing True keeps the captured image on the clipboard after the application exits.
-        System.Windows.Forms.Clipboard.SetDataObject(ScreenCapture.GrabWindow(Me.Handle.ToInt32), True)
+        Using capturedImage As Image = CType(ScreenCapture.GrabWindow(Me.Handle.ToInt32), Image)
+            System.Windows.Forms.Clipboard.SetDataObject(capturedImage, True)
+        End Using
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", "EORgui", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
     End Sub
