@@ -150,7 +150,11 @@ Partial Friend Class frmPolymer
                 ReportWaterRate(j) = cWaterRate(j)
                 ReportWIRate(j) = cWIRate(j)
                 ReportPolyRate(j) = cPolyRate(j)
-                ReportWOR(j) = ReportWaterRate(j) / ReportOilRate(j)
+                If ReportOilRate(j) <> 0.0# Then
+                    ReportWOR(j) = ReportWaterRate(j) / ReportOilRate(j)
+                Else
+                    ReportWOR(j) = 0.0#
+                End If
                 ' This is WOR/(1+WOR). A WOR of 3 gives fw = 0.75.
                 Reportfw(j) = 1 / (1 + 1 / ReportWOR(j))
                 ReportTPV(j) = cTPV(j)
@@ -161,6 +165,7 @@ Partial Friend Class frmPolymer
             ' CInt rounds to nearest with ties to even. 131/6 = 21.83 gives 22, and 27/6 = 4.5
             ' gives 4.
             ReportPoints = CInt(NumCalcPeriods / 6.0#)
+            If ReportPoints < 1 Then ReportPoints = 1
             ' This has one extra element because period j ends at ReportDates(j+1).
             ReDim ReportDates(ReportPoints + 1)
             ReDim ReportDays(ReportPoints)
@@ -190,9 +195,10 @@ Partial Friend Class frmPolymer
             Loop While j <= ReportPoints
             For j = 1 To ReportPoints
                 For k = 1 To NumCalcPeriods
-                    ' Periods are half-open, so a monthly point falls into at most one period.
-                    ' Because k ascends, the cumulatives keep the last month inside the period.
-                    If (CalcDates(k) >= ReportDates(j) And CalcDates(k) < ReportDates(j + 1)) Then
+                    ' Periods are half-open, so a monthly point falls into at most one period; the
+                    ' last period also takes any later months. Because k ascends, the cumulatives
+                    ' keep the last month inside the period.
+                    If (CalcDates(k) >= ReportDates(j) And (j = ReportPoints Or CalcDates(k) < ReportDates(j + 1))) Then
                         ReportDays(j) += CalcDays(k)
                         ReportOilCum(j) = cCumOil(k)
                         ReportGasCum(j) = cCumGas(k)
@@ -255,6 +261,7 @@ Partial Friend Class frmPolymer
         ElseIf CalcFrequency = 2 Then 'yearly Data
             ' Example: 131/12 = 10.9 rounds to 11 years.
             ReportPoints = CInt(NumCalcPeriods / 12.0#)
+            If ReportPoints < 1 Then ReportPoints = 1
             ReDim ReportDates(ReportPoints + 1)
             ReDim ReportDays(ReportPoints)
             ReDim ReportOilCum(ReportPoints)
@@ -282,7 +289,7 @@ Partial Friend Class frmPolymer
 
             For j = 1 To ReportPoints
                 For k = 1 To NumCalcPeriods
-                    If (CalcDates(k) >= ReportDates(j) And CalcDates(k) < ReportDates(j + 1)) Then
+                    If (CalcDates(k) >= ReportDates(j) And (j = ReportPoints Or CalcDates(k) < ReportDates(j + 1))) Then
                         ReportDays(j) += CalcDays(k)
                         ReportOilCum(j) = cCumOil(k)
                         ReportGasCum(j) = cCumGas(k)
@@ -299,7 +306,11 @@ Partial Friend Class frmPolymer
                 ReportWaterRate(j) = (ReportWaterCum(j) - ReportWaterCum(j - 1)) / ReportDays(j) * 1000
                 ReportWIRate(j) = (ReportWICum(j) - ReportWICum(j - 1)) / ReportDays(j) * 1000
                 ReportPolyRate(j) = (ReportPolyCum(j) - ReportPolyCum(j - 1)) / ReportDays(j) * 1000
-                ReportWOR(j) = ReportWaterRate(j) / ReportOilRate(j)
+                If ReportOilRate(j) <> 0.0# Then
+                    ReportWOR(j) = ReportWaterRate(j) / ReportOilRate(j)
+                Else
+                    ReportWOR(j) = 0.0#
+                End If
                 Reportfw(j) = 1 / (1 + 1 / ReportWOR(j))
             Next
         Else 'For Interpolated frequencies wheer input freq is not 0,1,or 2
