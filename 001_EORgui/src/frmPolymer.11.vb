@@ -81,6 +81,10 @@ Partial Class frmPolymer
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Bmp)
                     ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Jpeg)
+                    Else
+                        MessageBox.Show("Chart was not saved. Use a png, bmp or jpg file name.", APP_NAME)
+                        .Title = "Save As ..."
+                        Return
                     End If
                     MessageBox.Show("Saved Chart successfully", APP_NAME)
                 End If
@@ -99,16 +103,17 @@ Partial Class frmPolymer
 
     Try
       ChartName.SaveImage(m, DataVisualization.Charting.ChartImageFormat.Bmp)
-      ' A Bitmap built from a stream needs that stream open for its whole life, so m is not
-      ' disposed here.
+      ' A Bitmap built from a stream needs that stream open for its whole life, so m is
+      ' disposed only after bm.
       Dim bm As New Bitmap(m)
       ' True keeps the image on the clipboard after the application exits.
       Clipboard.SetDataObject(bm, True)
+      bm.Dispose()
       MessageBox.Show("Chart copied to clipboard successfully", APP_NAME)
     Catch ex As Exception
       MessageBox.Show(ex.Message, APP_NAME)
     Finally
-
+      m.Dispose()
     End Try
   End Sub
 #End Region
@@ -181,14 +186,14 @@ Partial Class frmPolymer
               intValue = f(CInt(ix - 1), 1) + xFrac * (f(CInt(ix), 1) - f(CInt(ix - 1), 1))
               Exit Function
             End If
-            If ixFound >= nx Then
+            If ixFound > nx Then
               intValue = f(CInt(nx), CInt(ny))
               If iyFound >= ny Then Exit Function
               yFrac = (yarg - ys(CInt(iy - 1))) / (ys(CInt(iy)) - ys(CInt(iy - 1)))
               intValue = f(CInt(nx), CInt(iy - 1)) + yFrac * (f(CInt(nx), CInt(iy)) - f(CInt(nx), CInt(iy - 1)))
               Exit Function
             End If
-            If iyFound >= ny Then
+            If iyFound > ny Then
               xFrac = (xarg - xs(CInt(ix - 1))) / (xs(CInt(ix)) - xs(CInt(ix - 1)))
               intValue = f(CInt(ix - 1), CInt(ny)) + xFrac * (f(CInt(ix), CInt(ny)) - f(CInt(ix - 1), CInt(ny)))
               Exit Function
