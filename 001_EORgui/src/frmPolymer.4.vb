@@ -49,8 +49,8 @@ Partial Friend Class frmPolymer
                     AndAlso reader.IsStartElement Then
                     ' Moves from the start tag to its text node; the Value of the element node
                     ' itself is empty. For an empty element this lands on the end tag, whose Value
-                    ' is "".
-                    reader.Read()
+                    ' is "". A self-closing element has no content to move to, so it is not read past.
+                    If Not reader.IsEmptyElement Then reader.Read()
                     TITLE = reader.Value
                     ' An empty title leaves whatever the text box already holds.
                     If TITLE <> "" Then
@@ -358,10 +358,10 @@ Partial Friend Class frmPolymer
                 ElseIf reader.Name.Equals("StartDate") _
                   AndAlso reader.IsStartElement Then
                     reader.Read()
-                    ' In a custom pattern, "/" stands for the current culture's date separator.
-                    ' The stored text must therefore use that separator and exactly two-digit day
-                    ' and month.
-                    StartDate = Date.ParseExact(reader.Value(), "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture)
+                    ' Any run of non-digits between the parts is read as the date separator, so
+                    ' the date reads the same under every culture. The stored text must have
+                    ' exactly two-digit day and month.
+                    StartDate = Date.ParseExact(System.Text.RegularExpressions.Regex.Replace(reader.Value(), "\D+", "/"), "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
                     dtSStartDate.Value = StartDate
                     'Cadena Gas injection Project Selection & Economics Form 
                 ElseIf reader.Name.Equals("CalcFrequency") _
