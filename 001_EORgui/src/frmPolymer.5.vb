@@ -139,7 +139,7 @@ Partial Friend Class frmPolymer
                 For n = 1 To NLAYER
                     ' Builds one comma-separated list per property, one value per layer from index
                     ' 1 to NLAYER, e.g. three layers of pay 10, 12 and 8 give "10,12,8".
-                    If n = 1 Then
+                    If n = 1 And NLAYER > 1 Then
                         'First layer - new string required
                         STRINGPAY = PAYL(n).ToString(invC) & ","
                         STRINGPHI = PHIL(n).ToString(invC) & ","
@@ -497,25 +497,25 @@ Partial Friend Class frmPolymer
                     If n > 0 And n <= 10 Then
                         ' Values are separated by ", " and the tenth year of a group has none
                         ' after it, e.g. years 1-10 give "a, b, ... , j".
-                        If n < 10 Then
+                        If n < 10 And n < MYears Then
                             PATI_String1 = PATI_String1 & PATI(n).ToString(invC) & ", "
                         Else
                             PATI_String1 &= PATI(n).ToString(invC)
                         End If
                     ElseIf n > 10 And n <= 20 Then
-                        If n < 20 Then
+                        If n < 20 And n < MYears Then
                             PATI_String2 = PATI_String2 & PATI(n).ToString(invC) & ", "
                         Else
                             PATI_String2 &= PATI(n).ToString(invC)
                         End If
                     ElseIf n > 20 And n <= 30 Then
-                        If n < 30 Then
+                        If n < 30 And n < MYears Then
                             PATI_String3 = PATI_String3 & PATI(n).ToString(invC) & ", "
                         Else
                             PATI_String3 &= PATI(n).ToString(invC)
                         End If
                     ElseIf n > 30 And n <= 40 Then
-                        If n < 40 Then
+                        If n < 40 And n < MYears Then
                             PATI_String4 = PATI_String4 & PATI(n).ToString(invC) & ", "
                         Else
                             PATI_String4 &= PATI(n).ToString(invC)
