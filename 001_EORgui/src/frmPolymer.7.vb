@@ -227,7 +227,7 @@ Partial Friend Class frmPolymer
             If PERML(1) > 0 Then gridLayers(1, 4) = PERML(1)
             If SWIL(1) > 0 Then gridLayers(1, 5) = SWIL(1)
         Else
-            For i As Integer = 1 To 10
+            For i As Integer = 1 To Math.Min(10, gridLayers.Rows.Count - 1)
                 If PAYL(i) > 0 Then gridLayers(i, 2) = PAYL(i)
                 If PHIL(i) > 0 Then gridLayers(i, 3) = PHIL(i)
                 If PERML(i) > 0 Then gridLayers(i, 4) = PERML(i)
@@ -301,9 +301,9 @@ Partial Friend Class frmPolymer
                     txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / 10.7639104167097
                 End If
             End If
-            ' OldArea only moves when there was text to convert. With an empty box, the next
-            ' conversion still starts from the last unit that held a value.
-            OldArea = cboArea.SelectedIndex
         End If
+        ' OldArea moves on every change, so the next conversion starts from the unit the text
+        ' was typed in.
+        OldArea = cboArea.SelectedIndex
     End Sub
 End Class
