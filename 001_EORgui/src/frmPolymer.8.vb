@@ -16,8 +16,9 @@ Partial Friend Class frmPolymer
 
     ''' <summary>
     ''' Copies the form inputs into the calculation fields, runs the external calculation and reads
-    ''' POLYOUT.DAT back. It then fills the profile and economics grids and charts. Only API gravity
-    ''' and area are required. Any other empty box keeps the value its field already holds.
+    ''' POLYOUT.DAT back. It then fills the profile and economics grids and charts. API gravity and
+    ''' area are required, and so is VDP when a single-property layer option is selected. Any other
+    ''' empty box keeps the value its field already holds.
     ''' </summary>
     Private Sub btnCalculate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
         Dim strFile As String
@@ -41,6 +42,7 @@ Partial Friend Class frmPolymer
         End If
         IECON = cboIECON.SelectedIndex
         ' This runs before any inputs are parsed, and only when economics are turned on.
+        Try
         If IECON = 1 Then Economics_Validation()
 
         If txtAPI.Text <> "" Then
@@ -66,6 +68,12 @@ Partial Friend Class frmPolymer
         If cboLayerCalc.SelectedIndex = 0 Or cboLayerCalc.SelectedIndex = 1 Then
             LYROPT = cboLayerCalc.SelectedIndex + 1
             NLDP = cboLayers.SelectedIndex + 1
+            If txtVDP.Text = "" Then
+                strMsg = "Please input a value for VDP"
+                MsgBox(strMsg, msgStyle, strTitle)
+                _Shared.ControlSetFocus(txtVDP)
+                Exit Sub
+            End If
             VDP = Double.Parse(txtVDP.Text, styles, curC)
             ' The layer arrays are read from element 1, so they must hold at least two entries
             ' when this branch runs.
@@ -120,7 +128,6 @@ Partial Friend Class frmPolymer
         If txtCP.Text <> "" Then CP = Double.Parse(txtCP.Text, styles, curC)
         If txtQRES.Text <> "" Then QRES = Double.Parse(txtQRES.Text, styles, curC)
 
-        Try
             Me.Cursor = Cursors.WaitCursor
             GoFortran()
             ImportOutput(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\POLYOUT.DAT")
@@ -140,6 +147,8 @@ Partial Friend Class frmPolymer
             NumCalcPeriods = CInt(Fix(TimeYRS(NoCalcPoints - 1) * 12))
             If NumCalcPeriods <= 1 Then
                 MsgBox("Calculated life of project is less than 1 year.  Exiting calculation", msgStyle, "Less than 1 year project life")
+                strFile = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\POLYOUT.DAT"
+                If File.Exists(strFile) Then File.Delete(strFile)
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End If
