@@ -38,8 +38,9 @@ Partial Friend Class frmSteamFlood
                     If .Name.Equals("Title") AndAlso .IsStartElement() Then
                         ' After this .Read(), .Value is the element's text. An empty element
                         ' leaves the reader on the end tag, so .Value is "". CInt and Double.Parse
-                        ' reject "", which sends the whole load to the Catch.
-                        .Read()
+                        ' reject "", which sends the whole load to the Catch. A self-closing title
+                        ' is not read past.
+                        If Not .IsEmptyElement Then .Read()
                         TITLE = .Value
                         If TITLE <> "" Then txtTitle.Text = TITLE
                     ElseIf .Name.Equals("IDHT") AndAlso .IsStartElement() Then
@@ -484,11 +485,10 @@ Partial Friend Class frmSteamFlood
                         If XQUAL > 0 Then txtXQUAL.Text = XQUAL
                     ElseIf .Name.Equals("StartDate") AndAlso .IsStartElement() Then
                         .Read()
-                        ' The "/" in this pattern matches the current culture's date separator,
-                        ' not a literal slash. So the stored date only parses where the reading
-                        ' machine's separator matches the file. Numbers, by contrast, are parsed
-                        ' with styles and invC.
-                        StartDate = Date.ParseExact(.Value(), "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture)
+                        ' The first pattern matches a literal slash. The second keeps dates
+                        ' written with the current culture's date separator readable. Numbers,
+                        ' by contrast, are parsed with styles and invC.
+                        StartDate = Date.ParseExact(.Value(), New String() {"dd'/'MM'/'yyyy", "dd/MM/yyyy"}, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None)
                         dtSStartDate.Value = StartDate
                     ElseIf .Name.Equals("CalcFrequency") AndAlso .IsStartElement() Then
                         .Read()
