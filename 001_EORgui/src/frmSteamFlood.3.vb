@@ -80,7 +80,7 @@ Partial Friend Class frmSteamFlood
             ' are not written at all.
             If (NVT > 0) Then
                 For vtmp = 1 To NVT
-                    If (vtmp = 1) Then
+                    If (vtmp = 1 And vtmp < NVT) Then
                         ' The first entry starts the list, middle entries add a trailing comma,
                         ' and the last entry has none. For example, values 100, 200.5 and 300 give
                         ' "100,200.5,300". Invariant culture keeps the decimal point a '.', so it
@@ -107,7 +107,7 @@ Partial Friend Class frmSteamFlood
             ' list comes from the same row. The elements are left out when NST is zero or less.
             If (NST > 0) Then
                 For htmp = 1 To NST
-                    If (htmp = 1) Then
+                    If (htmp = 1 And htmp < NST) Then
                         PTABstring = PTAB(htmp).ToString(invC) & ","
                         TTABstring = TTAB(htmp).ToString(invC) & ","
                         SLTABstring = SLTAB(htmp).ToString(invC) & ","
@@ -314,7 +314,7 @@ Partial Friend Class frmSteamFlood
             ' with no comma after the last value.
             If (NWELL > 0) Then
                 For wtmp = 1 To NWELL
-                    If (wtmp = 1) Then
+                    If (wtmp = 1 And wtmp < NWELL) Then
                         DELZstring = DELZ(wtmp).ToString(invC) & ","
                     ElseIf (wtmp > 1 And wtmp < NWELL) Then
                         DELZstring = DELZstring & DELZ(wtmp).ToString(invC) & ","
@@ -328,7 +328,7 @@ Partial Friend Class frmSteamFlood
             ' DELS is indexed from 1 to NSURF and uses the same comma-joined layout as DELZ.
             If (NSURF > 0) Then
                 For iCount = 1 To NSURF
-                    If (iCount = 1) Then
+                    If (iCount = 1 And iCount < NSURF) Then
                         DELSstring = DELS(iCount).ToString(invC) & ","
                     ElseIf (iCount > 1 And iCount < NSURF) Then
                         DELSstring = DELSstring & DELS(iCount).ToString(invC) & ","
