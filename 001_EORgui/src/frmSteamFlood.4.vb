@@ -219,11 +219,11 @@ Partial Friend Class frmSteamFlood
                     .Series("Cumulative").Color = _Shared.SelectColorCum
                     .ChartAreas("Default").AxisY.Title = "Liquid Production Rate"
                     .ChartAreas("Default").AxisY2.Title = "Cumulative Liquid Production"
-                ElseIf SeriesName = "WaterInjection" Then
-                    .Series("Rate").Color = _Shared.SelectColorWatInjRate
+                ElseIf SeriesName = "SteamInjection" Then
+                    .Series("Rate").Color = _Shared.SelectColorSteamRate
                     .Series("Cumulative").Color = _Shared.SelectColorCum
-                    .ChartAreas("Default").AxisY.Title = "Water Injection Rate"
-                    .ChartAreas("Default").AxisY2.Title = "Cumulative Water Injection"
+                    .ChartAreas("Default").AxisY.Title = "Steam Injection Rate"
+                    .ChartAreas("Default").AxisY2.Title = "Cumulative Steam Injection"
                 ElseIf SeriesName = "PolymerInjection" Then
                     .Series("Rate").Color = _Shared.SelectColorPolymerRate
                     .Series("Cumulative").Color = _Shared.SelectColorCum
