@@ -233,7 +233,7 @@ Partial Friend Class frmSteamFlood
 			Loop While reportJ <= ReportPoints
 			For reportJ = 1 To ReportPoints
 				For indexJ = 1 To NumCalcPeriods
-					If CalcDates(indexJ) >= ReportDates(reportJ) And CalcDates(indexJ) < ReportDates(reportJ + 1) Then
+					If CalcDates(indexJ) >= ReportDates(reportJ) And (CalcDates(indexJ) < ReportDates(reportJ + 1) Or reportJ = ReportPoints) Then
 						ReportDays(reportJ) += CalcDays(indexJ)
 						ReportOilCum(reportJ) = cCumOil(indexJ)
 						ReportGasCum(reportJ) = cCumGas(indexJ)
@@ -453,13 +453,13 @@ Partial Friend Class frmSteamFlood
                 .Filter = ("PNG (Portable Network Graphics) file (*.png)|*.png|" & "Bitmap file (*.bmp)|*.bmp|" & "JPEG file (*.jpg)|*.jpg")
                 .FileName = ""
                 If .ShowDialog() = DialogResult.OK Then
-                    ' The format follows the file name's ending, and EndsWith here is
-                    ' case-sensitive.
-                    If .FileName.EndsWith("png") Then
+                    ' The format follows the file name's ending, and EndsWith here ignores
+                    ' case.
+                    If .FileName.EndsWith("png", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, ChartImageFormat.Png)
-                    ElseIf .FileName.EndsWith("bmp") Then
+                    ElseIf .FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, ChartImageFormat.Bmp)
-                    ElseIf .FileName.EndsWith("jpg") Then
+                    ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, ChartImageFormat.Jpeg)
                     End If
                     MessageBox.Show("Saved Chart successfully", APP_NAME)
@@ -473,11 +473,11 @@ Partial Friend Class frmSteamFlood
         End Try
     End Sub
     Private Sub CopyChart(ByVal ChartName As Chart)
-        Dim bmp As System.Drawing.Bitmap
+        Dim bmp As System.Drawing.Bitmap = Nothing
         Dim ms As New IO.MemoryStream 'MS as in Memory Stream
         Try
             ' The chart is rendered to a memory stream because the clipboard takes a Bitmap, not a
-            ' Chart. The stream is left open, as the Bitmap reads from it.
+            ' Chart. The stream stays open while the Bitmap reads from it.
             ChartName.SaveImage(ms, ChartImageFormat.Bmp)
             bmp = New System.Drawing.Bitmap(ms)
             Clipboard.SetDataObject(bmp, True)
@@ -485,6 +485,8 @@ Partial Friend Class frmSteamFlood
         Catch ex As Exception
             MessageBox.Show(ex.Message, APP_NAME)
         Finally
+            If bmp IsNot Nothing Then bmp.Dispose()
+            ms.Dispose()
         End Try
     End Sub
 
