@@ -32,7 +32,7 @@ Partial Friend Class frmSteamFlood
         For x2 = 1 To n
             j = x2
             If ((s * xarg(j) - s * xval) < 0) Then
-                jerr = 1
+                If j >= n Then jerr = 1
             ElseIf ((s * xarg(j) - s * xval) = 0) Then
                 SDINT = yarg(j)
                 Exit Function
@@ -100,14 +100,14 @@ Partial Friend Class frmSteamFlood
                             a3 = (xarg - xs(jx - 1)) / (xs(jx) - xs(jx - 1))
                             intValue = f(jx - 1, 1) + a3 * (f(jx, 1) - f(jx - 1, 1))
                             Exit Function
-                        ElseIf p >= nx Then
+                        ElseIf p > nx Then
                             intValue = f(nx, ny)
                             If q >= ny Then Exit Function
                             'y is between closest data points and x is equal to largest x in table
                             a4 = (yarg - ys(jy - 1)) / (ys(jy) - ys(jy - 1))
                             intValue = f(nx, jy - 1) + a4 * (f(nx, jy) - f(nx, jy - 1))
                             Exit Function
-                        ElseIf q >= ny Then
+                        ElseIf q > ny Then
                             'x is between closest data points and y is equal to largest y in table
                             a3 = (xarg - xs(jx - 1)) / (xs(jx) - xs(jx - 1))
                             intValue = f(jx - 1, ny) + a3 * (f(jx, ny) - f(jx - 1, ny))
@@ -334,10 +334,11 @@ Partial Friend Class frmSteamFlood
         msgStyle = MsgBoxStyle.Critical
         msgDflt = "Please input a value"
 
-        If Not txtDepth.Text = "" Then
-            ' Double.Parse throws on text that is not a number in the form's culture and styles.
-            ' Only empty text is caught above.
-            DEPTH = Double.Parse(txtDepth.Text, styles, curC)
+        Dim depthVal As Double
+        If Not txtDepth.Text = "" AndAlso Double.TryParse(txtDepth.Text, styles, curC, depthVal) Then
+            ' Text that is empty or not a number in the form's culture and styles goes to the
+            ' prompt below.
+            DEPTH = depthVal
         Else
             msgTitle = "Please input a value for " & lblDepth.Text
             MsgBox(msgTitle, msgStyle, msgDflt)
