@@ -231,6 +231,11 @@ Partial Class frmSteamFlood
 
     End Sub
 
+    Private Function ParseCell(ByVal v As Object) As Double
+        If v Is Nothing OrElse v.ToString().Trim() = "" Then Return 0
+        Return Double.Parse(v.ToString())
+    End Function
+
     Private Sub TabChange_gridViscosity()
 
         Dim iv As Integer
@@ -238,12 +243,12 @@ Partial Class frmSteamFlood
         For iv = 1 To gridViscosity.Rows.Count - 1
             ' Rows are copied back only when some column holds a positive value. Other rows leave
             ' the earlier array values in place.
-            If CDbl(gridViscosity(iv, 0)) > 0 Or CDbl(gridViscosity(iv, 1)) > 0 Or CDbl(gridViscosity(iv, 2)) > 0 Then
+            If ParseCell(gridViscosity(iv, 0)) > 0 Or ParseCell(gridViscosity(iv, 1)) > 0 Or ParseCell(gridViscosity(iv, 2)) > 0 Then
                 ' Grid row iv writes to array slot iv, so the row order in the grid is the order
                 ' stored.
-                TIAB(iv) = Double.Parse(gridViscosity(iv, 0))
-                UMUTB(iv) = Double.Parse(gridViscosity(iv, 1))
-                UMUTL(iv) = Double.Parse(gridViscosity(iv, 2))
+                TIAB(iv) = ParseCell(gridViscosity(iv, 0))
+                UMUTB(iv) = ParseCell(gridViscosity(iv, 1))
+                UMUTL(iv) = ParseCell(gridViscosity(iv, 2))
             End If
         Next iv
 
@@ -317,14 +322,14 @@ Partial Class frmSteamFlood
         For iv = 1 To gridSteam.Rows.Count - 1
             ' Unlike the viscosity table, every steam row is copied back with no positive-value
             ' check.
-            PTAB(iv) = Double.Parse(gridSteam(iv, 0))
-            TTAB(iv) = Double.Parse(gridSteam(iv, 1))
-            SLTAB(iv) = Double.Parse(gridSteam(iv, 2))
-            SGTAB(iv) = Double.Parse(gridSteam(iv, 3))
-            ENTBL(iv) = Double.Parse(gridSteam(iv, 4))
-            ENTBG(iv) = Double.Parse(gridSteam(iv, 5))
-            ZENTRL(iv) = Double.Parse(gridSteam(iv, 6))
-            ZENTRG(iv) = Double.Parse(gridSteam(iv, 7))
+            PTAB(iv) = ParseCell(gridSteam(iv, 0))
+            TTAB(iv) = ParseCell(gridSteam(iv, 1))
+            SLTAB(iv) = ParseCell(gridSteam(iv, 2))
+            SGTAB(iv) = ParseCell(gridSteam(iv, 3))
+            ENTBL(iv) = ParseCell(gridSteam(iv, 4))
+            ENTBG(iv) = ParseCell(gridSteam(iv, 5))
+            ZENTRL(iv) = ParseCell(gridSteam(iv, 6))
+            ZENTRG(iv) = ParseCell(gridSteam(iv, 7))
         Next iv
 
     End Sub
