@@ -533,6 +533,10 @@ HandleFileNotFound:
       SUM = Math.Sqrt(CHI2 / (NDATA - 2))
       SIGA *= SUM
       SIGB *= SUM
+    Else
+      For I = 1 To NDATA
+        CHI2 += ((Y(I) - A - B * X(I)) / SIG(I)) ^ 2
+      Next I
     End If
 
   End Sub
