@@ -41,8 +41,7 @@ Partial Public Class frmMain
                 If GasGrav(PVTSelect) > 0 Then txtGasGravity.Text = Format(GasGrav(PVTSelect), "0.000000")
             ElseIf txtGasExp.Text = "" Then    'Reviewed
                 GasGradient(PVTSelect) = Val(txtGasGradient.Text)
-                ' Implicit conversion, unlike Val, raises an error when the text is not a number.
-                GasGrav(PVTSelect) = txtGasGravity.Text
+                GasGrav(PVTSelect) = Val(txtGasGravity.Text)
                 GasExp(PVTSelect) = GasGradient(PVTSelect) * 144 / (0.0763 * GasGrav(PVTSelect))
 
                 txtGasExp.Text = Format(GasExp(PVTSelect), "0.00")
@@ -131,7 +130,7 @@ Partial Public Class frmMain
                 txtGasGravityO.Text = Format(GasDensSC(PVTSelect) / 0.0763, "0.0000")
                 txtGasDensSC.Text = Format(GasDensSC(PVTSelect), "0.00000000")
                 'Added for Display
-                GasGravityO(PVTSelect) = Val(txtGasGravityO.Text)
+                GasGravityO(PVTSelect) = Math.Round(GasDensSC(PVTSelect) / 0.0763, 4, MidpointRounding.AwayFromZero)
             ElseIf txtAPIGravity.Text <> "" And txtGasGravityO.Text <> "" And txtOilRs.Text = "" And txtOilBo.Text <> "" And txtODensRC.Text <> "" Then 'Reviewed
                 If txtAPIGravity.Text <> "" Then
                     OilDensSC(PVTSelect) = (141.5 / (Val(txtAPIGravity.Text) + 131.5)) * 62.43
@@ -270,6 +269,8 @@ Partial Public Class frmMain
             ' 14.503795425705976 psi per bar. Paired with 0.06894747 further down.
             PressurePVT(PVTSelect, 2) = Val(txtPressurePVT.Text) * 14.503795425705976
             MaxDiffPressure = Abs(MaxPressure(PVTWell(PVTSelect)) - MinPressure(PVTWell(PVTSelect))) * 14.503795425705976
+            PressurePVT(PVTSelect, 1) = PressurePVT(PVTSelect, 1) * 14.503795425705976
+            PressurePVT(PVTSelect, 3) = PressurePVT(PVTSelect, 3) * 14.503795425705976
         End If
 
         ' The line is stored as depth = C + pressure / gradient, in feet and psi. For example,
@@ -280,8 +281,8 @@ Partial Public Class frmMain
         ' An end pressure of 0 means it was never set. It becomes the well's pressure range
         ' widened by the tolerance fraction, e.g. 2000 to 3000 psi with 0.1 gives 1900 and 3100. A
         ' non-zero end pressure is kept.
-        If PressurePVT(PVTSelect, 1) = 0 Then PressurePVT(PVTSelect, 1) = (MinPressure(PVTWell(PVTSelect)) - PVTGradXTolerance * MaxDiffPressure)
-        If PressurePVT(PVTSelect, 3) = 0 Then PressurePVT(PVTSelect, 3) = (MaxPressure(PVTWell(PVTSelect)) + PVTGradXTolerance * MaxDiffPressure)
+        If PressurePVT(PVTSelect, 1) = 0 Then PressurePVT(PVTSelect, 1) = (MinPressure(PVTWell(PVTSelect)) * If(PressureUnits = 1, 14.503795425705976, 1) - PVTGradXTolerance * MaxDiffPressure)
+        If PressurePVT(PVTSelect, 3) = 0 Then PressurePVT(PVTSelect, 3) = (MaxPressure(PVTWell(PVTSelect)) * If(PressureUnits = 1, 14.503795425705976, 1) + PVTGradXTolerance * MaxDiffPressure)
 
         ' Abs keeps point 1 shallower and point 3 deeper than the reference point, whichever end
         ' pressure is larger.
