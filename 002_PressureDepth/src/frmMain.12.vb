@@ -39,7 +39,7 @@ Partial Public Class frmMain
             MaxLayerDepth(LogSelect) = LDepth(WellSelect, NoLayers)
             For cnt As Integer = 1 To NoLayers
                 If LDepth(WellSelect, cnt) > 0 Then
-                    If LDepth(WellSelect, cnt) < MinLayerDepth(LogSelect) Then MinLayerDepth(LogSelect) = LDepth(WellSelect, cnt)
+                    If LDepth(WellSelect, cnt) < MinLayerDepth(LogSelect) OrElse MinLayerDepth(LogSelect) <= 0 Then MinLayerDepth(LogSelect) = LDepth(WellSelect, cnt)
                     If LDepth(WellSelect, cnt) > MaxLayerDepth(LogSelect) Then MaxLayerDepth(LogSelect) = LDepth(WellSelect, cnt)
                 End If
             Next cnt
