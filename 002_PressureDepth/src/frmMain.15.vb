@@ -43,7 +43,7 @@ Partial Public Class frmMain
 
         ElseIf txtGasGravity.Text <> "" And txtGasExp.Text = "" And txtGasGradient.Text <> "" Then
             GasGradient(PVTSelect) = Val(txtGasGradient.Text)
-            GasGrav(PVTSelect) = txtGasGravity.Text
+            GasGrav(PVTSelect) = Val(txtGasGravity.Text)
             GasExp(PVTSelect) = (GasGradient(PVTSelect) * 144) / (0.0763 * GasGrav(PVTSelect))
             txtGasExp.Text = Format(GasExp(PVTSelect), "0.00")
             ' Both volume factors are the reciprocal of the expansion factor, and Bg1 is also
