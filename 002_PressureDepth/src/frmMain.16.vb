@@ -96,11 +96,11 @@ Partial Public Class frmMain
             ' The same balance solved for gas density at standard conditions.
             GasDensSC(PVTSelect) = (OilDensRC(PVTSelect) * (BoRFT(PVTSelect) * 5.614584) - OilDensSC(PVTSelect) * 5.614584) / RsRFT(PVTSelect)
 
-            ' Gas gravity is written to the box first and then read back, so the stored value
-            ' matches the four-decimal display.
+            ' Gas gravity is rounded to four decimals, so the stored value matches the
+            ' four-decimal display.
             txtGasGravityO.Text = Format(GasDensSC(PVTSelect) / 0.0763, "0.0000")
             txtGasDensSC.Text = Format(GasDensSC(PVTSelect), "0.00000000")
-            GasGravityO(PVTSelect) = Val(txtGasGravityO.Text)
+            GasGravityO(PVTSelect) = Math.Round(GasDensSC(PVTSelect) / 0.0763, 4, MidpointRounding.AwayFromZero)
 
             Exit Sub
         End If
