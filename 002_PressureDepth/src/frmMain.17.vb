@@ -276,21 +276,21 @@ Partial Public Class frmMain
 						If Splitter.GetLength(0) = 2 Then
 							' An empty field leaves the stored value untouched rather than setting
 							' it to zero.
-							If Not Splitter(0) = "" Then Depth(WellSelect, RowCount) = Double.Parse(Splitter(0), Style)
-							If Not Splitter(1) = "" Then Pressure(WellSelect, RowCount) = Double.Parse(Splitter(1), Style)
+							If Not Splitter(0) = "" Then Depth(WellSelect, RowCount) = Double.Parse(Splitter(0), Style, Provider)
+							If Not Splitter(1) = "" Then Pressure(WellSelect, RowCount) = Double.Parse(Splitter(1), Style, Provider)
 							Checked(WellSelect, RowCount) = True
 						Else
 							' A line with fewer than ten fields, a blank line included, throws
 							' IndexOutOfRangeException here. The Catch below handles it.
-							If Not Splitter(0) = "" Then TestNo(WellSelect, RowCount) = Double.Parse(Splitter(0), Style)
-							If Not Splitter(1) = "" Then DepthMD(WellSelect, RowCount) = Double.Parse(Splitter(1), Style)
-							If Not Splitter(2) = "" Then Depth(WellSelect, RowCount) = Double.Parse(Splitter(2), Style)
-							If Not Splitter(3) = "" Then Pressure(WellSelect, RowCount) = Double.Parse(Splitter(3), Style)
-							If Not Splitter(4) = "" Then HBPressure(WellSelect, RowCount) = Double.Parse(Splitter(4), Style)
-							If Not Splitter(5) = "" Then HAPressure(WellSelect, RowCount) = Double.Parse(Splitter(5), Style)
-							If Not Splitter(6) = "" Then Mobility(WellSelect, RowCount) = Double.Parse(Splitter(6), Style)
-							If Not Splitter(7) = "" Then Temperature(WellSelect, RowCount) = Double.Parse(Splitter(7), Style)
-							If Not Splitter(8) = "" Then ToolTime(WellSelect, RowCount) = Double.Parse(Splitter(8), Style)
+							If Not Splitter(0) = "" Then TestNo(WellSelect, RowCount) = Double.Parse(Splitter(0), Style, Provider)
+							If Not Splitter(1) = "" Then DepthMD(WellSelect, RowCount) = Double.Parse(Splitter(1), Style, Provider)
+							If Not Splitter(2) = "" Then Depth(WellSelect, RowCount) = Double.Parse(Splitter(2), Style, Provider)
+							If Not Splitter(3) = "" Then Pressure(WellSelect, RowCount) = Double.Parse(Splitter(3), Style, Provider)
+							If Not Splitter(4) = "" Then HBPressure(WellSelect, RowCount) = Double.Parse(Splitter(4), Style, Provider)
+							If Not Splitter(5) = "" Then HAPressure(WellSelect, RowCount) = Double.Parse(Splitter(5), Style, Provider)
+							If Not Splitter(6) = "" Then Mobility(WellSelect, RowCount) = Double.Parse(Splitter(6), Style, Provider)
+							If Not Splitter(7) = "" Then Temperature(WellSelect, RowCount) = Double.Parse(Splitter(7), Style, Provider)
+							If Not Splitter(8) = "" Then ToolTime(WellSelect, RowCount) = Double.Parse(Splitter(8), Style, Provider)
 							If Not Splitter(9) = "" Then PDComment(WellSelect, RowCount) = Splitter(9)
 							Checked(WellSelect, RowCount) = True
 						End If
@@ -371,7 +371,7 @@ Partial Public Class frmMain
 
 						' A line with an empty first field still uses up a row, leaving that depth
 						' unchanged.
-						If Splitter(0) <> "" Then LDepth(WellSelect, RowCount) = Double.Parse(Splitter(0), Style)
+						If Splitter(0) <> "" Then LDepth(WellSelect, RowCount) = Double.Parse(Splitter(0), Style, Provider)
 
 						RowCount = RowCount + 1
 
