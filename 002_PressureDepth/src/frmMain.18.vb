@@ -73,6 +73,7 @@ Partial Public Class frmMain
 
                     subran = New StreamReader(.OpenFile())
                     subran.BaseStream.Seek(0, SeekOrigin.Begin)
+                    NoPoints_RawLogs(LogSelect) = 0
                     Zn = 1
                     While subran.Peek() > -1
                         StrLine = subran.ReadLine
@@ -80,16 +81,15 @@ Partial Public Class frmMain
                         childSplits = Split_String(StrLine, " ")
 
                         If CStr(childSplits(0)) <> "" Then
-                            RawLogDepth(Zn) = CDbl(Double.Parse(CStr(childSplits(0)), style))
+                            RawLogDepth(Zn) = CDbl(Double.Parse(CStr(childSplits(0)), style, provider))
                         End If
                         If CStr(childSplits(1)) <> "" Then
-                            RawLogValue(Zn) = CDbl(Double.Parse(CStr(childSplits(1)), style))
+                            RawLogValue(Zn) = CDbl(Double.Parse(CStr(childSplits(1)), style, provider))
                         End If
 
                         ' The count is set to the index of the last line with both fields, so
                         ' partial or blank lines before it stay in the range with zero or earlier
-                        ' values. If no line has both fields, the count keeps its value from an
-                        ' earlier import of this log.
+                        ' values. If no line has both fields, the count stays zero.
                         If CStr(childSplits(0)) <> "" And CStr(childSplits(1)) <> "" Then
                             NoPoints_RawLogs(LogSelect) = Zn
                         End If
@@ -98,14 +98,13 @@ Partial Public Class frmMain
                     End While
 
                     If NoLayers > 0 Then
-                        ' These seeds skip the positive-depth test in the loop. If layer 1 or the
-                        ' last layer has depth zero, the bound stays zero and the clip prompt is
-                        ' never shown.
+                        ' These seeds skip the positive-depth test in the loop. A seed that is not
+                        ' positive is replaced by the positive depths found in the loop.
                         MinLayerDepth(LogSelect) = LDepth(WellSelect, 1)
                         MaxLayerDepth(LogSelect) = LDepth(WellSelect, NoLayers)
                         For Zn = 1 To NoLayers
                             If LDepth(WellSelect, Zn) > 0 Then
-                                If LDepth(WellSelect, Zn) < MinLayerDepth(LogSelect) Then
+                                If MinLayerDepth(LogSelect) <= 0 Or LDepth(WellSelect, Zn) < MinLayerDepth(LogSelect) Then
                                     MinLayerDepth(LogSelect) = LDepth(WellSelect, Zn)
                                 End If
                                 If LDepth(WellSelect, Zn) > MaxLayerDepth(LogSelect) Then
