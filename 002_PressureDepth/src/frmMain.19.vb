@@ -782,7 +782,7 @@ Partial Public Class frmMain
             Next h
 
             'Display the first well if there is a well
-            lstWellName.SelectedIndex = 0
+            If lstWellName.Items.Count > 0 Then lstWellName.SelectedIndex = 0
 
             'Display the well input form
             TabInputData.Visible = True
