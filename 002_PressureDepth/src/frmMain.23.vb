@@ -67,6 +67,24 @@ Partial Public Class frmMain
                             If IMarker <> -1 Then 'A series with same name already exists
                                 chartMain.Series.RemoveAt(chartMain.Series.IndexOf(StrSeries))
                                 chartExcess.Series.RemoveAt(chartExcess.Series.IndexOf(StrSeries))
+                                chkListIntersections.Items.Remove(StrSeries)
+                                cboIntersectAppear.Items.Remove(StrSeries)
+                                ' The old entry is taken out of the arrays and later entries move
+                                ' down one slot, so the recalculated pair is stored last.
+                                Dim k As Integer
+                                Dim j As Integer
+                                For k = 1 To NoIntersects
+                                    If IntersectName(k) = StrSeries Then Exit For
+                                Next
+                                For j = k To NoIntersects - 1
+                                    IntersectName(j) = IntersectName(j + 1)
+                                    IntersectLabel(j) = IntersectLabel(j + 1)
+                                    XInter(j) = XInter(j + 1)
+                                    YInter(j) = YInter(j + 1)
+                                    IntersectSeriesMarkerColor(j) = IntersectSeriesMarkerColor(j + 1)
+                                    IntersectSeriesMarkerStyle(j) = IntersectSeriesMarkerStyle(j + 1)
+                                    IntersectSeriesMarkerSize(j) = IntersectSeriesMarkerSize(j + 1)
+                                Next
                                 ' Taking one off here cancels the increment below, so
                                 ' recalculating the same pair keeps the count unchanged. Both
                                 ' charts get each series together, so a name found on chartMain is
