@@ -84,7 +84,11 @@ Partial Public Class frmMain
                 ' With fewer than two selected points FIT is not called and BGrad stays 0.
                 If SelectNumberPoints > 1 Then FIT(SelectPressure, SelectDepth, SelectNumberPoints, SelectSigValue, 0.0, AConst, BGrad, ABDEVD)
                 ' The reported gradient is the reciprocal of BGrad.
-                DocumentModifiedLabel.Text = "Pressure Gradient = " & Format(1 / BGrad, "0.000000") & " psi/ft"
+                If BGrad <> 0.0 Then
+                    DocumentModifiedLabel.Text = "Pressure Gradient = " & Format(1 / BGrad, "0.000000") & " psi/ft"
+                Else
+                    DocumentModifiedLabel.Text = ""
+                End If
                 DocumentModifiedLabel.Text &= "  Number of selected points = " & Format(SelectNumberPoints, "0")
                 ' Turns the selection arrays back into the chart's units after the fit.
                 If DepthUnits = 1 Then
@@ -313,9 +317,10 @@ Partial Public Class frmMain
             LDepth(selectedWellSeries, selectedLayerSeries) = P
             ' A layer marker is a two-point series. Whichever end is dragged, the other end is
             ' moved to the same depth so the marker stays level.
-            If HTR.PointIndex = 0 Then
+            Dim draggedIndex As Integer = ChartLog.Series(LayerSeriesName(selectedWellSeries, selectedLayerSeries)).Points.IndexOf(selectedDataPoint)
+            If draggedIndex = 0 Then
                 ChartLog.Series(LayerSeriesName(selectedWellSeries, selectedLayerSeries)).Points(1).YValues(0) = P
-            ElseIf HTR.PointIndex = 1 Then
+            ElseIf draggedIndex = 1 Then
                 ChartLog.Series(LayerSeriesName(selectedWellSeries, selectedLayerSeries)).Points(0).YValues(0) = P
             End If
             ChartLog.Invalidate()
@@ -358,10 +363,11 @@ Partial Public Class frmMain
             chartMain.Invalidate() ' update new pressure 
             chartMain.Cursor = Cursors.Default
             If (selectedPVTSeries <> 0) And SelectStretch Then
-                ' Only the end points (chart points 0 and 2) are written back, into slots 1 and 3.
-                ' Slot 2 keeps its earlier value.
+                ' All three chart points (0 to 2) are written back, into slots 1 to 3.
                 DepthPVT(selectedPVTSeries, 1) = chartMain.Series(PVTSeriesName(selectedPVTSeries)).Points(0).YValues(0)
                 PressurePVT(selectedPVTSeries, 1) = chartMain.Series(PVTSeriesName(selectedPVTSeries)).Points(0).XValue
+                DepthPVT(selectedPVTSeries, 2) = chartMain.Series(PVTSeriesName(selectedPVTSeries)).Points(1).YValues(0)
+                PressurePVT(selectedPVTSeries, 2) = chartMain.Series(PVTSeriesName(selectedPVTSeries)).Points(1).XValue
                 DepthPVT(selectedPVTSeries, 3) = chartMain.Series(PVTSeriesName(selectedPVTSeries)).Points(2).YValues(0)
                 PressurePVT(selectedPVTSeries, 3) = chartMain.Series(PVTSeriesName(selectedPVTSeries)).Points(2).XValue
             End If
