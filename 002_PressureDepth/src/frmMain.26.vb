@@ -50,6 +50,11 @@ Partial Public Class frmMain
                     strDescription = Replace(strDescription, ",", " ")
                 Loop
 
+                If chartMain.Series.IndexOf(strDescription & (lstWellName.SelectedIndex + 1)) <> -1 Then
+                    MsgBox("A log with this description already exists for this well", MsgBoxStyle.Exclamation, "Add Log")
+                    Exit Sub
+                End If
+
                 ' Keep track of number of Logs
                 NoLogs = NoLogs + 1
 
@@ -59,7 +64,6 @@ Partial Public Class frmMain
                 'Fill Listbox with Log Names
                 lstLogName.Items.Add(LogName(NoLogs))
                 lstLogName2.Items.Add(LogName(NoLogs))
-                lstLogName.SelectedItem = LogName(NoLogs)
 
 
                 'Set Log Well Number
@@ -67,9 +71,10 @@ Partial Public Class frmMain
 
                 'Set Log Series name
                 LogSeriesName(NoLogs) = LogName(NoLogs) & LogWell(NoLogs)
+                lstLogName.SelectedItem = LogName(NoLogs)
 
                 'Fill in the Log Select variable
-                intLogSelect = lstLogName.FindString(LogName(NoLogs))
+                intLogSelect = lstLogName.Items.Count - 1
 
                 'Fill combo box with item chosen
                 lstLogName.SelectedIndex = intLogSelect
@@ -123,7 +128,7 @@ Partial Public Class frmMain
                     .Series(LogSeriesName(NoLogs)).Enabled = False
                     .Series(LogSeriesName(NoLogs)).Color = LogSeriesLineColor(NoLogs)
                     .Series(LogSeriesName(NoLogs)).BorderColor = LogSeriesLineColor(NoLogs)
-                    .Series(LogSeriesName(NoLogs)).MarkerStyle = LogSeriesLineStyle(NoLogs)
+                    .Series(LogSeriesName(NoLogs)).BorderDashStyle = LogSeriesLineStyle(NoLogs)
 
                     .Series(LogSeriesName(NoLogs)).MarkerSize = LogSeriesLineSize(NoLogs)
 
