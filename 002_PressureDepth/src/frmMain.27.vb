@@ -156,11 +156,12 @@ Partial Public Class frmMain
                 Dim l As Integer
 
                 ' LogWell holds one-based well numbers. Example: deleting well 2 of 4 turns a log
-                ' on well 3 into a log on well 2.
+                ' on well 3 into a log on well 2. A log on the deleted well is left on no well (0).
                 For l = 1 To NoLogs
-                    If LogWell(l) >= WellToDelete + 1 Then
+                    If LogWell(l) > WellToDelete + 1 Then
                         LogWell(l) = LogWell(l) - 1
-
+                    ElseIf LogWell(l) = WellToDelete + 1 Then
+                        LogWell(l) = 0
                     End If
                 Next l
 
