@@ -149,7 +149,7 @@ Partial Public Class frmMain
                 WL = lstWellName3.SelectedIndex + 1
                 If result.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint Then
                     txt = "Well : " & WellName(WL)
-                    If WellDate(WellSelect) > #1/1/1700# Then
+                    If WellDate(WL) > #1/1/1700# Then
                         ' The hit-test PointIndex is 0-based while the per-well arrays are
                         ' 1-based, hence PointIndex + 1. For example, the first plotted point
                         ' reads Depth(WL, 1).
