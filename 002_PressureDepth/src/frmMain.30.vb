@@ -387,6 +387,7 @@ Partial Public Class frmMain
                     If NoIntersects > 0 Then
                         For K = 1 To NoIntersects Step 1
                             chartMain.Series(IntersectName(K)).Font = New Font(IntersectFont, IntersectFontSize)
+                            chartExcess.Series(IntersectName(K)).Font = New Font(IntersectFont, IntersectFontSize)
                         Next K
                     End If
                 End If
