@@ -278,7 +278,7 @@ Partial Public Class frmMain
                         _c1pdf.AddBookmark("Excess Pressure Chart", 0, rc.Y)
 
                         _c1pdf.DrawString("Excess Pressure Chart for Well : " _
-                                          & lstWellName.SelectedItem, fntTitle, Brushes.Silver, rc)
+                                          & lstWellName2.SelectedItem, fntTitle, Brushes.Silver, rc)
 
                         rc.Y += fntTitle.Size + 12
                         rc.Height = rcPage.Height - rc.Y
@@ -314,7 +314,7 @@ Partial Public Class frmMain
                         _c1pdf.AddBookmark("Mobility and Temperature Chart", 0, rc.Y)
 
                         _c1pdf.DrawString("Mobility and Temperature Chart for Well : " _
-                                          & lstWellName.SelectedItem, fntTitle, Brushes.Silver, rc)
+                                          & lstWellName3.SelectedItem, fntTitle, Brushes.Silver, rc)
 
                         rc.Y += fntTitle.Size + 12
                         rc.Height = rcPage.Height - rc.Y
@@ -429,6 +429,14 @@ Partial Public Class frmMain
             ' This also runs when the dialog is cancelled or saving throws, so the wait cursor
             ' never stays on.
             Me.Cursor = Cursors.Default
+            If imgMainChart IsNot Nothing Then imgMainChart.Dispose()
+            If imgExcessChart IsNot Nothing Then imgExcessChart.Dispose()
+            If imgMobilityChart IsNot Nothing Then imgMobilityChart.Dispose()
+            msMainChartImage.Dispose()
+            msExcessChartImage.Dispose()
+            msMobilityChartImage.Dispose()
+            If fntTitle IsNot Nothing Then fntTitle.Dispose()
+            If fntBody IsNot Nothing Then fntBody.Dispose()
         End Try
 
     End Sub
@@ -547,7 +555,7 @@ Partial Public Class frmMain
 
                 ' IndexPages holds 1-based numbers, so subtracting 1 gives the zero-based page
                 ' index the target needs.
-                _c1pdf.AddTarget("#" & SectionName(k), (IndexPages(k) - 1), rcLink)
+                _c1pdf.AddTarget(SectionName(k), (IndexPages(k) - 1), rcLink)
 
                 _c1pdf.DrawString(SectionName(k), fntBody, Brushes.Black, rc)
 
