@@ -197,7 +197,7 @@ Partial Public Class frmMain
                 .ChartAreas.Item("ChartArea1").Position.Height = 90.0F
                 .ChartAreas.Item("Default").Position.X = 3.0 + LogAreaWidth1
                 .ChartAreas.Item("Default").Position.Y = 8.0F
-                .ChartAreas.Item("Default").Position.Width = 99.0 - LogAreaWidth1
+                .ChartAreas.Item("Default").Position.Width = 97.0 - LogAreaWidth1
                 .ChartAreas.Item("Default").Position.Height = 90.0F
 
                 'ChartArea1 = EZLOG
