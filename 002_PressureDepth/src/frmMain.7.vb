@@ -317,7 +317,7 @@ Partial Public Class frmMain
         lstWellName3.Items.Add(WellName(NoWells))
         lstWellName.SelectedItem = WellName(NoWells)
 
-        Dim SelIndex As Integer = lstWellName.FindString(WellName(NoWells))
+        Dim SelIndex As Integer = lstWellName.Items.IndexOf(WellName(NoWells))
         lstWellName.SelectedIndex = SelIndex
 
         Dim RandClass As New Random
