@@ -120,6 +120,19 @@ Partial Public Class frmMain
                 Else
                     CR.Style = gridPressureDepth.Styles.Item("Window")
                 End If
+            Else
+                ' A row without both depth and pressure takes the grid's values and is not plotted.
+                Checked(WellSelect, i) = False
+                TestNo(WellSelect, i) = Val(gridPressureDepth(i, 1))
+                DepthMD(WellSelect, i) = Val(gridPressureDepth(i, 2))
+                Depth(WellSelect, i) = Val(gridPressureDepth(i, 3))
+                Pressure(WellSelect, i) = Val(gridPressureDepth(i, 4))
+                HBPressure(WellSelect, i) = Val(gridPressureDepth(i, 5))
+                HAPressure(WellSelect, i) = Val(gridPressureDepth(i, 6))
+                Mobility(WellSelect, i) = Val(gridPressureDepth(i, 7))
+                Temperature(WellSelect, i) = Val(gridPressureDepth(i, 8))
+                ToolTime(WellSelect, i) = Val(gridPressureDepth(i, 9))
+                PDComment(WellSelect, i) = gridPressureDepth(i, 10)
             End If
         Next
         'Edits PDComment by removing commas (these will corrupt the DataTable)
@@ -274,6 +287,9 @@ Partial Public Class frmMain
                 If NoPoints_Logs(LogSelect) < i Then NoPoints_Logs(LogSelect) = i
                 LogDepth(LogSelect, i) = Val(gridLogs(i, 0))
                 LogValue(LogSelect, i) = Val(gridLogs(i, 1))
+            Else
+                LogDepth(LogSelect, i) = 0
+                LogValue(LogSelect, i) = 0
             End If
         Next
 
