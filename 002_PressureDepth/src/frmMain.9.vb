@@ -170,12 +170,16 @@ Partial Public Class frmMain
 
             ' Stored 1-based, matching WellSelect.
             PVTWell(NoPVTFluids) = lstWellName.SelectedIndex + 1
-            ' The slot number is prefixed so that equal descriptions still give different series
-            ' names, e.g. 3 & "Well A Gas" gives "3Well A Gas".
-            PVTSeriesName(NoPVTFluids) = NoPVTFluids & PVTName(NoPVTFluids) 'Series name for PVT as a plot
-            ' FindString matches by prefix. The first item whose text starts with this description
-            ' is returned.
-            Dim FluidIndex As Integer = lstPVTName.FindString(PVTName(NoPVTFluids)) 'Finds the New PVT gradient description within the cbo box
+            ' A number, starting at the slot number and raised until no series uses the name, is
+            ' prefixed so that equal descriptions still give different series names, e.g. 3 &
+            ' "Well A Gas" gives "3Well A Gas".
+            Dim SeriesNo As Integer = NoPVTFluids
+            Do While chartMain.Series.IndexOf(SeriesNo & PVTName(NoPVTFluids)) <> -1 Or chartExcess.Series.IndexOf(SeriesNo & PVTName(NoPVTFluids)) <> -1
+                SeriesNo = SeriesNo + 1
+            Loop
+            PVTSeriesName(NoPVTFluids) = SeriesNo & PVTName(NoPVTFluids) 'Series name for PVT as a plot
+            ' The new description was added last, so it sits at the final index.
+            Dim FluidIndex As Integer = lstPVTName.Items.Count - 1 'Finds the New PVT gradient description within the cbo box
             lstPVTName.SelectedIndex = FluidIndex 'Lists newly added Gradient Description in combo box.
 
             ' A new Random is made on each click, so the line colour differs between adds.
@@ -314,9 +318,9 @@ Partial Public Class frmMain
             txtGradMinDepth.Text = ""
             txtGradMaxDepth.Text = ""
 
-            ' Remove by value takes out the first item with equal text.
-            chkListPVTDisplay.Items.Remove(lstPVTName.SelectedItem)
-            cboGradientAppear.Items.Remove(lstPVTName.SelectedItem)
+            ' Removed by position, matching the selected index in lstPVTName.
+            chkListPVTDisplay.Items.RemoveAt(lstPVTName.SelectedIndex)
+            cboGradientAppear.Items.RemoveAt(lstPVTName.SelectedIndex)
 
             With chartMain
                 ' Series names are looked up from the selected slot. This must happen before the
@@ -433,7 +437,7 @@ Partial Public Class frmMain
 
                 ' Removed last, because the loop bounds and slot lookups above depend on
                 ' SelectedIndex and Items.Count.
-                .Items.Remove(lstPVTName.SelectedItem)
+                .Items.RemoveAt(.SelectedIndex)
 
             End With
 
