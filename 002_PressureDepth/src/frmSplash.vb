@@ -1,6 +1,11 @@
 Public Class frmSplash
 
     Private Sub frmSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Start fully transparent so the window does not appear opaque before the fade
+        Me.Opacity = 0
+    End Sub
+
+    Private Sub frmSplash_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ' Slowly fade in the splash screen
         For i As Integer = 0 To 300 Step 1
             ' Rises from 0 to 1 over 300 steps, e.g. i = 150 gives 0.5.
