@@ -291,7 +291,7 @@ Module Shared_Variables
 
     ''' <summary>
     ''' Interpolates water surface tension in temperature between curves built for 74 and 280. Below
-    ''' 74 the 74 curve is used, and from 100 up the 280 curve is used.
+    ''' 74 the 74 curve is used, and from 280 up the 280 curve is used.
     ''' </summary>
     Public Function WatSurfTens(ByVal ResP As Double, ByVal ResT As Double) As Object
 
@@ -301,7 +301,7 @@ Module Shared_Variables
         ' 206 is 280 - 74, the temperature span between the two curves.
         Dim SwT As Single = Sw74 - (ResT - 74) * (Sw74 - Sw280) / 206
         If ResT < 74 Then SwT = Sw74
-        If ResT >= 100 Then SwT = Sw280
+        If ResT >= 280 Then SwT = Sw280
         Return SwT
 
     End Function
@@ -843,22 +843,22 @@ Module Shared_Variables
             ' Pavg 3500 and Co ≈ 1.30e-5 /psi.
             Co = (5 * GOR + 17.2 * ResT - 1180 * GasGravity + 12.61 * APIGravity - 1433) / (Pavg * 100000)
         ElseIf Correlation = "McCain" Then
-            Co = (-1.433 + 5 * GOR + 17.2 * ResT - 1180 * GasGravity + 12.61 * APIGravity) / (Pavg * 100000)
+            Co = (-1433 + 5 * GOR + 17.2 * ResT - 1180 * GasGravity + 12.61 * APIGravity) / (Pavg * 100000)
         ElseIf Correlation = "Farshad" Then
             Xf = GOR ^ 0.1982 * ResT ^ 0.6685 * GasGravity ^ (-0.21435) * APIGravity ^ 1.0116 * Pavg ^ (-0.1616)
-            Co = 10 ^ (-5.4531 + 0.000503 * Xf - 0.000000035 * Xf)
+            Co = 10 ^ (-5.4531 + 0.000503 * Xf - 0.000000035 * Xf ^ 2)
         ElseIf Correlation = "DeGhetto" Then
             If APIGravity <= 10 Then
                 Co = (-889.6 + 3.1374 * GOR + 20 * ResT - 627.3 * GasGravity - 81.4476 * APIGravity) / (Pavg * 100000)
             ElseIf APIGravity <= 22.3 Then
                 Co = (-2841.8 + 2.9646 * GOR + 25.5439 * ResT - 1230.5 * GasGravity + 41.91 * APIGravity) / (Pavg * 100000)
             ElseIf APIGravity <= 31.1 Then
-                Co = (-705.288 + 2.2246 * GOR + 26.0644 * ResT - -2080.823 * GasGravity - 9.6807 * APIGravity) / (Pavg * 100000)
+                Co = (-705.288 + 2.2246 * GOR + 26.0644 * ResT - 2080.823 * GasGravity - 9.6807 * APIGravity) / (Pavg * 100000)
             Else
                 Co = (5 * GOR + 17.2 * ResT - 1180 * GasGravity + 12.61 * APIGravity - 1433) / (Pavg * 100000)
             End If
         ElseIf Correlation = "Kartoatmodjo-Schmidt" Then
-            Co = 0.0000068257 * GOR ^ 0.5002 * Pavg * ResT ^ 0.76606 * GasGravity ^ 0.35505 * APIGravity ^ 0.3613
+            Co = 0.0000068257 * GOR ^ 0.5002 / Pavg * ResT ^ 0.76606 * GasGravity ^ 0.35505 * APIGravity ^ 0.3613
         ElseIf Correlation = "Almehaideb" Then
             Co = (-70603.2 + 98.404 * GOR + 378.266 * ResT - 6102.03 * GasGravity + 755.345 * APIGravity) / (Pavg + 3755.53)
         ElseIf Correlation = "Petrosky" Then
@@ -1051,7 +1051,7 @@ Module Shared_Variables
                 Hu = 10 ^ (-0.00081 * GOR)
                 Fu = (0.2001 + 0.8428 * 10 ^ (-0.000845 * GOR)) * Muod ^ (0.43 + 0.5165 * Hu)
                 Ru = -0.06821 + 0.9824 * Fu + 0.0004034 * Fu ^ 2
-                Muo = 1.00081 * Ru + 0.001127 * (ResP - Pbub) * (-0.006517 * Ru ^ 1.8148 + 0.0038 * Ru ^ 1.59)
+                Muo = 1.00081 * Ru + 0.001127 * (ResP - Pbub) * (-0.006517 * Ru ^ 1.8148 + 0.038 * Ru ^ 1.59)
             ElseIf Correlation = "Dindoruk-Christman" Then
                 Dim Coeff2(10) As Double
                 Coeff2(1) = 14.505357625
@@ -1086,9 +1086,9 @@ Module Shared_Variables
                 Um = Coeff2(1) + Coeff2(2) * Math.Log10(Wm) + Coeff2(3) * Math.Log10(GOR) + Coeff2(4) * Wm * Math.Log10(GOR) + Coeff2(5) * (ResP - Pbub)
                 Muo = Wm + Coeff2(6) * (ResP - Pbub) * 10 ^ Um
             Else
-                ' The dead-oil value comes from MuodCalc under the same correlation name, so the
+                ' The dead-oil value comes from MuodCalc, which spells DeGhetto with a hyphen, so the
                 ' result depends on MuodCalc recognising that name.
-                Muod = MuodCalc(APIGravity, ResP, ResT, Pbub, GOR, Correlation)
+                Muod = MuodCalc(APIGravity, ResP, ResT, Pbub, GOR, If(Correlation = "DeGhetto", "De-Ghetto", Correlation))
                 If APIGravity <= 10 Then
                     Muo = Muob - (1 - ResP / Pbub) * (0.006456542290346556 * Muod ^ 1.055 * Pbub ^ 0.3132 / 10 ^ (0.0099 * APIGravity))
                 ElseIf APIGravity <= 22.3 Then
@@ -1119,7 +1119,7 @@ Module Shared_Variables
             Eps = 120 * ((CO2 / 100 + H2S / 100) ^ 0.9 - (CO2 / 100 + H2S / 100) ^ 1.6) + 15 * ((H2S / 100) ^ 0.5 - (H2S / 100) ^ 4)
             ' This correction needs the corrected Tpc, so PseudoTc1 is called again with the same
             ' inputs.
-            Ppc = PpcStar * (PseudoTc1(GasGravity, N2, H2S, CO2) - Eps) / (PseudoTc1(GasGravity, N2, H2S, CO2) + H2S / 100 * (1 - H2S / 100) * Eps)
+            Ppc = PpcStar * PseudoTc1(GasGravity, N2, H2S, CO2) / (PseudoTc1(GasGravity, N2, H2S, CO2) + Eps + H2S / 100 * (1 - H2S / 100) * Eps)
         End If
         Return Ppc
 
@@ -1197,7 +1197,7 @@ Module Shared_Variables
         ' Reduced density from 0.27·Ppr/(Z·Tpr). It must use the same Z that is passed in.
         Dim Rhor As Double = 0.27 * (PseudoPr / (Zfactor * PseudoTr))
         dZdRho = A1 + A2 / PseudoTr + A3 / PseudoTr ^ 3 + A4 / PseudoTr ^ 4 + A5 / PseudoTr ^ 5 + 2 * Rhor * (A6 + A7 / PseudoTr + A8 / PseudoTr ^ 2) - 5 * Rhor ^ 4 * A9 * (A7 / PseudoTr + A8 / PseudoTr ^ 2) + 2 * A10 * Rhor / PseudoTr ^ 3 * (1 + A11 * Rhor ^ 2 - A11 ^ 2 * Rhor ^ 4) * Math.Exp(-A11 * Rhor ^ 2)
-        Cpr = 1 / PseudoPr - 0.27 / (Zfactor ^ 2 * PseudoTr) * (dZdRho / (1 + PseudoPr / Zfactor * dZdRho))
+        Cpr = 1 / PseudoPr - 0.27 / (Zfactor ^ 2 * PseudoTr) * (dZdRho / (1 + Rhor / Zfactor * dZdRho))
         Return Cpr / PseudoPc
 
     End Function
@@ -1432,10 +1432,12 @@ Module Shared_Variables
             bmp = New Bitmap(frm.ClientSize.Width, frm.ClientSize.Height)
             s = Graphics.FromImage(bmp)
             s.CopyFromScreen(frm.PointToScreen(frm.ClientRectangle.Location), Point.Empty, frm.ClientSize)
+            s.Dispose()
         ElseIf printArea = area.wholeForm Then
             bmp = New Bitmap(frm.Width, frm.Height)
             s = Graphics.FromImage(bmp)
             s.CopyFromScreen(frm.Location, Point.Empty, frm.Size)
+            s.Dispose()
         End If
 
         Return bmp
