@@ -100,7 +100,7 @@ Partial Public Class frmActual
                 lblInPlace.Text = "GIIP [bcf]"
             End If
         ElseIf ProfileUnits = "Metric" Then
-            cboUnits.SelectedIndex = 0
+            cboUnits.SelectedIndex = 1
             If actFieldType = "Oil" Then
                 cboFieldType.SelectedIndex = 0
                 lblRecovery.Text = "Recoverable Oil [Msm" & ChrW(179) & "]"
@@ -283,6 +283,10 @@ Partial Public Class frmActual
                                 HistMonth(i) = FindSOCM(Temp2(i))
                             End If
 
+                            If Temp(i) = DateValue("#12:00:00 AM#") And Temp2(i) = DateValue("#12:00:00 AM#") Then
+                                Continue Do
+                            End If
+
                             ' An empty field leaves the freshly cleared zero in place. A non-empty
                             ' field that does not parse throws, and the whole import stops in the
                             ' Catch.
@@ -321,11 +325,13 @@ Partial Public Class frmActual
                 End If
             End With
             ' This runs whether or not a file was chosen, so a cancelled dialog shows the total
-            ' from the history already held. Dividing by 1,000,000 turns 1234567 into "1.2346".
+            ' from the history already held, if any. Dividing by 1,000,000 turns 1234567 into "1.2346".
+            If HistCumOilVolume IsNot Nothing Then
             If actFieldType = "Oil" Then
                 txtRecovery.Text = Format(HistCumOilVolume(NoHistoryPoints) / 1000000, "0.0000")
             Else
                 txtRecovery.Text = Format(HistCumGasVolume(NoHistoryPoints) / 1000000, "0.0000")
+            End If
             End If
 
         Catch ex As Exception
@@ -404,6 +410,14 @@ Partial Public Class frmActual
          NumberStyles.AllowExponent
 
         NoHistoryPoints = 0
+        ' A new case leaves the arrays unset, so months typed or pasted then get them here.
+        If HistMonth Is Nothing Then
+            ReDim HistMonth(1000)
+            ReDim HistProdDays(1000)
+            ReDim HistOilVolume(1000)
+            ReDim HistGasVolume(1000)
+            ReDim HistWaterVolume(1000)
+        End If
         ' Row 0 holds the captions, so data starts at row 1.
         For i = 1 To Me.C1FlexInput.Rows.Count - 1
             If CStr(Me.C1FlexInput.Item(i, 0)) <> "" Then
@@ -414,10 +428,10 @@ Partial Public Class frmActual
                 ' The "MMM-yyyy" pattern must match the text Grid_Input writes. Otherwise the
                 ' months shown in the grid will not read back.
                 HistMonth(i) = Date.ParseExact(Me.C1FlexInput.Item(i, 0), "MMM-yyyy", System.Globalization.CultureInfo.CurrentCulture)
-                HistProdDays(i) = Double.Parse(C1FlexInput.Item(i, 1), Style)
-                HistOilVolume(i) = Double.Parse(C1FlexInput.Item(i, 2), Style)
-                HistGasVolume(i) = Double.Parse(C1FlexInput.Item(i, 3), Style)
-                HistWaterVolume(i) = Double.Parse(C1FlexInput.Item(i, 4), Style)
+                HistProdDays(i) = If(CStr(C1FlexInput.Item(i, 1)) <> "", Double.Parse(C1FlexInput.Item(i, 1), Style), 0)
+                HistOilVolume(i) = If(CStr(C1FlexInput.Item(i, 2)) <> "", Double.Parse(C1FlexInput.Item(i, 2), Style), 0)
+                HistGasVolume(i) = If(CStr(C1FlexInput.Item(i, 3)) <> "", Double.Parse(C1FlexInput.Item(i, 3), Style), 0)
+                HistWaterVolume(i) = If(CStr(C1FlexInput.Item(i, 4)) <> "", Double.Parse(C1FlexInput.Item(i, 4), Style), 0)
             End If
         Next
 
