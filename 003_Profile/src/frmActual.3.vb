@@ -93,9 +93,9 @@ Partial Public Class frmActual
                 Next CalcPt
 
             Case "CalendarSemiAnnual"
-                ' CInt rounds half to even, so 3 quarters gives 1.5, rounded to 2, for 3
-                ' periods. 5 quarters gives 2.5, rounded to 2, which is also 3 periods.
-                CalcPoints = CInt(DateDiff(DateInterval.Quarter, HistMonth(1), HistMonth(NoHistoryPoints)) / 2) + 1
+                ' Whole half-years are counted from the date FindSOCSY returns for the first
+                ' history month, so the last history month always falls in a period.
+                CalcPoints = CInt(DateDiff(DateInterval.Quarter, FindSOCSY(HistMonth(1)), HistMonth(NoHistoryPoints)) \ 2) + 1
                 ReDim CalcDates(CalcPoints + 1)
                 ReDim CalcProdDays(CalcPoints)
                 ReDim CalcOilVolume(CalcPoints)
