@@ -304,6 +304,8 @@ Partial Public Class frmActual
                 '-----End of First Point to make sure Series X axis begins from 0.0
                 'Now add points
 
+                .ChartAreas("ChartArea1").AxisX.Title = ""
+
                 If Me.cboMainChart.SelectedIndex = 0 Then 'Oil
 
                     .ChartAreas("ChartArea1").AxisY.Title = "Oil Production Rate"
@@ -427,16 +429,16 @@ Partial Public Class frmActual
 
                 ElseIf Me.cboMainChart.SelectedIndex = 4 Then ' Watercut
 
-                    ' The X axis title is set only in views 4 to 7. The rate views leave the X
-                    ' title as it already is.
+                    ' The X axis title is cleared before the views and set only in views 4 to 7.
+                    ' The rate views keep it blank.
                     .ChartAreas("ChartArea1").AxisX.Title = "Cumulative Oil"
                     .ChartAreas("ChartArea1").AxisY.Title = "Watercut"
                     .ChartAreas("ChartArea1").AxisY2.Title = ""
 
                     For I As Int32 = 1 To NoPoints
-                        ' Unlike the rate views, watercut values are plotted as they are, with no
-                        ' NaN substitution for zero.
-                        .Series("Watercut").Points.AddXY(CalcCumOilVolume(I) / 1000000, CalcWatercut(I))
+                        ' Unlike the rate views, watercut values are plotted as they are on a linear
+                        ' axis. Non-positive values become NaN only on a logarithmic axis.
+                        .Series("Watercut").Points.AddXY(CalcCumOilVolume(I) / 1000000, If(CalcWatercut(I) > 0 Or ActualYAxisUnits = "Linear", CalcWatercut(I), Double.NaN))
                     Next I
 
                 ElseIf Me.cboMainChart.SelectedIndex = 5 Then ' Oil Recovery vs. Watercut
@@ -450,7 +452,7 @@ Partial Public Class frmActual
                         ' InPlace must be in the same million units. For example, 3,000,000 of oil
                         ' with InPlace = 12 gives 0.25. With InPlace = 0 the Double division gives
                         ' Infinity or NaN and does not throw.
-                        .Series("Watercut").Points.AddXY(CalcCumOilVolume(I) / 1000000 / InPlace, CalcWatercut(I))
+                        .Series("Watercut").Points.AddXY(CalcCumOilVolume(I) / 1000000 / InPlace, If(CalcWatercut(I) > 0 Or ActualYAxisUnits = "Linear", CalcWatercut(I), Double.NaN))
                     Next I
 
                     ' The fitted curve is drawn only when NoNpPoints > 0. NpN and FW are read from
@@ -482,7 +484,7 @@ Partial Public Class frmActual
                     .ChartAreas("ChartArea1").AxisY2.Title = ""
 
                     For I As Int32 = 1 To NoPoints
-                        .Series("GOR").Points.AddXY(CalcCumOilVolume(I) / 1000000, CalcGOR(I))
+                        .Series("GOR").Points.AddXY(CalcCumOilVolume(I) / 1000000, If(CalcGOR(I) > 0 Or ActualYAxisUnits = "Linear", CalcGOR(I), Double.NaN))
                     Next I
 
                 ElseIf Me.cboMainChart.SelectedIndex = 7 Then ' CGR
@@ -492,7 +494,7 @@ Partial Public Class frmActual
                     .ChartAreas("ChartArea1").AxisY2.Title = ""
 
                     For I As Int32 = 1 To NoPoints
-                        .Series("CGR").Points.AddXY(CalcCumGasVolume(I) / 1000000, CalcCGR(I))
+                        .Series("CGR").Points.AddXY(CalcCumGasVolume(I) / 1000000, If(CalcCGR(I) > 0 Or ActualYAxisUnits = "Linear", CalcCGR(I), Double.NaN))
                     Next I
 
                 End If
