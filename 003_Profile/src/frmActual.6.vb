@@ -218,7 +218,7 @@ Partial Public Class frmActual
         ' An empty answer, which is also what Cancel returns, leaves the chart as it is.
         If PointIn = "" Then Exit Sub
         If Val(PointIn) > 0 Then
-            MarkerSize = CInt(PointIn)
+            MarkerSize = CInt(Val(PointIn))
             My.Settings.MarkerSize = MarkerSize
         End If
         With chartMain
@@ -252,11 +252,11 @@ Partial Public Class frmActual
                 .FileName = ""
                 If .ShowDialog() = DialogResult.OK Then
                     ' The format is chosen from how the file name ends, not from the filter index.
-                    If .FileName.EndsWith("emf") Then
+                    If .FileName.EndsWith("emf", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Emf)
-                    ElseIf .FileName.EndsWith("bmp") Then
+                    ElseIf .FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf .FileName.EndsWith("jpg") Then
+                    ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
                 End If
