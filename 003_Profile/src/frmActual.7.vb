@@ -186,7 +186,7 @@ Partial Public Class frmActual
                 For i = 1 To nPoints
                     ' With 100 points, i = 1 gives the first selected time, which btnPredict uses
                     ' as the start through TimeFit(1) and DateFit(1).
-                    TimeFit(i) = TimeFit(0) + (DeltaTime(SelectNumberPoints) * (i - 1) / (nPoints + 1))
+                    TimeFit(i) = TimeFit(0) + (DeltaTime(SelectNumberPoints) * (i - 1) / (nPoints - 1))
 
                     If Method = "Exponential" Then
                         ' Exponential q = qi e^(-a t); e.g. qi 1000, a 0.001, t 100 days gives
@@ -273,7 +273,7 @@ Partial Public Class frmActual
         ElseIf Method = "Harmonic" Then
             ' Harmonic volume is (qi/a)ln(qi/qa); with the same numbers, about 2,302,585.
             qb = (x / VolQi) * Math.Log(x / Numerator)
-            t = ((Numerator / x) - 1) / VolQi
+            t = ((x / Numerator) - 1) / VolQi
         End If
 
         ' Produced volume up to the fit start plus the remaining decline volume, shown in
