@@ -76,6 +76,11 @@ Partial Public Class frmActual
                         .Read()
                         actFieldType = .Value
                         'Set Actual FieldType
+                        If actFieldType = "Oil" Then
+                            cboFieldType.SelectedIndex = 0
+                        ElseIf actFieldType = "Gas/Gas Condensate" Then
+                            cboFieldType.SelectedIndex = 1
+                        End If
                     ElseIf .Name.Equals("InPlace") AndAlso .IsStartElement() Then
                         .Read()
                         InPlace = .Value
