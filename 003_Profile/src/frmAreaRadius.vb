@@ -39,16 +39,17 @@ Public Class frmAreaRadius
 
     Private Sub cboArea_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboArea.SelectedIndexChanged
         ' Changing the unit keeps the typed number and reads it in the new unit; only the other
-        ' two boxes are recomputed. Val reads only a leading number, so other text counts as 0.
+        ' two boxes are recomputed. Text that does not parse is read by Val, which takes only a
+        ' leading number, so other text counts as 0.
         If txtArea.Text <> "" Then
             If cboArea.SelectedIndex = 0 Then       'Convert area from acres to ft²
                 ' 43560 ft² per acre; 0.09290304 m² per ft² (0.3048 squared). One acre gives a
                 ' radius of √(43560/π) ≈ 117.75 ft and a side of √43560 ≈ 208.71 ft.
-                Area = Val(txtArea.Text) * 43560
+                Area = ReadNumber(txtArea.Text) * 43560
             ElseIf cboArea.SelectedIndex = 1 Then   'Use ft² as is
-                Area = Val(txtArea.Text)
+                Area = ReadNumber(txtArea.Text)
             ElseIf cboArea.SelectedIndex = 2 Then   'Convert area from m² to ft²
-                Area = Val(txtArea.Text) / 0.09290304
+                Area = ReadNumber(txtArea.Text) / 0.09290304
             End If
 
             If cboRadius.SelectedIndex = 0 Then     'Return radius in ft.
@@ -71,9 +72,9 @@ Public Class frmAreaRadius
     Private Sub cboRadius_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboRadius.SelectedIndexChanged
         If txtRadius.Text <> "" Then
             If cboRadius.SelectedIndex = 0 Then 'Use radius in ft
-                Radius = Val(txtRadius.Text)
+                Radius = ReadNumber(txtRadius.Text)
             ElseIf cboRadius.SelectedIndex = 1 Then 'Convert radius from m to ft
-                Radius = Val(txtRadius.Text) / 0.3048
+                Radius = ReadNumber(txtRadius.Text) / 0.3048
             End If
 
             If cboArea.SelectedIndex = 0 Then   'Convert area to acres
@@ -100,9 +101,9 @@ Public Class frmAreaRadius
     Private Sub cboLength_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLength.SelectedIndexChanged
         If txtLength.Text <> "" Then
             If cboLength.SelectedIndex = 0 Then 'Use length in ft
-                Length = Val(txtLength.Text)
+                Length = ReadNumber(txtLength.Text)
             ElseIf cboLength.SelectedIndex = 1 Then 'Convert length from m to ft
-                Length = Val(txtLength.Text) / 0.3048
+                Length = ReadNumber(txtLength.Text) / 0.3048
             End If
 
             If cboArea.SelectedIndex = 0 Then   'Convert area to acres
@@ -140,4 +141,10 @@ Public Class frmAreaRadius
     Private Sub txtLength_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLength.Leave
         Call cboLength_SelectedIndexChanged(cboLength, New System.EventArgs)
     End Sub
+
+    Private Function ReadNumber(ByVal s As String) As Double
+        Dim d As Double
+        If Double.TryParse(s, Globalization.NumberStyles.Float, Globalization.CultureInfo.CurrentCulture, d) Then Return d
+        Return Val(s)
+    End Function
 End Class
