@@ -55,25 +55,22 @@ Public Class frmBackCalcDecline
         MsgStyle = MsgBoxStyle.Critical
         MsgTitle = "Please input a value"
 
-        If txtQi.Text <> "" Then
-            ' Text that fails to parse leaves qi at 0 instead of stopping the calculation.
-            Double.TryParse(txtQi.Text, AllNumberStyles, curC, qi)
+        If txtQi.Text <> "" AndAlso Double.TryParse(txtQi.Text, AllNumberStyles, curC, qi) Then
+            ' Text that fails to parse is treated like an empty field and stops the calculation.
         Else
             MsgBoxVar = "Please input a value for Initial Production Rate"
             MsgBox(MsgBoxVar, MsgStyle, MsgTitle)
             ControlSetFocus(txtQi)
             Exit Sub
         End If
-        If txtQf.Text <> "" Then
-            Double.TryParse(txtQf.Text, AllNumberStyles, curC, qt)
+        If txtQf.Text <> "" AndAlso Double.TryParse(txtQf.Text, AllNumberStyles, curC, qt) Then
         Else
             MsgBoxVar = "Please input a value for Final Production Rate"
             MsgBox(MsgBoxVar, MsgStyle, MsgTitle)
             ControlSetFocus(txtQf)
             Exit Sub
         End If
-        If txtTime.Text <> "" Then
-            Double.TryParse(txtTime.Text, AllNumberStyles, curC, TimeVal)
+        If txtTime.Text <> "" AndAlso Double.TryParse(txtTime.Text, AllNumberStyles, curC, TimeVal) Then
         Else
             MsgBoxVar = "Please input a value for Time"
             MsgBox(MsgBoxVar, MsgStyle, MsgTitle)
@@ -100,10 +97,10 @@ Public Class frmBackCalcDecline
             DValue(1) = ((qi / qt) - 1) / TimeVal
         ElseIf rdoDecline3.Checked = True Then
 
-            If txtNp.Text <> "" Then
+            If txtNp.Text <> "" AndAlso Double.TryParse(txtNp.Text, AllNumberStyles, curC, Np) Then
                 ' Scaling by 1000 puts Np in the same unit as rate times days for every label set
                 ' on load, e.g. 2 MMstb becomes 2000 Mstb to match Mstb/d × days.
-                Np = Val(txtNp.Text) * 1000
+                Np = Np * 1000
             Else
                 MsgBoxVar = "Please input a value for Cumulative Production"
                 MsgBox(MsgBoxVar, MsgStyle, MsgTitle)
@@ -129,7 +126,7 @@ Public Class frmBackCalcDecline
             For I = 1 To NB
                 ' The tolerance is relative to the bracket midpoint, e.g. a midpoint of 0.5 gives
                 ' 0.000005.
-                XACC = 0.00001 * (XB1(I) + XB2(I)) / 2.0
+                XACC = 0.00001 * Math.Abs(XB1(I) + XB2(I)) / 2.0
                 nValue(I) = CType(ZBRENT(DUM, XB1(I), XB2(I), XACC), Decimal)
                 ' D = ((qi/qt)^n - 1)/(n·t), e.g. qi 10, qt 5, n 0.5 and t 365 give 0.8284/365 ≈
                 ' 0.002270/day.
