@@ -408,11 +408,10 @@ Public Class frmHTCCalculations
         End If
 
         'Wellbore radius
-        If txtrbw.Text <> "" Then
-            ' Checks run in order: wellbore, casing OD, casing ID, then tubing. The first empty
-            ' box shows a message, gets focus, and stops the calculation. Only an empty string is
-            ' caught here.
-            Double.TryParse(txtrbw.Text, Shared_Variables.AllNumberStyles, curC, temp2)
+        If Double.TryParse(txtrbw.Text, Shared_Variables.AllNumberStyles, curC, temp2) Then
+            ' Checks run in order: wellbore, casing OD, casing ID, then tubing. The first empty or
+            ' unreadable box shows a message, gets focus, and stops the calculation. An empty
+            ' string or text that does not parse as a number is caught here.
             rt = temp2 / 2
         Else
             msg = "Please input a value for Wellbore Diameter"
@@ -422,8 +421,7 @@ Public Class frmHTCCalculations
         End If
 
         'Casing Radii.  OD/2 and ID/2
-        If txtCasingOD.Text <> "" Then
-            Double.TryParse(txtCasingOD.Text, Shared_Variables.AllNumberStyles, curC, temp2)
+        If Double.TryParse(txtCasingOD.Text, Shared_Variables.AllNumberStyles, curC, temp2) Then
             rob = temp2 / 2
         Else
             msg = "Please input a value for Casing OD"
@@ -432,8 +430,7 @@ Public Class frmHTCCalculations
             Exit Sub
         End If
 
-        If txtCasingID.Text <> "" Then
-            Double.TryParse(txtCasingID.Text, Shared_Variables.AllNumberStyles, curC, temp2)
+        If Double.TryParse(txtCasingID.Text, Shared_Variables.AllNumberStyles, curC, temp2) Then
             rc = temp2 / 2
         Else
             msg = "Please input a value for Casing ID"
@@ -446,8 +443,7 @@ Public Class frmHTCCalculations
         If pipe = "Tubing Flow" Then
             ' Tubing sizes are read only for tubing flow. In casing flow ra and rio stay unset and
             ' are not used.
-            If txtTubingOD.Text <> "" Then
-                Double.TryParse(txtTubingOD.Text, Shared_Variables.AllNumberStyles, curC, temp2)
+            If Double.TryParse(txtTubingOD.Text, Shared_Variables.AllNumberStyles, curC, temp2) Then
                 ra = temp2 / 2
             Else
                 msg = "Please input a value for Tubing OD"
@@ -456,8 +452,7 @@ Public Class frmHTCCalculations
                 Exit Sub
             End If
 
-            If txtTubingID.Text <> "" Then
-                Double.TryParse(txtTubingID.Text, Shared_Variables.AllNumberStyles, curC, temp2)
+            If Double.TryParse(txtTubingID.Text, Shared_Variables.AllNumberStyles, curC, temp2) Then
                 rio = temp2 / 2
             Else
                 msg = "Please input a value for Tubing ID"
