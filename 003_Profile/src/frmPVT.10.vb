@@ -56,6 +56,8 @@ Partial Public Class frmPVT
 
         ' The separator boxes are optional. Index 1 of a pressure unit list means bar, at 14.5038
         ' psi per bar, so 10 bar becomes 145.04 psi. Any other index takes the value as psi.
+        SepP = 0
+        SepT = 0
         If txtSepP1.Text <> "" Then
             Double.TryParse(txtSepP1.Text, AllNumberStyles, curC, DummySepP)
             If lstPbSepP.SelectedIndex = 1 Then
@@ -145,7 +147,7 @@ Partial Public Class frmPVT
         For i = 1 To 14
             If gridPbCorrelation(i, 0) = True Then
                 count = count + 1
-                ArrayPb(i) = CalcPb(i)
+                ArrayPb(count) = CalcPb(i)
                 If ProfileUnits = "Metric" Then
                     gridPbCorrelation(i, 4) = Format(CalcPb(i) * 0.06894747, "0.00")
                 Else
@@ -199,6 +201,8 @@ Partial Public Class frmPVT
         Dim DummySepP As Double
         Dim DummySepT As Double
 
+        SepP = 0
+        SepT = 0
         If txtSepP2.Text <> "" Then
             Double.TryParse(txtSepP2.Text, AllNumberStyles, curC, DummySepP)
             If lstRsSepP.SelectedIndex = 1 Then
@@ -278,7 +282,7 @@ Partial Public Class frmPVT
         For i = 1 To 14
             If gridRsCorrelation(i, 0) = True Then
                 count = count + 1
-                ArrayGOR(i) = CalcGOR(i)
+                ArrayGOR(count) = CalcGOR(i)
                 If ProfileUnits = "Metric" Then
                     ' Metric display divides by 5.6146 to go from scf/stb back to sm³/sm³, so
                     ' 561.46 shows as 100.00.
@@ -331,6 +335,8 @@ Partial Public Class frmPVT
         Dim DummySepP As Double
         Dim DummySepT As Double
 
+        SepP = 0
+        SepT = 0
         If txtSepP3.Text <> "" Then
             Double.TryParse(txtSepP3.Text, AllNumberStyles, curC, DummySepP)
             If lstBoSepP.SelectedIndex = 1 Then
