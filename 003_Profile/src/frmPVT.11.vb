@@ -17,10 +17,15 @@ Partial Public Class frmPVT
         Dim msg As String
         Dim TmpVal As Double
 
-        ' Only empty text is rejected here. Text that Double.TryParse cannot read leaves the
-        ' target at 0, and the calculation goes on.
+        ' Only empty text is rejected here, except API gravity, which must also parse. Other text
+        ' that Double.TryParse cannot read leaves the target at 0, and the calculation goes on.
         If txtAPIGravity5.Text <> "" Then
-            Double.TryParse(txtAPIGravity5.Text, AllNumberStyles, curC, APIGravity)
+            If Not Double.TryParse(txtAPIGravity5.Text, AllNumberStyles, curC, APIGravity) Then
+                msg = "Please input a value for API Gravity"
+                MsgBox(msg, style, Title)
+                ControlSetFocus(txtAPIGravity5)
+                Exit Sub
+            End If
         Else
             msg = "Please input a value for API Gravity"
             MsgBox(msg, style, Title)
@@ -35,8 +40,8 @@ Partial Public Class frmPVT
             ControlSetFocus(txtGasGravity5)
             Exit Sub
         End If
-        ' Separator pressure and temperature are optional. When blank, their variables are not
-        ' assigned in this handler.
+        ' Separator pressure and temperature are optional. When blank, their variables are set
+        ' to 0 in this handler.
         If txtSepP5.Text <> "" Then
             Double.TryParse(txtSepP5.Text, AllNumberStyles, curC, TmpVal)
             If lstCoSepP.SelectedIndex = 1 Then
@@ -45,6 +50,8 @@ Partial Public Class frmPVT
             Else
                 SepP = TmpVal
             End If
+        Else
+            SepP = 0
         End If
         If txtSepT5.Text <> "" Then
             Double.TryParse(txtSepT5.Text, AllNumberStyles, curC, TmpVal)
@@ -53,6 +60,8 @@ Partial Public Class frmPVT
             Else
                 SepT = TmpVal
             End If
+        Else
+            SepT = 0
         End If
         If txtResP5.Text <> "" Then
             Double.TryParse(txtResP5.Text, AllNumberStyles, curC, TmpVal)
@@ -135,8 +144,8 @@ Partial Public Class frmPVT
         AVEVAR(ArrayCo, n, Coavg, Covar)
 
         If ProfileUnits = "Metric" Then
-            txtAvgCo.Text = Format(Coavg, "0.000E00") + " 1/bar"
-            txtStdCo.Text = Format(Sqrt(Covar), "0.000E00")
+            txtAvgCo.Text = Format(Coavg * 14.503795425705976, "0.000E00") + " 1/bar"
+            txtStdCo.Text = Format(Sqrt(Covar) * 14.503795425705976, "0.000E00")
         Else
             txtAvgCo.Text = Format(Coavg, "0.000E00") + " 1/psi"
             txtStdCo.Text = Format(Sqrt(Covar), "0.000E00")
@@ -177,6 +186,8 @@ Partial Public Class frmPVT
             Else
                 SepP = TmpVal
             End If
+        Else
+            SepP = 0
         End If
         If txtSepT4.Text <> "" Then
             Double.TryParse(txtSepT4.Text, AllNumberStyles, curC, TmpVal)
@@ -185,6 +196,8 @@ Partial Public Class frmPVT
             Else
                 SepT = TmpVal
             End If
+        Else
+            SepT = 0
         End If
         If txtResP4.Text <> "" Then
             Double.TryParse(txtResP4.Text, AllNumberStyles, curC, TmpVal)
@@ -332,11 +345,11 @@ Partial Public Class frmPVT
 
         If lstPressureW.SelectedIndex <> 0 Then
             Double.TryParse(txtPressureW.Text, AllNumberStyles, curC, TmpVal)
-            ResP = TmpVal * 0.06894747 'psi to bar
+            ResP = TmpVal * 14.503795425705976 'bar to psi
         End If
         If lstTemperatureW.SelectedIndex <> 0 Then
             Double.TryParse(txtTemperatureW.Text, AllNumberStyles, curC, TmpVal)
-            ResT = (TmpVal - 32) / 1.8   'Deg F to Deg C
+            ResT = TmpVal * 1.8 + 32   'Deg C to Deg F
         End If
 
         Bw = BwCalc(ResP, ResT, Salinity)
@@ -386,15 +399,20 @@ Partial Public Class frmPVT
         If txtResT2.Text <> "" And OLDlstRsResT <> lstRsResT.SelectedIndex Then
             OLDlstRsResT = lstRsResT.SelectedIndex
             If lstRsResT.SelectedIndex = 0 Then
-                ' Val reads only a period as the decimal separator and stops at the first
-                ' character it cannot read. The calculate handlers parse with curC instead.
-                txtResT2.Text = DegCtoDegF(Val(txtResT2.Text))
+                ' The text is parsed with curC, as in the calculate handlers.
+                txtResT2.Text = DegCtoDegF(ParseCurC(txtResT2.Text))
             ElseIf lstRsResT.SelectedIndex = 1 Then
-                txtResT2.Text = DegFtoDegC(Val(txtResT2.Text))
+                txtResT2.Text = DegFtoDegC(ParseCurC(txtResT2.Text))
             End If
         End If
 
     End Sub
+
+    Private Function ParseCurC(s As String) As Double
+        Dim v As Double
+        Double.TryParse(s, AllNumberStyles, curC, v)
+        Return v
+    End Function
 
     Private Sub lstRsPb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstRsPb.SelectedIndexChanged
 
@@ -403,9 +421,9 @@ Partial Public Class frmPVT
             If lstRsPb.SelectedIndex = 0 Then
                 ' Index 0 is psi, so switching to it multiplies by the bar-to-psi factor. Index 1
                 ' is bar and divides by it.
-                txtPb2.Text = Val(txtPb2.Text) * 14.503795425705976
+                txtPb2.Text = ParseCurC(txtPb2.Text) * 14.503795425705976
             ElseIf lstRsPb.SelectedIndex = 1 Then
-                txtPb2.Text = Val(txtPb2.Text) / 14.503795425705976
+                txtPb2.Text = ParseCurC(txtPb2.Text) / 14.503795425705976
             End If
         End If
 
@@ -416,9 +434,9 @@ Partial Public Class frmPVT
         If txtResT1.Text <> "" And OLDlstPbResT <> lstPbResT.SelectedIndex Then
             OLDlstPbResT = lstPbResT.SelectedIndex
             If lstPbResT.SelectedIndex = 0 Then
-                txtResT1.Text = DegCtoDegF(Val(txtResT1.Text))
+                txtResT1.Text = DegCtoDegF(ParseCurC(txtResT1.Text))
             ElseIf lstPbResT.SelectedIndex = 1 Then
-                txtResT1.Text = DegFtoDegC(Val(txtResT1.Text))
+                txtResT1.Text = DegFtoDegC(ParseCurC(txtResT1.Text))
             End If
         End If
 
@@ -431,9 +449,9 @@ Partial Public Class frmPVT
             If lstPbGOR.SelectedIndex = 0 Then
                 ' Index 0 is scf/STB, so switching to it multiplies by 5.6146. Index 1 is sm3/sm3
                 ' and divides by it.
-                txtGOR1.Text = Val(txtGOR1.Text) * 5.614583653707997
+                txtGOR1.Text = ParseCurC(txtGOR1.Text) * 5.614583653707997
             ElseIf lstPbGOR.SelectedIndex = 1 Then
-                txtGOR1.Text = Val(txtGOR1.Text) / 5.614583653707997
+                txtGOR1.Text = ParseCurC(txtGOR1.Text) / 5.614583653707997
             End If
         End If
 
@@ -444,9 +462,9 @@ Partial Public Class frmPVT
         If txtResP3.Text <> "" And OLDlstBoResP <> lstBoResP.SelectedIndex Then
             OLDlstBoResP = lstBoResP.SelectedIndex
             If lstBoResP.SelectedIndex = 0 Then
-                txtResP3.Text = Val(txtResP3.Text) * 14.503795425705976
+                txtResP3.Text = ParseCurC(txtResP3.Text) * 14.503795425705976
             ElseIf lstBoResP.SelectedIndex = 1 Then
-                txtResP3.Text = Val(txtResP3.Text) / 14.503795425705976
+                txtResP3.Text = ParseCurC(txtResP3.Text) / 14.503795425705976
             End If
         End If
 
@@ -457,9 +475,9 @@ Partial Public Class frmPVT
         If txtResT3.Text <> "" And OLDlstBoResT <> lstBoResT.SelectedIndex Then
             OLDlstBoResT = lstBoResT.SelectedIndex
             If lstBoResT.SelectedIndex = 0 Then
-                txtResT3.Text = DegCtoDegF(Val(txtResT3.Text))
+                txtResT3.Text = DegCtoDegF(ParseCurC(txtResT3.Text))
             ElseIf lstBoResT.SelectedIndex = 1 Then
-                txtResT3.Text = DegFtoDegC(Val(txtResT3.Text))
+                txtResT3.Text = DegFtoDegC(ParseCurC(txtResT3.Text))
             End If
         End If
 
@@ -470,9 +488,9 @@ Partial Public Class frmPVT
         If txtGOR3.Text <> "" And OLDlstBoGOR <> lstBoGOR.SelectedIndex Then
             OLDlstBoGOR = lstBoGOR.SelectedIndex
             If lstBoGOR.SelectedIndex = 0 Then
-                txtGOR3.Text = Val(txtGOR3.Text) * 5.614583653707997
+                txtGOR3.Text = ParseCurC(txtGOR3.Text) * 5.614583653707997
             ElseIf lstBoGOR.SelectedIndex = 1 Then
-                txtGOR3.Text = Val(txtGOR3.Text) / 5.614583653707997
+                txtGOR3.Text = ParseCurC(txtGOR3.Text) / 5.614583653707997
             End If
         End If
 
@@ -483,9 +501,9 @@ Partial Public Class frmPVT
         If txtPb3.Text <> "" And OLDlstBoPb <> lstBoPb.SelectedIndex Then
             OLDlstBoPb = lstBoPb.SelectedIndex
             If lstBoPb.SelectedIndex = 0 Then
-                txtPb3.Text = Val(txtPb3.Text) * 14.503795425705976
+                txtPb3.Text = ParseCurC(txtPb3.Text) * 14.503795425705976
             ElseIf lstBoPb.SelectedIndex = 1 Then
-                txtPb3.Text = Val(txtPb3.Text) / 14.503795425705976
+                txtPb3.Text = ParseCurC(txtPb3.Text) / 14.503795425705976
             End If
         End If
 
@@ -496,9 +514,9 @@ Partial Public Class frmPVT
         If txtResP4.Text <> "" And OLDlstUoResP <> lstUoResP.SelectedIndex Then
             OLDlstUoResP = lstUoResP.SelectedIndex
             If lstUoResP.SelectedIndex = 0 Then
-                txtResP4.Text = Val(txtResP4.Text) * 14.503795425705976
+                txtResP4.Text = ParseCurC(txtResP4.Text) * 14.503795425705976
             ElseIf lstUoResP.SelectedIndex = 1 Then
-                txtResP4.Text = Val(txtResP4.Text) / 14.503795425705976
+                txtResP4.Text = ParseCurC(txtResP4.Text) / 14.503795425705976
             End If
         End If
 
