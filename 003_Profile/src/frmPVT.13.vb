@@ -801,10 +801,10 @@ Partial Public Class frmPVT
                     UoSheet(10, 8).Value = "2001"
                     UoSheet(10, 9).Value = Format(CalcUo(6), "0.00000")
 
-                    UoSheet(11, 8).Value = lblAvgBo.Text
-                    UoSheet(11, 9).Value = txtAvgBo.Text
-                    UoSheet(12, 8).Value = lblStdBo.Text
-                    UoSheet(12, 9).Value = txtStdBo.Text
+                    UoSheet(11, 8).Value = lblAvgUo.Text
+                    UoSheet(11, 9).Value = txtAvgUo.Text
+                    UoSheet(12, 8).Value = lblStdUo.Text
+                    UoSheet(12, 9).Value = txtStdUo.Text
 
                     'Co Sheet
                     CoSheet.Name = "Oil Compressibility"
@@ -921,10 +921,10 @@ Partial Public Class frmPVT
                     CoSheet(10, 8).Value = "2001"
                     CoSheet(10, 9).Value = Format(CalcCo(6), "0.000E00")
 
-                    CoSheet(11, 8).Value = lblAvgBo.Text
-                    CoSheet(11, 9).Value = txtAvgBo.Text
-                    CoSheet(12, 8).Value = lblStdBo.Text
-                    CoSheet(12, 9).Value = txtStdBo.Text
+                    CoSheet(11, 8).Value = lblAvgCo.Text
+                    CoSheet(11, 9).Value = txtAvgCo.Text
+                    CoSheet(12, 8).Value = lblStdCo.Text
+                    CoSheet(12, 9).Value = txtStdCo.Text
 
                     'Water PVT Calculations
                     PVTWater.Name = "Water PVT Calculations"
