@@ -175,6 +175,17 @@ Partial Public Class frmPVT
             lstCoResT.SelectedIndex = 1
             lstCoGOR.SelectedIndex = 1
 
+            lstRsSepP.SelectedIndex = 1
+            lstRsSepT.SelectedIndex = 1
+            lstPbSepP.SelectedIndex = 1
+            lstPbSepT.SelectedIndex = 1
+            lstBoSepP.SelectedIndex = 1
+            lstBoSepT.SelectedIndex = 1
+            lstUoSepP.SelectedIndex = 1
+            lstUoSepT.SelectedIndex = 1
+            lstCoSepP.SelectedIndex = 1
+            lstCoSepT.SelectedIndex = 1
+
             lblExpfactor0.Text = "Expansion Factor [sm³/rm³]"
             lblGasFVF0.Text = "Gas FVF [rm³/sm³]"
             lblGasCompressibilty0.Text = "Gas Compressibility [1/bar]"
