@@ -109,6 +109,8 @@ Partial Public Class frmPVT
                     Exit Sub
                 End If
             End If
+            Style = MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly
+            Title = "Please input a value"
             ' Only an empty box is rejected. Text that does not parse gives a pressure of 0.
             If Me.txtPressure.Text <> "" Then
                 Double.TryParse(Me.txtPressure.Text, AllNumberStyles, curC, TempPPF)
@@ -181,11 +183,11 @@ Partial Public Class frmPVT
             End If
             If Me.lstPressure.SelectedIndex <> 0 Then
                 Double.TryParse(Me.txtPressure.Text, AllNumberStyles, curC, TempPPF)
-                PressurePVT(1) = TempPPF * 0.06894747
+                PressurePVT(1) = TempPPF
             End If
             If Me.lstTemperature.SelectedIndex <> 0 Then
                 Double.TryParse(Me.txtTemperature.Text, AllNumberStyles, curC, TempTemp)
-                TempPVT(1) = (TempTemp - 32) / 1.8
+                TempPVT(1) = TempTemp
             End If
         End If
     End Sub
@@ -295,10 +297,10 @@ Partial Public Class frmPVT
             Me.lblGasGradient.Text = Format(GasGrad(1), "0.000000")
         End If
         If Me.lstPressure.SelectedIndex <> 0 Then
-            PressurePVT(1) = Val(Me.txtPressure.Text) * 0.06894747
+            Double.TryParse(Me.txtPressure.Text, AllNumberStyles, curC, PressurePVT(1))
         End If
         If Me.lstTemperature.SelectedIndex <> 0 Then
-            TempPVT(1) = (Val(Me.txtTemperature.Text) - 32) / 1.8
+            Double.TryParse(Me.txtTemperature.Text, AllNumberStyles, curC, TempPVT(1))
         End If
     End Sub
 
