@@ -210,7 +210,7 @@ Partial Public Class frmPVT
             Case "Dokla-Osman"
                 GORCalc = (Pbub / (8363.86 * GasGravity ^ -1.01049 * PseudoOilGravity ^ 0.107991 * (ResT + 460) ^ -0.952584)) ^ 1.3811258108934916
             Case "Farshad"
-                GORCalc = (((Pbub / 64.14) + 7.218) / (GasGravity ^ -1.15036 * 10 ^ (0.000335 * ResT - 0.00797 * APIGravity))) ^ (1 / 0.6343)
+                GORCalc = (((Pbub / 64.14) + 7.2818) / (GasGravity ^ -1.15036 * 10 ^ (0.000335 * ResT - 0.00797 * APIGravity))) ^ (1 / 0.6343)
             Case "DeGhetto"
 
                 If APIGravity <= 10 Then
