@@ -102,7 +102,7 @@ Partial Public Class frmPVT
             BoCo(13) = 0.000002689173
             BoCo(14) = 0.00001100001
             Dens = (GOR ^ BoCo(1) * GasGravity ^ BoCo(2) / GR ^ BoCo(3) + BoCo(4) * (ResT - 60) ^ BoCo(5) + BoCo(6) * GOR) ^ BoCo(7)
-            Dens2 = (BoCo(8) + 2 * GOR ^ BoCo(9) / GasGravity * BoCo(10) * (ResT - 60)) ^ 2
+            Dens2 = (BoCo(8) + 2 * GOR ^ BoCo(9) / GasGravity ^ BoCo(10) * (ResT - 60)) ^ 2
             Z = Dens / Dens2
             oBo = BoCo(11) + BoCo(12) * Z + BoCo(13) * Z ^ 2 + BoCo(14) * (ResT - 60) * APIGravity / GasGravity
         End If
@@ -151,11 +151,11 @@ Partial Public Class frmPVT
             ' so ResP is never zero on that path.
             CO = CDec((5 * GOR + 17.2 * ResT - (1180 * GasGravity) + 12.61 * APIGravity - 1433) / (ResP * 100000))
         ElseIf Correlation = "McCain" Then
-            CO = CDec(((-1.433 + 5 * GOR + 17.2 * ResT - (1180 * GasGravity) + 12.61 * APIGravity)) / (ResP * 100000))
+            CO = CDec(((-1433 + 5 * GOR + 17.2 * ResT - (1180 * GasGravity) + 12.61 * APIGravity)) / (ResP * 100000))
 
         ElseIf Correlation = "Farshad" Then
             CoX = GOR ^ 0.1982 * ResT ^ 0.6685 * GasGravity ^ (-0.21435) * APIGravity ^ 1.0116 * ResP ^ (-0.1616)
-            CO = CDec(10 ^ (-5.4531 + 0.000503 * CoX - 0.000000035 * CoX))
+            CO = CDec(10 ^ (-5.4531 + 0.000503 * CoX - 0.000000035 * CoX ^ 2))
 
         ElseIf Correlation = "DeGhetto" Then
             ' Coefficient sets are banded by API gravity: up to 10, up to 22.3, up to 31.1, then
@@ -165,12 +165,12 @@ Partial Public Class frmPVT
             ElseIf APIGravity <= 22.3 Then
                 CO = CDec((-2841.8 + 2.9646 * GOR + 25.5439 * ResT - 1230.5 * GasGravity + 41.91 * APIGravity) / (ResP * 100000))
             ElseIf APIGravity <= 31.1 Then
-                CO = CDec((-705.288 + 2.2246 * GOR + 26.0644 * ResT - -2080.823 * GasGravity - 9.6807 * APIGravity) / (ResP * 100000))
+                CO = CDec((-705.288 + 2.2246 * GOR + 26.0644 * ResT - 2080.823 * GasGravity - 9.6807 * APIGravity) / (ResP * 100000))
             Else
                 CO = CDec((5 * GOR + 17.2 * ResT - (1180 * GasGravity) + 12.61 * APIGravity - 1433) / (ResP * 100000))
             End If
         ElseIf Correlation = "Kartoatmodjo-Schmidt" Then
-            CO = CDec(0.0000068257 * (GOR ^ 0.5002) * ResP * (ResT ^ 0.76606) * (GasGravity ^ 0.35505) * (APIGravity ^ 0.3613))
+            CO = CDec(0.0000068257 * (GOR ^ 0.5002) / ResP * (ResT ^ 0.76606) * (GasGravity ^ 0.35505) * (APIGravity ^ 0.3613))
 
         ElseIf Correlation = "Almehaideb" Then
             CO = CDec((-70603.2 + 98.404 * GOR + 378.266 * ResT - 6102.03 * GasGravity + 755.345 * APIGravity) / (ResP + 3755.53))
