@@ -125,7 +125,7 @@ Partial Public Class frmPVT
                 Y = 10 ^ (-0.00081 * GOR)
                 U = (0.2001 + 0.8428 * (10 ^ (-0.000845 * GOR))) * X ^ (0.43 + 0.5165 * Y)
                 U1 = -0.06821 + 0.9824 * U + 0.0004034 * U ^ 2
-                Muod = 1.00081 * U1 + 0.001127 * (ResP - Pbub) * (-0.006517 * U1 ^ 1.8148 + 0.0038 * U1 ^ 1.59)
+                Muod = 1.00081 * U1 + 0.001127 * (ResP - Pbub) * (-0.006517 * U1 ^ 1.8148 + 0.038 * U1 ^ 1.59)
             ElseIf Correlation = "Dindoruk-Christman" Then
                 Dim a1() As Double = {Nothing, 14.505357625, -44.868655416, 9.36579E+9,
                 -4.194017808, -3.1461171E-9, 1.517652716, 0.010433654, -0.00077688}
@@ -146,7 +146,7 @@ Partial Public Class frmPVT
                 ' Reached by every correlation not handled above, including DeGhetto. An
                 ' unrecognised name also lands here, starting from Muoud 0. The formula is chosen
                 ' by APIGravity bands at 10 and 22.3, not by the correlation.
-                X = MuodCalc(APIGravity, ResP, ResT, Pbub, GOR, Correlation)
+                X = MuodCalc(APIGravity, ResP, ResT, Pbub, GOR, If(Correlation = "DeGhetto", "De-Ghetto", Correlation))
                 If APIGravity <= 10 Then
                     ' Because ResP > Pbub, 1 - ResP / Pbub is negative, so the bracket is added.
                     ' For example, ResP 3000 and Pbub 2000 give -0.5, so half the bracket is added
