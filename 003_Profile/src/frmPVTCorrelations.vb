@@ -34,13 +34,13 @@ Partial Public Class frmPVT
         APc = C1 / 100 * C1PC + C2 / 100 * C2PC + C3 / 100 * C3PC + nC4 / 100 * NC4PC + iC4 / 100 * IC4PC + nC5 / 100 * NC5PC + iC5 / 100 * IC5PC + C6 / 100 * C6PC + C7 / 100 * C7PC + H2S / 100 * H2SPC + CO2 / 100 * C02PC + N2 / 100 * N2PC
         If H2S > 0 Or CO2 > 0 Then
             xPc = (1.0 - N2 / 100 - CO2 / 100 - H2S / 100)
-            BPc = (xPc * APc) + (493.0 * N2) / 100 + (1071.0 * CO2) / 100 + (1306.0 * H2S) / 100
+            BPc = APc
             ' Eps is in degrees Rankine. For example, CO2 = 5 and H2S = 0 gives 120 * (0.05^0.9 -
             ' 0.05^1.6), about 7.1.
             Eps = 120 * ((CO2 / 100 + H2S / 100) ^ 0.9 - (CO2 / 100 + H2S / 100) ^ 1.6) + 15 * ((H2S / 100) ^ 0.5 - (H2S / 100) ^ 4)
             ' Only sour gas reaches this correction. Sweet gas keeps the plain mole-fraction
             ' average of component critical pressures.
-            APc = BPc * (PseudoTc(C1, C2, C3, nC4, iC4, nC5, iC5, C6, C7, H2S, CO2, N2) - Eps) / (PseudoTc(C1, C2, C3, nC4, iC4, nC5, iC5, C6, C7, H2S, CO2, N2) + H2S / 100 * (1 - H2S / 100) * Eps)
+            APc = BPc * PseudoTc(C1, C2, C3, nC4, iC4, nC5, iC5, C6, C7, H2S, CO2, N2) / (PseudoTc(C1, C2, C3, nC4, iC4, nC5, iC5, C6, C7, H2S, CO2, N2) + Eps + H2S / 100 * (1 - H2S / 100) * Eps)
         End If
         Return APc
     End Function
@@ -60,7 +60,7 @@ Partial Public Class frmPVT
         If H2S > 0 Or CO2 > 0 Then
             xPc = (1.0 - N2 / 100 - CO2 / 100 - H2S / 100)
 
-            BPc = (xPc * APc) + (227.0 * N2) / 100 + (548.0 * CO2) / 100 + (672.0 * H2S) / 100
+            BPc = APc
 
             Eps = 120 * ((CO2 / 100 + H2S / 100) ^ 0.9 - (CO2 / 100 + H2S / 100) ^ 1.6) + 15 * ((H2S / 100) ^ 0.5 - (H2S / 100) ^ 4)
 
