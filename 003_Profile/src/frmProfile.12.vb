@@ -84,6 +84,16 @@ Partial Public Class frmProfile
                 Else
                     Me.gridDefineWells(i, 8) = ""
                 End If
+            Else
+                WellName(i) = Nothing
+                monthly_WWellQi(i) = 0
+                monthly_WYears(i) = 0
+                monthly_WDecType(i) = Nothing
+                monthly_WDecline(i) = 0
+                monthly_Wnfactor(i) = 0
+                monthly_WQa(i) = 0
+                monthly_wlCumProd(i) = 0
+                monthly_wlWelllife(i) = 0
             End If
         Next
 
@@ -160,6 +170,11 @@ Partial Public Class frmProfile
                 calcDate(i) = Date.Parse(Me.gridSchedWells(i, 1))
                 calcWellName(i) = Me.gridSchedWells(i, 2)
                 calcNoWells(i) = Me.gridSchedWells(i, 3)
+            Else
+                SchedEnable(i) = Nothing
+                calcDate(i) = Nothing
+                calcWellName(i) = Nothing
+                calcNoWells(i) = Nothing
             End If
         Next
 
@@ -188,11 +203,13 @@ Partial Public Class frmProfile
             ' Saved rows are written after the dates and well list are set up, so the stored
             ' values end up in the cells.
             For i As Integer = 1 To NoWellSched
-                Me.gridSchedWells(i, 0) = SchedEnable(i)
-                ' Dates are shown at month resolution only.
-                Me.gridSchedWells(i, 1) = Format(calcDate(i), "MMM-yyyy")
-                Me.gridSchedWells(i, 2) = calcWellName(i)
-                Me.gridSchedWells(i, 3) = calcNoWells(i)
+                If calcNoWells(i) > 0 Then
+                    Me.gridSchedWells(i, 0) = SchedEnable(i)
+                    ' Dates are shown at month resolution only.
+                    Me.gridSchedWells(i, 1) = Format(calcDate(i), "MMM-yyyy")
+                    Me.gridSchedWells(i, 2) = calcWellName(i)
+                    Me.gridSchedWells(i, 3) = calcNoWells(i)
+                End If
             Next
         End If
 
@@ -400,6 +417,15 @@ Partial Public Class frmProfile
                 Double.TryParse(Me.gridFacilityCon(i, 6), AllNumberStyles, curC, facGasInj(i))
                 Double.TryParse(Me.gridFacilityCon(i, 7), AllNumberStyles, curC, facGasComp(i))
 
+            Else
+                facYear(i) = Nothing
+                facDowntime(i) = 0
+                facOilSep(i) = 0
+                facTotLiq(i) = 0
+                facWatProd(i) = 0
+                facWatInj(i) = 0
+                facGasInj(i) = 0
+                facGasComp(i) = 0
             End If
         Next
 
