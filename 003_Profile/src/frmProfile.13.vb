@@ -107,7 +107,7 @@ Partial Public Class frmProfile
 
         If cboDecType.SelectedIndex <> 1 OrElse NPower = 0 Then
             Years_Decline = (Math.Log(1 / Plateau_Qa) / Plateau_Decline)
-            Months_Decline = RoundUp(Years_Decline * 12)
+            Months_Decline = DeclineMonthsWithin200Years(RoundUp(Years_Decline * 12))
             monthly_GasProd(Months_BU + Months_Plateau) = Plateau_Rate
             For i = Months_BU + Months_Plateau + 1 To Months_BU + Months_Plateau + Months_Decline
                 monthly_GasProd(i) = Plateau_Rate * Math.Exp(-(Plateau_Decline / 12) * (i - 0.5 - (Months_BU + Months_Plateau)))
@@ -115,7 +115,7 @@ Partial Public Class frmProfile
             Next
         Else
             Years_Decline = (((1 / Plateau_Qa) ^ NPower - 1) / (NPower * Plateau_Decline))
-            Months_Decline = RoundUp(Years_Decline * 12)
+            Months_Decline = DeclineMonthsWithin200Years(RoundUp(Years_Decline * 12))
             monthly_GasProd(Months_BU + Months_Plateau) = Plateau_Rate
 
             For i = Months_BU + Months_Plateau + 1 To Months_BU + Months_Plateau + Months_Decline
@@ -214,7 +214,7 @@ Partial Public Class frmProfile
                 If InPlace > 0 Then rpt_NpN(ctr) = rpt_CumGasProd(ctr) / (InPlace * 1000)
             Next
         ElseIf ProfileFrequency = "Semi-Annual" Then
-            ReportPoints = RoundUp(TotalMonths / 6)
+            ReportPoints = If(TotalMonths = 0, 0, RoundUp((DateDiff(DateInterval.Month, FindSOCSY(StartDate), FindSOCM(StartDate)) + TotalMonths) / 6))
             ReDim rpt_Dates(ReportPoints)
             ReDim rpt_OilProd(ReportPoints)
             ReDim rpt_CumOilProd(ReportPoints)
@@ -239,7 +239,7 @@ Partial Public Class frmProfile
                 If InPlace > 0 Then rpt_NpN(ctr) = rpt_CumGasProd(ctr) / (InPlace * 1000)
             Next
         ElseIf ProfileFrequency = "Annual" Then
-            ReportPoints = RoundUp(TotalMonths / 12)
+            ReportPoints = If(TotalMonths = 0, 0, RoundUp((DateDiff(DateInterval.Month, FindSOCY(StartDate), FindSOCM(StartDate)) + TotalMonths) / 12))
             ReDim rpt_Dates(ReportPoints)
             ReDim rpt_OilProd(ReportPoints)
             ReDim rpt_CumOilProd(ReportPoints)
@@ -265,5 +265,14 @@ Partial Public Class frmProfile
             Next
         End If
     End Sub
+
+    ''' <summary>
+    ''' The monthly arrays hold 2400 months (200 years), so a longer decline ends there.
+    ''' </summary>
+    Private Function DeclineMonthsWithin200Years(ByVal DeclineMonths As Integer) As Integer
+        If Months_BU + Months_Plateau + DeclineMonths <= 2400 Then Return DeclineMonths
+        MsgBox("Field Life greater than 200 years, profile ends at 200 years", MsgBoxStyle.Exclamation, APP_NAME)
+        Return 2400 - Months_BU - Months_Plateau
+    End Function
 
 End Class
