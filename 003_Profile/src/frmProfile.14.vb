@@ -83,7 +83,7 @@ Partial Public Class frmProfile
         'this section of code assumes wells come on line on the first day of the month
         For i = 1 To NoSched
             For d = 1 To 2400
-                If calcDate(i) = Months(d) Then monthly_WellNo(d) = calcNoWells(i)
+                If calcDate(i) = Months(d) Then monthly_WellNo(d) += calcNoWells(i)
                 ' This reads index 0 when d = 1, which is still zero after the ReDim. The running
                 ' sum is recomputed on every schedule pass.
                 monthly_WellNoSum(d) = monthly_WellNoSum(d - 1) + monthly_WellNo(d)
@@ -245,9 +245,9 @@ Partial Public Class frmProfile
             '       Semiannual Reporting
             '*******************************************************
             If ProfileFrequency = "Semi-Annual" Then
-                ' A partial half-year still counts as a period. For example, 30 months gives 5
-                ' points and 31 months gives 6.
-                ReportPoints = RoundUp(TotalMonths / 6)
+                ' A partial half-year still counts as a period, counted from the half-year start.
+                ' For example, from a half-year start, 30 months gives 5 points and 31 months gives 6.
+                ReportPoints = RoundUp((TotalMonths + DateDiff(DateInterval.Month, FindSOCSY(StartDate), StartDate)) / 6)
                 ReDim rpt_Dates(ReportPoints)
                 ReDim rpt_OilProd(ReportPoints), rpt_CumOilProd(ReportPoints), rpt_WellNo(ReportPoints), rpt_WellSumProd2(ReportPoints), rpt_WellProdSum(ReportPoints), rpt_NpN(ReportPoints)
                 ReDim rpt_SchedProd(NoSched, ReportPoints), rpt_CumSchedProd(NoSched, ReportPoints)
@@ -294,9 +294,9 @@ Partial Public Class frmProfile
             Else
 
                 If ProfileFrequency = "Annual" Then
-                    ' A partial year still counts as a period. For example, 25 months gives 3
-                    ' points.
-                    ReportPoints = RoundUp(TotalMonths / 12)
+                    ' A partial year still counts as a period, counted from the year start. For
+                    ' example, from a January start, 25 months gives 3 points.
+                    ReportPoints = RoundUp((TotalMonths + DateDiff(DateInterval.Month, FindSOCY(StartDate), StartDate)) / 12)
                     ReDim rpt_Dates(ReportPoints)
                     ReDim rpt_OilProd(ReportPoints), rpt_CumOilProd(ReportPoints), rpt_WellNo(ReportPoints), rpt_WellSumProd2(ReportPoints), rpt_WellProdSum(ReportPoints), rpt_NpN(ReportPoints)
                     ReDim rpt_SchedProd(NoSched, ReportPoints), rpt_CumSchedProd(NoSched, ReportPoints)
