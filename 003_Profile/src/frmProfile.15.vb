@@ -77,7 +77,7 @@ Partial Public Class frmProfile
                 ' This is an exact date match, so a schedule adds wells only when its date falls
                 ' exactly on a month start in Months.
                 If calcDate(d) = Months(i) Then
-                    monthly_WellNo(i) = calcNoWells(d)
+                    monthly_WellNo(i) += calcNoWells(d)
                 End If
                 ' The running total is recomputed on every schedule pass. Only the last pass holds
                 ' the complete sum.
@@ -111,6 +111,7 @@ Partial Public Class frmProfile
             Next z
         Next d
 
+        TotalMonths = 2400
         WellsFacAband = chkFacilitiesAbandonment.Checked
         If WellsFacAband = True Then
             WellsFacAbandDate = FindSOCM(dtFacAbandDate.Value)
@@ -257,7 +258,7 @@ Partial Public Class frmProfile
         ElseIf ProfileFrequency = "Semi-Annual" Then
             ' RoundUp keeps a trailing partial period. For example, 20 months gives 4 semi-annual
             ' points.
-            ReportPoints = RoundUp(TotalMonths / 6)
+            ReportPoints = If(TotalMonths > 0, RoundUp((TotalMonths + DateDiff(DateInterval.Month, FindSOCSY(StartDate), StartDate)) / 6), 0)
             ReDim rpt_Dates(ReportPoints), rpt_OilProd(ReportPoints), rpt_CumOilProd(ReportPoints), rpt_WellNo(ReportPoints), rpt_WellSumProd2(ReportPoints), _
                   rpt_WellProdSum(ReportPoints), rpt_NpN(ReportPoints)
             ReDim rpt_SchedProd(NoSched, ReportPoints), rpt_CumSchedProd(NoSched, ReportPoints)
@@ -307,7 +308,7 @@ Partial Public Class frmProfile
                 rpt_WellNo2(i) = rpt_WellNo(i)
             Next i
         ElseIf ProfileFrequency = "Annual" Then
-            ReportPoints = RoundUp(TotalMonths / 12)
+            ReportPoints = If(TotalMonths > 0, RoundUp((TotalMonths + DateDiff(DateInterval.Month, FindSOCY(StartDate), StartDate)) / 12), 0)
             ReDim rpt_Dates(ReportPoints), rpt_OilProd(ReportPoints), rpt_CumOilProd(ReportPoints), rpt_WellNo(ReportPoints), rpt_WellSumProd2(ReportPoints), _
                     rpt_WellProdSum(ReportPoints), rpt_NpN(ReportPoints)
             ReDim rpt_SchedProd(NoSched, ReportPoints), rpt_CumSchedProd(NoSched, ReportPoints)
