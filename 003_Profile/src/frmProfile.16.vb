@@ -154,8 +154,7 @@ Partial Public Class frmProfile
                 'Set Primary Recovery and check values
                 Call Double.TryParse(lblPRecovery.Text, AllNumberStyles, curC, PRecovery)
                 'Set Secondary Recovery and check values
-                If txtSRecovery.Text <> "" Then
-                    Call Double.TryParse(txtSRecovery.Text, AllNumberStyles, curC, SRecovery)
+                If Double.TryParse(txtSRecovery.Text, AllNumberStyles, curC, SRecovery) Then
                 Else
                     MsgTxt = "Please input a value for " & lblSRecovery.Text
                     MsgBox(MsgTxt, MsgBoxSet, MsgTitle)
@@ -165,8 +164,7 @@ Partial Public Class frmProfile
                 End If
 
                 'Set Initial Gas-Oil Ratio
-                If txtRsi.Text <> "" Then
-                    Call Double.TryParse(txtRsi.Text, AllNumberStyles, curC, Rsi)
+                If Double.TryParse(txtRsi.Text, AllNumberStyles, curC, Rsi) Then
                 Else
                     MsgTxt = "Please input a value for " & lblRsi.Text
                     MsgBox(MsgTxt, MsgBoxSet, MsgTitle)
@@ -176,8 +174,7 @@ Partial Public Class frmProfile
                 End If
 
                 'Set Final Gas-Oil Ratio
-                If txtRsf.Text <> "" Then
-                    Call Double.TryParse(txtRsf.Text, AllNumberStyles, curC, Rsf)
+                If Double.TryParse(txtRsf.Text, AllNumberStyles, curC, Rsf) Then
                 Else
                     MsgTxt = "Please input a value for " & lblRsf.Text
                     MsgBox(MsgTxt, MsgBoxSet, MsgTitle)
