@@ -27,10 +27,8 @@ Partial Public Class frmProfile
         ' arrays.
         If SRecoveryType = "Simple" Then
             Double.TryParse(lblPRecovery.Text, AllNumberStyles, curC, PRecovery)
-            ' An empty field stops the run; non-numeric text passes this check, and TryParse then
-            ' leaves the value at 0.
-            If txtSRecovery.Text <> "" Then
-                Double.TryParse(txtSRecovery.Text, AllNumberStyles, curC, SRecovery)
+            ' An empty field or text that does not parse stops the run.
+            If Double.TryParse(txtSRecovery.Text, AllNumberStyles, curC, SRecovery) Then
             Else
                 ErrMessage = "Please input a value for " + lblSRecovery.Text
                 MsgBox(ErrMessage, ErrStyle, ErrTitle)
@@ -38,8 +36,7 @@ Partial Public Class frmProfile
                 CalcSuccess = False
                 Exit Sub
             End If
-            If txtRsi.Text <> "" Then
-                Double.TryParse(txtRsi.Text, AllNumberStyles, curC, Rsi)
+            If Double.TryParse(txtRsi.Text, AllNumberStyles, curC, Rsi) Then
             Else
                 ErrMessage = "Please input a value for " + lblRsi.Text
                 MsgBox(ErrMessage, ErrStyle, ErrTitle)
@@ -47,8 +44,7 @@ Partial Public Class frmProfile
                 CalcSuccess = False
                 Exit Sub
             End If
-            If txtRsf.Text <> "" Then
-                Double.TryParse(txtRsf.Text, AllNumberStyles, curC, Rsf)
+            If Double.TryParse(txtRsf.Text, AllNumberStyles, curC, Rsf) Then
             Else
                 ErrMessage = "Please input a value for " + lblRsf.Text
                 MsgBox(ErrMessage, ErrStyle, ErrTitle)
@@ -212,6 +208,8 @@ Partial Public Class frmProfile
                 intNw = 30
                 intNo = 10
             End If
+            No = CoreyNo(intNo)
+            txtCoreyNo.Text = Format(CoreyNo(intNo), "F6")
             udEarly.Value = intNw
         End If
 
@@ -242,6 +240,8 @@ Partial Public Class frmProfile
                 intNw = 30
                 intNo = 10
             End If
+            Nw = CoreyNw(intNw)
+            txtCoreyNw.Text = Format(CoreyNw(intNw), "F6")
             udLate.Value = intNo
         End If
 
@@ -393,9 +393,9 @@ Partial Public Class frmProfile
             ' The digit count of the rounded input picks the power of ten that brings the
             ' abandonment value below 1, so it can be matched against a water cut; 250 gives 3
             ' digits and 0.25. CInt rounds first, so 99.6 counts as 3 digits and gives 0.0996.
-            ' Text that CInt cannot convert throws here, before TryParse runs.
-            Len_AbandWGR = Len(CStr(CInt(txtAbandfw.Text)))
+            ' Text that does not parse leaves the value at 0, which counts as 1 digit.
             Double.TryParse(txtAbandfw.Text, AllNumberStyles, curC, Abandonfwn)
+            Len_AbandWGR = Len(CStr(CInt(Abandonfwn)))
             If Len_AbandWGR = 5 Then
                 AbandonWGR = Abandonfwn / 100000.0#
             ElseIf Len_AbandWGR = 4 Then
