@@ -117,7 +117,7 @@ Partial Public Class frmProfile
         ' Once the peak voidage-replacement rate is reached it is held for all later months. Only
         ' the cumulatives from that month on are rebuilt, because earlier rates are unchanged.
         If rdoWatInj1.Checked And WInjMaxVR Then
-            For i = Max_Index To TotalMonths
+            For i = Max(1, Max_Index) To TotalMonths
                 monthly_WIRate(i) = Max_Rate
                 monthly_CumWI(i) = monthly_CumWI(i - 1) + monthly_WIRate(i) * DaysperMonth(i)
             Next
@@ -131,8 +131,7 @@ Partial Public Class frmProfile
             ' (row i-1) plus j wells covers the month's rate. For example, with 5000/day needed,
             ' 1200/day per well and nothing installed, j = 5 gives 6000; if the next month needs
             ' 7000, one more well gives 7200. Wells are never removed, so a falling rate gives j =
-            ' 0. This needs WellWatInjRate > 0 whenever a monthly rate is positive, or the exit
-            ' test is never met.
+            ' 0. With WellWatInjRate <= 0 the search stops at j = 0.
             Do
                 monthly_WellWINo(i) = j
                 For k = i To TotalMonths
@@ -142,7 +141,7 @@ Partial Public Class frmProfile
                     monthly_WellWISum(i, k) = monthly_WellWISum(i - 1, k) + monthly_WellWI(i, k)
                 Next
                 j += 1
-            Loop Until monthly_WIRate(i) <= monthly_WellWISum(i, i)
+            Loop Until monthly_WIRate(i) <= monthly_WellWISum(i, i) OrElse WellWatInjRate <= 0
         Next
 
         'Cumulative number of wells drilled
@@ -221,7 +220,7 @@ Partial Public Class frmProfile
                 For i = 1 To TotalMonths
                     If monthly_GasProd(i) - GasFuelFlare < 0 Then    'Insufficient gas for gas reinjection
                         monthly_GIRate(i) = 0
-                    ElseIf monthly_GasProd(i) - FieldGasInjRate < 0 Then
+                    ElseIf monthly_GasProd(i) - GasFuelFlare - FieldGasInjRate < 0 Then
                         monthly_GIRate(i) = monthly_GasProd(i) - GasFuelFlare
                     Else
                         monthly_GIRate(i) = FieldGasInjRate
@@ -245,7 +244,7 @@ Partial Public Class frmProfile
                 For i = 1 To TotalMonths
                     If monthly_OilProd(i) - GasFuelFlare < 0 Then    'Insufficient gas for gas reinjection
                         monthly_GIRate(i) = 0
-                    ElseIf monthly_OilProd(i) - FieldGasInjRate < 0 Then
+                    ElseIf monthly_OilProd(i) - GasFuelFlare - FieldGasInjRate < 0 Then
                         monthly_GIRate(i) = monthly_OilProd(i) - GasFuelFlare
                     Else
                         monthly_GIRate(i) = FieldGasInjRate
@@ -259,8 +258,8 @@ Partial Public Class frmProfile
         For i = 1 To TotalMonths
             monthly_WellGINo(i) = 0
             j = 0
-            ' Same well-count search as for water injection, using WellGasInjRate per well. It
-            ' needs WellGasInjRate > 0 whenever a monthly gas injection rate is positive.
+            ' Same well-count search as for water injection, using WellGasInjRate per well. With
+            ' WellGasInjRate <= 0 it stops at j = 0.
             Do
                 monthly_WellGINo(i) = j
                 For k = i To TotalMonths
@@ -268,7 +267,7 @@ Partial Public Class frmProfile
                     monthly_WellGISum(i, k) = monthly_WellGISum(i - 1, k) + monthly_WellGI(i, k)
                 Next
                 j += 1
-            Loop Until monthly_GIRate(i) <= monthly_WellGISum(i, i)
+            Loop Until monthly_GIRate(i) <= monthly_WellGISum(i, i) OrElse WellGasInjRate <= 0
         Next
 
         'Cumulative number of wells drilled
