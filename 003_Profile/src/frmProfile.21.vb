@@ -134,7 +134,7 @@ Partial Public Class frmProfile
         ' year test applies to a month.
         For x = 1 To NoFacPoints
             For y = 1 To totalmonths
-                If facYear(x) <= Year(StartDate) + y - 1 Then
+                If facYear(x) <= Year(DateAdd(DateInterval.Month, y - 1, StartDate)) Then
                     ' Downtime is entered as a percentage and becomes a factor, e.g. 95 gives
                     ' 0.95. A 10000 capacity then limits at 9500. A value of 0 applies no
                     ' reduction.
