@@ -33,9 +33,9 @@ Partial Public Class frmProfile
                 .Cols(colCount).Format = "N" & DecimalPlaces
             Next
 
-            ' This must follow the loop above, or the water rate column would fall back to
+            ' This must follow the loop above, or the watercut column would fall back to
             ' DecimalPlaces.
-            .Cols(10).Format = "N4"
+            .Cols(12).Format = "N4"
 
             ' Grid row i shows period i, but rpt_Dates is zero-based, so its date is at i - 1.
             For i = 1 To ReportPoints
@@ -95,7 +95,7 @@ Partial Public Class frmProfile
                     If rpt_WaterProd(i) <> 0 Then
                         gridField(i, 12) = rpt_WaterProd(i) / rpt_TotalLiqProd(i)
                     Else
-                        gridField(i, 10) = ""
+                        gridField(i, 12) = ""
                     End If
                 Else
                     ' For gas this is water-gas ratio. mstb/d over mmscf/d gives thousands of bbl
@@ -104,7 +104,7 @@ Partial Public Class frmProfile
                     If rpt_GasProd(i) <> 0 Then
                         gridField(i, 12) = rpt_WaterProd(i) / rpt_GasProd(i) * 1000
                     Else
-                        gridField(i, 10) = ""
+                        gridField(i, 12) = ""
                     End If
                 End If
                 gridField(i, 13) = rpt_TotalLiqProd(i)
@@ -149,7 +149,6 @@ Partial Public Class frmProfile
                     .Cols("NpN").Caption = "Np / N"
                 Else
                     .Cols("NpN").Caption = "Gp / G"
-                    ' The percent format is set only in this branch.
                     .Cols("NpN").Format = "P" & DecimalPlaces
                 End If
                 .Cols("WaterProduction").Caption = "Average" & vbCrLf & "Water Production" & vbCrLf & "[mstb/d]"
@@ -183,6 +182,7 @@ Partial Public Class frmProfile
                     .Cols("NpN").Caption = "Np / N"
                 Else
                     .Cols("NpN").Caption = "Gp / G"
+                    .Cols("NpN").Format = "P" & DecimalPlaces
                 End If
                 .Cols("WaterProduction").Caption = "Average" & vbCrLf & "Water Production" & vbCrLf & "[ksm" & ChrW(179) & "/d]"
                 .Cols("CumulativeWater").Caption = "Cumulative" & vbCrLf & "Water" & vbCrLf & "[Msm" & ChrW(179) & "]"
