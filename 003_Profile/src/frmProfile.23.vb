@@ -41,7 +41,7 @@ Partial Public Class frmProfile
                 col = col + 1
             Loop
 
-            .Cols(10).Format = "N4"
+            .Cols(12).Format = "N4"
 
             For row As Integer = 1 To ReportPoints
 
@@ -111,13 +111,13 @@ Partial Public Class frmProfile
                     If rpt_WaterProd(row) <> 0 Then
                         gridField(row, 12) = rpt_WaterProd(row) / (rpt_TotalLiqProd(row))
                     Else
-                        gridField(row, 10) = ""
+                        gridField(row, 12) = ""
                     End If
                 Else
                     If rpt_GasProd(row) <> 0 Then
                         gridField(row, 12) = rpt_WaterProd(row) / rpt_GasProd(row) * 1000
                     Else
-                        gridField(row, 10) = ""
+                        gridField(row, 12) = ""
                     End If
                 End If
                 gridField(row, 13) = rpt_TotalLiqProd(row)
@@ -196,6 +196,7 @@ Partial Public Class frmProfile
                     .Cols("NpN").Caption = "Np / N"
                 Else
                     .Cols("NpN").Caption = "Gp / G"
+                    .Cols("NpN").Format = "P" & DecimalPlaces
                 End If
                 .Cols("WaterProduction").Caption = "Average" & vbCrLf & "Water Production" & vbCrLf & "[ksm³/d]"
                 .Cols("CumulativeWater").Caption = "Cumulative" & vbCrLf & "Water" & vbCrLf & "[Msm³]"
@@ -215,7 +216,13 @@ Partial Public Class frmProfile
             .Cols("Producers").Caption = "Producers"
             .Cols("Injectors").Caption = "Injectors"
             .Cols("Workovers").Caption = "Workovers"
-            .Cols("Watercut").Caption = "Watercut" & vbCrLf & "[fraction]"
+            If FieldType = "Oil" Then
+                .Cols("Watercut").Caption = "Watercut" & vbCrLf & "[fraction]"
+            ElseIf ProfileUnits = "Oilfield" Then
+                .Cols("Watercut").Caption = "WGR" & vbCrLf & "[bbl/MMscf]"
+            Else
+                .Cols("Watercut").Caption = "WGR" & vbCrLf & "[sm³/Msm³]"
+            End If
 
             .AutoSizeCols(5)
             .Visible = True
