@@ -335,6 +335,7 @@ Partial Public Class frmProfile
             Facility_Constraint_Check()
         End If
 
+        lblNoInjWells.Text = ""
         If chkWInj.Checked = True Then
             If Not rpt_WellWINoSum(ReportPoints) = 0 Then
                 ' The WI count replaces the label text, and the GI count is appended to it, e.g.
@@ -350,6 +351,7 @@ Partial Public Class frmProfile
         End If
 
         ' Workover counts are built the same way, e.g. "4P 1WI 2GI".
+        lblNoWorkovers.Text = ""
         If Not rpt_PWOSum(ReportPoints) = 0 Then
             lblNoWorkovers.Text = rpt_PWOSum(ReportPoints) & "P "
         End If
