@@ -151,8 +151,10 @@ Partial Public Class frmProfile
             .ChartAreas("ChartArea1").AxisY2.MajorGrid.LineColor = ChartAxisYMajorGridLineColor
             .ChartAreas("ChartArea1").AxisY2.LineDashStyle = ChartAxisYLineStyle
             .ChartAreas("ChartArea1").AxisY2.MajorGrid.LineDashStyle = ChartAxisYMajorGridLineStyle
-            .ChartAreas("ChartArea1").AxisY2.LineWidth = ChartAxisYLineWidth
-            .ChartAreas("ChartArea1").AxisY2.MajorGrid.LineWidth = ChartAxisYMajorGridLineWidth
+            .ChartAreas("ChartArea1").AxisX.LineWidth = ChartAxisXLineWidth
+            .ChartAreas("ChartArea1").AxisY.LineWidth = ChartAxisYLineWidth
+            .ChartAreas("ChartArea1").AxisX.MajorGrid.LineWidth = ChartAxisXMajorGridLineWidth
+            .ChartAreas("ChartArea1").AxisY.MajorGrid.LineWidth = ChartAxisYMajorGridLineWidth
 
             ' Each axis title and label gets its own Font built from the saved family and size. An
             ' AxisFontSize of zero or less throws, as with the series font.
