@@ -29,12 +29,15 @@ Partial Public Class frmProfile
 
                     ' The file name's suffix chooses the image encoding; the filter only narrows
                     ' which files the dialog lists.
-                    If (.FileName.EndsWith("png")) Then
+                    If (.FileName.EndsWith("png", System.StringComparison.OrdinalIgnoreCase)) Then
                         chartWell.SaveImage(FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf (.FileName.EndsWith("bmp")) Then
+                    ElseIf (.FileName.EndsWith("bmp", System.StringComparison.OrdinalIgnoreCase)) Then
                         chartWell.SaveImage(FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf (.FileName.EndsWith("jpg")) Then
+                    ElseIf (.FileName.EndsWith("jpg", System.StringComparison.OrdinalIgnoreCase) OrElse .FileName.EndsWith("jpeg", System.StringComparison.OrdinalIgnoreCase)) Then
                         chartWell.SaveImage(FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Jpeg)
+                    Else
+                        MsgBox("Unsupported image file type", MsgBoxStyle.Exclamation, APP_NAME)
+                        Exit Sub
                     End If
                     MsgBox("Saved Chart successfully", MsgBoxStyle.Information, APP_NAME)
                 End If
@@ -63,12 +66,15 @@ Partial Public Class frmProfile
                 If (.ShowDialog() = Windows.Forms.DialogResult.OK) Then
                     FileName = .FileName
 
-                    If (.FileName.EndsWith("png")) Then
+                    If (.FileName.EndsWith("png", System.StringComparison.OrdinalIgnoreCase)) Then
                         chartGORNp.SaveImage(FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf (.FileName.EndsWith("bmp")) Then
+                    ElseIf (.FileName.EndsWith("bmp", System.StringComparison.OrdinalIgnoreCase)) Then
                         chartGORNp.SaveImage(FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf (.FileName.EndsWith("jpg")) Then
+                    ElseIf (.FileName.EndsWith("jpg", System.StringComparison.OrdinalIgnoreCase) OrElse .FileName.EndsWith("jpeg", System.StringComparison.OrdinalIgnoreCase)) Then
                         chartGORNp.SaveImage(FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Jpeg)
+                    Else
+                        MsgBox("Unsupported image file type", MsgBoxStyle.Exclamation, APP_NAME)
+                        Exit Sub
                     End If
                     MsgBox("Saved Chart successfully", MsgBoxStyle.Information, APP_NAME)
                 End If
@@ -96,12 +102,15 @@ Partial Public Class frmProfile
                 If (.ShowDialog() = Windows.Forms.DialogResult.OK) Then
                     FileName = .FileName
 
-                    If (.FileName.EndsWith("png")) Then
+                    If (.FileName.EndsWith("png", System.StringComparison.OrdinalIgnoreCase)) Then
                         chartNpfw.SaveImage(FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf (.FileName.EndsWith("bmp")) Then
+                    ElseIf (.FileName.EndsWith("bmp", System.StringComparison.OrdinalIgnoreCase)) Then
                         chartNpfw.SaveImage(FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf (.FileName.EndsWith("jpg")) Then
+                    ElseIf (.FileName.EndsWith("jpg", System.StringComparison.OrdinalIgnoreCase) OrElse .FileName.EndsWith("jpeg", System.StringComparison.OrdinalIgnoreCase)) Then
                         chartNpfw.SaveImage(FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Jpeg)
+                    Else
+                        MsgBox("Unsupported image file type", MsgBoxStyle.Exclamation, APP_NAME)
+                        Exit Sub
                     End If
                     MsgBox("Saved Chart successfully", MsgBoxStyle.Information, APP_NAME)
                 End If
