@@ -1,6 +1,7 @@
 #Region "Imports"
 Imports System.Data.OleDb
 Imports System.IO
+Imports System.Collections.Generic
 Imports Microsoft.VisualBasic
 Imports System.Math
 Imports alglibnet2
@@ -37,6 +38,7 @@ Partial Public Class frmProfile
 
         ' A Bitmap made from a stream needs that stream left open while the image is in use. That
         ' is why each chart image gets its own stream and none is reused.
+        Dim pdfResources As New List(Of IDisposable)
         Dim picstream As New MemoryStream
         Dim picstream1 As MemoryStream
         Dim picstream2 As New MemoryStream
@@ -49,6 +51,8 @@ Partial Public Class frmProfile
         Dim picstream9 As New MemoryStream
         Dim picstream10 As New MemoryStream
         picstream1 = New MemoryStream
+        pdfResources.AddRange(New IDisposable() {picstream, picstream1, picstream2, picstream3, picstream4, _
+                                                 picstream5, picstream6, picstream7, picstream8, picstream9, picstream10})
 
         Try
 
@@ -93,6 +97,8 @@ Partial Public Class frmProfile
                     ' Font
                     Dim fontBold As New System.Drawing.Font(ReportFont, ReportFontSize + 2, FontStyle.Bold)
                     Dim fontRegular As New System.Drawing.Font(ReportFont, ReportFontSize, FontStyle.Regular)
+                    pdfResources.Add(fontBold)
+                    pdfResources.Add(fontRegular)
 
                     ' Later sections switch _c1pdf to landscape, and the document object lives on
                     ' between exports, so the first page is set back to portrait here.
@@ -717,6 +723,7 @@ Partial Public Class frmProfile
                         ' SaveImage renders the chart as it stands on the form at export time.
                         chartGORNp.SaveImage(picstream, DataVisualization.Charting.ChartImageFormat.Png)
                         Dim myImage As New Bitmap(picstream)
+                        pdfResources.Add(myImage)
                         _c1pdf.DrawImage(myImage, rcLayout, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
                         rcLayout.Y = rcLayout.Y + 230
@@ -1139,6 +1146,7 @@ Partial Public Class frmProfile
 
                         chartNpfw.SaveImage(picstream2, DataVisualization.Charting.ChartImageFormat.Png)
                         Dim myImage1 As New Bitmap(picstream2)
+                        pdfResources.Add(myImage1)
                         _c1pdf.DrawImage(myImage1, rcLayout, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
                         'Water production inputs
@@ -1514,6 +1522,7 @@ Partial Public Class frmProfile
 
                         chartMain.SaveImage(picstream3, DataVisualization.Charting.ChartImageFormat.Png)
                         Dim myImage3 As New Bitmap(picstream3)
+                        pdfResources.Add(myImage3)
                         _c1pdf.DrawImage(myImage3, rcLayout, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
 
@@ -1529,6 +1538,7 @@ Partial Public Class frmProfile
 
                         chartMain.SaveImage(picstream4, DataVisualization.Charting.ChartImageFormat.Png)
                         Dim myImage4 As New Bitmap(picstream4)
+                        pdfResources.Add(myImage4)
                         _c1pdf.DrawImage(myImage4, rcLayout, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
 
@@ -1544,6 +1554,7 @@ Partial Public Class frmProfile
 
                         chartMain.SaveImage(picstream5, DataVisualization.Charting.ChartImageFormat.Png)
                         Dim myImage5 As New Bitmap(picstream5)
+                        pdfResources.Add(myImage5)
                         _c1pdf.DrawImage(myImage5, rcLayout, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
 
@@ -1559,6 +1570,7 @@ Partial Public Class frmProfile
 
                         chartMain.SaveImage(picstream6, DataVisualization.Charting.ChartImageFormat.Png)
                         Dim myImage6 As New Bitmap(picstream6)
+                        pdfResources.Add(myImage6)
                         _c1pdf.DrawImage(myImage6, rcLayout, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
 
@@ -1574,6 +1586,7 @@ Partial Public Class frmProfile
 
                         chartMain.SaveImage(picstream7, DataVisualization.Charting.ChartImageFormat.Png)
                         Dim myImage7 As New Bitmap(picstream7)
+                        pdfResources.Add(myImage7)
                         _c1pdf.DrawImage(myImage7, rcLayout, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
                         ' The injection charts at positions 5 and 6 print only when their boxes
@@ -1592,6 +1605,7 @@ Partial Public Class frmProfile
 
                             chartMain.SaveImage(picstream8, DataVisualization.Charting.ChartImageFormat.Png)
                             Dim myImage8 As New Bitmap(picstream8)
+                            pdfResources.Add(myImage8)
                             _c1pdf.DrawImage(myImage8, rcLayout, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
                         End If
 
@@ -1608,6 +1622,7 @@ Partial Public Class frmProfile
 
                             chartMain.SaveImage(picstream9, DataVisualization.Charting.ChartImageFormat.Png)
                             Dim myImage9 As New Bitmap(picstream9)
+                            pdfResources.Add(myImage9)
                             _c1pdf.DrawImage(myImage9, rcLayout, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
                         End If
 
@@ -1623,6 +1638,7 @@ Partial Public Class frmProfile
 
                         chartMain.SaveImage(picstream10, DataVisualization.Charting.ChartImageFormat.Png)
                         Dim myImage10 As New Bitmap(picstream10)
+                        pdfResources.Add(myImage10)
                         _c1pdf.DrawImage(myImage10, rcLayout, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
                         _c1pdf.NewPage()
@@ -1637,6 +1653,7 @@ Partial Public Class frmProfile
 
                         chartMain.SaveImage(picstream1, DataVisualization.Charting.ChartImageFormat.Png)
                         Dim myImage1 As New Bitmap(picstream1)
+                        pdfResources.Add(myImage1)
                         _c1pdf.DrawImage(myImage1, rcLayout, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
                     End If
@@ -1667,6 +1684,9 @@ Partial Public Class frmProfile
             MessageBox.Show(ex.Message, APP_NAME)
         Finally
             Me.Cursor = Cursors.Default
+            For r = pdfResources.Count - 1 To 0 Step -1
+                pdfResources(r).Dispose()
+            Next
         End Try
     End Sub
 
