@@ -1034,6 +1034,8 @@ Partial Public Class frmProfile
                     ' Stores the chosen path in FileName before the book is written.
                     FileName = .FileName
                     book.Save(FileName)
+                    Pic1.Dispose() : Pic2.Dispose() : Pic3.Dispose() : Pic4.Dispose() : Pic5.Dispose() : Pic6.Dispose()
+                    Pic7.Dispose() : Pic8.Dispose() : Pic9.Dispose() : Pic10.Dispose() : Pic11.Dispose() : Pic12.Dispose()
 
                     MessageBox.Show("Microsoft Excel Report saved successfully", Me.Text)
 
@@ -1046,7 +1048,8 @@ Partial Public Class frmProfile
             MessageBox.Show(ex.Message, APP_NAME)
 
         Finally
-
+            Mem1.Dispose() : Mem2.Dispose() : Mem3.Dispose() : Mem4.Dispose() : Mem5.Dispose() : Mem6.Dispose()
+            Mem7.Dispose() : Mem8.Dispose() : Mem9.Dispose() : Mem10.Dispose() : Mem_11.Dispose() : MemLogo.Dispose()
         End Try
         ' Restores the cursor on the exception path, where the reset before saving was skipped.
         Me.Cursor = System.Windows.Forms.Cursors.Default
