@@ -30,6 +30,7 @@ Partial Public Class frmProfile
             ' Unlike btnDepletion_Click, this recalculates on OK even when TotalMonths is 0.
             btnCalculate_Click(btnCalculate, New System.EventArgs())
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub chkAssocWells_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAssocWells.CheckedChanged
@@ -412,6 +413,8 @@ Partial Public Class frmProfile
                 .MaxSize = 48
                 .MinSize = 4
                 If .ShowDialog() = DialogResult.OK Then
+                    ReportFont = .Font.Name
+                    ReportFontSize = .Font.Size
                     My.Settings.ReportFont = ReportFont
                     My.Settings.ReportFontSize = ReportFontSize
                 End If
@@ -482,6 +485,7 @@ Partial Public Class frmProfile
 
         End If
 
+        frm.Dispose()
     End Sub
 
 
@@ -494,6 +498,7 @@ Partial Public Class frmProfile
 
         End If
 
+        frm.Dispose()
     End Sub
 
     Private Sub btnWellPI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWellPI.Click
@@ -506,6 +511,7 @@ Partial Public Class frmProfile
         End If
 
 
+        frm.Dispose()
     End Sub
 
     Private Sub btnDepletion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDepletion.Click
@@ -528,6 +534,7 @@ Partial Public Class frmProfile
 
         End If
 
+        frm.Dispose()
     End Sub
 
     Private Sub btnPVTCalculations_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPVTCalculations.Click
@@ -537,6 +544,7 @@ Partial Public Class frmProfile
 
         End If
 
+        frm.Dispose()
     End Sub
     Private Sub btnRFEstimate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRFEstimate.Click
 
@@ -548,6 +556,7 @@ Partial Public Class frmProfile
 
         End If
 
+        frm.Dispose()
     End Sub
     Private Sub btnQuickVLPIPR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuickVLPIPR.Click
 
@@ -556,6 +565,7 @@ Partial Public Class frmProfile
 
         If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
         End If
+        frm.Dispose()
     End Sub
 
     ''' <summary>
