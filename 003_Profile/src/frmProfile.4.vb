@@ -141,8 +141,8 @@ Partial Public Class frmProfile
                 .SelectedIndex = 3 'km²
             Else
                 .SelectedIndex = 1  'Acres
-                OldArea = cboArea.SelectedIndex
             End If
+            OldArea = cboArea.SelectedIndex
         End With
 
         'Decline Curve Type
