@@ -41,19 +41,24 @@ Partial Public Class frmProfile
     Private Sub FontSizeComboBox_ChangeCommitted(sender As Object, e As EventArgs) Handles FontSizeComboBox.ChangeCommitted
         Dim temp As String
         temp = FontSizeComboBox.Text
-        ' A non-numeric size leaves ReportFontSize at 0, and that is what gets saved.
-        Double.TryParse(temp, ReportFontSize)
-        My.Settings.ReportFontSize = ReportFontSize
+        ' A non-numeric size is ignored, and the saved size stays as it was.
+        Dim size As Double
+        If Double.TryParse(temp, size) Then
+            ReportFontSize = size
+            My.Settings.ReportFontSize = ReportFontSize
+        End If
     End Sub
 
     Private Sub btnGlobalQaQi_Click(sender As Object, e As EventArgs) Handles btnGlobalQaQi.Click
         Dim temp As String
         GlobalQaQi = My.Settings.GlobalQaQi
         temp = InputBox("Please input required Global Qa/Qi value", "Set Global Qa/Qi", GlobalQaQi)
-        ' If the entry isn't a number, TryParse leaves GlobalQaQi at 0. That 0 is saved, but the
-        ' text boxes keep their old values.
-        Double.TryParse(temp, GlobalQaQi)
-        My.Settings.GlobalQaQi = GlobalQaQi
+        ' If the entry isn't a number, GlobalQaQi keeps its stored value and nothing is saved.
+        Dim value As Double
+        If Double.TryParse(temp, value) Then
+            GlobalQaQi = value
+            My.Settings.GlobalQaQi = GlobalQaQi
+        End If
         If GlobalQaQi > 0 Then
             txtAband.Text = GlobalQaQi
             txtFWQa.Text = GlobalQaQi
