@@ -36,8 +36,7 @@ Partial Public Class frmQuickVLPIPR
             If AppUnits = "Metric" Then SepT = DegCtoDegF(myNumber) Else SepT = myNumber
         End If
 
-        If Not txtResP.Text = "" Then
-            Double.TryParse(txtResP.Text, AllNumberStyles, curC, myNumber)
+        If Not txtResP.Text = "" AndAlso Double.TryParse(txtResP.Text, AllNumberStyles, curC, myNumber) Then
             If AppUnits = "Metric" Then ResPi = myNumber * 14.503795425705976 Else ResPi = myNumber
         Else
             strMsg = "Please input a value for Initial Reservoir Pressure"
@@ -47,8 +46,7 @@ Partial Public Class frmQuickVLPIPR
             Exit Sub
         End If
 
-        If Not txtResT.Text = "" Then
-            Double.TryParse(txtResT.Text, AllNumberStyles, curC, myNumber)
+        If Not txtResT.Text = "" AndAlso Double.TryParse(txtResT.Text, AllNumberStyles, curC, myNumber) Then
             If AppUnits = "Metric" Then ResTi = DegCtoDegF(myNumber) Else ResTi = myNumber
         Else
             strMsg = "Please input a value for Reservoir Temperature"
@@ -58,8 +56,7 @@ Partial Public Class frmQuickVLPIPR
             Exit Sub
         End If
 
-        If Not txtAPIGravity.Text = "" Then
-            Double.TryParse(txtAPIGravity.Text, AllNumberStyles, curC, APIGravity)
+        If Not txtAPIGravity.Text = "" AndAlso Double.TryParse(txtAPIGravity.Text, AllNumberStyles, curC, APIGravity) Then
             ' Specific gravity from API gravity. For example, 35 °API gives 141.5 / 166.5 = 0.850.
             OilGravity = 141.5 / (APIGravity + 131.5)
         Else
@@ -70,8 +67,7 @@ Partial Public Class frmQuickVLPIPR
             Exit Sub
         End If
 
-        If Not txtGOR.Text = "" Then
-            Double.TryParse(txtGOR.Text, AllNumberStyles, curC, myNumber)
+        If Not txtGOR.Text = "" AndAlso Double.TryParse(txtGOR.Text, AllNumberStyles, curC, myNumber) Then
             ' Converts m³/m³ to scf/bbl (ft³ per m³ divided by bbl per m³). For example, 100 m³/m³
             ' gives about 561.5 scf/bbl.
             If AppUnits = "Metric" Then GOR = myNumber * 35.3146667214886 / 6.2898104115282 Else GOR = myNumber
@@ -83,8 +79,7 @@ Partial Public Class frmQuickVLPIPR
             Exit Sub
         End If
 
-        If Not txtGasGravity.Text = "" Then
-            Double.TryParse(txtGasGravity.Text, AllNumberStyles, curC, GasGravity)
+        If Not txtGasGravity.Text = "" AndAlso Double.TryParse(txtGasGravity.Text, AllNumberStyles, curC, GasGravity) Then
         Else
             strMsg = "Please input a value for Gas Gravity"
             MsgBox(strMsg, strStyle, strTitle)
@@ -93,8 +88,7 @@ Partial Public Class frmQuickVLPIPR
             Exit Sub
         End If
 
-        If Not txtSalinity.Text = "" Then
-            Double.TryParse(txtSalinity.Text, AllNumberStyles, curC, Salinity)
+        If Not txtSalinity.Text = "" AndAlso Double.TryParse(txtSalinity.Text, AllNumberStyles, curC, Salinity) Then
         Else
             strMsg = "Please input a value for Water Salinity"
             MsgBox(strMsg, strStyle, strTitle)
