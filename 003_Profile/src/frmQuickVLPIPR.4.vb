@@ -21,8 +21,14 @@ Partial Public Class frmQuickVLPIPR
         'System variables
         If txtWHP.Text <> "" Then
             Dim Temp As Double
-            ' TryParse leaves Temp at 0 for text it cannot read, so only an empty box is rejected.
-            Double.TryParse(txtWHP.Text, AllNumberStyles, curC, Temp)
+            ' Text that TryParse cannot read is rejected in the same way as an empty box.
+            If Not Double.TryParse(txtWHP.Text, AllNumberStyles, curC, Temp) Then
+                Body = "Please input a value for Wellhead Pressure"
+                MsgBox(Body, Style, Title)
+                ControlSetFocus(txtWHP)
+                CalcSuccess = False
+                Exit Sub
+            End If
             If AppUnits = "Metric" Then
                 ' Converts bar to psi. Example: 10 bar gives 145.04 psi.
                 WHP = Temp * 14.503795425705976
@@ -38,7 +44,13 @@ Partial Public Class frmQuickVLPIPR
         End If
 
         If txtWatercut.Text <> "" Then
-            Double.TryParse(txtWatercut.Text, AllNumberStyles, curC, Watercut)
+            If Not Double.TryParse(txtWatercut.Text, AllNumberStyles, curC, Watercut) Then
+                Body = "Please input a value for Watercut"
+                MsgBox(Body, Style, Title)
+                ControlSetFocus(txtWatercut)
+                CalcSuccess = False
+                Exit Sub
+            End If
         Else
             Body = "Please input a value for Watercut"
             MsgBox(Body, Style, Title)
@@ -49,7 +61,13 @@ Partial Public Class frmQuickVLPIPR
 
         If txtProdGOR.Text <> "" Then
             Dim Temp As Double
-            Double.TryParse(txtProdGOR.Text, AllNumberStyles, curC, Temp)
+            If Not Double.TryParse(txtProdGOR.Text, AllNumberStyles, curC, Temp) Then
+                Body = "Please input a value for Producing GOR"
+                MsgBox(Body, Style, Title)
+                ControlSetFocus(txtProdGOR)
+                CalcSuccess = False
+                Exit Sub
+            End If
             If AppUnits = "Metric" Then
                 ' Converts m3/m3 to scf/bbl, a factor of 5.6146. Example: 100 gives 561.46.
                 ProdGOR = Temp * 35.3146667214886 / 6.2898104115282
@@ -77,9 +95,15 @@ Partial Public Class frmQuickVLPIPR
         'Input Variables
         If txtGeoGrad.Text <> "" Then
             Dim Temp As Double
-            Double.TryParse(txtGeoGrad.Text, AllNumberStyles, curC, Temp)
+            If Not Double.TryParse(txtGeoGrad.Text, AllNumberStyles, curC, Temp) Then
+                Body = "Please input a value for Geothermal gradient"
+                MsgBox(Body, Style, Title)
+                ControlSetFocus(txtGeoGrad)
+                CalcSuccess = False
+                Exit Sub
+            End If
             If AppUnits = "Metric" Then
-                GeoGrad = Temp * 3.280839895013123 * 1.8
+                GeoGrad = Temp / 3.280839895013123 * 1.8
             Else
                 GeoGrad = Temp
             End If
@@ -93,7 +117,13 @@ Partial Public Class frmQuickVLPIPR
 
         If txtHeatTrans.Text <> "" Then
             Dim Temp As Double
-            Double.TryParse(txtHeatTrans.Text, AllNumberStyles, curC, Temp)
+            If Not Double.TryParse(txtHeatTrans.Text, AllNumberStyles, curC, Temp) Then
+                Body = "Please input a value for Heat Transfer Coefficient"
+                MsgBox(Body, Style, Title)
+                ControlSetFocus(txtHeatTrans)
+                CalcSuccess = False
+                Exit Sub
+            End If
             If AppUnits = "Metric" Then
                 HeatTransC = Temp
             Else
@@ -109,7 +139,13 @@ Partial Public Class frmQuickVLPIPR
 
         If txtMinRate.Text <> "" Then
             Dim Temp As Double
-            Double.TryParse(txtMinRate.Text, AllNumberStyles, curC, Temp)
+            If Not Double.TryParse(txtMinRate.Text, AllNumberStyles, curC, Temp) Then
+                Body = "Please input a value for Minimum Liquid Rate"
+                MsgBox(Body, Style, Title)
+                ControlSetFocus(txtMinRate)
+                CalcSuccess = False
+                Exit Sub
+            End If
             If AppUnits = "Metric" Then
                 ' Converts m3/d to bbl/d. Example: 100 gives 628.98.
                 MinRate = Temp * 6.2898104115282
@@ -126,7 +162,13 @@ Partial Public Class frmQuickVLPIPR
 
         If txtMaxRate.Text <> "" Then
             Dim Temp As Double
-            Double.TryParse(txtMaxRate.Text, AllNumberStyles, curC, Temp)
+            If Not Double.TryParse(txtMaxRate.Text, AllNumberStyles, curC, Temp) Then
+                Body = "Please input a value for Maximum Liquid Rate"
+                MsgBox(Body, Style, Title)
+                ControlSetFocus(txtMaxRate)
+                CalcSuccess = False
+                Exit Sub
+            End If
             If AppUnits = "Metric" Then
                 MaxRate = Temp * 6.2898104115282
             Else
@@ -221,6 +263,7 @@ Partial Public Class frmQuickVLPIPR
                 CalcMD(J) = Round(MD(I), 6)
                 CalcID(J) = ID(I)
             ElseIf CalcMD(J) + K = MD(I) Then
+                J += 1
                 CalcMD(J) = Round(MD(I), 6)
                 CalcID(J) = ID(I)
             End If
@@ -273,7 +316,7 @@ Partial Public Class frmQuickVLPIPR
             ' Earth temperature is built upward from ResTi at the deepest station, with GeoGrad
             ' applied per 100 ft of TVD. Example: a gradient of 1.5 over a 100 ft segment lowers
             ' the temperature by 1.5 per station.
-            EarthT(I) = EarthT(I + 1) - GeoGrad * TVDSegment(I) / 100
+            EarthT(I) = EarthT(I + 1) - GeoGrad * TVDSegment(I + 1) / 100
         Next
 
         ReDim OilRate(LiqPoints)
