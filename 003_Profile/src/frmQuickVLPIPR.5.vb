@@ -11,9 +11,14 @@ Partial Public Class frmQuickVLPIPR
         CalcSuccess = True
 
         If txtIPRPres.Text <> "" Then
-            ' Only an empty box is rejected. Text that fails to parse leaves ResPres at 0 with no
-            ' message.
-            Double.TryParse(txtIPRPres.Text, AllNumberStyles, curC, ResPres)
+            ' An empty box is rejected. Text that fails to parse is rejected the same way.
+            If Not Double.TryParse(txtIPRPres.Text, AllNumberStyles, curC, ResPres) Then
+                s = "Please input a value for Reservoir Pressure"
+                MsgBox(s, ErrStyle, ErrTitle)
+                ControlSetFocus(txtIPRPres)
+                CalcSuccess = False
+                Exit Sub
+            End If
             If AppUnits = "Metric" Then
                 ' All calculations run in field units. Metric input in bar becomes psi at 14.5038
                 ' psi/bar.
@@ -32,8 +37,7 @@ Partial Public Class frmQuickVLPIPR
         ' If no method index 0 to 2 is selected, cRate and cPwf keep the values from the previous
         ' run.
         If lstPIMethod.SelectedIndex = 0 Then
-            If txtConstPI.Text <> "" Then
-                Double.TryParse(txtConstPI.Text, AllNumberStyles, curC, IntCPI)
+            If txtConstPI.Text <> "" AndAlso Double.TryParse(txtConstPI.Text, AllNumberStyles, curC, IntCPI) Then
                 If AppUnits = "Metric" Then
                     ' m³/d/bar to bbl/d/psi: times 6.28981 bbl/m³ and divided by 14.5038 psi/bar.
                     ConstPI = IntCPI * 6.2898104115282 / 14.503795425705976
@@ -61,8 +65,7 @@ Partial Public Class frmQuickVLPIPR
             Next n
 
         ElseIf lstPIMethod.SelectedIndex = 1 Then
-            If txtVQmax.Text <> "" Then
-                Double.TryParse(txtVQmax.Text, AllNumberStyles, curC, ResPres)
+            If txtVQmax.Text <> "" AndAlso Double.TryParse(txtVQmax.Text, AllNumberStyles, curC, ResPres) Then
                 If AppUnits = "Metric" Then
                     Qmax = ResPres * 6.2898104115282
                 Else
@@ -87,8 +90,7 @@ Partial Public Class frmQuickVLPIPR
         ElseIf lstPIMethod.SelectedIndex = 2 Then
             ' C and n are used as entered in both unit systems, while the pressures they act on
             ' are already in psi.
-            If txtFetC.Text <> "" Then
-                Double.TryParse(txtFetC.Text, AllNumberStyles, curC, ResPres)
+            If txtFetC.Text <> "" AndAlso Double.TryParse(txtFetC.Text, AllNumberStyles, curC, ResPres) Then
                 Fet_C = ResPres
             Else
                 s = "Please input a value for Fetkovich's C value"
@@ -97,8 +99,7 @@ Partial Public Class frmQuickVLPIPR
                 CalcSuccess = False
                 Exit Sub
             End If
-            If txtFetn.Text <> "" Then
-                Double.TryParse(txtFetn.Text, AllNumberStyles, curC, ResPres)
+            If txtFetn.Text <> "" AndAlso Double.TryParse(txtFetn.Text, AllNumberStyles, curC, ResPres) Then
                 Fet_n = ResPres
             Else
                 s = "Please input a value for Fetkovich's n value"
@@ -141,10 +142,12 @@ Partial Public Class frmQuickVLPIPR
         Me.Cursor = Cursors.WaitCursor
 
         ln_err = False
+        txtiBHP.Text = ""
+        txtiRate.Text = ""
         ' Each of the 19 inflow segments is tested against each lift-curve segment, whose
         ' pressures come from column NumCalcPoints of Pfl. When ln_err comes back True, the later
         ' pair in loop order overwrites the boxes, so the last pair found wins. If no pair is
-        ' found, the boxes keep their earlier text.
+        ' found, the boxes stay empty.
         For n = 1 To 19
             For l = 1 To LiqPoints - 1
                 ln_err = False
