@@ -187,7 +187,7 @@ Partial Class frmRF
         '
         'lblk
         '
-        Me.LabelX1.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.lblk.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.lblk.Location = New System.Drawing.Point(16, 17)
         Me.lblk.Name = "lblk"
         Me.lblk.Size = New System.Drawing.Size(154, 20)
