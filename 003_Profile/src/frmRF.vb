@@ -6,7 +6,7 @@ Public Class frmRF
     Dim curC As Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
 
     ''' <summary>
-    ''' Checks the boxes in this order and stops at the first empty one, moving focus there.
+    ''' Checks the boxes in this order and stops at the first empty or unreadable one, moving focus there.
     ''' </summary>
     Private Sub btnCalculatePI_Click(sender As System.Object, e As System.EventArgs) Handles btnCalculatePI.Click
         Dim k, Poro, Sw, Pa, Bo, Uo, Uw As Double
@@ -18,9 +18,13 @@ Public Class frmRF
         'k
         If txtk.Text <> "" Then
             Dim kTest As Double
-            ' Only an empty box is rejected. Text that fails to parse leaves kTest at 0, and the
-            ' calculation goes on with that zero. The same holds for every field below.
-            Double.TryParse(txtk.Text, AllNumberStyles, curC, kTest)
+            ' An empty box or text that fails to parse stops the calculation. The same holds for
+            ' every field below.
+            If Not Double.TryParse(txtk.Text, AllNumberStyles, curC, kTest) Then
+                MsgBox("Please input a valid number for Permeability", RgeBtn, RgeCaption)
+                ControlSetFocus(txtk)
+                Exit Sub
+            End If
             k = kTest
         Else
             RgeMsg = "Please input a value for Permeability"
@@ -32,7 +36,11 @@ Public Class frmRF
         'Porosity
         If txtPoro.Text <> "" Then
             Dim PoroTest As Double
-            Double.TryParse(txtPoro.Text, AllNumberStyles, curC, PoroTest)
+            If Not Double.TryParse(txtPoro.Text, AllNumberStyles, curC, PoroTest) Then
+                MsgBox("Please input a valid number for Porosity", RgeBtn, RgeCaption)
+                ControlSetFocus(txtPoro)
+                Exit Sub
+            End If
             Poro = PoroTest
         Else
             RgeMsg = "Please input a value for Porosity"
@@ -44,7 +52,11 @@ Public Class frmRF
         '  Initial water satn
         If txtSw.Text <> "" Then
             Dim SwTest As Double
-            Double.TryParse(txtSw.Text, AllNumberStyles, curC, SwTest)
+            If Not Double.TryParse(txtSw.Text, AllNumberStyles, curC, SwTest) Then
+                MsgBox("Please input a valid number for Water Saturation", RgeBtn, RgeCaption)
+                ControlSetFocus(txtSw)
+                Exit Sub
+            End If
             Sw = SwTest
         Else
             RgeMsg = "Please input a value for Water Saturation"
@@ -57,7 +69,11 @@ Public Class frmRF
         'Pa
         If txtPa.Text <> "" Then
             Dim PaTest As Double
-            Double.TryParse(txtPa.Text, AllNumberStyles, curC, PaTest)
+            If Not Double.TryParse(txtPa.Text, AllNumberStyles, curC, PaTest) Then
+                MsgBox("Please input a valid number for Abandonment Pressure", RgeBtn, RgeCaption)
+                ControlSetFocus(txtPa)
+                Exit Sub
+            End If
             Pa = PaTest
         Else
             RgeMsg = "Please input a value for Abandonment Pressure"
@@ -69,7 +85,11 @@ Public Class frmRF
         'Pi
         If txtPi.Text <> "" Then
             Dim PiTest As Double
-            Double.TryParse(txtPi.Text, AllNumberStyles, curC, PiTest)
+            If Not Double.TryParse(txtPi.Text, AllNumberStyles, curC, PiTest) Then
+                MsgBox("Please input a valid number for Initial Pressure", RgeBtn, RgeCaption)
+                ControlSetFocus(txtPi)
+                Exit Sub
+            End If
             pi = PiTest
         Else
             RgeMsg = "Please input a value for Initial Pressure"
@@ -81,7 +101,11 @@ Public Class frmRF
         ' FVF OIL
         If txtBo.Text <> "" Then
             Dim BoTest As Double
-            Double.TryParse(txtBo.Text, AllNumberStyles, curC, BoTest)
+            If Not Double.TryParse(txtBo.Text, AllNumberStyles, curC, BoTest) Then
+                MsgBox("Please input a valid number for Oil FVF Bo", RgeBtn, RgeCaption)
+                ControlSetFocus(txtBo)
+                Exit Sub
+            End If
             Bo = BoTest
         Else
             RgeMsg = "Please input a value for Oil FVF Bo"
@@ -94,7 +118,11 @@ Public Class frmRF
         ' Oil Visocisty
         If txtUo.Text <> "" Then
             Dim UoTest As Double
-            Double.TryParse(txtUo.Text, AllNumberStyles, curC, UoTest)
+            If Not Double.TryParse(txtUo.Text, AllNumberStyles, curC, UoTest) Then
+                MsgBox("Please input a valid number for Oil Viscosity", RgeBtn, RgeCaption)
+                ControlSetFocus(txtUo)
+                Exit Sub
+            End If
             Uo = UoTest
         Else
             RgeMsg = "Please input a value for Oil Viscosity"
@@ -106,7 +134,11 @@ Public Class frmRF
         ' Water Viscosity
         If txtUw.Text <> "" Then
             Dim UwTest As Double
-            Double.TryParse(txtUw.Text, AllNumberStyles, curC, UwTest)
+            If Not Double.TryParse(txtUw.Text, AllNumberStyles, curC, UwTest) Then
+                MsgBox("Please input a valid number for Water Viscosity", RgeBtn, RgeCaption)
+                ControlSetFocus(txtUw)
+                Exit Sub
+            End If
             Uw = UwTest
         Else
             RgeMsg = "Please input a value for Water Viscosity"
