@@ -16,7 +16,7 @@ Module modVLPCalculations
         Dim flg As String
         Dim J As Integer
 
-        Dim Area As Double = 0.7539822368615503 * wDiam ^ 2
+        Dim Area As Double = 0.7853981633974483 * wDiam ^ 2
 
         ' Properties are taken at the increment midpoint: Pressure 1000 and DeltaP 100 give Pavg
         ' 950.
@@ -29,7 +29,7 @@ Module modVLPCalculations
 
         Zft = Shared_Variables.Zfactor(Ppr, Tpr)
 
-        Ql = 649000.0 * wqo * wBo
+        Ql = 0.0000649 * wqo * wBo
         ' Only free gas, wRp minus wRs, counts; when they are equal Qg is zero and RhoG, L2 and L3
         ' divide by it.
         Qg = 3.27E-07 * Zft * wqo * (wRp - wRs) * (Tbar + 460) / Pavg
@@ -62,7 +62,7 @@ Module modVLPCalculations
             flg = "Bubble"
         ElseIf Qg / Qt < L2 And Ngv < L2 Then
             flg = "Slug"
-        ElseIf L3 < Ngv < L2 Then
+        ElseIf L2 < Ngv And Ngv < L3 Then
             flg = "Transition"
         ElseIf Ngv > L3 Then
             flg = "Mist"
@@ -79,6 +79,7 @@ Module modVLPCalculations
         iselec = 1.75
 
         Do
+            UbPrev = iselec
             nstar = 1488 * iselec * wDiam * RhoL / wMuo
             ' nuv depends only on Vm, so it is the same on every pass; only nstar follows the
             ' guess.
@@ -192,7 +193,6 @@ Module modVLPCalculations
                 UbLow = iselec
                 iselec = (iselec + UbHigh) / 2
             End If
-            UbPrev = iselec
             ' Once J passes 5000 a message shows and the loop ends with iselec as it stands.
             If J > 5000 Then MsgBox("Exiting Do Loop")
             If J > 5000 Then Exit Do
@@ -213,7 +213,7 @@ Module modVLPCalculations
         Else
             fret = 0.0274 * Math.Log10(wMuo + 1) / wDiam ^ 1.371 _
        + 0.161 + 0.569 * Math.Log10(wDiam) - Math.Log10(Vm) * _
-       (0.01 * Math.Log10(wMuo + 1) / wDiam ^ 1.571 + 0.397 + 0.63 * Math.Log(wDiam))
+       (0.01 * Math.Log10(wMuo + 1) / wDiam ^ 1.571 + 0.397 + 0.63 * Math.Log10(wDiam))
             If fret < -iselec * Area / (Qt + iselec * Area) * (1 - Vsl / RhoL) Then
 
             End If
