@@ -128,6 +128,6 @@ Partial Friend Class frmConvert
     ''' Listeners learn of open-document count changes through these events. RaiseEvent does nothing
     ''' when no handler is attached, so raising them needs no null check.
     ''' </summary>
-    Public Event DocumentCountIncrease As DocumentInterface.DocumentCountIncreaseEventHandler
-    Public Event DocumentCountDecrease As DocumentInterface.DocumentCountDecreaseEventHandler
+    Public Event DocumentCountIncrease As DocumentInterface.DocumentCountIncreaseEventHandler Implements DocumentInterface.DocumentCountIncrease
+    Public Event DocumentCountDecrease As DocumentInterface.DocumentCountDecreaseEventHandler Implements DocumentInterface.DocumentCountDecrease
 End Class
