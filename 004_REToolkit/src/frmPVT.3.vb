@@ -101,7 +101,7 @@ Partial Friend Class frmPVT
             A(13) = 0.000002689173
             A(14) = 0.00001100001
             Rc = ((GOR ^ A(1) * (GasGravity ^ A(2)) / OilGravity ^ A(3)) + A(4) * (ResT - 60) ^ A(5) + A(6) * GOR) ^ A(7)
-            Bod = (A(8) + 2 * GOR ^ A(9) / GasGravity * A(10) * (ResT - 60)) ^ 2
+            Bod = (A(8) + 2 * GOR ^ A(9) / GasGravity ^ A(10) * (ResT - 60)) ^ 2
             ' The combined term is the ratio of Rc to Bod, and Bo is quadratic in it.
             Bob = Rc / Bod
             Bo = A(11) + A(12) * Bob + A(13) * Bob ^ 2 + A(14) * (ResT - 60) * APIGravity / GasGravity
@@ -143,11 +143,11 @@ Partial Friend Class frmPVT
         If Correlation = "Vasquez-Beggs" Then
             Co = (5 * GOR + 17.2 * ResT - 1180 * GasGravity + 12.61 * APIGravity - 1433) / (ResP * 10 ^ 5)
         ElseIf Correlation = "McCain" Then
-            Co = (-1.433 + 5 * GOR + 17.2 * ResT - 1180 * GasGravity + 12.61 * APIGravity) / (ResP * 10 ^ 5)
+            Co = (-1433 + 5 * GOR + 17.2 * ResT - 1180 * GasGravity + 12.61 * APIGravity) / (ResP * 10 ^ 5)
         ElseIf Correlation = "Farshad" Then
             Dim L As Double
             L = (GOR ^ 0.1982) * (ResT ^ 0.6685) * (GasGravity ^ (-0.21435)) * (APIGravity ^ 1.0116) * (ResP ^ (-0.1616))
-            Co = 10 ^ (-5.4531 + 0.000503 * L - (0.000000035 * L))
+            Co = 10 ^ (-5.4531 + 0.000503 * L - (0.000000035 * L ^ 2))
         ElseIf Correlation = "DeGhetto" Then
             ' Upper API bounds are inclusive, so 10, 22.3 and 31.1 each fall in the lower band.
             If APIGravity <= 10 Then
@@ -155,13 +155,13 @@ Partial Friend Class frmPVT
             ElseIf APIGravity <= 22.3 Then
                 Co = (-2841.8 + 2.9646 * GOR + 25.5439 * ResT - 1230.5 * GasGravity + 41.91 * APIGravity) / (ResP * 100000)
             ElseIf APIGravity <= 31.1 Then
-                Co = (-705.288 + 2.2246 * GOR + 26.0644 * ResT - -2080.823 * GasGravity - 9.6807 * APIGravity) / (ResP * 100000)
+                Co = (-705.288 + 2.2246 * GOR + 26.0644 * ResT - 2080.823 * GasGravity - 9.6807 * APIGravity) / (ResP * 100000)
             Else
                 Co = (5 * GOR + 17.2 * ResT - 1180 * GasGravity + 12.61 * APIGravity - 1433) / (ResP * 100000)
             End If
         ElseIf Correlation = "Kartoatmodjo-Schmidt" Then
-            ' This form multiplies by ResP, while Vasquez-Beggs and DeGhetto divide by it.
-            Co = 0.0000068257 * (GOR ^ 0.5002) * ResP * (ResT ^ 0.76606) * (GasGravity ^ 0.35505) * (APIGravity ^ 0.3613)
+            ' This form divides by ResP, as Vasquez-Beggs and DeGhetto do.
+            Co = 0.0000068257 * (GOR ^ 0.5002) / ResP * (ResT ^ 0.76606) * (GasGravity ^ 0.35505) * (APIGravity ^ 0.3613)
         ElseIf Correlation = "Almehaideb" Then
             Co = (-70603.2 + 98.404 * GOR + 378.266 * ResT - 6102.03 * GasGravity + 755.345 * APIGravity) / (ResP + 3755.53)
         ElseIf Correlation = "Petrosky" Then
