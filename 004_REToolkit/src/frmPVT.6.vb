@@ -53,6 +53,8 @@ Partial Friend Class frmPVT
             Else
                 SepP = Val(txtSepP3.Text)
             End If
+        Else
+            SepP = 0
         End If
 
         If txtSepT3.Text <> "" Then
@@ -61,6 +63,8 @@ Partial Friend Class frmPVT
             Else
                 SepT = Val(txtSepT3.Text)
             End If
+        Else
+            SepT = 0
         End If
 
         'grab values for reservoir conditions
