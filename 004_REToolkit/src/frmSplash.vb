@@ -1,6 +1,11 @@
 Public Class frmSplash
 
-    Private Sub frmSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSplash_Hidden(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Starts clear, so the window does not show opaque before the fade.
+        Me.Opacity = 0
+    End Sub
+
+    Private Sub frmSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
         Dim intCounter As Integer
 
