@@ -264,6 +264,7 @@ Module _Shared
             canvas = Graphics.FromImage(formImage)
             canvas.CopyFromScreen(frm.Location, Point.Empty, frm.Size)
         End If
+        If canvas IsNot Nothing Then canvas.Dispose()
         Return formImage
     End Function
 #End Region
@@ -673,8 +674,8 @@ Module _Shared
         VAR = VAR / (N - 1)
         SDEV = Math.Sqrt(VAR)
         If VAR <> 0.0 Then
-            SKEW = SKEW / (N * SDEV - 3)
-            CURT = CURT / (N * VAR - 2) - 3.0
+            SKEW = SKEW / (N * SDEV ^ 3)
+            CURT = CURT / (N * VAR ^ 2) - 3.0
         End If
     End Sub
     ''' <summary>
@@ -753,7 +754,7 @@ Module _Shared
         ju = n + 1 'initialize upper limit
         Do While ((ju - jl) > 1)
             jm = Int((ju + jl) / 2) 'compute a midpoint
-            If ((XX(n) > XX(1)) And (X > XX(jm))) Then
+            If ((XX(n) > XX(1)) = (X > XX(jm))) Then
                 jl = jm ' replace lower limit
             Else
                 ju = jm ' replace upper limit
@@ -1135,6 +1136,7 @@ Module _Shared
                     SUM = SUM + TERM
                 Else
                     SUM = SUM - PREV 'in final sum.
+                    Exit For
                 End If
             Next K
             ei = Math.Exp(x) * ((1.0F + SUM) / x)
