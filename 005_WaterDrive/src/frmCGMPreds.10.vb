@@ -199,9 +199,9 @@ Partial Friend Class frmCGMPreds
                     ReportOilCum(ReportPoints) = cl_Np(NumCalcPeriods, NoLayers + 1)
                     ReportWaterCum(ReportPoints) = cl_Wp(NumCalcPeriods, NoLayers + 1)
                     ReportWICum(ReportPoints) = cl_Winj(NumCalcPeriods, NoLayers + 1)
-                    ReportOilRate(k) = cl_Qo(NumCalcPeriods, NoLayers + 1)
-                    ReportWaterRate(k) = cl_Qw(NumCalcPeriods, NoLayers + 1)
-                    ReportWIRate(k) = cl_iw(NumCalcPeriods, NoLayers + 1)
+                    ReportOilRate(ReportPoints) = cl_Qo(NumCalcPeriods, NoLayers + 1)
+                    ReportWaterRate(ReportPoints) = cl_Qw(NumCalcPeriods, NoLayers + 1)
+                    ReportWIRate(ReportPoints) = cl_iw(NumCalcPeriods, NoLayers + 1)
                     ReportWOR(k) = ReportWaterRate(k) / ReportOilRate(k)
                     Reportfw(k) = 1 / (1 + (1 / ReportWOR(k)))
                 Next k
