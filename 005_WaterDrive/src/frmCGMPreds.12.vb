@@ -74,7 +74,7 @@ Partial Friend Class frmCGMPreds
                 gridPostBreakthrough.Item(iRow, 1) = Format(bt_Winj(iRow) * 0.15898730400000016, "N2")
                 gridPostBreakthrough.Item(iRow, 2) = Format(bt_Ea(iRow), "N4")
                 gridPostBreakthrough.Item(iRow, 3) = Format(bt_Qi_QiBT(iRow), "N4")
-                gridPostBreakthrough.Item(iRow, 4) = Format(bt_Qi(iRow) * 0.15898730400000016, "N4")
+                gridPostBreakthrough.Item(iRow, 4) = Format(bt_Qi(iRow), "N4")
                 gridPostBreakthrough.Item(iRow, 5) = Format(bt_dfwdSw(iRow), "N4")
                 gridPostBreakthrough.Item(iRow, 6) = Format(bt_Sw2(iRow), "N4")
                 gridPostBreakthrough.Item(iRow, 7) = Format(bt_fw2(iRow), "N4")
