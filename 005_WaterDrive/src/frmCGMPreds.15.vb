@@ -220,6 +220,7 @@ Partial Friend Class frmCGMPreds
 
         ' The one-point-smaller font was for the input page only; the rest of the report uses the
         ' full report size.
+        Dim f0 As Font = f1
         f1 = New Font(_Shared.ReportFont, _Shared.ReportFontSize, FontStyle.Regular)
 
         r = GetPageRect()
@@ -328,8 +329,8 @@ Partial Friend Class frmCGMPreds
         r2.Y += r2.Height + 15
         Dim m2 As New MemoryStream
         chartBaseWORRecovery.SaveImage(m2, ChartImageFormat.Png)
-        bmp = New Bitmap(m2)
-        _c1pdf.DrawImage(bmp, r2, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
+        Dim bmp2 As New Bitmap(m2)
+        _c1pdf.DrawImage(bmp2, r2, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
         ' combined layer charts
         _c1pdf.NewPage()
@@ -343,14 +344,14 @@ Partial Friend Class frmCGMPreds
 
         Dim m3 As New MemoryStream
         chartSimpleProfile.SaveImage(m3, ChartImageFormat.Png)
-        bmp = New Bitmap(m3)
-        _c1pdf.DrawImage(bmp, r2, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
+        Dim bmp3 As New Bitmap(m3)
+        _c1pdf.DrawImage(bmp3, r2, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
         r2.Y += r2.Height + 15
         Dim m4 As New MemoryStream
         chartWORRecovery.SaveImage(m4, ChartImageFormat.Png)
-        bmp = New Bitmap(m4)
-        _c1pdf.DrawImage(bmp, r2, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
+        Dim bmp4 As New Bitmap(m4)
+        _c1pdf.DrawImage(bmp4, r2, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 #End Region
 
 #Region "Results"
@@ -728,6 +729,18 @@ Partial Friend Class frmCGMPreds
         Catch ex As Exception
             MessageBox.Show(ex.Message, Text)
         Finally
+            s.Dispose()
+            f0.Dispose()
+            f1.Dispose()
+            f2.Dispose()
+            bmp.Dispose()
+            bmp2.Dispose()
+            bmp3.Dispose()
+            bmp4.Dispose()
+            m1.Dispose()
+            m2.Dispose()
+            m3.Dispose()
+            m4.Dispose()
 
         End Try
 
