@@ -81,11 +81,11 @@ Partial Friend Class frmCGMPreds
 
         'Schedule
 
-        StartDate = Date.ParseExact("01/06/2007", "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
-        ' In a custom format, "/" stands for the current culture's date separator. Both of these
-        ' literals parse only where that separator is "/"; elsewhere ParseExact throws
-        ' FormatException.
-        EndDate = Date.ParseExact("31/01/2050", "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+        StartDate = Date.ParseExact("01/06/2007", "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+        ' In a custom format, "/" stands for the given culture's date separator. The invariant
+        ' culture's separator is "/", so both of these literals parse whatever the system's
+        ' own date separator is.
+        EndDate = Date.ParseExact("31/01/2050", "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
         dtSStartDate.Value = StartDate
         dtSEndDate.Value = EndDate
         ReportFrequency = 0
