@@ -481,8 +481,8 @@ Partial Class frmCGMPreds
         Dim Yt() As Double
         Dim Ya2() As Double
         ReDim Yt(N)
-        ReDim Y2(N)
-        ReDim Ya2(N)
+        ReDim Y2(Max(M, N))
+        ReDim Ya2(M)
         For j = 1 To M
             For k = 1 To N
                 Yt(k) = YA(j, k)
