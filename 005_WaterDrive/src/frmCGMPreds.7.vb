@@ -78,7 +78,7 @@ Partial Class frmCGMPreds
 
             ' Save Porosity
             Double.TryParse(txtPorosity.Text, styles, curC, Porosity)
-            m_xmlWriter.WriteElementString("Porosity", Porosity)
+            m_xmlWriter.WriteElementString("Porosity", Porosity.ToString(invC))
 
             ' Save Permeability
             Double.TryParse(txtPermeability.Text, styles, curC, Permeability)
