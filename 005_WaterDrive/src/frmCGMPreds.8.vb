@@ -113,9 +113,10 @@ Partial Friend Class frmCGMPreds
         title = "Please input a value"
 
         'Check and read data
+        Try
         If txtUo.Text <> "" Then
-            ' Double.Parse raises FormatException on non-numeric text; nothing in this sub catches
-            ' it.
+            ' Double.Parse raises FormatException on non-numeric text; the Catch below shows a
+            ' message and leaves the sub.
             Muo = Double.Parse(txtUo.Text, styles, curC)
         Else
             msg = "Please input a value for " & lblUo.Text
@@ -317,6 +318,10 @@ Partial Friend Class frmCGMPreds
         If txtNpFillup.Text <> "" Then
             NpFillup = Double.Parse(txtNpFillup.Text, styles, curC)
         End If
+        Catch ex As FormatException
+            MsgBox("Please input numeric values only", mystyle, title)
+            Exit Sub
+        End Try
 
         If dtSStartDate.Text.Length > 0 And IsDate(dtSStartDate.Text) Then
             StartDate = DateAdd(DateInterval.Day, 1, FindEOPM(dtSStartDate.Value))
@@ -374,7 +379,12 @@ Partial Friend Class frmCGMPreds
         STOOIP = PoreVolume * (1 - Sgi - Swc) / Bo
 
         ' Called before BTMobility and Swbarmin are read below.
+        Try
         Find_Swbarbt()
+        Catch ex As FormatException
+            MsgBox("Please input numeric values only", mystyle, title)
+            Exit Sub
+        End Try
         'find maximum allowable gas saturation
         Dim a, Sgi_max As Double
 
