@@ -143,6 +143,10 @@ Partial Friend Class frmChemicalFlood
             MYears = 50
             Me.txtM.Text = MYears
         End If
+        If MYears < 0 Then
+            MYears = 0
+            Me.txtM.Text = MYears
+        End If
         ' One header row plus one row per year.
         Me.tblPatternPerYear.Rows.Count = MYears + 1
         Call gridfill_gridPatternsPerYear(MYears)
@@ -156,6 +160,10 @@ Partial Friend Class frmChemicalFlood
         MYears = Me.txtM.Text
         If MYears > 50 Then
             MYears = 50
+            Me.txtM.Text = MYears
+        End If
+        If MYears < 0 Then
+            MYears = 0
             Me.txtM.Text = MYears
         End If
         Me.tblPatternPerYear.Rows.Count = MYears + 1
