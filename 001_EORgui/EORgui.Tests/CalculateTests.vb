@@ -134,4 +134,29 @@ Public Class CalculateTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub CO2FloodReportsAnUnreadableInputAndRunsNothing()
+        Dim f As Form = ModelFormTests.Opened(GetType(frmCO2Flood))
+        CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        For Each box In New String() {"txtPERM", "txtM"}
+            Dim old As String = Text(f, box).Text
+            Text(f, box).Text = "1O0"
+            Assert.Single(Run(f))
+            Assert.Equal("", Text(f, "txtboxResults").Text)
+            Text(f, box).Text = old
+        Next
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub TheYearlyChemicalFloodReportEndsOnTheLastMonthsCumulative()
+        Dim f As Form = ModelFormTests.Opened(GetType(frmChemicalFlood))
+        CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        Member(f, "lstFrequency").SelectedIndex = 2
+        Run(f)
+        Dim last As Double = Member(f, "cCumOil")(Member(f, "NumCalcPeriods"))
+        Assert.Equal(last, Member(f, "ReportOilCum")(Member(f, "ReportPoints")), 6)
+        f.Close()
+    End Sub
+
 End Class

@@ -113,4 +113,33 @@ Public Class ModelFormTests
         f.Close()
     End Sub
 
+    <Theory>
+    <InlineData(GetType(frmCO2Flood))>
+    <InlineData(GetType(frmChemicalFlood))>
+    Sub ANegativeProjectLifeLeavesThePatternTableItsHeader(ByVal t As Type)
+        Dim f As Form = Opened(t)
+        CType(Member(f, "txtM"), TextBox).Text = "-3"
+        CallPrivate(f, "txtM_Leave", Nothing, EventArgs.Empty)
+        CallPrivate(f, "txtM_LostFocus", Nothing, EventArgs.Empty)
+        Assert.Equal(1, Member(f, "tblPatternPerYear").Rows.Count)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ACO2CaseKeepsItsDebtAndAFailedSaveLeavesTheFileWhole()
+        Dim f As Form = Opened(GetType(frmCO2Flood))
+        Dim file As String = Path.Combine(Path.GetTempPath(), "p001debt.CO2")
+        CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        CType(Member(f, "cboIDEBT"), ComboBox).SelectedIndex = 1
+        CType(Member(f, "txtPCTDBT"), TextBox).Text = "0.4"
+        CallPrivate(f, "SaveData", file)
+        CType(Member(f, "txtIYPL"), TextBox).Text = ""
+        Assert.Single(AnswerDialogs(Sub() CallPrivate(f, "SaveData", file)))
+        CallPrivate(f, "NewFile")
+        Assert.Empty(AnswerDialogs(Sub() CallPrivate(f, "LoadData", file)))
+        Assert.Equal("SLAUGHTER", CType(Member(f, "txtTitle"), TextBox).Text)
+        Assert.Equal("0.4", CType(Member(f, "txtPCTDBT"), TextBox).Text)
+        f.Close()
+    End Sub
+
 End Class
