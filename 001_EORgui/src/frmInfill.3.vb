@@ -35,7 +35,7 @@ Partial Friend Class frmInfill
 				Do While .Read
 					' IsStartElement skips end tags that carry the same name.
 					If .Name.Equals("Title") AndAlso .IsStartElement Then
-						.Read()
+						If Not .IsEmptyElement Then .Read()
 						TITLE = .Value
 						' An empty title or a zero value leaves the control's existing text
 						' unchanged.
@@ -233,9 +233,9 @@ Partial Friend Class frmInfill
 						xklayers = .Value
 					ElseIf .Name.Equals("StartDate") AndAlso .IsStartElement Then
 						.Read()
-						' In this pattern "/" stands for the current culture's date separator. The
-						' stored text must use that separator.
-						StartDate = Date.ParseExact(.Value(), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+						' Any run of non-digits between the parts is read as the date separator, so
+						' the date reads the same under every culture.
+						StartDate = Date.ParseExact(System.Text.RegularExpressions.Regex.Replace(.Value(), "\D+", "/"), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 						dtSStartDate.Value = StartDate
 					ElseIf .Name.Equals("CalcFrequency") AndAlso .IsStartElement Then
 						.Read()
