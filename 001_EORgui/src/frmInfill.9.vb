@@ -73,13 +73,13 @@ Partial Friend Class frmInfill
             txtVISWTR.Text = Format(VISWTR, "0.0000")
         End If
         If txtSGGV.Text = "" Then
-            ' Log here is the natural log, and Log(64.7 / 114.7) is about -0.5725. So SGGV falls
-            ' below 0.8 when APIV * VTEMP is positive.
-            SGGV = 0.8 * (1 + 0.00005915 * APIV * VTEMP * Log(64.7 / 114.7))
+            ' Dividing by Log(10) makes this a base-10 log, and Log(64.7 / 114.7) is negative. So
+            ' SGGV falls below 0.8 when APIV * VTEMP is positive.
+            SGGV = 0.8 * (1 + 0.00005912 * APIV * VTEMP * Log(64.7 / 114.7) / Log(10))
             txtSGGV.Text = Format(SGGV, "0.0000")
         End If
         If txtGORV.Text = "" Then
-            ' Dividing by Log(10) makes this a base-10 log, unlike the line above.
+            ' Dividing by Log(10) makes this a base-10 log, as in the line above.
             Y = SGGV * (1 + 0.00005912 * APIV * VTEMP * Log(64.7 / 114.7) / Log(10))
             ' An APIV of exactly 30 takes the second set of coefficients.
             If APIV > 30 Then 'Cases
