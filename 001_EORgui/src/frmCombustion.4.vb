@@ -305,11 +305,10 @@ Partial Friend Class frmCombustion
                     PATI(I) = tblPatternPerYear(I, 2)
 
                     ' Each string holds ten years: 1-10, 11-20, 21-30, 31-40 and 41-50. The
-                    ' separator is dropped only after year 10, 20, 30 or 40, so a block that
-                    ' MYears cuts short ends with ", ". For example, MYears = 12 gives String2 =
-                    ' "a, b, ".
+                    ' separator is dropped after year 10, 20, 30 or 40 and after the last year,
+                    ' so MYears = 12 gives String2 = "a, b".
                     If I > 0 And I <= 10 Then
-                        If I < 10 Then
+                        If I < 10 And I < MYears Then
                             PATI_String1 = PATI_String1 & PATI(I).ToString(invC) & ", "
                         Else
                             PATI_String1 = PATI_String1 & PATI(I).ToString(invC)
@@ -317,21 +316,21 @@ Partial Friend Class frmCombustion
                         End If
 
                     ElseIf I > 10 And I <= 20 Then
-                        If I < 20 Then
+                        If I < 20 And I < MYears Then
                             PATI_String2 = PATI_String2 & PATI(I).ToString(invC) & ", "
                         Else
                             PATI_String2 = PATI_String2 & PATI(I).ToString(invC)
                         End If
 
                     ElseIf I > 20 And I <= 30 Then
-                        If I < 30 Then
+                        If I < 30 And I < MYears Then
                             PATI_String3 = PATI_String3 & PATI(I).ToString(invC) & ", "
                         Else
                             PATI_String3 = PATI_String3 & PATI(I).ToString(invC)
                         End If
 
                     ElseIf I > 30 And I <= 40 Then
-                        If I < 40 Then
+                        If I < 40 And I < MYears Then
                             PATI_String4 = PATI_String4 & PATI(I).ToString(invC) & ", "
                         Else
                             PATI_String4 = PATI_String4 & PATI(I).ToString(invC)
