@@ -126,6 +126,39 @@ Public Class ModelFormTests
     End Sub
 
     <Fact>
+    Sub AnAreaTypedAfterTheUnitChangedIsConvertedFromThatUnit()
+        For Each t In New Type() {GetType(frmCombustion), GetType(frmInfill), GetType(frmPolymer)}
+            Dim f As Form = Opened(t)
+            Dim area As TextBox = CType(Member(f, "txtArea"), TextBox)
+            Dim unit As ComboBox = CType(Member(f, "cboArea"), ComboBox)
+            area.Text = ""
+            unit.SelectedIndex = 1      ' square feet, chosen while the box is empty
+            area.Text = "43560"
+            unit.SelectedIndex = 0
+            Assert.Equal(1, Double.Parse(area.Text), 6)
+            f.Close()
+        Next
+    End Sub
+
+    <Theory>
+    <InlineData(GetType(frmCombustion), "txtDEPTH")>
+    <InlineData(GetType(frmInfill), "cboIARRP")>
+    <InlineData(GetType(frmPolymer), "cboIOPT")>
+    Sub ACaseWithABlankTitleBringsBackTheValueAfterIt(ByVal t As Type, ByVal nextValue As String)
+        Dim f As Form = Opened(t)
+        Dim file As String = Path.Combine(Path.GetTempPath(), "p001blanktitle." & t.Name)
+        Dim box As Control = CType(Member(f, nextValue), Control)
+        Dim combo As ComboBox = TryCast(box, ComboBox)
+        CType(Member(f, "txtTitle"), TextBox).Text = ""
+        If combo IsNot Nothing Then combo.SelectedIndex = 1 Else box.Text = "3000"
+        Assert.Empty(AnswerDialogs(Sub() CallPrivate(f, "SaveData", file)))
+        If combo IsNot Nothing Then combo.SelectedIndex = 0 Else box.Text = ""
+        Assert.Empty(AnswerDialogs(Sub() CallPrivate(f, "LoadData", file)))
+        If combo IsNot Nothing Then Assert.Equal(1, combo.SelectedIndex) Else Assert.Equal("3000", box.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub ACO2CaseKeepsItsDebtAndAFailedSaveLeavesTheFileWhole()
         Dim f As Form = Opened(GetType(frmCO2Flood))
         Dim file As String = Path.Combine(Path.GetTempPath(), "p001debt.CO2")
@@ -139,6 +172,19 @@ Public Class ModelFormTests
         Assert.Empty(AnswerDialogs(Sub() CallPrivate(f, "LoadData", file)))
         Assert.Equal("SLAUGHTER", CType(Member(f, "txtTitle"), TextBox).Text)
         Assert.Equal("0.4", CType(Member(f, "txtPCTDBT"), TextBox).Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub TheInfillGasGravityDefaultIsTheSeparatorCorrelation()
+        Dim f As Form = Opened(GetType(frmInfill))
+        CType(Member(f, "txtVTOP"), TextBox).Text = "5000"
+        CType(Member(f, "txtAPI"), TextBox).Text = "30"
+        CType(Member(f, "txtVTEMP"), TextBox).Text = ""
+        CType(Member(f, "txtSGGV"), TextBox).Text = ""
+        Press(f, "btnResetDefaults1")
+        Dim expected As Double = 0.8 * (1 + 0.00005912 * 30 * 145 * Math.Log10(64.7 / 114.7))
+        Assert.Equal(expected, Double.Parse(CType(Member(f, "txtSGGV"), TextBox).Text), 4)
         f.Close()
     End Sub
 
