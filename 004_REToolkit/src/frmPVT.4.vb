@@ -56,6 +56,8 @@ Partial Friend Class frmPVT
             Else
                 SepP = Val(txtSepP1.Text)
             End If
+        Else
+            SepP = 0
         End If
 
         If txtSepT1.Text <> "" Then
@@ -66,6 +68,8 @@ Partial Friend Class frmPVT
             Else
                 SepT = Val(txtSepT1.Text)
             End If
+        Else
+            SepT = 0
         End If
 
         If txtResT1.Text <> "" Then
