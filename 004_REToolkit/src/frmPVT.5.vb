@@ -47,6 +47,8 @@ Partial Friend Class frmPVT
             Else
                 SepP = Val(txtSepP2.Text)
             End If
+        Else
+            SepP = 0
         End If
         If txtSepT2.Text <> "" Then
             If AppUnits = "Metric" Then
@@ -56,6 +58,8 @@ Partial Friend Class frmPVT
                 SepT = Val(txtSepT2.Text)
             End If
 
+        Else
+            SepT = 0
         End If
 
         If txtResT2.Text <> "" Then
