@@ -159,4 +159,25 @@ Public Class CalculateTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub SteamFloodYearlyReportEndsOnTheLastMonthsTotals()
+        Dim f As Form = ModelFormTests.Opened(GetType(frmSteamFlood))
+        For Each kv In New Dictionary(Of String, String) From {{"txtDepth", "3000"}, {"txtTNET", "50"}, {"txtPERM", "100"},
+                {"txtPOROS", "0.3"}, {"txtArea", "40"}, {"txtEHTI", "0.3"}, {"txtDIP", "1"}, {"txtAPI", "15"}}
+            Text(f, kv.Key).Text = kv.Value
+        Next
+        For i As Integer = 1 To 6
+            Press(f, "btnReset" & i)
+        Next
+        ' A start in July: the last year's months run on past the last whole calendar year.
+        SetOwn(Member(f, "dtSStartDate"), "Value", New Date(2008, 7, 1))
+        Dim profiles As Object = Member(f, "gridProfiles")
+        Assert.Empty(AnswerDialogs(Sub() Press(f, "btnCalculate")))
+        Dim monthly As String = CStr(profiles(profiles.Rows.Count - 1, 5))
+        Member(f, "lstFrequency").SelectedIndex = 2
+        Assert.Empty(AnswerDialogs(Sub() Press(f, "btnCalculate")))
+        Assert.Equal(monthly, CStr(profiles(profiles.Rows.Count - 1, 5)))
+        f.Close()
+    End Sub
+
 End Class

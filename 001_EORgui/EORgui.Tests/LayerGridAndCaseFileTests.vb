@@ -48,4 +48,20 @@ Public Class LayerGridAndCaseFileTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub ASteamFloodTableRowWithEmptyCellsIsStoredWhenTheGridIsLeft()
+        Dim f As Form = ModelFormTests.Opened(GetType(frmSteamFlood))
+        Dim steam As Object = Member(f, "gridSteam")
+        steam(1, 0) = "100" : steam(1, 1) = "328"
+        CallPrivate(f, "gridSteam_Leave", Nothing, EventArgs.Empty)
+        Assert.Equal(100, CType(Member(f, "PTAB"), Double())(1))
+        Assert.Equal(328, CType(Member(f, "TTAB"), Double())(1))
+        Dim viscosity As Object = Member(f, "gridViscosity")
+        viscosity(1, 0) = "200" : viscosity(1, 1) = "2"
+        CallPrivate(f, "gridViscosity_Leave", Nothing, EventArgs.Empty)
+        Assert.Equal(200, CType(Member(f, "TIAB"), Double())(1))
+        Assert.Equal(2, CType(Member(f, "UMUTB"), Double())(1))
+        f.Close()
+    End Sub
+
 End Class

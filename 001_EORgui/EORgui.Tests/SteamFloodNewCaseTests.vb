@@ -38,4 +38,14 @@ Public Class SteamFloodNewCaseTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub AWellboreDepthThatIsNoNumberIsAskedFor()
+        Dim f As Form = ModelFormTests.Opened(GetType(frmSteamFlood))
+        CType(Member(f, "txtDepth"), Control).Text = "3000 ft"
+        Assert.Equal({"Please input a value"}, AnswerDialogs(Sub() Press(f, "btnReset4")).ToArray)
+        CType(Member(f, "txtDepth"), Control).Text = "3000"
+        Assert.Empty(AnswerDialogs(Sub() Press(f, "btnReset4")))
+        f.Close()
+    End Sub
+
 End Class
