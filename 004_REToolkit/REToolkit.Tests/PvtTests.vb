@@ -226,4 +226,41 @@ Public Class PvtTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub CompressibilityAndFvfFollowTheirCorrelations()
+        Dim f As frmPVT = ShownPvt()
+        SetText(f, "txtAPIGravity5", "30", "txtGasGravity5", "0.75", "txtResT5", "200", "txtGOR5", "600", "txtResP5", "3000")
+        Press(f, "btnCalculateCo")
+        Dim co = Member(f, "gridCoCorrelation")
+        ' McCain's compressibility is the Vasquez-Beggs one; Farshad's log term takes L squared;
+        ' DeGhetto's medium oil subtracts its gas gravity term.
+        Assert.Equal(co(1, 4), co(2, 4))
+        Assert.Equal(0.00001162, Val(co(3, 4)), 7)
+        Assert.Equal(0.0000133, Val(co(4, 4)), 7)
+        ' Dindoruk-Christman raises the gas gravity to its coefficient.
+        SetText(f, "txtAPIGravity3", "35", "txtGasGravity3", "0.75", "txtResT3", "200", "txtGOR3", "600", "txtResP3", "3000")
+        Press(f, "btnCalculateFVF")
+        Assert.Equal(1.3247, CDbl(Member(f, "gridBoCorrelation")(13, 4)), 3)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub EmptiedSeparatorEntriesAreNoLongerUsed()
+        Dim f As frmPVT = ShownPvt()
+        For Each t In {Tuple.Create("1", "btnCalculatePb", "txtAvgPb", "txtGOR1", "600"),
+                       Tuple.Create("2", "btnCalculateGOR", "txtAvgGOR", "txtPb2", "2500"),
+                       Tuple.Create("3", "btnCalculateFVF", "txtAvgBo", "txtGOR3", "600")}
+            SetText(f, "txtAPIGravity" & t.Item1, "35", "txtGasGravity" & t.Item1, "0.75", "txtResT" & t.Item1, "200", "txtResP3", "3000", t.Item4, t.Item5)
+            Press(f, t.Item2)
+            Dim plain As String = Member(f, t.Item3).Text
+            SetText(f, "txtSepP" & t.Item1, "300", "txtSepT" & t.Item1, "100")
+            Press(f, t.Item2)
+            Assert.NotEqual(plain, Member(f, t.Item3).Text)
+            SetText(f, "txtSepP" & t.Item1, "", "txtSepT" & t.Item1, "")
+            Press(f, t.Item2)
+            Assert.Equal(plain, Member(f, t.Item3).Text)
+        Next
+        f.Close()
+    End Sub
+
 End Class
