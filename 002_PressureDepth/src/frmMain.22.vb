@@ -85,9 +85,13 @@ Partial Public Class frmMain
 
             NoPVTFluids = NoPVTFluids + 1
             PVTName(NoPVTFluids) = SelectDescription
-            ' Prefixing the gradient number keeps chart series names unique even when two
-            ' gradients share a description.
-            PVTSeriesName(NoPVTFluids) = NoPVTFluids & PVTName(NoPVTFluids)
+            ' Prefixing a number, starting at the gradient number and raised until no series uses
+            ' the name, keeps chart series names unique even when two gradients share a description.
+            Dim SeriesNo As Integer = NoPVTFluids
+            Do While chartMain.Series.IndexOf(SeriesNo & PVTName(NoPVTFluids)) <> -1 Or chartExcess.Series.IndexOf(SeriesNo & PVTName(NoPVTFluids)) <> -1
+                SeriesNo = SeriesNo + 1
+            Loop
+            PVTSeriesName(NoPVTFluids) = SeriesNo & PVTName(NoPVTFluids)
 
             Call FIT(SelectPressure, SelectDepth, SelectNumberPoints, SelectSigValue, 0, AConst, BGrad, ABDEVD)
 
@@ -149,9 +153,8 @@ Partial Public Class frmMain
                 End If
             Next
 
-            ' FindString returns the first item that begins with this text, so it can land on an
-            ' earlier gradient whose name starts the same way.
-            selectedIndex = lstPVTName.FindString(PVTName(NoPVTFluids))
+            ' The new gradient was added last, so it sits at the final index.
+            selectedIndex = lstPVTName.Items.Count - 1
             lstPVTName.SelectedIndex = selectedIndex
 
             ' Val returns 0 when the setting is not numeric, and that value becomes the line
