@@ -426,6 +426,82 @@ Public Class InputJobTests
     End Function
 
     <Fact>
+    Public Sub GradientInBar_EndPressuresStayOnTheWellsRangeAndKeepTheirValueOnRecalculate()
+        Using f = Example()
+            f.cboUnitsPressure.SelectedIndex = 1
+            Answer(Sub() Press(f.btnAddFluid), Steps(Clicking("Yes"), Typing("Brine")))
+            f.rdoFluid4.Checked = True
+            f.txtHydrostaticGradient.Text = "0.465" : f.txtDepthPVT.Text = "7500" : f.txtPressurePVT.Text = "196.5"
+            Answer(Sub() Press(f.btnCalcPVT), Clicking("Yes", "OK"))
+            Dim p1 As Double = PressurePVT(NoPVTFluids, 1), p3 As Double = PressurePVT(NoPVTFluids, 3)
+            Assert.InRange(p1, f.MinPressure(1) * 0.8, f.MinPressure(1) + 0.001)
+            Assert.InRange(p3, f.MaxPressure(1) - 0.001, f.MaxPressure(1) * 1.2)
+            Answer(Sub() Press(f.btnCalcPVT), Clicking("Yes", "OK"))
+            Assert.Equal(p1, PressurePVT(NoPVTFluids, 1), 6)
+            Assert.Equal(p3, PressurePVT(NoPVTFluids, 3), 6)
+            f.cboUnitsPressure.SelectedIndex = 0
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImportPointsAndLog_ReadTheDecimalPointInACommaCulture()
+        Dim csv As String = Path.Combine(tmp, "points.csv"), log As String = Path.Combine(tmp, "log.las")
+        IO.File.WriteAllLines(csv, {"7001.5,3000.25", "7002.5,3000.75"})
+        IO.File.WriteAllLines(log, {"7400.5 50.5", "7401.5 60.5"})
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Using f = Example()
+                Answer(Sub() Press(f.btnImportCSV1), Typing(csv))
+                Assert.Equal(7001.5, f.Depth(1, 1))
+                Assert.Equal(3000.25, f.Pressure(1, 1))
+                Answer(Sub() Press(f.btnAddLog), Steps(Clicking("Yes"), Typing("GR2")))
+                Answer(Sub() Press(f.btnImportCSV3), Typing(log))
+                Assert.Equal(7400.5, f.RawLogDepth(1))
+                Assert.Equal(50.5, f.RawLogValue(1))
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FluidGradient_AddedAfterADeleteUnderAnEarlierName_GetsItsOwnSeriesAndSelection()
+        Using f = Example()
+            Dim last As String = PVTName(3)
+            f.lstPVTName.SelectedIndex = 0
+            Answer(Sub() Press(f.btnDelFluid), Clicking("Yes"))
+            Answer(Sub() Press(f.btnAddFluid), Steps(Clicking("Yes"), Typing(last)))
+            Assert.Equal(3, NoPVTFluids)
+            Assert.Equal(2, f.lstPVTName.SelectedIndex)
+            Assert.NotEqual(f.PVTSeriesName(2), f.PVTSeriesName(3))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeleteWell_LeavesItsLogOnNoOtherWell()
+        Using f = Example()
+            Answer(Sub() Press(f.btnAddWell), Steps(Typing("W2"), Typing("01-Jan-2020")))
+            Answer(Sub() Press(f.btnAddLog), Steps(Clicking("Yes"), Typing("GR W2")))
+            Assert.Equal(2, f.LogWell(2))
+            f.lstWellName.SelectedIndex = 1
+            Answer(Sub() Press(f.btnDelWell), Clicking("Yes"))
+            Assert.Equal(1, f.LogWell(1))
+            Assert.Equal(0, f.LogWell(2))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaveAndOpenAnEmptyCase_OpensWithoutAnError()
+        Dim file As String = Path.Combine(tmp, "empty.pdp")
+        Using f = Started()
+            Answer(Sub() Press(f.SaveDocumentAsButton), Typing(file))
+            Assert.Empty(Answer(Sub() CallPrivate(f, "LoadData", file)))
+            Assert.Equal(0, f.NoWells)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub GasOilAndHydrostaticGradients_FollowTheirDensities()
         Using f = Example()
             Dim gas = StoreGradient(f, Sub()
