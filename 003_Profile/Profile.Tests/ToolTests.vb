@@ -390,4 +390,102 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    ''' <summary>Issue 44: semi-annual periods reach the last month, a new case takes months typed into its grid.</summary>
+    <Fact>
+    Sub ActualProfileSemiAnnualAndTypedHistory()
+        Dim csv As String = Path.Combine(Path.GetTempPath(), "ProfileTests", "junejuly.csv")
+        Directory.CreateDirectory(Path.GetDirectoryName(csv))
+        IO.File.WriteAllLines(csv, {"Month,ProdDays,Oil,Gas,Water", "01/06/2015,30,3100,1550,310", "01/07/2015,31,3100,1550,310"})
+        Dim f = Shown(Of frmActual)()
+        Answer(Sub() Click(f, "btnImportProfile_Click"), csv)
+        f.txtInPlace.Text = "1000"
+        f.txtRecovery.Text = "300"
+        f.cboCalcFrequency.SelectedIndex = 1
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        Dim cum() As Double = Member(f, "CalcCumOilVolume")
+        Assert.Equal(6200.0, cum(CInt(Member(f, "CalcPoints"))), 3)
+        f.Close()
+        f = Shown(Of frmActual)()
+        Answer(Sub() Click(f, "btnNew_Click"))
+        f.C1FlexInput(1, 0) = "Jan-2015" : f.C1FlexInput(1, 2) = "3100"
+        CallPrivate(f, "C1FlexInput_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(1, CInt(Member(f, "NoHistoryPoints")))
+        Assert.Equal(3100.0, CType(Member(f, "HistOilVolume"), Double())(1))
+        f.Close()
+    End Sub
+
+    ''' <summary>Issue 44: a harmonic fit reaches the last selected time and dates its abandonment.</summary>
+    <Fact>
+    Sub ActualProfileHarmonicAbandonment()
+        Dim f As frmActual = ImportedHistory()
+        Dim times(1000) As Double, rates(1000) As Double
+        For i As Integer = 1 To 12
+            times(i) = New Date(2015, 1, 1).ToOADate() + (i - 1) * 30
+            rates(i) = 1000 / (1 + 0.002 * (i - 1) * 30)
+        Next
+        SetMember(f, "SelectTime", times)
+        SetMember(f, "SelectRate", rates)
+        SetMember(f, "SelectNumberPoints", 12)
+        f.chkAnchor.Checked = False
+        f.chkChart.Checked = True
+        f.rdoDecline2.Checked = True
+        Answer(Sub() CallPrivate(f, "Best_Fit"))
+        Dim fit() As Double = Member(f, "TimeFit")
+        Assert.Equal(times(12), fit(100), 6)
+        f.txtDeclQa.Text = "100"
+        Assert.Empty(Answer(Sub() Click(f, "btnPredict_Click")))
+        ' q = qi / (1 + a t) falls to 100 after (qi / 100 - 1) / a days, about 4500.
+        Dim t As Double = (CDbl(f.txtDeclQi.Text) / 100 - 1) / CDbl(f.txtDeclA.Text)
+        Assert.Equal(New Date(2015, 1, 1).AddDays(t).Date, Date.Parse(f.txtTa.Text).Date)
+        f.Close()
+    End Sub
+
+    ''' <summary>Issue 44: earth temperatures keep every survey node and the metric gradient.</summary>
+    <Fact>
+    Sub QuicklookEarthTemperatures()
+        For Each metric As Boolean In {False, True}
+            Dim f = Shown(Of frmQuickVLPIPR)()
+            If metric Then f.cboUnits.SelectedIndex = 1
+            ' Separator P, T, reservoir P, T, GOR; WHP, gradient, min and max rate; survey rows.
+            Dim v() As String = If(metric, {"7", "15", "300", "90", "70", "15", "2.7", "30", "500"},
+                                           {"100", "60", "4500", "200", "400", "200", "1.5", "200", "3000"})
+            f.txtSepP.Text = v(0) : f.txtSepT.Text = v(1) : f.txtResP.Text = v(2) : f.txtResT.Text = v(3) : f.txtGOR.Text = v(4)
+            f.txtAPIGravity.Text = "35" : f.txtGasGravity.Text = "0.75" : f.txtSalinity.Text = "50000"
+            Assert.Empty(Answer(Sub() Click(f, "btnCalcPVT_Click")))
+            Dim rows = If(metric, {New Double() {0, 0, 7.6}, New Double() {1500, 1500, 7.6}},
+                                  {New Double() {100, 100, 2.992}, New Double() {5000, 5000, 2.992}, New Double() {5050, 5050, 2.992}})
+            For r As Integer = 0 To rows.Length - 1
+                For c As Integer = 0 To 2
+                    f.gridWellInput(r + 1, c) = rows(r)(c)
+                Next
+            Next
+            f.txtWHP.Text = v(5) : f.txtWatercut.Text = "0.2" : f.txtProdGOR.Text = v(4) : f.txtGeoGrad.Text = v(6)
+            f.txtHeatTrans.Text = "2" : f.txtMinRate.Text = v(7) : f.txtMaxRate.Text = v(8)
+            f.lstPoints.SelectedIndex = 4
+            Answer(Sub() Click(f, "btnCalcVLP_Click"))
+            Dim earthT() As Double = Member(f, "EarthT")
+            If metric Then
+                ' 90 °C less 2.7 °C per 100 m over 1500 m.
+                Assert.Equal(90 - 2.7 * 15, (earthT(1) - 32) / 1.8, 2)
+            Else
+                ' 200 °F less 1.5 °F per 100 ft over 4950 ft, with the node at 5000 ft kept.
+                Assert.Contains(5000.0, CType(Member(f, "CalcMD"), Double()))
+                Assert.Equal(200 - 1.5 * 49.5, earthT(1), 3)
+            End If
+            f.Close()
+        Next
+    End Sub
+
+    ''' <summary>Issue 44: a rate that does not read as a number stops the back-calculation.</summary>
+    <Fact>
+    Sub BackCalculateStopsAtAnUnreadableInput()
+        Dim f = Shown(Of frmBackCalcDecline)()
+        f.txtQi.Text = "10"
+        f.txtQf.Text = "5 Mstb/d"
+        f.txtTime.Text = "365"
+        f.rdoDecline1.Checked = True
+        Assert.Equal({"Please input a value for Final Production Rate"}, Answer(Sub() Click(f, "btnCalculatePI_Click")))
+        f.Close()
+    End Sub
+
 End Class
