@@ -9,10 +9,10 @@ Partial Public Class frmPVT
         If txtResT4.Text <> "" And OLDlstUoResT <> lstUoResT.SelectedIndex Then
             OLDlstUoResT = lstUoResT.SelectedIndex
             If lstUoResT.SelectedIndex = 0 Then
-                ' Val reads only the leading number and gives 0 for text that isn't numeric.
-                txtResT4.Text = DegCtoDegF(Val(txtResT4.Text))
+                ' ParseCurC reads the text with curC and gives 0 for text that isn't numeric.
+                txtResT4.Text = DegCtoDegF(ParseCurC(txtResT4.Text))
             ElseIf lstUoResT.SelectedIndex = 1 Then
-                txtResT4.Text = DegFtoDegC(Val(txtResT4.Text))
+                txtResT4.Text = DegFtoDegC(ParseCurC(txtResT4.Text))
             End If
         End If
     End Sub
@@ -22,9 +22,9 @@ Partial Public Class frmPVT
             If lstUoGOR.SelectedIndex = 0 Then
                 ' Index 0 multiplies by the factor and index 1 divides, so switching back and
                 ' forth returns the value apart from rounding. For example, 100 becomes 561.458.
-                txtGOR4.Text = Val(txtGOR4.Text) * 5.614583653707997
+                txtGOR4.Text = ParseCurC(txtGOR4.Text) * 5.614583653707997
             ElseIf lstUoGOR.SelectedIndex = 1 Then
-                txtGOR4.Text = Val(txtGOR4.Text) / 5.614583653707997
+                txtGOR4.Text = ParseCurC(txtGOR4.Text) / 5.614583653707997
             End If
         End If
     End Sub
@@ -33,9 +33,9 @@ Partial Public Class frmPVT
             OLDlstUoPb = lstUoPb.SelectedIndex
             If lstUoPb.SelectedIndex = 0 Then
                 ' 14.5038 is psi per bar. For example, 200 bar becomes 2900.76 psi.
-                txtPb4.Text = Val(txtPb4.Text) * 14.503795425705976
+                txtPb4.Text = ParseCurC(txtPb4.Text) * 14.503795425705976
             ElseIf lstUoPb.SelectedIndex = 1 Then
-                txtPb4.Text = Val(txtPb4.Text) / 14.503795425705976
+                txtPb4.Text = ParseCurC(txtPb4.Text) / 14.503795425705976
             End If
         End If
     End Sub
@@ -44,9 +44,9 @@ Partial Public Class frmPVT
         If txtResP5.Text <> "" And OLDlstCoResP <> lstCoResP.SelectedIndex Then
             OLDlstCoResP = lstCoResP.SelectedIndex
             If lstCoResP.SelectedIndex = 0 Then
-                txtResP5.Text = Val(txtResP5.Text) * 14.503795425705976
+                txtResP5.Text = ParseCurC(txtResP5.Text) * 14.503795425705976
             ElseIf lstCoResP.SelectedIndex = 1 Then
-                txtResP5.Text = Val(txtResP5.Text) / 14.503795425705976
+                txtResP5.Text = ParseCurC(txtResP5.Text) / 14.503795425705976
             End If
         End If
     End Sub
@@ -54,9 +54,9 @@ Partial Public Class frmPVT
         If txtResT5.Text <> "" And OLDlstCoResT <> lstCoResT.SelectedIndex Then
             OLDlstCoResT = lstCoResT.SelectedIndex
             If lstCoResT.SelectedIndex = 0 Then
-                txtResT5.Text = DegCtoDegF(Val(txtResT5.Text))
+                txtResT5.Text = DegCtoDegF(ParseCurC(txtResT5.Text))
             ElseIf lstCoResT.SelectedIndex = 1 Then
-                txtResT5.Text = DegFtoDegC(Val(txtResT5.Text))
+                txtResT5.Text = DegFtoDegC(ParseCurC(txtResT5.Text))
             End If
         End If
     End Sub
@@ -64,9 +64,9 @@ Partial Public Class frmPVT
         If txtGOR5.Text <> "" And OLDlstCoGOR <> lstCoGOR.SelectedIndex Then
             OLDlstCoGOR = lstCoGOR.SelectedIndex
             If lstCoGOR.SelectedIndex = 0 Then
-                txtGOR5.Text = Val(txtGOR5.Text) * 5.614583653707997
+                txtGOR5.Text = ParseCurC(txtGOR5.Text) * 5.614583653707997
             ElseIf lstCoGOR.SelectedIndex = 1 Then
-                txtGOR5.Text = Val(txtGOR5.Text) / 5.614583653707997
+                txtGOR5.Text = ParseCurC(txtGOR5.Text) / 5.614583653707997
             End If
         End If
     End Sub
