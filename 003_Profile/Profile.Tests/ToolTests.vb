@@ -190,6 +190,73 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    ' The PVT form as the main window's units choice leaves it; the choice is put back after.
+    Private Sub Pvt(ByVal units As String, ByVal test As Action(Of frmPVT))
+        Dim was As Object = Member(Shared_, "ProfileUnits")
+        SetMember(Shared_, "ProfileUnits", units)
+        Try
+            Dim f = Shown(Of frmPVT)()
+            test(f)
+            f.Close()
+        Finally
+            SetMember(Shared_, "ProfileUnits", was)
+        End Try
+    End Sub
+
+    ''' <summary>Issue 44: the bubble-point statistics cover the checked rows, and a separator cleared between runs corrects nothing.</summary>
+    <Fact>
+    Sub PvtBubblePointStatisticsAndClearedSeparator()
+        Pvt("Oilfield", Sub(f)
+                            f.txtAPIGravity1.Text = "35" : f.txtGasGravity1.Text = "0.75" : f.txtResT1.Text = "200" : f.txtGOR1.Text = "600"
+                            Assert.Empty(Answer(Sub() Click(f, "btnCalculatePb_Click")))
+                            Dim plain As String = CStr(f.gridPbCorrelation(2, 4))
+                            f.txtSepP1.Text = "200" : f.txtSepT1.Text = "100"
+                            Answer(Sub() Click(f, "btnCalculatePb_Click"))
+                            Assert.NotEqual(plain, CStr(f.gridPbCorrelation(2, 4)))
+                            f.txtSepP1.Text = "" : f.txtSepT1.Text = ""
+                            f.gridPbCorrelation(1, 0) = False
+                            Answer(Sub() Click(f, "btnCalculatePb_Click"))
+                            Assert.Equal(plain, CStr(f.gridPbCorrelation(2, 4)))
+                            Dim shown As Double = Enumerable.Range(2, 13).Average(Function(i) CDbl(f.gridPbCorrelation(i, 4)))
+                            Assert.Equal(shown, CDbl(f.txtAvgPb.Text.Split(" "c)(0)), 1)
+                        End Sub)
+    End Sub
+
+    ''' <summary>Issue 44: McCain's compressibility is Vasquez and Beggs' form, and De Ghetto's oil thickens above the bubble point.</summary>
+    <Fact>
+    Sub PvtCompressibilityAndUndersaturatedViscosity()
+        Pvt("Oilfield", Sub(f)
+                            f.txtAPIGravity5.Text = "35" : f.txtGasGravity5.Text = "0.75" : f.txtResP5.Text = "4000" : f.txtResT5.Text = "200" : f.txtGOR5.Text = "600"
+                            Assert.Empty(Answer(Sub() Click(f, "btnCalculateCo_Click")))
+                            Assert.Equal(CStr(f.gridCoCorrelation(1, 4)), CStr(f.gridCoCorrelation(2, 4)))
+                            f.txtAPIGravity4.Text = "35" : f.txtGasGravity4.Text = "0.75" : f.txtResP4.Text = "4000" : f.txtResT4.Text = "200" : f.txtGOR4.Text = "600"
+                            Assert.Empty(Answer(Sub() Click(f, "btnCalculateUo_Click")))
+                            Dim saturated As Double = CDbl(f.gridUoCorrelation(5, 4))
+                            f.chkUndersaturated2.Checked = True : f.txtPb4.Text = "3000"
+                            Assert.Empty(Answer(Sub() Click(f, "btnCalculateUo_Click")))
+                            Assert.True(CDbl(f.gridUoCorrelation(5, 4)) > saturated)
+                        End Sub)
+    End Sub
+
+    ''' <summary>Issue 44: in metric units the compressibility average is in 1/bar like its rows, and water properties read bar and °C.</summary>
+    <Fact>
+    Sub PvtMetricCompressibilityAverageAndWater()
+        Pvt("Metric", Sub(f)
+                          f.txtAPIGravity5.Text = "35" : f.txtGasGravity5.Text = "0.75" : f.txtResP5.Text = "275" : f.txtResT5.Text = "93" : f.txtGOR5.Text = "107"
+                          Assert.Empty(Answer(Sub() Click(f, "btnCalculateCo_Click")))
+                          Dim shown As Double = Enumerable.Range(1, 6).Average(Function(i) CDbl(f.gridCoCorrelation(i, 4)))
+                          Assert.InRange(CDbl(f.txtAvgCo.Text.Split(" "c)(0)) / shown, 0.99, 1.01)
+                          ' 200 bar and 90 °C are 2900.76 psi and 194 °F.
+                          f.txtPressureW.Text = "200" : f.txtTemperatureW.Text = "90" : f.txtSalinity.Text = "30000"
+                          Assert.Empty(Answer(Sub() Click(f, "btnCalculateWater_Click")))
+                          Dim metric As Double = CDbl(f.lblBw.Text)
+                          f.lstPressureW.SelectedIndex = 0 : f.lstTemperatureW.SelectedIndex = 0
+                          f.txtPressureW.Text = "2900.76" : f.txtTemperatureW.Text = "194"
+                          Answer(Sub() Click(f, "btnCalculateWater_Click"))
+                          Assert.Equal(CDbl(f.lblBw.Text), metric, 5)
+                      End Sub)
+    End Sub
+
     <Fact>
     Sub WellSchedulerLearningCurve()
         Dim f = Shown(Of frmWellScheduler)()

@@ -50,6 +50,32 @@ Public Class ToolTests
         Assert.True(Number(f, "txtNpBreakthrough") > 0)
     End Sub
 
+    ''' <summary>
+    ''' Issue 44: text that is no number gets a message, not an end; each semi-annual report period
+    ''' keeps its own rates; the metric table shows the dimensionless pore volumes unscaled.
+    ''' </summary>
+    <Fact>
+    Sub CraigGeffenMorseTypedTextReportPeriodsAndMetricTable()
+        Dim f As Form = Opened(GetType(frmCGMPreds))
+        Click(f, "btnExample_Click")
+        For Each box As String In {"txtUo", "txtCoreyNo"}
+            Dim was As String = Text(f, box)
+            SetText(f, box, "two")
+            Assert.Contains("Please input numeric values only", AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
+            SetText(f, box, was)
+        Next
+        Member(f, "cboReport").SelectedIndex = 1
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
+        Dim rates() As Double = CType(Member(f, "ReportOilRate"), Double())
+        Assert.NotEqual(rates(1), rates(CInt(Member(f, "ReportPoints"))))
+        Dim qi As String = CStr(Grid(f, "gridPostBreakthrough")(1, 4))
+        Member(f, "cboAppUnits").SelectedIndex = 1
+        AnswerDialogs(Sub() Click(f, "btnCalculate_Click"))
+        Assert.Equal(qi, CStr(Grid(f, "gridPostBreakthrough")(1, 4)))
+        Member(f, "cboAppUnits").SelectedIndex = 0
+        f.Close()
+    End Sub
+
     <Fact>
     Sub DykstraParsonsRecoveryPrediction()
         Dim f As Form = Opened(GetType(frmDPRecPreds))
