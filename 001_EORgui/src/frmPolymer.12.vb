@@ -116,10 +116,14 @@ Partial Friend Class frmPolymer
     Private Sub txtM_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtM.Leave
 #Region "CallgridEconomicSetupTable"
         MYears = CInt(Double.Parse(txtM.Text, styles, curC))
-        ' Only the upper limit is enforced, and the text box is rewritten so it shows the capped
-        ' value. Zero or negative values pass through unchanged.
+        ' The count is held to 0 to 50, and the text box is rewritten so it shows the capped
+        ' value.
         If MYears > 50 Then
             MYears = 50
+            txtM.Text = MYears
+        End If
+        If MYears < 0 Then
+            MYears = 0
             txtM.Text = MYears
         End If
 
@@ -134,6 +138,10 @@ Partial Friend Class frmPolymer
         MYears = CInt(Double.Parse(txtM.Text, styles, curC))
         If MYears > 50 Then
             MYears = 50
+            txtM.Text = MYears
+        End If
+        If MYears < 0 Then
+            MYears = 0
             txtM.Text = MYears
         End If
 
