@@ -135,6 +135,10 @@ Partial Friend Class frmCombustion
             MYears = 50
             txtM.Text = CStr(MYears)
         End If
+        If MYears < 0 Then
+            MYears = 0
+            txtM.Text = CStr(MYears)
+        End If
         ' The pattern table is resized to match the year count before it is refilled.
         tblPatternPerYear.Rows.Count = MYears + 1
         gridfill_gridPatternsPerYear(MYears)
@@ -148,6 +152,10 @@ Partial Friend Class frmCombustion
         MYears = CInt(txtM.Text)
         If MYears > 50 Then
             MYears = 50
+            txtM.Text = CStr(MYears)
+        End If
+        If MYears < 0 Then
+            MYears = 0
             txtM.Text = CStr(MYears)
         End If
         tblPatternPerYear.Rows.Count = MYears + 1
