@@ -22,6 +22,7 @@ Partial Friend Class frmChemicalFlood
         ' the case files and the example leave them empty for 0, which lets the model work them out.
         Dim Optional0() As DevComponents.DotNetBar.Controls.TextBoxX = {txtDSIN, txtWCLAY, txtEDIN}
 
+        Try
         For i As Integer = 0 To Boxes.Length - 1
             If Boxes(i).Text = "" And Array.IndexOf(Optional0, Boxes(i)) >= 0 Then
                 Values(i) = 0
@@ -90,6 +91,10 @@ Partial Friend Class frmChemicalFlood
         If IECON = 1 Then
             Economics_Validation()
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text)
+            Exit Sub
+        End Try
 
         Me.Cursor = Cursors.WaitCursor
         GoFortran()
