@@ -43,13 +43,14 @@ Partial Friend Class frmCombustion
 
         ' Runs only for economics option index 1. GoFortran writes the economic block under the
         ' same condition.
+        Try
         If IECON = 1 Then
             Economics_Validation()
         End If
 
         '******Reservoir Properties
         If txtDEPTH.Text <> "" Then
-            ' Only empty text is screened here. Text that does not parse throws from Double.Parse.
+            ' Only empty text is screened here. Text that does not parse throws into the Catch.
             DEPTH = Double.Parse(txtDEPTH.Text, styles, curC)
         Else
             ERMSGB = "Please input a value for " & lblDEPTH.Text
@@ -224,6 +225,10 @@ Partial Friend Class frmCombustion
         Else
             BRNMX = 0.0
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text)
+            Exit Sub
+        End Try
 
         '******Data Transfer
         Me.Cursor = Cursors.WaitCursor
