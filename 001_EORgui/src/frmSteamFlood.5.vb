@@ -33,6 +33,7 @@ Partial Friend Class frmSteamFlood
         IPAT = 0
         IECON = 0
 
+        Try
         If ISTAB = 2 Then
             ' The table sizes are read only when ISTAB is 2. CInt rounds the parsed number to the
             ' nearest integer, with halves going to the even neighbour, so "2.5" becomes 2. In any
@@ -48,9 +49,8 @@ Partial Friend Class frmSteamFlood
 
 
         If txtDepth.Text <> "" Then
-            ' A non-blank entry is parsed with no check. Parsing happens outside the Try below, so
-            ' non-numeric text raises its exception from this handler and never reaches the
-            ' message box there.
+            ' A non-blank entry is parsed with no check. Non-numeric text throws, and the Catch
+            ' below shows its message.
             DEPTH = Double.Parse(txtDepth.Text, styles, curC)
         Else
             ' Required fields are checked in form order: depth, net thickness, permeability,
@@ -640,7 +640,6 @@ Partial Friend Class frmSteamFlood
 
 
         'Run FORTRAN and Save Data
-        Try
 
             ' The simulator must finish before its output file is imported. The file is read from
             ' the common application-data folder under a fixed name, so the two steps must agree
