@@ -148,6 +148,21 @@ Public Class CalculateTests
         f.Close()
     End Sub
 
+    <Theory>
+    <InlineData(GetType(frmChemicalFlood), "txtPERM")>
+    <InlineData(GetType(frmCombustion), "txtPERM")>
+    <InlineData(GetType(frmPolymer), "txtAPI")>
+    <InlineData(GetType(frmInfill), "txtVANIS")>
+    <InlineData(GetType(frmSteamFlood), "txtDepth")>
+    Sub AnUnreadableInputIsReportedAndRunsNothing(ByVal t As Type, ByVal box As String)
+        Dim f As Form = ModelFormTests.Opened(t)
+        If t IsNot GetType(frmInfill) AndAlso t IsNot GetType(frmSteamFlood) Then CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        Text(f, box).Text = "1O0"
+        Assert.Single(Run(f))
+        Assert.Equal("", Text(f, "txtboxResults").Text)
+        f.Close()
+    End Sub
+
     <Fact>
     Sub TheYearlyChemicalFloodReportEndsOnTheLastMonthsCumulative()
         Dim f As Form = ModelFormTests.Opened(GetType(frmChemicalFlood))

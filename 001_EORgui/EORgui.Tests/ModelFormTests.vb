@@ -116,6 +116,8 @@ Public Class ModelFormTests
     <Theory>
     <InlineData(GetType(frmCO2Flood))>
     <InlineData(GetType(frmChemicalFlood))>
+    <InlineData(GetType(frmCombustion))>
+    <InlineData(GetType(frmPolymer))>
     Sub ANegativeProjectLifeLeavesThePatternTableItsHeader(ByVal t As Type)
         Dim f As Form = Opened(t)
         CType(Member(f, "txtM"), TextBox).Text = "-3"
