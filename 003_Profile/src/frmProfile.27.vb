@@ -368,12 +368,16 @@ Partial Class frmProfile
 				If .ShowDialog = System.Windows.Forms.DialogResult.OK Then
 					FileName = .FileName
 					' The image format follows the chosen file extension.
-					If .FileName.EndsWith("png") Then
+					If .FileName.EndsWith("png", System.StringComparison.OrdinalIgnoreCase) Then
 						chartMain.SaveImage(FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
-					ElseIf .FileName.EndsWith("bmp") Then
+					ElseIf .FileName.EndsWith("bmp", System.StringComparison.OrdinalIgnoreCase) Then
 						chartMain.SaveImage(FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
-					ElseIf .FileName.EndsWith("jpg") Then
+					ElseIf .FileName.EndsWith("jpg", System.StringComparison.OrdinalIgnoreCase) OrElse .FileName.EndsWith("jpeg", System.StringComparison.OrdinalIgnoreCase) Then
 						chartMain.SaveImage(FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Jpeg)
+					Else
+						MsgBox("Unsupported image file type", MsgBoxStyle.Exclamation, APP_NAME)
+						.Title = "Save As ..."
+						Exit Sub
 					End If
 
 					MsgBox("Saved Chart successfully", MsgBoxStyle.Information, APP_NAME)
