@@ -93,7 +93,7 @@ Partial Public Class frmProfile
         Else
             Years_Decline = (((1 / Plateau_Qa) ^ NPower - 1) / (NPower * Plateau_Decline))
         End If
-        Months_Decline = RoundUp(Years_Decline * 12)
+        Months_Decline = DeclineMonthsWithin200Years(RoundUp(Years_Decline * 12))
         For i = Months_BU + Months_Plateau + 1 To Months_BU + Months_Plateau + Months_Decline
             If DeclineType = "Exponential" Then
                 monthly_OilProd(i) = Plateau_Rate * Math.Exp(-(Plateau_Decline / 12) * (i - 0.5 - (Months_BU + Months_Plateau)))
@@ -137,9 +137,9 @@ Partial Public Class frmProfile
         If ProfileFrequency = "Monthly" Then
             ReportPoints = TotalMonths
         ElseIf ProfileFrequency = "Semi-Annual" Then
-            ReportPoints = RoundUp(TotalMonths / 6)
+            ReportPoints = If(TotalMonths = 0, 0, RoundUp((DateDiff(DateInterval.Month, FindSOCSY(StartDate), FindSOCM(StartDate)) + TotalMonths) / 6))
         Else
-            ReportPoints = RoundUp(TotalMonths / 12)
+            ReportPoints = If(TotalMonths = 0, 0, RoundUp((DateDiff(DateInterval.Month, FindSOCY(StartDate), FindSOCM(StartDate)) + TotalMonths) / 12))
         End If
         ReDim rpt_Dates(ReportPoints)
         ReDim rpt_OilProd(ReportPoints)
