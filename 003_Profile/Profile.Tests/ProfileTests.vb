@@ -538,4 +538,65 @@ Public Class ProfileTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub LongDeclineEndsAtTheTwoHundredYearHorizon()
+        ' ln(20)/0.01 = 300 years of decline, more than the 2400 months the profile holds.
+        For Each fieldType As Integer In {0, 1}
+            Dim f As frmProfile = FieldCase(fieldType)
+            f.txtDecline.Text = "0.01"
+            Assert.Equal({"Field Life greater than 200 years, profile ends at 200 years"}, Answer(Sub() Click(f, "btnCalculate_Click")))
+            Assert.Equal(2400, CInt(Member(Shared_, "TotalMonths")))
+            Assert.Equal("200.00", f.lblTotalDuration.Text)
+            f.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Sub AnnualReportFromAMidYearStartHoldsTheLastMonths()
+        ' A July start: the last calendar year of the report holds the profile's last months.
+        For Each fieldType As Integer In {0, 1}
+            Dim f As frmProfile = FieldCase(fieldType)
+            f.dtStart.Value = New Date(2020, 7, 1)
+            Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+            Dim months As Integer = Member(Shared_, "TotalMonths")
+            Dim points As Integer = Member(f, "ReportPoints")
+            Dim name As String = If(fieldType = 0, "CumOilProd", "CumGasProd")
+            Dim owner As Object = If(fieldType = 0, CObj(Shared_), f)
+            Dim monthly() As Double = Member(owner, "monthly_" & name)
+            Dim rpt() As Double = Member(owner, "rpt_" & name)
+            Assert.Equal(37, points)
+            Assert.Equal(monthly(months), rpt(points), 3)
+            f.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Sub TwoSchedulesInOneMonthAddTheirWells()
+        Dim f As frmProfile = FieldCase(0)
+        f.cboProfileType.SelectedIndex = 1
+        Try
+            f.gridDefineWells(1, 0) = "W1" : f.gridDefineWells(1, 1) = 1 : f.gridDefineWells(1, 2) = 1
+            f.gridDefineWells(1, 3) = "Exponential" : f.gridDefineWells(1, 4) = 0.2 : f.gridDefineWells(1, 5) = 0 : f.gridDefineWells(1, 6) = 0.1
+            f.gridSchedWells(1, 0) = True : f.gridSchedWells(1, 1) = "Jan-2021" : f.gridSchedWells(1, 2) = "W1" : f.gridSchedWells(1, 3) = 4
+            f.gridSchedWells(2, 0) = True : f.gridSchedWells(2, 1) = "Jan-2021" : f.gridSchedWells(2, 2) = "W1" : f.gridSchedWells(2, 3) = 2
+            Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+            ' Six wells start in 2021, producing 6 mstb/d.
+            Assert.Equal(6.0, CDbl(f.gridField(2, f.gridField.Cols("Producers").Index)))
+            Assert.Equal(6.0, CDbl(f.gridField(2, f.gridField.Cols("OilProduction").Index)), 2)
+        Finally
+            f.cboProfileType.SelectedIndex = 0
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub FacilityLimitAppliesFromItsOwnYear()
+        ' 5 mstb/d of oil separation from 2050, when the decline has brought the rate below 2.
+        Dim f As frmProfile = FieldCase(0)
+        f.gridFacilityCon(1, 0) = 2050 : f.gridFacilityCon(1, 2) = 5
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+        Assert.Equal(Color.Lime, f.lblFacConChk1.BackColor)
+        f.Close()
+    End Sub
+
 End Class
