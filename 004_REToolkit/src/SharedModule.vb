@@ -600,7 +600,7 @@ NoSuchFile:
              (ResT + 460) ^ -0.952584)) ^ 1.3811258108934916)
 
         ElseIf Correlation = "Farshad" Then
-            GORCalc = (((Pbub / 64.14) + 7.218) / (CDbl(GasGravity) ^ -1.15036 * 10 ^ (0.000335 * ResT - 0.00797 * APIGravity))) ^ 1.5765410688948447
+            GORCalc = (((Pbub / 64.14) + 7.2818) / (CDbl(GasGravity) ^ -1.15036 * 10 ^ (0.000335 * ResT - 0.00797 * APIGravity))) ^ 1.5765410688948447
 
         ElseIf Correlation = "DeGhetto" Then
             If APIGravity <= 10 Then
@@ -843,7 +843,7 @@ NoSuchFile:
             C(14) = 0.00001100001
 
             Bo = ((GOR ^ C(1) * GasGravity ^ C(2) / OilGravity ^ C(3) + C(4) * ((ResT - 60) ^ C(5)) + C(6) * GOR) ^ C(7))
-            Bob = (C(8) + 2 * GOR ^ C(9) / GasGravity * C(10) * (ResT - 60)) ^ 2
+            Bob = (C(8) + 2 * GOR ^ C(9) / GasGravity ^ C(10) * (ResT - 60)) ^ 2
             Bw = Bo / Bob
             BoCalc = C(11) + C(12) * Bw + C(13) * Bw ^ 2 + C(14) * (ResT - 60) * APIGravity / GasGravity
         End If
@@ -909,22 +909,22 @@ NoSuchFile:
             ' 441.35 − 1433) / 3e8 ≈ 1.33e-5.
             CoCalc = (5 * GOR + 17.2 * ResT - 1180 * GasGravity + 12.61 * APIGravity - 1433) / (ResP * 100000)
         ElseIf Correlation = "McCain" Then
-            CoCalc = (-1.433 + 5 * GOR + 17.2 * ResT - 1180 * GasGravity + 12.61 * APIGravity) / (ResP * 100000)
+            CoCalc = (-1433 + 5 * GOR + 17.2 * ResT - 1180 * GasGravity + 12.61 * APIGravity) / (ResP * 100000)
         ElseIf Correlation = "Farshad" Then
             Bob = GOR ^ 0.1982 * ResT ^ 0.6685 * GasGravity ^ -0.21435 * APIGravity ^ 1.0116 * ResP ^ -0.1616
-            CoCalc = 10 ^ (-5.4531 + 0.000503 * Bob - 0.000000035 * Bob)
+            CoCalc = 10 ^ (-5.4531 + 0.000503 * Bob - 0.000000035 * Bob ^ 2)
         ElseIf Correlation = "DeGhetto" Then
             If APIGravity <= 10 Then
                 CoCalc = (-889.6 + 3.1374 * GOR + 20 * ResT - 627.3 * GasGravity - 81.4476 * APIGravity) / (ResP * 100000)
             ElseIf APIGravity <= 22.3 Then
                 CoCalc = (-2841.8 + 2.9646 * GOR + 25.5439 * ResT - 1230.5 * GasGravity + 41.91 * APIGravity) / (ResP * 100000)
             ElseIf APIGravity <= 31.1 Then
-                CoCalc = (-705.288 + 2.2246 * GOR + 26.0644 * ResT - -2080.823 * GasGravity - 9.6807 * APIGravity) / (ResP * 100000)
+                CoCalc = (-705.288 + 2.2246 * GOR + 26.0644 * ResT - 2080.823 * GasGravity - 9.6807 * APIGravity) / (ResP * 100000)
             Else
                 CoCalc = (5 * GOR + 17.2 * ResT - 1180 * GasGravity + 12.61 * APIGravity - 1433) / (ResP * 100000)
             End If
         ElseIf Correlation = "Kartoatmodjo-Schmidt" Then
-            Cb = 0.0000068257 * GOR ^ 0.5002 * ResP * ResT ^ 0.76606 * GasGravity ^ 0.35505 * APIGravity ^ 0.3613
+            Cb = 0.0000068257 * GOR ^ 0.5002 / ResP * ResT ^ 0.76606 * GasGravity ^ 0.35505 * APIGravity ^ 0.3613
             CoCalc = Cb
         ElseIf Correlation = "Almehaideb" Then
             CoCalc = (-70603.2 + 98.404 * GOR + 378.266 * ResT - 6102.03 * GasGravity + 755.345 * APIGravity) / (ResP + 3755.53)
@@ -1159,7 +1159,7 @@ NoSuchFile:
                 X = 10 ^ (-0.00081 * GOR)
                 Y = (0.2001 + 0.8428 * (10 ^ (-0.000845 * GOR))) * PbB ^ (0.4300000000000000000000000000039 + 0.5165 * X)
                 Z = -0.06821 + 0.9824 * Y + 0.0004034 * Y ^ 2
-                MuoCalc = 1.00081 * Z + 0.001127 * (ResP - Pbub) * (-0.006517 * Z ^ 1.8148 + 0.0038 * Z ^ 1.59)
+                MuoCalc = 1.00081 * Z + 0.001127 * (ResP - Pbub) * (-0.006517 * Z ^ 1.8148 + 0.038 * Z ^ 1.59)
             ElseIf Correlation = "Dindoruk-Christman" Then
                 ' Rebuilds the saturated Dindoruk-Christman value as Ab, then C is refilled with a
                 ' third coefficient set for the pressure term.
@@ -1233,7 +1233,7 @@ NoSuchFile:
         PseudoPc = 756.8 - 131 * GasGravity - 3.6 * GasGravity ^ 2
         If H2S > 0 Or CO2 > 0 Then
             xi = 120 * ((CO2 / 100 + H2S / 100) ^ 0.9 - (CO2 / 100 + H2S / 100) ^ 1.6) + 15 * ((H2S / 100) ^ 0.5 - (H2S / 100) ^ 4)
-            PseudoPc = PseudoPc * (PseudoTc1(GasGravity, H2S, CO2) - xi) / (PseudoTc1(GasGravity, H2S, CO2) + ((H2S / 100) * (1 - H2S / 100)) * xi)
+            PseudoPc = PseudoPc * PseudoTc1(GasGravity, H2S, CO2) / (PseudoTc1(GasGravity, H2S, CO2) + xi + ((H2S / 100) * (1 - H2S / 100)) * xi)
         End If
         Return PseudoPc
     End Function
