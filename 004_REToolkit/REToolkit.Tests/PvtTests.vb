@@ -263,4 +263,24 @@ Public Class PvtTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub FarshadGorInvertsItsBubblePointAndCo2ScalesBothCriticals()
+        Dim f As frmPVT = ShownPvt()
+        SetText(f, "txtAPIGravity1", "35", "txtGasGravity1", "0.75", "txtResT1", "200", "txtGOR1", "600")
+        Press(f, "btnCalculatePb")
+        Dim pb As Double = CDbl(Member(f, "gridPbCorrelation")(8, 4))
+        SetText(f, "txtAPIGravity2", "35", "txtGasGravity2", "0.75", "txtResT2", "200", "txtPb2", CStr(pb))
+        Press(f, "btnCalculateGOR")
+        Assert.Equal(600.0, CDbl(Member(f, "gridRsCorrelation")(8, 4)), 1)
+        ' Without H2S the Wichert-Aziz correction scales Ppc as it scales Tpc, so Ppr / Tpr stays.
+        Member(f, "TabGasInput").SelectedTab = Member(f, "TabItem15")
+        SetText(f, "txtGasGravity", "0.7", "txtCO2b", "", "txtH2Sb", "", "txtPressure", "3000", "txtTemperature", "200")
+        Press(f, "btnCalculateGas")
+        Dim sweet As Double = Val(Member(f, "lblPsPr").Text) / Val(Member(f, "lblPsTr").Text)
+        Member(f, "txtCO2b").Text = "10"
+        Press(f, "btnCalculateGas")
+        Assert.Equal(sweet, Val(Member(f, "lblPsPr").Text) / Val(Member(f, "lblPsTr").Text), 4)
+        f.Close()
+    End Sub
+
 End Class
