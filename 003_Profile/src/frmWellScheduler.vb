@@ -371,13 +371,13 @@ Public Class frmWellScheduler
                 .FileName = ""
                 If (.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
                     FileName = .FileName
-                    ' EndsWith is case-sensitive, so a name whose extension differs in case or
-                    ' type matches no branch and nothing is saved.
-                    If (.FileName.EndsWith("png")) Then
+                    ' EndsWith ignores case here, so only a name of another type matches no branch
+                    ' and nothing is saved.
+                    If (.FileName.EndsWith("png", StringComparison.OrdinalIgnoreCase)) Then
                         chartDrilling.SaveImage(FileName, DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf (.FileName.EndsWith("bmp")) Then
+                    ElseIf (.FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase)) Then
                         chartDrilling.SaveImage(FileName, DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf (.FileName.EndsWith("jpg")) Then
+                    ElseIf (.FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase)) Then
                         chartDrilling.SaveImage(FileName, DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
                 End If
@@ -413,11 +413,11 @@ Public Class frmWellScheduler
                 .FileName = ""
                 If (.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
                     FileName = .FileName
-                    If (.FileName.EndsWith("png")) Then
+                    If (.FileName.EndsWith("png", StringComparison.OrdinalIgnoreCase)) Then
                         chartCompletion.SaveImage(FileName, DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf (.FileName.EndsWith("bmp")) Then
+                    ElseIf (.FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase)) Then
                         chartCompletion.SaveImage(FileName, DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf (.FileName.EndsWith("jpg")) Then
+                    ElseIf (.FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase)) Then
                         chartCompletion.SaveImage(FileName, DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
                 End If
