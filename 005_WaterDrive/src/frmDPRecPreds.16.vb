@@ -67,13 +67,13 @@ Partial Friend Class frmDPRecPreds
 
                 If .ShowDialog() = DialogResult.OK Then
 
-                    ' EndsWith is case-sensitive, and a name matching none of the three endings
+                    ' EndsWith ignores case, and a name matching none of the three endings
                     ' writes no file.
-                    If .FileName.EndsWith("png") Then
+                    If .FileName.EndsWith("png", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf .FileName.EndsWith("bmp") Then
+                    ElseIf .FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf .FileName.EndsWith("jpg") Then
+                    ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
 
