@@ -301,13 +301,13 @@ Partial Friend Class frmHomoFracFlow
                 .Filter = "PNG (Portable Network Graphics) file (*.png)|*.png|Bitmap file (*.bmp)|*.bmp|JPEG file (*.jpg)|*.jpg"
                 .FileName = ""
                 If .ShowDialog() = Windows.Forms.DialogResult.OK Then
-                    ' The format is picked from the file name ending, compared case-sensitively. A
-                    ' name ending in none of the three is not written.
-                    If .FileName.EndsWith("png") Then
+                    ' The format is picked from the file name ending, compared without regard to
+                    ' case. A name ending in none of the three is not written.
+                    If .FileName.EndsWith("png", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, ChartImageFormat.Png)
-                    ElseIf .FileName.EndsWith("bmp") Then
+                    ElseIf .FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, ChartImageFormat.Bmp)
-                    ElseIf .FileName.EndsWith("jpg") Then
+                    ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, ChartImageFormat.Jpeg)
                     End If
                 End If
