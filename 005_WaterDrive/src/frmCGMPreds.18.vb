@@ -389,11 +389,11 @@ Partial Friend Class frmCGMPreds
                 If (.ShowDialog = Windows.Forms.DialogResult.OK) Then
                     ' The image format follows the file name's ending, so the choice in the filter
                     ' list alone does not set it.
-                    If .FileName.EndsWith("png") Then
+                    If .FileName.EndsWith("png", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf .FileName.EndsWith("bmp") Then
+                    ElseIf .FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf .FileName.EndsWith("jpg") Then
+                    ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
                 End If
