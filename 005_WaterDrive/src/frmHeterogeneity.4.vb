@@ -251,13 +251,13 @@ Partial Class frmHeterogeneity
                 .FileName = ""
 
                 If .ShowDialog = DialogResult.OK Then
-                    ' The image format follows the file name's ending, compared case-sensitively
-                    ' with lower-case extensions.
-                    If .FileName.EndsWith("png") Then
+                    ' The image format follows the file name's ending, compared without regard
+                    ' to case.
+                    If .FileName.EndsWith("png", StringComparison.OrdinalIgnoreCase) Then
                         Call ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf .FileName.EndsWith("bmp") Then
+                    ElseIf .FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase) Then
                         Call ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf .FileName.EndsWith("jpg") Then
+                    ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         Call ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
                 End If
