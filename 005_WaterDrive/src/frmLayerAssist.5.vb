@@ -250,13 +250,13 @@ Partial Friend Class frmLayerAssist
                 .FileName = ""
 
                 If .ShowDialog() = Windows.Forms.DialogResult.OK Then
-                    ' The format is chosen from the lower-case ending of the file name, matching
-                    ' the three extensions offered in the filter.
-                    If .FileName.EndsWith("png") Then
+                    ' The format is chosen from the ending of the file name, in either case,
+                    ' matching the three extensions offered in the filter.
+                    If .FileName.EndsWith("png", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf .FileName.EndsWith("bmp") Then
+                    ElseIf .FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf .FileName.EndsWith("jpg") Then
+                    ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
 
