@@ -446,11 +446,11 @@ Partial Friend Class frmWConing
                 If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                     ' The image format follows how the file name ends. The filter and AddExtension
                     ' supply png, bmp or jpg.
-                    If .FileName.EndsWith("png") Then
+                    If .FileName.EndsWith("png", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Png)
-                    ElseIf .FileName.EndsWith("bmp") Then
+                    ElseIf .FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Bmp)
-                    ElseIf .FileName.EndsWith("jpg") Then
+                    ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
                     MessageBox.Show("Saved Chart successfully", APP_NAME)
