@@ -333,13 +333,13 @@ Partial Friend Class frmHConing
 				.FileName = ""
 
 				If .ShowDialog = Windows.Forms.DialogResult.OK Then
-					' The extension match is case-sensitive, so a name ending in none of the three
-					' lowercase extensions writes no file.
-					If .FileName.EndsWith("png") Then
+					' The extension match ignores case, so only a name ending in none of the three
+					' extensions writes no file.
+					If .FileName.EndsWith("png", StringComparison.OrdinalIgnoreCase) Then
 						ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Png)
-					ElseIf .FileName.EndsWith("bmp") Then
+					ElseIf .FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase) Then
 						ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Bmp)
-					ElseIf .FileName.EndsWith("jpg") Then
+					ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
 						ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Jpeg)
 					End If
 				End If
