@@ -44,8 +44,8 @@ Public Class CalculateTests
         f.Close()
     End Sub
 
-    <Fact>
-    Sub SteamFloodRunsFromItsDefaults()
+    ' A steam flood with its required inputs typed and every Reset button pressed.
+    Private Shared Function SteamFloodFromItsDefaults() As Form
         Dim f As Form = ModelFormTests.Opened(GetType(frmSteamFlood))
         For Each kv In New Dictionary(Of String, String) From {{"txtDepth", "3000"}, {"txtTNET", "50"}, {"txtPERM", "100"},
                 {"txtPOROS", "0.3"}, {"txtArea", "40"}, {"txtEHTI", "0.3"}, {"txtDIP", "1"}, {"txtAPI", "15"}}
@@ -54,6 +54,12 @@ Public Class CalculateTests
         For i As Integer = 1 To 6
             Press(f, "btnReset" & i)
         Next
+        Return f
+    End Function
+
+    <Fact>
+    Sub SteamFloodRunsFromItsDefaults()
+        Dim f As Form = SteamFloodFromItsDefaults()
         Assert.Empty(Run(f))
         Assert.Contains("STEAM FLOOD", Text(f, "txtboxResults").Text)
         Assert.True(CDbl(Member(f, "gridProfiles")(2, 1)) > 0)
@@ -176,14 +182,7 @@ Public Class CalculateTests
 
     <Fact>
     Sub SteamFloodYearlyReportEndsOnTheLastMonthsTotals()
-        Dim f As Form = ModelFormTests.Opened(GetType(frmSteamFlood))
-        For Each kv In New Dictionary(Of String, String) From {{"txtDepth", "3000"}, {"txtTNET", "50"}, {"txtPERM", "100"},
-                {"txtPOROS", "0.3"}, {"txtArea", "40"}, {"txtEHTI", "0.3"}, {"txtDIP", "1"}, {"txtAPI", "15"}}
-            Text(f, kv.Key).Text = kv.Value
-        Next
-        For i As Integer = 1 To 6
-            Press(f, "btnReset" & i)
-        Next
+        Dim f As Form = SteamFloodFromItsDefaults()
         ' A start in July: the last year's months run on past the last whole calendar year.
         SetOwn(Member(f, "dtSStartDate"), "Value", New Date(2008, 7, 1))
         Dim profiles As Object = Member(f, "gridProfiles")
