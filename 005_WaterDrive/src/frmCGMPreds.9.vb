@@ -286,10 +286,8 @@ Partial Friend Class frmCGMPreds
 
         ' This places f_Winj(0) one step below Wif, so f_Winj(1) equals Wif and, after 19 steps,
         ' f_Winj(20) equals WiBT.
-        If Sgi > 0 Then
-            'OK there is an oil interference back line 1 to start of WiF
-            f_Winj(0) = Wif - (WiBT - Wif) / 19
-        End If
+        'OK there is an oil interference back line 1 to start of WiF
+        f_Winj(0) = Wif - (WiBT - Wif) / 19
 
         For i = 1 To 20
             'table 2 is for the fillup time OK
@@ -302,6 +300,9 @@ Partial Friend Class frmCGMPreds
             f_Winj(i) = f_Winj(i - 1) + (WiBT - Wif) / 19
             f_Ea(i) = f_Winj(i) / (PoreVolume * (Swbarmin - Swc))
             f_CondRatio(i) = ConductanceRatio(BTMobility, f_Ea(i))
+            ' With no gas, row 1 is the start of injection: no area swept yet, the pattern still full
+            ' of oil, so the rate is the base rate qwi_fu.
+            If f_Ea(i) = 0 Then f_CondRatio(i) = 1
             f_iw(i) = f_CondRatio(i) * qwi_fu
             f_qo(i) = f_iw(i) / Bo
             ' Oil is counted from fill-up onward, so f_Np(1) is 0.
@@ -434,6 +435,8 @@ Partial Friend Class frmCGMPreds
             If i = 1 Then bt_Sw2bar(i) = Swbarmin Else bt_Sw2bar(i) = Eqn_Sw2bar(bt_Sw2(i), bt_fw2(i), bt_dfwdSw(i))
 
             'Column 22
+            ' Eabt, not the current Ea: as WiBT = PoreVolume * (Swbarmin - Swc) * Eabt, this is
+            ' 0.2749 * PoreVolume * (Sw2 - Swc) / Winj, the oil from newly swept area per unit injected.
             bt_DNpnewly(i) = ((bt_Sw2(i) - Swc) / (Eabt * (Swbarmin - Swc))) * (0.2749 * (1 / bt_Wi_WiBT(i)))
             ' At full sweep there is no newly invaded area left to add oil.
             If bt_Ea(i) >= 1 Then bt_DNpnewly(i) = 0
