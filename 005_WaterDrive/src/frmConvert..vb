@@ -300,10 +300,12 @@ Partial Friend Class frmConvert
     Private Sub lstLength_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstLength2.DoubleClick, lstLength1.DoubleClick
         Dim dbl2 As Double
 
-        ' Double.Parse throws a FormatException when txtLength1 is empty or not a number under
-        ' styles and curC. Nothing in this sub catches it. The list SelectedIndex values are
+        ' When txtLength1 is empty or not a number under styles and curC, this sub returns
+        ' without converting and txtLength2 is left as it was. The list SelectedIndex values are
         ' passed straight through as unit codes.
-        Call Length(lstLength1.SelectedIndex, lstLength2.SelectedIndex, Double.Parse(txtLength1.Text, styles, curC), dbl2)
+        Dim dbl1 As Double
+        If Not Double.TryParse(txtLength1.Text, styles, curC, dbl1) Then Exit Sub
+        Call Length(lstLength1.SelectedIndex, lstLength2.SelectedIndex, dbl1, dbl2)
         ' Assigning a Double to Text formats it with the current thread culture, not curC. The two
         ' can differ in decimal separator. dbl2 starts at 0, so 0 is shown if Length leaves it
         ' unassigned.
@@ -311,13 +313,15 @@ Partial Friend Class frmConvert
     End Sub
 
     ''' <summary>
-    ''' Same flow as lstLength_DoubleClick. Empty or non-numeric txtArea1 text throws from
-    ''' Double.Parse.
+    ''' Same flow as lstLength_DoubleClick. Empty or non-numeric txtArea1 text leaves txtArea2
+    ''' as it was.
     ''' </summary>
     Private Sub lstArea_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstArea2.DoubleClick, lstArea1.DoubleClick
         Dim dbl2 As Double
 
-        Call Area(lstArea1.SelectedIndex, lstArea2.SelectedIndex, Double.Parse(txtArea1.Text, styles, curC), dbl2)
+        Dim dbl1 As Double
+        If Not Double.TryParse(txtArea1.Text, styles, curC, dbl1) Then Exit Sub
+        Call Area(lstArea1.SelectedIndex, lstArea2.SelectedIndex, dbl1, dbl2)
         txtArea2.Text = dbl2
     End Sub
 
@@ -327,35 +331,45 @@ Partial Friend Class frmConvert
     Private Sub lstVolume_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstVolume2.DoubleClick, lstVolume1.DoubleClick
         Dim dbl2 As Double
 
-        Call Volume(lstVolume1.SelectedIndex, lstVolume2.SelectedIndex, Double.Parse(txtVolume1.Text, styles, curC), dbl2)
+        Dim dbl1 As Double
+        If Not Double.TryParse(txtVolume1.Text, styles, curC, dbl1) Then Exit Sub
+        Call Volume(lstVolume1.SelectedIndex, lstVolume2.SelectedIndex, dbl1, dbl2)
         txtVolume2.Text = dbl2
     End Sub
 
     Private Sub lstMass_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMass2.DoubleClick, lstMass1.DoubleClick
         Dim dbl2 As Double
 
-        Call Mass(lstMass1.SelectedIndex, lstMass2.SelectedIndex, Double.Parse(txtMass1.Text, styles, curC), dbl2)
+        Dim dbl1 As Double
+        If Not Double.TryParse(txtMass1.Text, styles, curC, dbl1) Then Exit Sub
+        Call Mass(lstMass1.SelectedIndex, lstMass2.SelectedIndex, dbl1, dbl2)
         txtMass2.Text = dbl2
     End Sub
 
     Private Sub lstDensity_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstDensity2.DoubleClick, lstDensity1.DoubleClick
         Dim dbl2 As Double
 
-        Call Density(lstDensity1.SelectedIndex, lstDensity2.SelectedIndex, Double.Parse(txtDensity1.Text, styles, curC), dbl2)
+        Dim dbl1 As Double
+        If Not Double.TryParse(txtDensity1.Text, styles, curC, dbl1) Then Exit Sub
+        Call Density(lstDensity1.SelectedIndex, lstDensity2.SelectedIndex, dbl1, dbl2)
         txtDensity2.Text = dbl2
     End Sub
 
     Private Sub lstVelocity_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstVelocity2.DoubleClick, lstVelocity1.DoubleClick
         Dim dbl2 As Double
 
-        Call Velocity(lstVelocity1.SelectedIndex, lstVelocity2.SelectedIndex, Double.Parse(txtVelocity1.Text, styles, curC), dbl2)
+        Dim dbl1 As Double
+        If Not Double.TryParse(txtVelocity1.Text, styles, curC, dbl1) Then Exit Sub
+        Call Velocity(lstVelocity1.SelectedIndex, lstVelocity2.SelectedIndex, dbl1, dbl2)
         txtVelocity2.Text = dbl2
     End Sub
 
     Private Sub lstPressure_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstPressure2.DoubleClick, lstPressure1.DoubleClick
         Dim dbl2 As Double
 
-        Call Pressure(lstPressure1.SelectedIndex, lstPressure2.SelectedIndex, Double.Parse(txtPressure1.Text, styles, curC), dbl2)
+        Dim dbl1 As Double
+        If Not Double.TryParse(txtPressure1.Text, styles, curC, dbl1) Then Exit Sub
+        Call Pressure(lstPressure1.SelectedIndex, lstPressure2.SelectedIndex, dbl1, dbl2)
         txtPressure2.Text = dbl2
     End Sub
 
@@ -366,7 +380,9 @@ Partial Friend Class frmConvert
     Private Sub lstTemp_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstTemp2.DoubleClick, lstTemp1.DoubleClick
         Dim dbl2 As Double
 
-        Call Temperature(lstTemp1.SelectedIndex, lstTemp2.SelectedIndex, Double.Parse(txtTemp1.Text, styles, curC), dbl2)
+        Dim dbl1 As Double
+        If Not Double.TryParse(txtTemp1.Text, styles, curC, dbl1) Then Exit Sub
+        Call Temperature(lstTemp1.SelectedIndex, lstTemp2.SelectedIndex, dbl1, dbl2)
         txtTemp2.Text = dbl2
     End Sub
 
@@ -377,7 +393,9 @@ Partial Friend Class frmConvert
     Private Sub lstEnergy_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstEnergy2.DoubleClick, lstEnergy1.DoubleClick
         Dim dbl2 As Double
 
-        Call Energy(lstEnergy1.SelectedIndex, lstEnergy2.SelectedIndex, Double.Parse(txtEnergy1.Text, styles, curC), dbl2)
+        Dim dbl1 As Double
+        If Not Double.TryParse(txtEnergy1.Text, styles, curC, dbl1) Then Exit Sub
+        Call Energy(lstEnergy1.SelectedIndex, lstEnergy2.SelectedIndex, dbl1, dbl2)
         txtEnergy2.Text = dbl2
     End Sub
 
