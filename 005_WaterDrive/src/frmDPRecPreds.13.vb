@@ -1,6 +1,7 @@
 Imports C1.C1Excel
 Imports C1.C1Pdf
 Imports System.IO
+Imports System.Collections.Generic
 Imports DevComponents.DotNetBar
 Partial Friend Class frmDPRecPreds
     Inherits Form
@@ -26,6 +27,7 @@ Partial Friend Class frmDPRecPreds
         Dim footerFont As Font
 
         Me.Cursor = Cursors.WaitCursor
+        _c1pdf.Landscape = False
         ' Clearing first stops a second click from adding pages to the report built by the
         ' previous click.
         _c1pdf.Clear()
@@ -45,6 +47,7 @@ Partial Friend Class frmDPRecPreds
 
         Dim bmp As Bitmap
         Dim stream As MemoryStream
+        Dim reportImages As New List(Of IDisposable)
 
         '-- Title
         titleRect = reportRect
@@ -256,6 +259,8 @@ Partial Friend Class frmDPRecPreds
         ' same stream and bmp variables are reused for every chart.
         chartRelPerm.SaveImage(stream, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
         bmp = New Bitmap(stream)
+        reportImages.Add(bmp)
+        reportImages.Add(stream)
         ' Scale fits the image inside the rectangle while keeping its aspect ratio, so a fixed
         ' rectangle height only caps its size.
         _c1pdf.DrawImage(bmp, titleRect, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
@@ -353,6 +358,8 @@ Partial Friend Class frmDPRecPreds
         stream = New MemoryStream
         chartSWORRecovery.SaveImage(stream, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
         bmp = New Bitmap(stream)
+        reportImages.Add(bmp)
+        reportImages.Add(stream)
         _c1pdf.DrawImage(bmp, titleRect, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
         '==============================================================================================================
@@ -402,6 +409,8 @@ Partial Friend Class frmDPRecPreds
         stream = New MemoryStream
         chartEWORRecovery.SaveImage(stream, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
         bmp = New Bitmap(stream)
+        reportImages.Add(bmp)
+        reportImages.Add(stream)
         _c1pdf.DrawImage(bmp, titleRect, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
         '===============================================================================================
@@ -419,6 +428,8 @@ Partial Friend Class frmDPRecPreds
         stream = New MemoryStream
         chartSimpleProfile.SaveImage(stream, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
         bmp = New Bitmap(stream)
+        reportImages.Add(bmp)
+        reportImages.Add(stream)
         _c1pdf.DrawImage(bmp, titleRect, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
         '--------------------------------------
@@ -434,6 +445,8 @@ Partial Friend Class frmDPRecPreds
         stream = New MemoryStream
         chartExtendedProfile.SaveImage(stream, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
         bmp = New Bitmap(stream)
+        reportImages.Add(bmp)
+        reportImages.Add(stream)
         _c1pdf.DrawImage(bmp, titleRect, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
         '==================================================================================================
@@ -548,6 +561,13 @@ Partial Friend Class frmDPRecPreds
             MessageBox.Show(ex.Message, Me.Text)
         Finally
         End Try
+
+        For Each item As IDisposable In reportImages
+            item.Dispose()
+        Next
+        titleFont.Dispose()
+        headerFont.Dispose()
+        footerFont.Dispose()
 
     End Sub
 
