@@ -25,6 +25,7 @@ Partial Friend Class frmDPRecPreds
         Dim Styles As NumberStyles = NumberStyles.AllowLeadingWhite Or NumberStyles.AllowTrailingWhite Or NumberStyles.AllowLeadingSign Or NumberStyles.AllowTrailingSign Or NumberStyles.AllowDecimalPoint Or NumberStyles.AllowThousands Or NumberStyles.AllowExponent
         Dim j As Integer
         Dim image As Drawing.Bitmap
+        Dim parts As New System.Collections.Generic.List(Of IDisposable)
 
         Try
             With sdlgTextFile
@@ -167,6 +168,8 @@ Partial Friend Class frmDPRecPreds
                     ' 7.
                     chartRelPerm.SaveImage(StreamRecovery, DataVisualization.Charting.ChartImageFormat.Png)
                     image = New Bitmap(StreamRecovery)
+                    parts.Add(image)
+                    parts.Add(StreamRecovery)
                     xlPicture = New XLPictureShape(image)
                     XLSheet1(6, 10).Value = xlPicture
 
@@ -204,12 +207,16 @@ Partial Friend Class frmDPRecPreds
                     StreamRecovery = New MemoryStream()
                     chartSWORRecovery.SaveImage(StreamRecovery, DataVisualization.Charting.ChartImageFormat.Png)
                     image = New Bitmap(StreamRecovery)
+                    parts.Add(image)
+                    parts.Add(StreamRecovery)
                     xlPicture = New XLPictureShape(image)
                     XLSheet2(2, 19).Value = xlPicture
 
                     StreamSimpleProfile = New MemoryStream()
                     chartSimpleProfile.SaveImage(StreamSimpleProfile, DataVisualization.Charting.ChartImageFormat.Png)
                     image = New Bitmap(StreamSimpleProfile)
+                    parts.Add(image)
+                    parts.Add(StreamSimpleProfile)
                     xlPicture = New XLPictureShape(image)
                     XLSheet2(2, 26).Value = xlPicture
 
@@ -241,12 +248,16 @@ Partial Friend Class frmDPRecPreds
                     StreamEWORRecovery = New MemoryStream()
                     chartEWORRecovery.SaveImage(StreamEWORRecovery, DataVisualization.Charting.ChartImageFormat.Png)
                     image = New Bitmap(StreamEWORRecovery)
+                    parts.Add(image)
+                    parts.Add(StreamEWORRecovery)
                     xlPicture = New XLPictureShape(image)
                     XLSheet3(2, 19).Value = xlPicture
 
                     StreamExtendedProfile = New MemoryStream()
                     chartExtendedProfile.SaveImage(StreamExtendedProfile, DataVisualization.Charting.ChartImageFormat.Png)
                     image = New Bitmap(StreamExtendedProfile)
+                    parts.Add(image)
+                    parts.Add(StreamExtendedProfile)
                     xlPicture = New XLPictureShape(image)
                     XLSheet3(2, 26).Value = xlPicture
 
@@ -267,6 +278,10 @@ Partial Friend Class frmDPRecPreds
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text)
         Finally
+            Me.Cursor = Cursors.Default
+            For Each part As IDisposable In parts
+                part.Dispose()
+            Next
         End Try
 
     End Sub
@@ -410,6 +425,8 @@ Partial Friend Class frmDPRecPreds
             _c1pdf.DrawLine(Pens.Silver, rcPage.Left, rcPage.Bottom, rcPage.Right, rcPage.Bottom)
             _c1pdf.DrawLine(Pens.Silver, rcPage.Right, rcPage.Top, rcPage.Right, rcPage.Bottom)
         Next i
+        fntFooter.Dispose()
+        fntTitle.Dispose()
     End Sub
 
     ''' <summary>
@@ -430,6 +447,8 @@ Partial Friend Class frmDPRecPreds
             row = DataRow(i)
             rc = RenderTableRow(font, hdrFont, rcPage, rc, fields, row)
         Next i
+        hdrFont.Dispose()
+        font.Dispose()
         ' done
         Return rc
     End Function
@@ -447,6 +466,8 @@ Partial Friend Class frmDPRecPreds
             Row = DataRow(i)
             rc = RenderTableRow(font, hdrFont, rcPage, rc, fields, Row)
         Next i
+        hdrFont.Dispose()
+        font.Dispose()
         ' done
         Return rc
     End Function
