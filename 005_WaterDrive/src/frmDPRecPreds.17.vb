@@ -85,10 +85,10 @@ Partial Friend Class frmDPRecPreds
             lstMethod.SelectedIndex = Method - 1
         End If
 
-        ' In a custom format "/" stands for the current culture's date separator, so these
-        ' literals parse only where that separator is "/". The day comes before the month.
-        StartDate = DateTime.ParseExact("01/06/2007", "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture)
-        EndDate = DateTime.ParseExact("31/01/2050", "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture)
+        ' In a custom format "/" stands for the given culture's date separator, so these
+        ' literals are parsed with the invariant culture, whose separator is "/". The day comes before the month.
+        StartDate = DateTime.ParseExact("01/06/2007", "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
+        EndDate = DateTime.ParseExact("31/01/2050", "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
 
         dtSStartDate.Value = StartDate
         dtSEndDate.Value = EndDate
