@@ -267,7 +267,7 @@ Partial Class frmDPRecPreds
             ' Any value other than Inside clears InsideChartArea, which keeps the legend outside
             ' the plot area.
             If LegendPlace = "Inside" Then
-                .Legends("Legend1").InsideChartArea = "Default"
+                .Legends("Legend1").InsideChartArea = "ChartArea1"
             Else
                 .Legends("Legend1").InsideChartArea = ""
             End If
