@@ -100,7 +100,7 @@ Partial Friend Class frmDPRecPreds
             U(1) = 0.0#
         Else
             Y2(1) = -0.5
-            U(1) = (3.0# / (X(2) - X(1))) * (Y(2) - Y(1)) / (X(2) - X(1) - YP1)
+            U(1) = (3.0# / (X(2) - X(1))) * ((Y(2) - Y(1)) / (X(2) - X(1)) - YP1)
         End If
 
         ' Forward sweep of the tridiagonal system; U keeps the decomposed right-hand side.
@@ -541,9 +541,10 @@ IsBad:
         For I = 1 To NTerms
 
             P = A(I)
-            ' The step is relative to the parameter. For P = 2 it is 2e-7, and the derivative is
-            ' the central difference (f(P+Del) - f(P-Del)) / (2·Del).
+            ' The step is relative to a nonzero parameter and 1e-7 when P is zero. For P = 2 it is
+            ' 2e-7, and the derivative is the central difference (f(P+Del) - f(P-Del)) / (2·Del).
             Del = P * 1.0E-07
+            If Del = 0.0# Then Del = 1.0E-07
 
             A(I) = P - Del
             Ym = FitPoly_fw(X, A) / YAutoScaler
