@@ -124,24 +124,23 @@ Partial Class frmDPRecPreds
 
                 ElseIf xml_reader.Name.Equals("OilFVF") And xml_reader.IsStartElement() Then
                     xml_reader.Read()
-                    ' CDbl follows the current culture, while SaveData writes this value with
-                    ' invC.
-                    Bo = CDbl(xml_reader.Value)
+                    ' SaveData writes this value with invC, so it is read back with invC.
+                    Bo = Double.Parse(xml_reader.Value, styles, invC)
                     If Bo <> 0 Then Me.txtBo.Text = Bo
 
                 ElseIf xml_reader.Name.Equals("WatFVF") And xml_reader.IsStartElement() Then
                     xml_reader.Read()
-                    Bw = CDbl(xml_reader.Value)
+                    Bw = Double.Parse(xml_reader.Value, styles, invC)
                     If Bw <> 0 Then Me.txtBw.Text = Bw
 
                 ElseIf xml_reader.Name.Equals("STOOIP") And xml_reader.IsStartElement() Then
                     xml_reader.Read()
-                    STOOIP = CDbl(xml_reader.Value)
+                    STOOIP = Double.Parse(xml_reader.Value, styles, invC)
                     If STOOIP <> 0 Then Me.txtSTOOIP.Text = STOOIP
 
                 ElseIf xml_reader.Name.Equals("Qi") And xml_reader.IsStartElement() Then
                     xml_reader.Read()
-                    Qi = CDbl(xml_reader.Value)
+                    Qi = Double.Parse(xml_reader.Value, styles, invC)
                     If Qi <> 0 Then Me.txtQi.Text = Qi
 
                 ElseIf xml_reader.Name.Equals("Method") And xml_reader.IsStartElement() Then
