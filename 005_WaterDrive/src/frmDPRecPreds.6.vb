@@ -5,7 +5,7 @@ Partial Friend Class frmDPRecPreds
 #Region "Variable declarations"
 #End Region
     ''' <summary>
-    ''' Checks inputs in a fixed order and stops at the first empty one. Values parsed before that
+    ''' Checks inputs in a fixed order and stops at the first empty or non-numeric one. Values parsed before that
     ''' point stay in the form fields. The user must click Calculate again after filling the gap.
     ''' </summary>
     Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
@@ -14,10 +14,10 @@ Partial Friend Class frmDPRecPreds
         Dim lSts As MsgBoxStyle = MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical
         Dim lTitle As String = "Please input a value"
         Dim lMessage As String
+        Dim lValue As Double
 
-        If txtUo.Text <> "" Then
-            ' Text that is not empty but is not a number makes Double.Parse throw a
-            ' FormatException.
+        If Double.TryParse(Me.txtUo.Text, styles, curC, lValue) Then
+            ' Text that is empty or not a number is treated as missing and prompted for.
             Muo = Double.Parse(Me.txtUo.Text, styles, curC)
         Else
             lMessage = "Please input a value for " & Me.lblUo.Text
@@ -27,7 +27,7 @@ Partial Friend Class frmDPRecPreds
             ControlSetFocus(txtUo)
             Exit Sub
         End If
-        If txtUw.Text <> "" Then
+        If Double.TryParse(Me.txtUw.Text, styles, curC, lValue) Then
             Muw = Double.Parse(Me.txtUw.Text, styles, curC)
         Else
             lMessage = "Please input a value for " & Me.lblUw.Text
@@ -35,7 +35,7 @@ Partial Friend Class frmDPRecPreds
             ControlSetFocus(txtUw)
             Exit Sub
         End If
-        If txtkro.Text <> "" Then
+        If Double.TryParse(Me.txtkro.Text, styles, curC, lValue) Then
             kroep = Double.Parse(Me.txtkro.Text, styles, curC)
         Else
             lMessage = "Please input a value for " & Me.lblkro.Text
@@ -43,7 +43,7 @@ Partial Friend Class frmDPRecPreds
             ControlSetFocus(txtkro)
             Exit Sub
         End If
-        If txtkrw.Text <> "" Then
+        If Double.TryParse(Me.txtkrw.Text, styles, curC, lValue) Then
             krwep = Double.Parse(Me.txtkrw.Text, styles, curC)
         Else
             lMessage = "Please input a value for " & Me.lblkrw.Text
@@ -58,7 +58,7 @@ Partial Friend Class frmDPRecPreds
         Mobility = (krwep / Muw) / (kroep / Muo)
         Me.txtMobility.Text = Format(Mobility, "N6")
 
-        If Me.txtDykstra.Text <> "" Then
+        If Double.TryParse(Me.txtDykstra.Text, styles, curC, lValue) Then
             Dykstra = Double.Parse(Me.txtDykstra.Text, styles, curC)
         Else
             lMessage = "Please input a value for " & Me.lblDykstra.Text
@@ -67,7 +67,7 @@ Partial Friend Class frmDPRecPreds
             Exit Sub
 
         End If
-        If Me.txtPorosity.Text <> "" Then
+        If Double.TryParse(Me.txtPorosity.Text, styles, curC, lValue) Then
             Porosity = Double.Parse(Me.txtPorosity.Text, styles, curC)
         Else
             lMessage = "Please input a value for " & Me.lblPorosity.Text
@@ -75,7 +75,7 @@ Partial Friend Class frmDPRecPreds
             ControlSetFocus(txtPorosity)
             Exit Sub
         End If
-        If Me.txtSor.Text <> "" Then
+        If Double.TryParse(Me.txtSor.Text, styles, curC, lValue) Then
             Sor = Double.Parse(Me.txtSor.Text, styles, curC)
         Else
             lMessage = "Please input a value for " & Me.lblSor.Text
@@ -83,7 +83,7 @@ Partial Friend Class frmDPRecPreds
             ControlSetFocus(txtSor)
             Exit Sub
         End If
-        If Me.txtSwc.Text <> "" Then
+        If Double.TryParse(Me.txtSwc.Text, styles, curC, lValue) Then
             Swc = Double.Parse(Me.txtSwc.Text, styles, curC)
         Else
             lMessage = "Please input a value for " & Me.lblSwc.Text
@@ -91,7 +91,7 @@ Partial Friend Class frmDPRecPreds
             ControlSetFocus(txtSwc)
             Exit Sub
         End If
-        If Me.txtSg.Text <> "" Then
+        If Double.TryParse(Me.txtSg.Text, styles, curC, lValue) Then
             Sg = Double.Parse(Me.txtSg.Text, styles, curC)
         Else
             lMessage = "Please input a value for " & Me.lblSg.Text
@@ -100,7 +100,7 @@ Partial Friend Class frmDPRecPreds
             Exit Sub
         End If
         'Bo
-        If Me.txtBo.Text <> "" Then
+        If Double.TryParse(Me.txtBo.Text, styles, curC, lValue) Then
             Bo = Double.Parse(Me.txtBo.Text, styles, curC)
         Else
             lMessage = "Please input a value for " & Me.lblBo.Text
@@ -109,7 +109,7 @@ Partial Friend Class frmDPRecPreds
             Exit Sub
         End If
         'Bw
-        If Me.txtBw.Text <> "" Then
+        If Double.TryParse(Me.txtBw.Text, styles, curC, lValue) Then
             Bw = Double.Parse(Me.txtBw.Text, styles, curC)
         Else
             lMessage = "Please input a value for " & Me.lblBw.Text
@@ -118,7 +118,7 @@ Partial Friend Class frmDPRecPreds
             Exit Sub
         End If
         'STOOIP
-        If Me.txtSTOOIP.Text <> "" Then
+        If Double.TryParse(Me.txtSTOOIP.Text, styles, curC, lValue) Then
             ' Input is in millions, so 12.5 becomes 12,500,000.
             STOOIP = Double.Parse(Me.txtSTOOIP.Text, styles, curC) * 1000000
         Else
@@ -129,7 +129,7 @@ Partial Friend Class frmDPRecPreds
         End If
 
         'Initial Rate
-        If Me.txtQi.Text <> "" Then
+        If Double.TryParse(Me.txtQi.Text, styles, curC, lValue) Then
             ' Input is in thousands, so 2.5 becomes 2,500.
             Qi = Double.Parse(Me.txtQi.Text, styles, curC) * 1000
         Else
