@@ -105,7 +105,7 @@ Partial Class frmDPRecPreds
         ' 1.533/2.667 = 0.575.
         For i = 2 To NoPoints
             m = (fw(i) - fw(1)) / (Sw(i) - Sw(1))
-            n = (-m) * Sw(1)
+            n = fw(1) - m * Sw(1)
             Swbar(i) = (1 - n) / m
 
 
@@ -280,12 +280,12 @@ Partial Class frmDPRecPreds
                     cWOR(i) = (mWORs(k)) + ((cEv(i) - mEr(k)) / (mEr(k + 1) - mEr(k))) * (mWORs(k + 1) - mWORs(k))
                 End If
 
-                ' Keeps the interpolated WOR inside the 0 to 100 range spanned by the fixed WOR
-                ' table.
+                ' Keeps the interpolated WOR inside the 0 to 100*Bo/Bw range spanned by the surface
+                ' WOR table.
                 If cWOR(i) <= 0.0# Then
                     cWOR(i) = 0.0#
-                ElseIf cWOR(i) > 100.0# Then
-                    cWOR(i) = 100.0#
+                ElseIf cWOR(i) > 100.0# * Bo / Bw Then
+                    cWOR(i) = 100.0# * Bo / Bw
                 End If
 
                 WaterRate(i) = OilRate(i) * cWOR(i)
@@ -309,12 +309,14 @@ Partial Class frmDPRecPreds
                     a = 0
                     b = 0
                 End If
-                If OilRate(i) * Bo + WaterRate(i) * Bw - Qi > 0 Then
-                    a = OilRate(i)
-                    OilRate(i) = (OilRate(i) + b) / 2
-                Else
-                    b = OilRate(i)
-                    OilRate(i) = (OilRate(i) + a) / 2
+                If Math.Abs(WIRate(i) - Qi) >= 0.01 Then
+                    If OilRate(i) * Bo + WaterRate(i) * Bw - Qi > 0 Then
+                        a = OilRate(i)
+                        OilRate(i) = (OilRate(i) + b) / 2
+                    Else
+                        b = OilRate(i)
+                        OilRate(i) = (OilRate(i) + a) / 2
+                    End If
                 End If
                 j = j + 1
                 If j > 20000 Then
