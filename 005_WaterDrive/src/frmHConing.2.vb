@@ -303,6 +303,8 @@ Partial Friend Class frmHConing
 
         End If
 
+        nForm.Dispose()
+
     End Sub
 
 End Class
