@@ -72,13 +72,13 @@ Partial Friend Class frmHConing
         End If
 
         'Convert HOWC to oilfield units, if necessary
-        If cboCalculate.SelectedIndex = 0 And txtOWC.Text <> "" Then
+        If (cboCalculate.SelectedIndex = 0 Or cboCalculate.SelectedIndex = 2 Or cboCalculate.SelectedIndex = 5) And txtOWC.Text <> "" Then
             If AppUnits = "Oilfield" Then
                 OWCThickness = Double.Parse(txtOWC.Text, styles, curC)
             Else
                 OWCThickness = Double.Parse(txtOWC.Text, styles, curC) * 3.280839895013123
             End If
-        ElseIf cboCalculate.SelectedIndex = 0 And txtOWC.Text = "" Then
+        ElseIf (cboCalculate.SelectedIndex = 0 Or cboCalculate.SelectedIndex = 2 Or cboCalculate.SelectedIndex = 5) And txtOWC.Text = "" Then
             MsgText = "Please input a value for " & lblOWC.Text
             txtOWC.Text = InputBox(MsgText, Title)
             ControlSetFocus(txtOWC)
@@ -161,8 +161,8 @@ Partial Friend Class frmHConing
         If txtVertPerm.Text <> "" Then
             kv = Double.Parse(txtVertPerm.Text, styles, curC)
             ' Minimum and Maximum are set before Value so that Value is checked against the new
-            ' range. A kv below 1 lies outside this range.
-            updnkv.Minimum = 1
+            ' range. A kv below 1 lowers the minimum to kv.
+            updnkv.Minimum = Math.Min(1, kv)
             updnkv.Maximum = kv * 100
             updnkv.Value = kv
         Else
@@ -196,7 +196,7 @@ Partial Friend Class frmHConing
         End If
 
         'Convert water density to g/cc
-        If cboCalculate.SelectedIndex = 0 Or cboCalculate.SelectedIndex = 2 Or cboCalculate.SelectedIndex = 4 Then
+        If cboCalculate.SelectedIndex = 0 Or cboCalculate.SelectedIndex = 2 Or cboCalculate.SelectedIndex = 4 Or cboCalculate.SelectedIndex = 5 Then
             If txtWatDens.Text <> "" Then
                 If OLDWatDensity = 0 Then   'lb/ft3
                     Rhow = Double.Parse(txtWatDens.Text, styles, curC) / 62.428 'FROM Lb/FT3 to g/cc
@@ -514,7 +514,7 @@ Partial Friend Class frmHConing
             End If
             SPLIE2(x_val, y_val, z_val, 4, 41, z_val2)
             'Interpolate
-            SPLIN2(x_val, y_val, z_val, z_val2, 4, 41, Tst5, Tst7, Tst4)
+            SPLIN2(x_val, y_val, z_val, z_val2, 4, 41, Tst7, Tst5, Tst4)
             'Take antilog
             Tst8 = 10 ^ Tst4
             'Calculate the breakthrough time - oil in barrels
