@@ -140,7 +140,8 @@ Partial Friend Class frmHConing
 
         ' The ratio is written only when both values are positive, which avoids a division by
         ' zero. For example, kv = 10 and kh = 100 give 0.100000.
-        If Double.Parse(txtkh.Text, styles, curC) > 0 And updnkv.Value > 0 Then Me.txtkvkh.Text = Format(updnkv.Value / Double.Parse(txtkh.Text, styles, curC), "N6")
+        Dim kh As Double
+        If Double.TryParse(txtkh.Text, styles, curC, kh) AndAlso kh > 0 And updnkv.Value > 0 Then Me.txtkvkh.Text = Format(updnkv.Value / kh, "N6")
 
         ' Recalculates only after a successful calculation. The shown results then follow the
         ' spinner, and nothing runs before the first calculation.
@@ -171,7 +172,7 @@ Partial Friend Class frmHConing
             U(1) = 0.0
         Else
             Y2(1) = -0.5
-            U(1) = (3.0 / (X(2) - X(1))) * (Y(2) - Y(1)) / (X(2) - X(1) - YP1)
+            U(1) = (3.0 / (X(2) - X(1))) * ((Y(2) - Y(1)) / (X(2) - X(1)) - YP1)
         End If
 
         ' Forward sweep of the tridiagonal system. Y2 holds the elimination factors and U the
@@ -213,19 +214,19 @@ Partial Friend Class frmHConing
     Private Sub SPLINT(ByVal XA() As Double, ByVal YA() As Double, ByVal Y2A() As Double, ByVal N As Integer,
                      ByVal X As Double, ByRef Y As Double)
 
-        Dim KLO As Double
-        Dim KHI As Double
-        Dim K As Double
+        Dim KLO As Integer
+        Dim KHI As Integer
+        Dim K As Integer
         Dim H As Double
         Dim A As Double
         Dim B As Double
 
         ' Bisection for the interval holding X. It only finds the right interval when XA ascends.
-        KLO = 1.0
+        KLO = 1
         KHI = N
 
-        While KHI - KLO > 1.0
-            K = (KHI + KLO) / 2.0
+        While KHI - KLO > 1
+            K = (KHI + KLO) \ 2
             If XA(K) > X Then
                 KHI = K
             Else
