@@ -525,6 +525,12 @@ Partial Friend Class frmHConing
                 MessageBox.Show(ex.Message, Text)
             End Try
 
+            fntTitle1.Dispose()
+            fntText.Dispose()
+            fntFigureHeader.Dispose()
+            img.Dispose()
+            imgStream.Dispose()
+
         End With
 
     End Sub
