@@ -229,6 +229,7 @@ Partial Friend Class frmHConing
 
                     ''' Save Microsoft Excel Workbook
                     book.Save(.FileName)
+                    ImageDensity.Dispose()
 
                     MessageBox.Show("Microsoft Excel Report saved successfully", APP_NAME)
                 End If
@@ -241,6 +242,8 @@ Partial Friend Class frmHConing
             ''' Display  error message
             MessageBox.Show(exp.Message, Me.Text)
         Finally
+            Me.Cursor = Cursors.Default
+            MemStream.Dispose()
         End Try
 
     End Sub
@@ -302,6 +305,7 @@ Partial Friend Class frmHConing
 
                 ''' open file to read
                 MyStream = New StreamReader(.OpenFile)
+                Try
                 MyStream.BaseStream.Seek(0, SeekOrigin.Begin)
 
                 ''' start loading the file
@@ -327,6 +331,9 @@ Partial Friend Class frmHConing
                     End If
                     I = I + 1
                 Loop
+                Finally
+                    MyStream.Close()
+                End Try
 
             End If
         End With
@@ -426,13 +433,12 @@ Partial Friend Class frmHConing
     Private Sub TabChange_TimeFw()
         Dim I As Integer
 
+        NoNpPoints = 0
         For I = 1 To C1FlexHistory.Rows.Count - 1
-            ' VB's Or evaluates both sides, so the water-cut cell is converted on every row, even
-            ' when the time cell already has text.
-            If CStr(C1FlexHistory(I, 0)) <> "" Or CDbl(C1FlexHistory(I, 1)) > 0 Then
-                ' NoNpPoints only grows here, so emptying trailing rows in the grid does not
-                ' shorten the history, and the arrays keep their old values up to the earlier
-                ' count.
+            ' A row is read only when both the time and the water-cut cells hold text.
+            If CStr(C1FlexHistory(I, 0)) <> "" AndAlso CStr(C1FlexHistory(I, 1)) <> "" Then
+                ' NoNpPoints is rebuilt from the grid here, so emptying trailing rows in the grid
+                ' shortens the history.
                 If NoNpPoints < I Then NoNpPoints = I
                 ActTime(I) = Double.Parse(CStr(C1FlexHistory(I, 0)))
                 ActWatercut(I) = Double.Parse(CStr(C1FlexHistory(I, 1)))
