@@ -341,10 +341,10 @@ Partial Friend Class frmHeterogeneity
         iFoundIt = 1
         htr = chartLorenz.HitTest(e.X, e.Y)
         If (htr.ChartElementType = System.Windows.Forms.DataVisualization.Charting.ChartElementType.DataPoint) Then
-          Dim sResult = "Depth : " + Format(Depth(htr.PointIndex + 1), "N2") + ControlChars.NewLine
-          sResult = sResult + "Thickness : " + Format(Thickness(htr.PointIndex + 1), "N2") + ControlChars.NewLine
-          sResult = sResult + "Porosity : " + Format(Porosity(htr.PointIndex + 1), "N6") + ControlChars.NewLine
-          sResult = sResult + "Permeability : " + Format(Permeability(htr.PointIndex + 1), "N6")
+          Dim sResult = "Depth : " + Format(Depth(htr.PointIndex), "N2") + ControlChars.NewLine
+          sResult = sResult + "Thickness : " + Format(Thickness(htr.PointIndex), "N2") + ControlChars.NewLine
+          sResult = sResult + "Porosity : " + Format(Porosity(htr.PointIndex), "N6") + ControlChars.NewLine
+          sResult = sResult + "Permeability : " + Format(Permeability(htr.PointIndex), "N6")
           e.Text = sResult
         End If
     End Select
