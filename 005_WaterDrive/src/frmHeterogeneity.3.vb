@@ -329,8 +329,8 @@ Partial Friend Class frmHeterogeneity
         Dim strm2 As New System.IO.MemoryStream()
 
         Me.chartLorenz.SaveImage(strm2, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
-        bmp = New Bitmap(strm2)
-        _c1pdf.DrawImage(bmp, rc, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
+        Dim bmp2 As New Bitmap(strm2)
+        _c1pdf.DrawImage(bmp2, rc, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
         ' PAGE 4 - ///////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
         _c1pdf.NewPage()
@@ -349,8 +349,8 @@ Partial Friend Class frmHeterogeneity
         Dim strm3 As New System.IO.MemoryStream()
 
         Me.chartDykstra.SaveImage(strm3, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
-        bmp = New Bitmap(strm3)
-        _c1pdf.DrawImage(bmp, rc, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
+        Dim bmp3 As New Bitmap(strm3)
+        _c1pdf.DrawImage(bmp3, rc, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
 
         ' The whole report is built before the file dialog opens, so cancelling the dialog
         ' discards the work without saving anything.
@@ -380,6 +380,15 @@ Partial Friend Class frmHeterogeneity
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text)
         Finally
+            bmp.Dispose()
+            bmp2.Dispose()
+            bmp3.Dispose()
+            strm.Dispose()
+            strm2.Dispose()
+            strm3.Dispose()
+            fTitle.Dispose()
+            fHead.Dispose()
+            fText.Dispose()
         End Try
     End Sub
     Private Sub btnExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExcel.Click
