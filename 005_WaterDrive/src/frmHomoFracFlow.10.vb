@@ -332,9 +332,9 @@ Partial Friend Class frmHomoFracFlow
                             ' non-numeric field, such as a three-column header, throws. The import
                             ' then stops with a message, rows already read stay in the arrays, and
                             ' the grid and chart are not refreshed.
-                            If vFields(0) <> "" Then Sw(i) = Double.Parse(vFields(0), myStyle)
-                            If vFields(1) <> "" Then kro(i) = Double.Parse(vFields(1), myStyle)
-                            If vFields(2) <> "" Then krw(i) = Double.Parse(vFields(2), myStyle)
+                            If vFields(0) <> "" Then Sw(i) = Double.Parse(vFields(0), myStyle, myProvider)
+                            If vFields(1) <> "" Then kro(i) = Double.Parse(vFields(1), myStyle, myProvider)
+                            If vFields(2) <> "" Then krw(i) = Double.Parse(vFields(2), myStyle, myProvider)
                             ' NoPoints counts the accepted rows. If the file has no three-field
                             ' line, NoPoints keeps its earlier value while the grid and chart are
                             ' redrawn.
