@@ -714,6 +714,10 @@ Partial Friend Class frmHomoFracFlow
 
                     '- Save the Document and Display
                     _c1pdf.Save(sdlgTextFile.FileName)
+                    Img.Dispose()
+                    MemoryStream1.Dispose()
+                    Img2.Dispose()
+                    MemoryStream2.Dispose()
                     ' Footers are added once after all pages exist, so every page gets one. The
                     ' file is then opened with whatever program the shell associates with .pdf. If
                     ' that launch fails, the exception is caught below, but the file has already
