@@ -259,6 +259,8 @@ Partial Friend Class frmHomoFracFlow
 
                     ' Sheet 2  Diffuse Results
                     sheet2.Name = "Diffuse Results"
+                    Dim picStreamD As System.IO.MemoryStream = Nothing
+                    Dim picImageD As System.Drawing.Bitmap = Nothing
                     sheet2(2, 10).Value = "Diffuse Welge Results"
                     ' Only column 10 gets the title, but the style runs across columns 2 to 10.
                     ' The right-aligned title therefore ends at the table's right edge, and the
@@ -298,10 +300,10 @@ Partial Friend Class frmHomoFracFlow
                         Next
 
                         'This section generates the chart picture that is going to be stored in the spreadsheet
-                        Dim picStreamD As System.IO.MemoryStream ' Save the chart image as an image into the sheet
+                        ' Save the chart image as an image into the sheet
                         picStreamD = New System.IO.MemoryStream()
                         chartDiffuseWelge.SaveImage(picStreamD, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
-                        Dim picImageD As System.Drawing.Bitmap = New System.Drawing.Bitmap(picStreamD)
+                        picImageD = New System.Drawing.Bitmap(picStreamD)
                         ' Reuses pic. The shape from sheet 1 is already attached to its cell.
                         pic = New C1.C1Excel.XLPictureShape(picImageD)
                         ' The chart is placed in M6, past the nine table columns and the spacer
@@ -323,7 +325,7 @@ Partial Friend Class frmHomoFracFlow
                         sheet3(4, 5).Value = gridSegregatedResults.Item(0, 3).Replace(vbCrLf, " ")
                         sheet3(4, 6).Value = gridSegregatedResults.Item(0, 4).Replace(vbCrLf, " ")
                         ' Data rows land at 4 + a, directly under the header in row 4.
-                        For a = 1 To NoPoints
+                        For a = 1 To NoSegPoints
                             sheet3(4 + a, 2).Value = Double.Parse(gridSegregatedResults.Item(a, 0), NumStyle)
                             sheet3(4 + a, 3).Value = Double.Parse(gridSegregatedResults.Item(a, 1), NumStyle)
                             sheet3(4 + a, 4).Value = Double.Parse(gridSegregatedResults.Item(a, 2), NumStyle)
@@ -436,6 +438,12 @@ Partial Friend Class frmHomoFracFlow
                     ' This is the only write to disk. A failure here goes to the Catch after the
                     ' cursor has already been reset.
                     XLBook.Save(.FileName)
+                    picImage.Dispose()
+                    picStream.Dispose()
+                    If picImageD IsNot Nothing Then picImageD.Dispose()
+                    If picStreamD IsNot Nothing Then picStreamD.Dispose()
+                    picImage2.Dispose()
+                    picStream2.Dispose()
 
                     MessageBox.Show("Microsoft Excel Report saved successfully", APP_NAME)
 
@@ -450,7 +458,7 @@ Partial Friend Class frmHomoFracFlow
             ' discarded.
             MessageBox.Show(eX.Message, Text)
         Finally
-
+            Me.Cursor = System.Windows.Forms.Cursors.Default
         End Try
     End Sub
 #End Region
