@@ -110,7 +110,7 @@ Partial Friend Class frmHomoFracFlow
                 ElseIf OLDOilDensity = 3 Then
                     txtOilDens.Text = CStr(Double.Parse(txtOilDens.Text, _Shared.styles, _Shared.curC) * 144.0)
                 ElseIf OLDOilDensity = 4 Then
-                    txtOilDens.Text = CStr(Double.Parse(txtOilDens.Text, _Shared.styles, _Shared.curC) * 32.57360787401574)
+                    txtOilDens.Text = CStr(Double.Parse(txtOilDens.Text, _Shared.styles, _Shared.curC) * 144.0 * 4.420756845755182)
                 End If
             ElseIf cboOilDensityRC.SelectedIndex = 1 Then
                 If OLDOilDensity = 0 Then
@@ -146,7 +146,7 @@ Partial Friend Class frmHomoFracFlow
                 End If
             ElseIf cboOilDensityRC.SelectedIndex = 4 Then
                 If OLDOilDensity = 0 Then
-                    txtOilDens.Text = CStr(Double.Parse(txtOilDens.Text, _Shared.styles, _Shared.curC) / 32.57360787401574)
+                    txtOilDens.Text = CStr(Double.Parse(txtOilDens.Text, _Shared.styles, _Shared.curC) / 144.0 / 4.420756845755182)
                 ElseIf OLDOilDensity = 1 Then
                     txtOilDens.Text = CStr(Double.Parse(txtOilDens.Text, _Shared.styles, _Shared.curC) * 0.0000980665)
                 ElseIf OLDOilDensity = 2 Then
@@ -178,7 +178,7 @@ Partial Friend Class frmHomoFracFlow
                 ElseIf OLDWatDensity = 3 Then
                     txtWatDens.Text = CStr(Double.Parse(txtWatDens.Text, _Shared.styles, _Shared.curC) * 144.0)
                 ElseIf OLDWatDensity = 4 Then
-                    txtWatDens.Text = CStr(Double.Parse(txtWatDens.Text, _Shared.styles, _Shared.curC) * 32.57360787401574)
+                    txtWatDens.Text = CStr(Double.Parse(txtWatDens.Text, _Shared.styles, _Shared.curC) * 144.0 * 4.420756845755182)
                 End If
             ElseIf cboWatDensityRC.SelectedIndex = 1 Then
                 If OLDWatDensity = 0 Then
@@ -212,7 +212,7 @@ Partial Friend Class frmHomoFracFlow
                 End If
             ElseIf cboWatDensityRC.SelectedIndex = 4 Then
                 If OLDWatDensity = 0 Then
-                    txtWatDens.Text = CStr(Double.Parse(txtWatDens.Text, _Shared.styles, _Shared.curC) / 32.57360787401574)
+                    txtWatDens.Text = CStr(Double.Parse(txtWatDens.Text, _Shared.styles, _Shared.curC) / 144.0 / 4.420756845755182)
                 ElseIf OLDWatDensity = 1 Then
                     txtWatDens.Text = CStr(Double.Parse(txtWatDens.Text, _Shared.styles, _Shared.curC) * 0.0000980665)
                 ElseIf OLDWatDensity = 2 Then
