@@ -204,9 +204,9 @@ Partial Friend Class frmHomoFracFlow
 
         ElseIf ReportFrequency = 1 Then
 
-            ' DateDiff counts month boundaries crossed, and CInt rounds halves to even. Example:
-            ' 15 months / 6 = 2.5 rounds to 2, giving 3 points.
-            ReportPointsS = CInt(DateDiff(DateInterval.Month, StartDate, EndDate) / 6) + 1
+            ' Counts whole half-years from the start of the first half-year, plus one for the
+            ' starting half-year. Example: June 2020 to July 2021 gives 4 points.
+            ReportPointsS = CInt(DateDiff(DateInterval.Month, FindSOCSY(StartDate), EndDate) \ 6) + 1
             ' One extra date is kept so that ReportDates(ii + 1) bounds the last interval.
             ReDim ReportDates(ReportPointsS + 1)
             ReDim ReportDays(ReportPointsS)
