@@ -163,10 +163,10 @@ Partial Friend Class frmHomoFracFlow
         ElseIf ReportFrequency = 1 Then
 
             'Report on approximate semi annual interval
-            ReportPointsD = CInt(DateDiff(DateInterval.Month, StartDate, EndDate) / 6) + 1
-            ' The count above uses CInt, which rounds halves to even: 15 months gives 2.5, then 2,
-            ' then 3 report points. ReportDates has one extra slot so that ReportDates(i + 1)
-            ' bounds the last interval.
+            ReportPointsD = CInt(DateDiff(DateInterval.Month, FindSOCSY(StartDate), EndDate) \ 6) + 1
+            ' The count above takes whole half-years from the start of the first half-year, plus
+            ' one for the starting half-year: June 2020 to July 2021 gives 4 points. ReportDates
+            ' has one extra slot so that ReportDates(i + 1) bounds the last interval.
             ReDim ReportDates(ReportPointsD + 1), ReportDays(ReportPointsD), ReportOilCumD(ReportPointsD), ReportWaterCumD(ReportPointsD), ReportWICumD(ReportPointsD), ReportOilRateD(ReportPointsD), ReportWaterRateD(ReportPointsD), ReportWIRateD(ReportPointsD), ReportWORD(ReportPointsD), ReportfwD(ReportPointsD)
             ReportDates(1) = FindSOCSY(CalcDates(1))
             Dim i As Integer = 1
