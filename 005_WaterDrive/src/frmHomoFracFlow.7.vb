@@ -178,19 +178,21 @@ Partial Friend Class frmHomoFracFlow
     Private Sub TabChange_RelPerms()
 
         Dim b As Integer
+        Dim swVal, kroVal, krwVal As Double
 
         NoPoints = 0
         For b = 1 To Me.gridRelPerms.Rows.Count - 1
             ' CStr of an empty cell gives "", so unset cells count as blank.
-            If Not (CStr(Me.gridRelPerms.Item(b, 0)) = "") And Not (CStr(Me.gridRelPerms.Item(b, 1)) = "") And Not (CStr(Me.gridRelPerms.Item(b, 2)) = "") Then
-                ' NoPoints becomes the index of the last row with all three cells filled. Rows are
-                ' not compacted, so a gap before that row stays inside the counted range.
-                If NoPoints < b Then NoPoints = b
-                ' Double.Parse uses the current culture and throws FormatException on non-numeric
-                ' text. Sw, kro and krw must hold at least Rows.Count elements.
-                Sw(b) = Double.Parse(Me.gridRelPerms.Item(b, 0))
-                kro(b) = Double.Parse(Me.gridRelPerms.Item(b, 1))
-                krw(b) = Double.Parse(Me.gridRelPerms.Item(b, 2))
+            If Not (CStr(Me.gridRelPerms.Item(b, 0)) = "") And Not (CStr(Me.gridRelPerms.Item(b, 1)) = "") And Not (CStr(Me.gridRelPerms.Item(b, 2)) = "") _
+                AndAlso Double.TryParse(CStr(Me.gridRelPerms.Item(b, 0)), swVal) AndAlso Double.TryParse(CStr(Me.gridRelPerms.Item(b, 1)), kroVal) AndAlso Double.TryParse(CStr(Me.gridRelPerms.Item(b, 2)), krwVal) Then
+                ' NoPoints counts the rows with all three cells filled with numbers. Rows are
+                ' compacted, so a gap before a filled row is skipped.
+                NoPoints = NoPoints + 1
+                ' Double.TryParse uses the current culture; a row with non-numeric text is skipped.
+                ' Sw, kro and krw must hold at least Rows.Count elements.
+                Sw(NoPoints) = swVal
+                kro(NoPoints) = kroVal
+                krw(NoPoints) = krwVal
             End If
         Next b
 
