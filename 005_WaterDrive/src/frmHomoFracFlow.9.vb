@@ -39,8 +39,8 @@ Partial Friend Class frmHomoFracFlow
             ' F2 rounds labels to two decimals, so 0.456 shows as 0.46.
             .ChartAreas("ChartArea1").AxisX.LabelStyle.Format = "F2"
             .ChartAreas("ChartArea1").AxisY.LabelStyle.Format = "F2"
-            .ChartAreas("ChartArea1").AxisY.Title = "fwe [fraction]"
-            .ChartAreas("ChartArea1").AxisX.Title = "kr [fraction]"
+            .ChartAreas("ChartArea1").AxisY.Title = "kr [fraction]"
+            .ChartAreas("ChartArea1").AxisX.Title = "Sw [fraction]"
 
             ' One scroll step moves 1% of the full 0..1 range.
             .ChartAreas("ChartArea1").AxisX.ScaleView.SmallScrollSize = 0.01
