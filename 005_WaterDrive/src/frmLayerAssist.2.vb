@@ -166,10 +166,10 @@ Partial Friend Class frmLayerAssist
 
       For i As Integer = 1 To ImpPoints - 1
         ' Thickness is the gap to the next depth, so the last point has no successor.
-        impThickness(i) = impDepth(i + 1) - impDepth(i) : impCumThickness(i) += impThickness(i)
+        impThickness(i) = impDepth(i + 1) - impDepth(i) : impCumThickness(i) = impCumThickness(i - 1) + impThickness(i)
       Next
       ' The last point copies the previous thickness. With a single point this reads index 0.
-      impThickness(ImpPoints) = impThickness(ImpPoints - 1) : impCumThickness(ImpPoints) += impThickness(ImpPoints)
+      impThickness(ImpPoints) = impThickness(ImpPoints - 1) : impCumThickness(ImpPoints) = impCumThickness(ImpPoints - 1) + impThickness(ImpPoints)
 
       ' The branch follows the order of items in cboLayerProperty (0 Gamma Ray to 3 Water
       ' Saturation). Reordering the combo items changes which log is layered. A property whose
@@ -232,12 +232,12 @@ Partial Friend Class frmLayerAssist
     Next
 
     For i = 1 To NumPoints - 1
-      For j = 1 To VarLag
+      For j = 1 To VarLag - 2
         temporary(j) = StdDeviation(i, j)
       Next
       ' Column VarLag + 1 was kept free by the ReDim above to hold the average of the window
       ' deviations for point i.
-      AVESTD(temporary, VarLag, Average(i, VarLag + 1), StdDeviation(i, VarLag + 1))
+      AVESTD(temporary, VarLag - 2, Average(i, VarLag + 1), StdDeviation(i, VarLag + 1))
     Next
 
     For i = 1 To NumPoints - 1
