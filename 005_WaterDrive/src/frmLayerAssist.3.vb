@@ -449,6 +449,13 @@ Partial Friend Class frmLayerAssist
     Private Sub SaveData(ByVal file_name As String)
         Text = "Layer Assistant [" + FileTitle(file_name) + "]"
 
+        Try
+            LayerTolerance = Double.Parse(txtLayerTolerance.Text, styles, curC)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
+
         Dim xmlw As XmlTextWriter = Nothing
         xmlw = New XmlTextWriter(file_name, Encoding.UTF8)
         xmlw.Formatting = Formatting.Indented
@@ -472,9 +479,8 @@ Partial Friend Class frmLayerAssist
             xmlw.WriteElementString("LayerProperty", LayerProperty)
             VarianceLag = CInt(udVarLag.Value)
             xmlw.WriteElementString("VarianceLag", VarianceLag)
-            ' If the tolerance text does not parse, the save stops after the root element is
-            ' opened, and the Finally closes a file holding only part of the data.
-            LayerTolerance = Double.Parse(txtLayerTolerance.Text, styles, curC)
+            ' The tolerance text is parsed before the file is opened, so a bad value leaves the
+            ' existing file untouched.
             xmlw.WriteElementString("LayerTolerance", LayerTolerance)
 
             xmlw.WriteElementString("ImpPoints", ImpPoints)
