@@ -234,8 +234,12 @@ Partial Class frmLayerAssist
 
     Private Sub TrackTolerance_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackTolerance.ValueChanged
         ' The slider holds integers, so its value is hundredths of the tolerance: 25 gives 0.25.
+        If TrackTolerance.Value < 1 Then
+            TrackTolerance.Value = CInt(LayerTolerance * 100)
+            Exit Sub
+        End If
         LayerTolerance = TrackTolerance.Value / 100
-        ' Setting the text raises txtLayerTolerance_TextChanged, which also recalculates.
+        ' Setting the text only updates the display; the recalculation follows below.
         txtLayerTolerance.Text = Format(LayerTolerance, "N2")
 
         ' A zero tolerance skips the recalculation here.
@@ -243,7 +247,7 @@ Partial Class frmLayerAssist
 
     End Sub
 
-    Private Sub txtLayerTolerance_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLayerTolerance.TextChanged
+    Private Sub txtLayerTolerance_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLayerTolerance.Leave
         Try
             ' The accepted range is 0.01 to 1.5; anything outside reverts the text to the last
             ' accepted value. CDbl reads the current culture, and non-numeric text lands in the
@@ -251,8 +255,8 @@ Partial Class frmLayerAssist
             If CDbl(txtLayerTolerance.Text) >= 0.01 And CDbl(txtLayerTolerance.Text) <= 1.5 Then
                 LayerTolerance = CDbl(txtLayerTolerance.Text)
                 TrackTolerance.Value = CInt(LayerTolerance * 100)
-                ' Writing back the N2 form and moving the slider both re-enter the tolerance
-                ' handlers. A typed 0.257 therefore ends as 0.26 with the slider at 26.
+                ' Moving the slider re-enters its handler, and the text is written back in N2
+                ' form. A typed 0.257 therefore ends as 0.26 with the slider at 26.
                 txtLayerTolerance.Text = Format(LayerTolerance, "N2")
             Else
                 txtLayerTolerance.Text = Format(LayerTolerance, "N2")
