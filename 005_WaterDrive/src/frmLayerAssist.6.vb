@@ -133,7 +133,7 @@ Partial Friend Class frmLayerAssist
                         For j = 0 To flxGrid.Cols.Count - 1
                             If j < flxGrid.Cols.Count - 1 Then
                                 ' Cells are joined with ", " and RenderTableRow splits them on
-                                ' ",", so a cell value must not contain a comma or its row gets an
+                                ' ", ", so a cell value must not contain ", " or its row gets an
                                 ' extra item and the later columns shift.
                                 DataRow(i) &= gridLayers(i + 1, j) & ", "
                             Else
@@ -171,6 +171,8 @@ Partial Friend Class frmLayerAssist
                         chartLayers.SaveImage(ms, ChartImageFormat.Png)
                         Dim bmpChart As New Bitmap(ms)
                         _c1pdf.DrawImage(bmpChart, rc, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
+                        bmpChart.Dispose()
+                        ms.Dispose()
                     End If
 
                     If PoroCheck = True Then
@@ -189,6 +191,8 @@ Partial Friend Class frmLayerAssist
                         chartLayers.SaveImage(ms, ChartImageFormat.Png)
                         Dim bmpChart As New Bitmap(ms)
                         _c1pdf.DrawImage(bmpChart, rc, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
+                        bmpChart.Dispose()
+                        ms.Dispose()
                     End If
 
                     If PermCheck = True Then
@@ -207,6 +211,8 @@ Partial Friend Class frmLayerAssist
                         chartLayers.SaveImage(ms, ChartImageFormat.Png)
                         Dim bmpChart As New Bitmap(ms)
                         _c1pdf.DrawImage(bmpChart, rc, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
+                        bmpChart.Dispose()
+                        ms.Dispose()
                     End If
 
                     If SwCheck = True Then
@@ -225,6 +231,8 @@ Partial Friend Class frmLayerAssist
                         chartLayers.SaveImage(ms, ChartImageFormat.Png)
                         Dim bmpChart As New Bitmap(ms)
                         _c1pdf.DrawImage(bmpChart, rc, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
+                        bmpChart.Dispose()
+                        ms.Dispose()
                     End If
 
                     ' This leaves the combo on the first log. The chart still shows the last
@@ -250,6 +258,8 @@ Partial Friend Class frmLayerAssist
             ' user instead of propagating.
             MessageBox.Show(err.Message, Me.Text)
         Finally
+            Cursor = Cursors.Default
+            sdlgTextFile.Title = "Save As ..."
         End Try
     End Sub
 
@@ -441,8 +451,8 @@ Partial Friend Class frmLayerAssist
         ' is drawn.
         rcFld.Inflate(-4, 0)
 
-        For Each fld As String In fields
-            Dim s As String = fields(n)
+        For Each fld As String In DataRow.Split(New String() {", "}, StringSplitOptions.None)
+            Dim s As String = fld
             Dim height As Single = _c1pdf.MeasureString(s, font, rcFld.Width).Height
             rcFld.Height = Max(rcFld.Height, height)
         Next
@@ -464,13 +474,13 @@ Partial Friend Class frmLayerAssist
         Dim pen As New Pen(Brushes.Gray, 0.1)
 
         ' There must be at least fields.Length items, or reading an item below throws.
-        Dim DataItemArray As String() = DataRow.Split(","c)
+        Dim DataItemArray As String() = DataRow.Split(New String() {", "}, StringSplitOptions.None)
 
         For n = 0 To fields.Length - 1
             Dim DataItem As String = DataItemArray(n)
             Dim TestNumber As Double
-            ' Numbers are right-aligned and text left-aligned. NumberStyles.Any accepts the space
-            ' left over from the ", " join, and parsing uses the current culture's separators.
+            ' Numbers are right-aligned and text left-aligned. NumberStyles.Any accepts surrounding
+            ' white space, and parsing uses the current culture's separators.
             da.Alignment = If(Double.TryParse(DataItem, Globalization.NumberStyles.Any, CultureInfo.CurrentCulture, TestNumber), _
                               StringAlignment.Far, StringAlignment.Near)
 
