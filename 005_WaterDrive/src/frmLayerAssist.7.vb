@@ -95,8 +95,9 @@ Partial Friend Class frmLayerAssist
         End If
 
         ' Values of zero or less are ignored and the setting is not overwritten.
-        If Double.Parse(v) > 0 Then
-            MarkerSize = CType(Double.Parse(v), Single)
+        Dim d As Double
+        If Double.TryParse(v, d) AndAlso d > 0 Then
+            MarkerSize = CType(d, Single)
             My.Settings.MarkerSize = MarkerSize
         End If
 
