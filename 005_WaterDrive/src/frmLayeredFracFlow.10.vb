@@ -162,7 +162,7 @@ Partial Friend Class frmLayeredFracFlow
             ' strings. Dates are written day first.
             If NoHistoryPoints > 0 Then
                 For index = 1 To NoHistoryPoints
-                    If index = 1 Then
+                    If index = 1 And index < NoHistoryPoints Then
                         sMonthHString = HistMonth(index).ToString("dd/MM/yyyy") & ","
                         sOilHString = HistOilVolume(index).ToString(invC) & ","
                         sWaterHString = HistWaterVolume(index).ToString(invC) & ","
@@ -208,7 +208,7 @@ Partial Friend Class frmLayeredFracFlow
             ' Facility arrays are read from 1 to FacConPoints and joined the same way.
             If FacConPoints > 0 Then
                 For fac = 1 To FacConPoints
-                    If fac = 1 Then
+                    If fac = 1 And fac < FacConPoints Then
                         sDateString = FacDate(fac).ToString("dd/MM/yyyy") & ","
                         sOilString = FacOil(fac).ToString(invC) & ","
                         sWaterString = FacWater(fac).ToString(invC) & ","
@@ -299,13 +299,13 @@ Partial Friend Class frmLayeredFracFlow
                         IsDouble(tmpData(0)) Then
                             ' An empty field keeps that layer's earlier value instead of setting
                             ' 0.
-                            If tmpData(0) <> "" Then Thickness(layno) = Double.Parse(tmpData(0), nStyle)
-                            If tmpData(1) <> "" Then Porosity(layno) = Double.Parse(tmpData(1), nStyle)
-                            If tmpData(2) <> "" Then Permeability(layno) = Double.Parse(tmpData(2), nStyle)
-                            If tmpData(3) <> "" Then Swc(layno) = Double.Parse(tmpData(3), nStyle)
-                            If tmpData(4) <> "" Then Sor(layno) = Double.Parse(tmpData(4), nStyle)
-                            If tmpData(5) <> "" Then kroep(layno) = Double.Parse(tmpData(5), nStyle)
-                            If tmpData(6) <> "" Then krwep(layno) = Double.Parse(tmpData(6), nStyle)
+                            If tmpData(0) <> "" Then Thickness(layno) = Double.Parse(tmpData(0), nStyle, iP)
+                            If tmpData(1) <> "" Then Porosity(layno) = Double.Parse(tmpData(1), nStyle, iP)
+                            If tmpData(2) <> "" Then Permeability(layno) = Double.Parse(tmpData(2), nStyle, iP)
+                            If tmpData(3) <> "" Then Swc(layno) = Double.Parse(tmpData(3), nStyle, iP)
+                            If tmpData(4) <> "" Then Sor(layno) = Double.Parse(tmpData(4), nStyle, iP)
+                            If tmpData(5) <> "" Then kroep(layno) = Double.Parse(tmpData(5), nStyle, iP)
+                            If tmpData(6) <> "" Then krwep(layno) = Double.Parse(tmpData(6), nStyle, iP)
                             ' NoLayers ends as the number of accepted rows. If no row was accepted
                             ' it keeps its old value, but the grid is still refreshed.
                             NoLayers = layno
