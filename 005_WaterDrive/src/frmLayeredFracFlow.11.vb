@@ -36,6 +36,7 @@ Partial Class frmLayeredFracFlow
     Grid_Welge(NoLayers)
 
     If CalcSuccess = False Then
+      Cursor = Cursors.Default
       Exit Sub
     End If
 
@@ -218,6 +219,7 @@ Partial Class frmLayeredFracFlow
   Private Sub btnScreen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnScreen.Click
     Dim mapImage As Bitmap = captureForm(Me, area.clientRectangle)
     Clipboard.SetDataObject(mapImage, True)
+    mapImage.Dispose()
     MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
   End Sub
 
@@ -277,17 +279,15 @@ Partial Class frmLayeredFracFlow
     NoHistoryPoints = 0
 
     For i = 1 To gridHistory.Rows.Count - 1
-      If IsDate(gridHistory(i, 0)) And CStr(gridHistory(i, 1)) <> "" And CStr(gridHistory(i, 2)) <> "" And CStr(gridHistory(i, 3)) <> "" Then
-        ' NoHistoryPoints becomes the highest complete row index, not the number of complete rows.
-        ' Each row i is stored at array index i, and index 0 is kept for the zero cumulative
-        ' baseline.
-        If NoHistoryPoints < i Then
-          NoHistoryPoints = i
-        End If
-        HistMonth(i) = Date.Parse(gridHistory(i, 0))
-        HistOilVolume(i) = Double.Parse(gridHistory(i, 1))
-        HistWaterVolume(i) = Double.Parse(gridHistory(i, 2))
-        HistWIVolume(i) = Double.Parse(gridHistory(i, 3))
+      Dim oilVol, waterVol, wiVol As Double
+      If IsDate(gridHistory(i, 0)) And Double.TryParse(CStr(gridHistory(i, 1)), oilVol) And Double.TryParse(CStr(gridHistory(i, 2)), waterVol) And Double.TryParse(CStr(gridHistory(i, 3)), wiVol) Then
+        ' NoHistoryPoints counts the complete rows. Each complete row is stored at the next array
+        ' index, and index 0 is kept for the zero cumulative baseline.
+        NoHistoryPoints = NoHistoryPoints + 1
+        HistMonth(NoHistoryPoints) = Date.Parse(gridHistory(i, 0))
+        HistOilVolume(NoHistoryPoints) = oilVol
+        HistWaterVolume(NoHistoryPoints) = waterVol
+        HistWIVolume(NoHistoryPoints) = wiVol
       End If
     Next
 
@@ -312,7 +312,7 @@ Partial Class frmLayeredFracFlow
       Else
         ' Later months count days from the end of the previous listed month, so a skipped month
         ' folds its days into the next row's rate.
-        HistDays(i) = DateDiff(DateInterval.Day, FindEOCM(HistMonth(i - 1)), FindEOCM(HistMonth(i))) + 1
+        HistDays(i) = DateDiff(DateInterval.Day, FindEOCM(HistMonth(i - 1)), FindEOCM(HistMonth(i)))
       End If
 
       HistCumOilVolume(i) = HistCumOilVolume(i - 1) + HistOilVolume(i)
