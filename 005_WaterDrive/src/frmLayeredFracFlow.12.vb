@@ -62,15 +62,15 @@ Partial Friend Class frmLayeredFracFlow
             gridFacCon.Cols(0).ComboList = StartDate.ToString("MMM-yyyy") & "|"
 
             Dim i As Integer
-            ' The body runs before the test, so the month after StartDate is always added, even
-            ' when both dates fall in one month.
-            Do
+            ' The test runs before the body, so no month is added when both dates fall in one
+            ' month.
+            Do While DateAdd(DateInterval.Month, i, StartDate) < DateAdd(DateInterval.Day, 1, FindEOPM(EndDate))
                 i = i + 1
                 WorkingDate = DateAdd(DateInterval.Month, i, StartDate)
                 With gridFacCon.Cols(0)
                     .ComboList = .ComboList & WorkingDate.ToString("MMM-yyyy") & "|"
                 End With
-            Loop While WorkingDate < DateAdd(DateInterval.Day, 1, FindEOPM(EndDate))
+            Loop
 
             grpConstraints.Enabled = True
 
@@ -154,13 +154,13 @@ Partial Friend Class frmLayeredFracFlow
             gridFacCon.Cols(0).ComboList = StartDate.ToString("MMM-yyyy") & "|"
 
             Dim i As Integer
-            Do
+            Do While DateAdd(DateInterval.Month, i, StartDate) < DateAdd(DateInterval.Day, 1, FindEOPM(EndDate))
                 i = i + 1
                 WorkingDate = DateAdd(DateInterval.Month, i, StartDate)
                 With gridFacCon.Cols(0)
                     .ComboList = .ComboList & WorkingDate.ToString("MMM-yyyy") & "|"
                 End With
-            Loop While WorkingDate < DateAdd(DateInterval.Day, 1, FindEOPM(EndDate))
+            Loop
 
             grpConstraints.Enabled = True
 
@@ -183,13 +183,13 @@ Partial Friend Class frmLayeredFracFlow
             gridFacCon.Cols(0).ComboList = StartDate.ToString("MMM-yyyy") & "|"
 
             Dim i As Integer
-            Do
+            Do While DateAdd(DateInterval.Month, i, StartDate) < DateAdd(DateInterval.Day, 1, FindEOPM(EndDate))
                 i = i + 1
                 WorkingDate = DateAdd(DateInterval.Month, i, StartDate)
                 With gridFacCon.Cols(0)
                     .ComboList = .ComboList & WorkingDate.ToString("MMM-yyyy") & "|"
                 End With
-            Loop While WorkingDate < DateAdd(DateInterval.Day, 1, FindEOPM(EndDate))
+            Loop
 
             grpConstraints.Enabled = True
 
@@ -390,10 +390,10 @@ Partial Friend Class frmLayeredFracFlow
                             ' rows read so far stay in the arrays and the grids are not refreshed.
                             HistMonth(nCount) = DateTime.ParseExact(data(0), "dd-MMM-yyyy", System.Globalization.CultureInfo.CurrentCulture)
                             If data(0) <> "" Then HistMonth(nCount) = FindSOCM(HistMonth(nCount))
-                            ' An empty field leaves whatever value that array slot held before.
-                            If data(1) <> "" Then HistOilVolume(nCount) = Double.Parse(data(1), styles)
-                            If data(2) <> "" Then HistWaterVolume(nCount) = Double.Parse(data(2), styles)
-                            If data(3) <> "" Then HistWIVolume(nCount) = Double.Parse(data(3), styles)
+                            ' An empty field is stored as zero.
+                            HistOilVolume(nCount) = If(data(1) <> "", Double.Parse(data(1), styles, ci), 0)
+                            HistWaterVolume(nCount) = If(data(2) <> "", Double.Parse(data(2), styles, ci), 0)
+                            HistWIVolume(nCount) = If(data(3) <> "", Double.Parse(data(3), styles, ci), 0)
 
                             ' History arrays are 1-based. If no line qualifies, NoHistoryPoints
                             ' keeps its previous value.
@@ -463,9 +463,11 @@ Partial Friend Class frmLayeredFracFlow
         ' when there is history to recalculate.
         If udIterate.Value <> 0 And txtSTOOIPInter.Text <> "" Then
             STOOIP = Double.Parse(udIterate.Value, styles, curC)
-            InterSTOOIP = Double.Parse(txtSTOOIPInter.Text, styles, curC)
+            Dim ParsedInter As Double
+            If Not Double.TryParse(txtSTOOIPInter.Text, styles, curC, ParsedInter) Then Exit Sub
+            InterSTOOIP = ParsedInter
             udIterate.Increment = InterSTOOIP
-            udIterate.Minimum = InterSTOOIP
+            udIterate.Minimum = Min(InterSTOOIP, STOOIP)
             udIterate.Maximum = STOOIP * 100
             udIterate.Value = STOOIP
             udIterate.Visible = True
@@ -479,9 +481,11 @@ Partial Friend Class frmLayeredFracFlow
 
         If udIterate.Value <> 0 And txtSTOOIPInter.Text <> "" Then
             STOOIP = Double.Parse(udIterate.Value)
-            InterSTOOIP = Double.Parse(txtSTOOIPInter.Text, styles, curC)
+            Dim ParsedInter As Double
+            If Not Double.TryParse(txtSTOOIPInter.Text, styles, curC, ParsedInter) Then Exit Sub
+            InterSTOOIP = ParsedInter
             udIterate.Increment = InterSTOOIP
-            udIterate.Minimum = InterSTOOIP
+            udIterate.Minimum = Min(InterSTOOIP, STOOIP)
             udIterate.Maximum = STOOIP * 100
             udIterate.Value = STOOIP
             udIterate.Visible = True
