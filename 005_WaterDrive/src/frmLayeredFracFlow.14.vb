@@ -16,8 +16,8 @@ Partial Friend Class frmLayeredFracFlow
 
 #Region "Predictions Method"
     Private Sub btnCalcPrediction_Click(sender As System.Object, e As System.EventArgs) Handles btnCalcPrediction.Click
-        Me.Cursor = Cursors.WaitCursor
         Dim LastOilRate As Double
+        Dim UsedOilRate As Double
         Dim n As Integer
         Dim Swe() As Double
         Dim ha() As Double
@@ -99,6 +99,7 @@ Partial Friend Class frmLayeredFracFlow
             Exit Sub
         End If
 
+        Me.Cursor = Cursors.WaitCursor
         i = 1
         j = 1
 
@@ -106,11 +107,12 @@ Partial Friend Class frmLayeredFracFlow
         ReDim CalcDays(DateDiff(DateInterval.Month, StartDate, EndDate) + 1)
 
         CalcDates(1) = StartDate
-        Do
+        CalcDays(1) = DateDiff(DateInterval.Day, CalcDates(1), FindEOCM(CalcDates(1))) + 1
+        Do While CalcDates(i) < DateAdd(DateInterval.Day, 1, FindEOPM(EndDate))
             i = i + 1
             CalcDates(i) = DateAdd(DateInterval.Month, i - 1, StartDate)
             CalcDays(i) = DateDiff(DateInterval.Day, CalcDates(i), FindEOCM(CalcDates(i))) + 1
-        Loop Until CalcDates(i) >= DateAdd(DateInterval.Day, 1, FindEOPM(EndDate))
+        Loop
         ' NumCalcPeriods is the month difference plus one. A start in January and an end in
         ' December of the same year gives 11 + 1 = 12 periods, indexed 1..12.
         NumCalcPeriods = CalcDays.GetUpperBound(0)
@@ -402,6 +404,7 @@ Partial Friend Class frmLayeredFracFlow
                 PredWid(n) = func_Wid(STOOIP, WaterInjCum(n) / 1000000, Bo, AvgSwc)
                 Predfwe(n) = func_fwe(fwcut(n), Bo, Bw)
                 PredSwe(n) = func_Swe(PredNpd(n), PredWid(n), Predfwe(n), AvgSwc)
+                UsedOilRate = OilRate(n)
 
                 ' If any stream exceeds its cap, the current rate becomes the new upper bound.
                 ' Otherwise it becomes the new lower bound.
@@ -415,13 +418,14 @@ Partial Friend Class frmLayeredFracFlow
                 End If
                 j = j + 1
                 ' The rate halving runs after the cumulatives are computed, so on exit OilRate(n)
-                ' is one halving past the rate that produced OilCum(n), WaterRate(n), WaterInj(n)
+                ' is set back to the rate that produced OilCum(n), WaterRate(n), WaterInj(n)
                 ' and LiquidRate(n).
                 If j > 20000 Then
                     Exit Do
                 End If
             Loop Until ((Abs(OilRate(n) - OilCap(n)) < 0.01) Or (Abs(WaterRate(n) - WaterCap(n)) < 0.01) Or _
             (Abs(WaterInj(n) - WaterInjCap(n)) < 0.01) Or (Abs(LiquidRate(n) - LiquidCap(n)) < 0.01))
+            OilRate(n) = UsedOilRate
 
             ' A period at a cut of 0.9999 or more is treated as watered out. Its rates are zeroed
             ' and its cumulatives are carried over unchanged.
@@ -490,9 +494,9 @@ Partial Friend Class frmLayeredFracFlow
                 ReportWICapRate(j) = WaterInjCap(j)
             Next
         ElseIf ReportFrequency = 1 Then 'Semi Annual
-            ' CInt rounds halves to even, so 24 months give 4 + 1 = 5 points, while 27 months give
-            ' 4.5, which rounds to 4, plus 1 = 5.
-            ReportPoints = CInt(DateDiff(DateInterval.Month, StartDate, EndDate) / 6) + 1
+            ' Whole half-years are counted from the start of the half-year holding StartDate, so a
+            ' January start and a December end of the next year give 23 \ 6 + 1 = 4 points.
+            ReportPoints = DateDiff(DateInterval.Month, FindSOCSY(StartDate), EndDate) \ 6 + 1
             ' ReportDates has one extra slot because bin j uses ReportDates(j + 1) as its
             ' exclusive upper edge.
             ReDim ReportDates(ReportPoints + 1)
