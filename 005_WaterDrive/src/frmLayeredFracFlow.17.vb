@@ -573,6 +573,9 @@ Partial Friend Class frmLayeredFracFlow
                     ' The file is written only after every sheet has been filled. An error
                     ' anywhere above therefore leaves no partial file behind.
                     book.Save(.FileName)
+                    For Each d As IDisposable In New IDisposable() {bmp1, bmp2, bmp3, bmp4, bmp5, bmp6, bmp7, ms1, ms2, ms3, ms4, ms5, ms6, ms7}
+                        d.Dispose()
+                    Next
                     MessageBox.Show("Microsoft Excel Report saved successfully", APP_NAME)
                 End If
                 ' Only the title is reset. The filter, DefaultExt and prompt flags set above
@@ -585,6 +588,7 @@ Partial Friend Class frmLayeredFracFlow
             ' point, because Save is the last step inside the Try.
             MessageBox.Show(ex.Message, Me.Text)
         Finally
+            Cursor = Cursors.Default
         End Try
 
     End Sub '---------------------Excel Report End------------------
