@@ -106,6 +106,8 @@ Partial Friend Class frmLayeredFracFlow : Inherits System.Windows.Forms.Form : I
             _c1pdf.DrawLine(Pens.Silver, body.Left, body.Bottom, body.Right, body.Bottom)
             _c1pdf.DrawLine(Pens.Silver, body.Right, body.Top, body.Right, body.Bottom)
         Next i
+        font.Dispose()
+        fontsm.Dispose()
     End Sub
 
     ''' <summary>
@@ -127,6 +129,8 @@ Partial Friend Class frmLayeredFracFlow : Inherits System.Windows.Forms.Form : I
             rc = RenderTableRow(font, boldFont, rcPage, rc, fields, Record)
         Next
 
+        font.Dispose()
+        boldFont.Dispose()
         Return rc
     End Function
 
@@ -149,6 +153,8 @@ Partial Friend Class frmLayeredFracFlow : Inherits System.Windows.Forms.Form : I
             rc = RenderTableRow(font, boldFont, rcPage, rc, fields, Record)
         Next
 
+        font.Dispose()
+        boldFont.Dispose()
         Return rc
     End Function
 
@@ -189,8 +195,8 @@ Partial Friend Class frmLayeredFracFlow : Inherits System.Windows.Forms.Form : I
         rcCell.Inflate(-4, 0)
 
         ' measure row
-        For Each field As String In fields
-            Dim f As String = fields(i)
+        For i = 0 To fields.Length - 1
+            Dim f As String = DataRow.Split(";"c)(i)
             Dim sz As SizeF = _c1pdf.MeasureString(f, font, rcCell.Width)
             Dim h As Single = sz.Height
             rcCell.Height = Math.Max(rcCell.Height, h)
