@@ -67,8 +67,9 @@ Partial Friend Class frmLayeredFracFlow
         If strInput = "" Then Return
         ' Zero or negative input keeps the previous size, but the charts below are still updated
         ' with it.
-        If Double.Parse(strInput) > 0 Then
-            _Shared.MarkerSize = Double.Parse(strInput)
+        Dim dblInput As Double
+        If Double.TryParse(strInput, dblInput) AndAlso dblInput > 0 Then
+            _Shared.MarkerSize = dblInput
             ' The setting stores a whole number. CInt rounds half to even, so 2.5 is stored as 2
             ' and 3.7 as 4.
             My.Settings.MarkerSize = CInt(_Shared.MarkerSize)
