@@ -81,7 +81,9 @@ Partial Friend Class frmLayeredFracFlow
                     Npd(ia) = 0
                     fws(ia) = 0
                 Else
-                    DeltafwSw(ia) = (Avgfw(ia + 1) - Avgfw(ia)) / (AvgSw(ia + 1) - AvgSw(ia))
+                    If ia < NoLayers Then
+                        DeltafwSw(ia) = (Avgfw(ia + 1) - Avgfw(ia)) / (AvgSw(ia + 1) - AvgSw(ia))
+                    End If
                     ' The injected pore volumes for an interval are the inverse of its fw slope.
                     Wid(ia) = 1 / (Deltafw(ia) / DeltaSw(ia))
                     ' Recovery is expressed as a fraction of hydrocarbon pore volume, from the
