@@ -282,7 +282,7 @@ Partial Friend Class frmLayeredFracFlow
                     If i = 1 Then
                         ' The first point measures from FindSOCM of its own month. Later points
                         ' measure from FindEOCM of the previous point, and both add one day.
-                        HistDays(i) = DateDiff(DateInterval.Day, FindEOCM(HistMonth(i)), FindSOCM(HistMonth(i))) + 1
+                        HistDays(i) = DateDiff(DateInterval.Day, FindSOCM(HistMonth(i)), FindEOCM(HistMonth(i))) + 1
                     Else
                         HistDays(i) = DateDiff(DateInterval.Day, FindEOCM(HistMonth(i - 1)), FindEOCM(HistMonth(i))) + 1
                     End If
