@@ -180,7 +180,7 @@ Partial Friend Class frmLayeredFracFlow
             skrwep(R) = krwep(R)
             ' Now sum the thickness and hPerm
             unSumh(R) = Thickness(R) + unSumh(R - 1)
-            unSumhPerm(R) = hPerm(R) + unSumhPerm(R - 1)
+            unSumhPerm(R) = Thickness(R) * Permeability(R) + unSumhPerm(R - 1)
         Next R
 
         'Elements in the polynomial values are NumPolyPoints
@@ -347,9 +347,8 @@ Partial Friend Class frmLayeredFracFlow
         Me.txthEPkro.Text = Format(Avgkro, "N4")
         Me.txthEPkrw.Text = Format(Avgkrw, "N4")
         Me.txtMobility.Text = Format(AvgMobility, "N4")
-        ' For a Double, comparing with Nothing means comparing with 0. A gravity number of exactly
-        ' zero leaves the box unchanged.
-        If GravityNumber <> Nothing Then Me.txtGravity.Text = Format(GravityNumber, "N4")
+        ' A gravity number of exactly zero is shown as well.
+        Me.txtGravity.Text = Format(GravityNumber, "N4")
         If AppUnits = "Oilfield" Then
             ' SectorSTOOIP = (Length * Width * Thickness * Porosity * (1 - Swc)) / Bo
             SectorSTOOIP = ResLength * ResWidth * Sumh(NoLayers) * AvgPoro * (1 - AvgSwc) / Bo * 0.17810759651600835
@@ -447,8 +446,8 @@ Partial Friend Class frmLayeredFracFlow
         ' Gets data from the grid on the form and place it into memory array
         Dim R As Integer
 
-        ' NoLayers ends as the index of the last complete row, not as a count. If a row above it
-        ' has a blank cell, that index keeps whatever the arrays held before.
+        ' NoLayers ends as the index of the last complete row in the unbroken run from row 1.
+        ' Rows after a row with a blank cell are not counted.
         NoLayers = 0
 
         ' Layer Properties
@@ -457,7 +456,7 @@ Partial Friend Class frmLayeredFracFlow
             If CStr(gridLayerProps.Item(R, 0)) <> "" And CStr(gridLayerProps.Item(R, 1)) <> "" And CStr(gridLayerProps.Item(R, 2)) <> "" And CStr(gridLayerProps.Item(R, 3)) <> "" And CStr(gridLayerProps.Item(R, 4)) <> "" And CStr(gridLayerProps.Item(R, 5)) <> "" And CStr(gridLayerProps.Item(R, 6)) <> "" And CStr(gridLayerProps.Item(R, 7)) <> "" Then
 
 
-                If NoLayers < R Then
+                If NoLayers = R - 1 Then
                     NoLayers = R
                 End If
 
