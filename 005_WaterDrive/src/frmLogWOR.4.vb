@@ -250,21 +250,20 @@ Partial Friend Class frmLogWOR
 
     Private Sub TabChange_GridHistory()
 
-        ' NoHistoryPoints ends as the highest grid row that has a date and both volumes, not as
-        ' the number of such rows. A row skipped below that index keeps whatever its array slot
-        ' held before.
+        ' NoHistoryPoints ends as the number of grid rows that have a date and both volumes.
+        ' Such rows are stored one after another, so skipped rows leave no gaps.
         NoHistoryPoints = 0
+        Dim oilVol As Double, waterVol As Double
         For row_i As Integer = 1 To GridHistory.Rows.Count - 1
-            ' Only the month is checked as a date. A volume cell that is not empty but not a
-            ' number makes Double.Parse throw. Arrays are indexed by grid row, so they need at
+            ' The month is checked as a date and both volumes as numbers. Arrays need at
             ' least Rows.Count - 1 slots plus the unused slot 0.
-            If IsDate(GridHistory.Item(row_i, 0)) And CStr(GridHistory.Item(row_i, 1)) <> "" And CStr(GridHistory.Item(row_i, 2)) <> "" Then
-                If NoHistoryPoints < row_i Then NoHistoryPoints = row_i
-                ' Date.Parse and Double.Parse use the current culture, so the text written by
+            If IsDate(GridHistory.Item(row_i, 0)) And Double.TryParse(CStr(GridHistory.Item(row_i, 1)), oilVol) And Double.TryParse(CStr(GridHistory.Item(row_i, 2)), waterVol) Then
+                NoHistoryPoints += 1
+                ' Date.Parse and Double.TryParse use the current culture, so the text written by
                 ' Grid_History reads back under the same settings.
-                HistMonth(row_i) = Date.Parse(CStr(GridHistory.Item(row_i, 0)))
-                HistOilVolume(row_i) = Double.Parse(CStr(GridHistory.Item(row_i, 1)))
-                HistWaterVolume(row_i) = Double.Parse(CStr(GridHistory.Item(row_i, 2)))
+                HistMonth(NoHistoryPoints) = Date.Parse(CStr(GridHistory.Item(row_i, 0)))
+                HistOilVolume(NoHistoryPoints) = oilVol
+                HistWaterVolume(NoHistoryPoints) = waterVol
             End If
         Next
 
