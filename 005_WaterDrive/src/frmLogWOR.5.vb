@@ -71,10 +71,10 @@ Partial Friend Class frmLogWOR
                             ' A blank oil or water field leaves whatever that slot already held,
                             ' including a value from an earlier import.
                             If arrText(1) <> "" Then
-                                HistOilVolume(i) = Double.Parse(CType(arrText(1), String), NumberStyles)
+                                HistOilVolume(i) = Double.Parse(CType(arrText(1), String), NumberStyles, India_Culture)
                             End If
                             If arrText(2) <> "" Then
-                                HistWaterVolume(i) = Double.Parse(CType(arrText(2), String), NumberStyles)
+                                HistWaterVolume(i) = Double.Parse(CType(arrText(2), String), NumberStyles, India_Culture)
                             End If
                             ' This only changes when a row is accepted. A file with no valid rows
                             ' keeps the previous count, which is then passed to the grid.
