@@ -245,7 +245,7 @@ Partial Friend Class frmLogWOR
                 HistCumWaterVolume(0) = 0
                 For i = 1 To NoHistoryPoints
                     If i = 1 Then
-                        HistDays(i) = DateDiff(DateInterval.Day, _Shared.FindEOCM(HistMonth(i)), _Shared.FindSOCM(HistMonth(i))) + 1
+                        HistDays(i) = DateDiff(DateInterval.Day, _Shared.FindSOCM(HistMonth(i)), _Shared.FindEOCM(HistMonth(i))) + 1
                     Else
                         ' The period runs from the previous record's month, so a gap in the
                         ' history lengthens the divisor used for the rates below.
