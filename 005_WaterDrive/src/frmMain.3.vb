@@ -219,6 +219,7 @@ Partial Public Class frmMain
         ' Passing True keeps the bitmap on the clipboard after the application exits. Clipboard
         ' calls require an STA thread.
         Clipboard.SetDataObject(bmp, True)
+        bmp.Dispose()
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
