@@ -354,9 +354,9 @@ Partial Class frmRevWelge
 
                 Next
             ElseIf ReportFrequency = 1 Then
-                ' The months are split into half-years. CInt rounds half to even, so 30 months
-                ' gives 5+1 = 6 points and 27 months gives 4+1 = 5.
-                ReportPoints = CInt(DateDiff(DateInterval.Month, StartDate, EndDate, FirstDayOfWeek.Sunday) / 6) + 1
+                ' The months are split into half-years counted from the start of the half-year
+                ' holding the first period, so 30 months gives 5+1 = 6 points and 27 months gives 4+1 = 5.
+                ReportPoints = DateDiff(DateInterval.Month, FindSOCSY(StartDate), EndDate, FirstDayOfWeek.Sunday) \ 6 + 1
                 ' One extra date slot lets ReportDates(seg2 + 1) close the last bucket.
                 ReDim ReportDates(ReportPoints + 1)
                 ReDim ReportDays(ReportPoints)
