@@ -47,6 +47,7 @@ Partial Friend Class frmRevWelge
       System.Globalization.NumberStyles.AllowDecimalPoint Or _
       System.Globalization.NumberStyles.AllowThousands Or _
       System.Globalization.NumberStyles.AllowExponent)
+        Dim exportImages As New System.Collections.Generic.List(Of IDisposable)
 
         Try
             With sdlgTextFile
@@ -376,6 +377,7 @@ Partial Friend Class frmRevWelge
                     ' picture shape takes an image, not the chart control.
                     chartMain.SaveImage(MainRevWelgePlot, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
                     Dim MainImg As New Bitmap(MainRevWelgePlot)
+                    exportImages.AddRange(New IDisposable() {MainImg, MainRevWelgePlot})
                     Dim MainpicShape As New XLPictureShape(MainImg)
                     ' The two main charts are anchored 48 rows apart. If chart images grow taller,
                     ' this gap must grow too, or one image covers the next.
@@ -386,6 +388,7 @@ Partial Friend Class frmRevWelge
                     Dim Rates As New MemoryStream
                     chartRates.SaveImage(Rates, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
                     Dim RateImg As New Bitmap(Rates)
+                    exportImages.AddRange(New IDisposable() {RateImg, Rates})
                     Dim picShape As New XLPictureShape(RateImg)
                     Sheet4.Item(50, 2).Value = picShape
 
@@ -397,6 +400,7 @@ Partial Friend Class frmRevWelge
                     Dim HistorySwcVsFwPlot As New MemoryStream
                     ChartPrediction.SaveImage(HistorySwcVsFwPlot, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
                     Dim Sw_Fw_Img As New Bitmap(HistorySwcVsFwPlot)
+                    exportImages.AddRange(New IDisposable() {Sw_Fw_Img, HistorySwcVsFwPlot})
                     Dim Sw_Fw_picShape As New XLPictureShape(Sw_Fw_Img)
                     ' Prediction charts are anchored every 50 rows from row 2; the same spacing
                     ' rule applies.
@@ -407,6 +411,7 @@ Partial Friend Class frmRevWelge
                     Dim HistorySwcVsKroKrwPlot As New MemoryStream
                     ChartPrediction.SaveImage(HistorySwcVsKroKrwPlot, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
                     Dim Sw_KroKrw_Img As New Bitmap(HistorySwcVsKroKrwPlot)
+                    exportImages.AddRange(New IDisposable() {Sw_KroKrw_Img, HistorySwcVsKroKrwPlot})
                     Dim Sw_KroKrw_picShape As New XLPictureShape(Sw_KroKrw_Img)
                     Sheet5.Item(52, 2).Value = Sw_KroKrw_picShape
 
@@ -415,6 +420,7 @@ Partial Friend Class frmRevWelge
                     Dim SweVsfwePlot As New MemoryStream
                     ChartPrediction.SaveImage(SweVsfwePlot, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
                     Dim Swe_fwe_Img As New Bitmap(SweVsfwePlot)
+                    exportImages.AddRange(New IDisposable() {Swe_fwe_Img, SweVsfwePlot})
                     Dim Swe_fwe_picShape As New XLPictureShape(Swe_fwe_Img)
                     Sheet5.Item(102, 2).Value = Swe_fwe_picShape
 
@@ -424,6 +430,7 @@ Partial Friend Class frmRevWelge
                     Dim SweVsKroKrwPlot As New MemoryStream
                     ChartPrediction.SaveImage(SweVsKroKrwPlot, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
                     Dim Swe_KroKrw_Img As New Bitmap(SweVsKroKrwPlot)
+                    exportImages.AddRange(New IDisposable() {Swe_KroKrw_Img, SweVsKroKrwPlot})
                     Dim Swe_KroKrw_picShape As New XLPictureShape(Swe_KroKrw_Img)
                     Sheet5.Item(152, 2).Value = Swe_KroKrw_picShape
 
@@ -450,7 +457,10 @@ Partial Friend Class frmRevWelge
             ' without saving.
             MessageBox.Show(ex.Message, Me.Text)
         Finally
-
+            Cursor = Cursors.Default
+            For Each item As IDisposable In exportImages
+                item.Dispose()
+            Next
         End Try
 
     End Sub
