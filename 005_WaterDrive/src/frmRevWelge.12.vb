@@ -421,8 +421,8 @@ Partial Class frmRevWelge
 
             Dim ms2 As New System.IO.MemoryStream()
             chartRates.SaveImage(ms2, ChartImageFormat.Png)
-            bm = New Bitmap(ms2)
-            .DrawImage(bm, clnRectF, ContentAlignment.MiddleCenter, C1.C1Pdf.ImageSizeModeEnum.Scale)
+            Dim bm2 As New Bitmap(ms2)
+            .DrawImage(bm2, clnRectF, ContentAlignment.MiddleCenter, C1.C1Pdf.ImageSizeModeEnum.Scale)
 
             '================================================================================
             ' Copy the Chart from the application to the PDF
@@ -439,8 +439,8 @@ Partial Class frmRevWelge
 
             Dim ms3 As New System.IO.MemoryStream()
             ChartPrediction.SaveImage(ms3, ChartImageFormat.Png)
-            bm = New Bitmap(ms3)
-            .DrawImage(bm, clnRectF, ContentAlignment.MiddleCenter, C1.C1Pdf.ImageSizeModeEnum.Scale)
+            Dim bm3 As New Bitmap(ms3)
+            .DrawImage(bm3, clnRectF, ContentAlignment.MiddleCenter, C1.C1Pdf.ImageSizeModeEnum.Scale)
 
             '================================================================================
             ' Copy the Chart from the application to the PDF
@@ -455,8 +455,8 @@ Partial Class frmRevWelge
 
             Dim ms4 As New System.IO.MemoryStream()
             ChartPrediction.SaveImage(ms4, ChartImageFormat.Png)
-            bm = New Bitmap(ms4)
-            .DrawImage(bm, clnRectF, ContentAlignment.MiddleCenter, C1.C1Pdf.ImageSizeModeEnum.Scale)
+            Dim bm4 As New Bitmap(ms4)
+            .DrawImage(bm4, clnRectF, ContentAlignment.MiddleCenter, C1.C1Pdf.ImageSizeModeEnum.Scale)
 
             '================================================================================
             ' Copy the Chart from the application to the PDF
@@ -471,8 +471,8 @@ Partial Class frmRevWelge
 
             Dim ms5 As New System.IO.MemoryStream()
             ChartPrediction.SaveImage(ms5, ChartImageFormat.Png)
-            bm = New Bitmap(ms5)
-            .DrawImage(bm, clnRectF, ContentAlignment.MiddleCenter, C1.C1Pdf.ImageSizeModeEnum.Scale)
+            Dim bm5 As New Bitmap(ms5)
+            .DrawImage(bm5, clnRectF, ContentAlignment.MiddleCenter, C1.C1Pdf.ImageSizeModeEnum.Scale)
 
             '================================================================================
             ' Copy the Chart from the application to the PDF
@@ -487,8 +487,8 @@ Partial Class frmRevWelge
 
             Dim ms6 As New System.IO.MemoryStream()
             ChartPrediction.SaveImage(ms6, ChartImageFormat.Png)
-            bm = New Bitmap(ms6)
-            .DrawImage(bm, clnRectF, ContentAlignment.MiddleCenter, C1.C1Pdf.ImageSizeModeEnum.Scale)
+            Dim bm6 As New Bitmap(ms6)
+            .DrawImage(bm6, clnRectF, ContentAlignment.MiddleCenter, C1.C1Pdf.ImageSizeModeEnum.Scale)
 
             ' This puts the on-screen chart selection back to the first entry after the captures.
             cboPredictionChart.SelectedIndex = 0
@@ -530,6 +530,21 @@ Partial Class frmRevWelge
             Catch ex As Exception
                 MessageBox.Show(ex.Message, Text)
             Finally
+                fntTitle.Dispose()
+                fntNormal.Dispose()
+                fntSmall.Dispose()
+                bm.Dispose()
+                bm2.Dispose()
+                bm3.Dispose()
+                bm4.Dispose()
+                bm5.Dispose()
+                bm6.Dispose()
+                ms.Dispose()
+                ms2.Dispose()
+                ms3.Dispose()
+                ms4.Dispose()
+                ms5.Dispose()
+                ms6.Dispose()
             End Try
 
         End With
