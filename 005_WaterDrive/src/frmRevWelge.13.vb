@@ -141,6 +141,11 @@ Partial Friend Class frmRevWelge
 
         Next ip
 
+        fnt.Dispose()
+        hdrfont.Dispose()
+        sfFar.Dispose()
+        sf.Dispose()
+
     End Sub
     Private Function RenderResultTable(ByVal rc As RectangleF, ByVal rcPage As RectangleF, ByVal fields() As String, ByVal DataRow() As String) As RectangleF
 
@@ -157,6 +162,8 @@ Partial Friend Class frmRevWelge
             rc = RenderTableRow(fntData, fntHeader, rcPage, rc, fields, DR)
         Next
 
+        fntHeader.Dispose()
+        fntData.Dispose()
         Return rc
 
     End Function
@@ -175,6 +182,8 @@ Partial Friend Class frmRevWelge
             rc = RenderTableRow(fntData, fntHeader, rcPage, rc, fields, DR)
         Next
 
+        fntHeader.Dispose()
+        fntData.Dispose()
         Return rc
 
     End Function
@@ -215,10 +224,11 @@ Partial Friend Class frmRevWelge
         For Each s As String In fields
             ' The header and data fonts are sized from the shared report font. RenderTable uses
             ' the same layout with fonts one point larger.
-            Dim v As String = fields(i)
+            Dim v As String = DataRow.Split(";"c)(i)
             Dim sz As SizeF = _c1pdf.MeasureString(v, font, rcCol.Width)
             Dim h As Single = sz.Height
             rcCol.Height = Math.Max(rcCol.Height, h)
+            i += 1
         Next
         rcCol.Inflate(4, 0)
         ' If the row would run past the bottom margin, it moves to a new page and the column
