@@ -317,27 +317,32 @@ Partial Friend Class frmRevWelge
                         ' Date,Oil-Rate,Water-Rate,Water-Injection-Rate
                         '
                         If Ln.Length = 4 And IsDate(Ln(0)) Then
-                            ' IsDate accepts any date the current culture can read, but ParseExact
-                            ' only takes dd/MM/yyyy. Any other form throws here, the Catch shows
-                            ' the message, and the grid is not refreshed, though rows already read
-                            ' stay in the arrays.
-                            HistMonth(i) = DateTime.ParseExact(Ln(0), "dd/MM/yyyy", CultureInfo.CurrentCulture)
+                            ' Dates in d/M/yyyy form are read as day/month/year; any other date
+                            ' that IsDate accepted is read the way the current culture reads it.
+                            If Not DateTime.TryParseExact(CStr(Ln(0)), "d/M/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, HistMonth(i)) Then
+                                HistMonth(i) = CDate(Ln(0))
+                            End If
                             If Ln(0) <> "" Then
                                 HistMonth(i) = FindSOCM(HistMonth(i)) 'Set to start of current month
                             End If
-                            ' An empty field leaves that slot unchanged, so it keeps whatever an
-                            ' earlier import stored at the same index.
+                            ' An empty field stores zero in that slot.
                             If Ln(1) <> "" Then
-                                ' No provider is passed, so decimal and thousands separators
-                                ' follow the current culture. The styles allow signs on either
-                                ' side and an exponent, e.g. "1.5E3" gives 1500.
-                                HistOilVolume(i) = Double.Parse(Ln(1), s)
+                                ' The en-US provider sets the decimal and thousands separators.
+                                ' The styles allow signs on either side and an exponent,
+                                ' e.g. "1.5E3" gives 1500.
+                                HistOilVolume(i) = Double.Parse(Ln(1), s, iFormat)
+                            Else
+                                HistOilVolume(i) = 0.0
                             End If
                             If Ln(2) <> "" Then
-                                HistWaterVolume(i) = Double.Parse(Ln(2), s)
+                                HistWaterVolume(i) = Double.Parse(Ln(2), s, iFormat)
+                            Else
+                                HistWaterVolume(i) = 0.0
                             End If
                             If Ln(3) <> "" Then
-                                HistWIVolume(i) = Double.Parse(Ln(3), s)
+                                HistWIVolume(i) = Double.Parse(Ln(3), s, iFormat)
+                            Else
+                                HistWIVolume(i) = 0.0
                             End If
                             ' The count tracks the last accepted row. If no line is accepted,
                             ' NoHistoryPoints keeps its value from before.
@@ -406,30 +411,44 @@ Partial Friend Class frmRevWelge
                         ' Date,Oil-Rate,Water-Rate,Water-Injection-Rate,Cum-Oil-Volume,Cum-Water-Volume,Cum-Water-Injection-Volume
                         '
                         If Ln.Length = 7 And IsDate(Ln(0)) Then
-                            ' Any date IsDate accepts that is not exactly dd/MM/yyyy throws here
-                            ' and ends the import before the sort and grid refresh.
-                            PredMonth(i) = DateTime.ParseExact(Ln(0), "dd/MM/yyyy", CultureInfo.CurrentCulture)
+                            ' Dates in d/M/yyyy form are read as day/month/year; any other date
+                            ' that IsDate accepted is read the way the current culture reads it.
+                            If Not DateTime.TryParseExact(CStr(Ln(0)), "d/M/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, PredMonth(i)) Then
+                                PredMonth(i) = CDate(Ln(0))
+                            End If
                             If Ln(0) <> "" Then
                                 PredMonth(i) = FindSOCM(PredMonth(i)) 'Set to start of current month
                             End If
-                            ' An empty field leaves that slot holding its previous value.
+                            ' An empty field stores zero in that slot.
                             If Ln(1) <> "" Then
-                                PredOilRate(i) = Double.Parse(Ln(1), s)
+                                PredOilRate(i) = Double.Parse(Ln(1), s, iFormat)
+                            Else
+                                PredOilRate(i) = 0.0
                             End If
                             If Ln(2) <> "" Then
-                                PredWaterRate(i) = Double.Parse(Ln(2), s)
+                                PredWaterRate(i) = Double.Parse(Ln(2), s, iFormat)
+                            Else
+                                PredWaterRate(i) = 0.0
                             End If
                             If Ln(3) <> "" Then
-                                PredWIRate(i) = Double.Parse(Ln(3), s)
+                                PredWIRate(i) = Double.Parse(Ln(3), s, iFormat)
+                            Else
+                                PredWIRate(i) = 0.0
                             End If
                             If Ln(4) <> "" Then
-                                PredCumOilVolume(i) = Double.Parse(Ln(4), s)
+                                PredCumOilVolume(i) = Double.Parse(Ln(4), s, iFormat)
+                            Else
+                                PredCumOilVolume(i) = 0.0
                             End If
                             If Ln(5) <> "" Then
-                                PredCumWaterVolume(i) = Double.Parse(Ln(5), s)
+                                PredCumWaterVolume(i) = Double.Parse(Ln(5), s, iFormat)
+                            Else
+                                PredCumWaterVolume(i) = 0.0
                             End If
                             If Ln(6) <> "" Then
-                                PredCumWIVolume(i) = Double.Parse(Ln(6), s)
+                                PredCumWIVolume(i) = Double.Parse(Ln(6), s, iFormat)
+                            Else
+                                PredCumWIVolume(i) = 0.0
                             End If
                             ' If no line is accepted, NoPredictionPoints keeps its earlier value
                             ' and the old rows are sorted and shown again.
