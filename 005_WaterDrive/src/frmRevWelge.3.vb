@@ -113,7 +113,8 @@ Partial Friend Class frmRevWelge
          .Clear(ClearFlags.All)
          .Cols.Count = 14
          .Rows.Count = NoPredictionPoints + 1
-         .Rows(0).Height = 2 * .Rows.DefaultSize
+         .Rows(0).Height = 3 * .Rows.DefaultSize
+         .Cols(0).Caption = "Month"
          If AppUnits = "Oilfield" Then
             .Cols(1).Caption = "Oil Rate" & vbNewLine & "[mbbls/d]"
             .Cols(2).Caption = "Water Rate" & vbNewLine & "[mbbls/d]"
