@@ -340,11 +340,11 @@ Partial Friend Class frmRevWelge
             SelectSw(f) = 0
             Selectfw(f) = 0
 
-            FacDate(1000) = Nothing
-            FacOil(1000) = 0
-            FacWater(1000) = 0
-            FacLiquid(1000) = 0
-            FacWaterInj(1000) = 0
+            FacDate(f) = Nothing
+            FacOil(f) = 0
+            FacWater(f) = 0
+            FacLiquid(f) = 0
+            FacWaterInj(f) = 0
         Next f
 
         Me.Text = APP_NAME
