@@ -303,13 +303,13 @@ Partial Friend Class frmRevWelge
                 For i As Integer = 1 To NoHistoryPoints
 
                     If i = 1 Then
-                        ' Day counts include both ends. The first point runs from FindSOCM to
-                        ' FindEOCM of its own month, and each later point runs from the previous
-                        ' point's FindEOCM to its own. For 31 Jan and 28 Feb, DateDiff gives 28
-                        ' and the count is 29.
+                        ' The first point counts both ends, from FindSOCM to FindEOCM of its own
+                        ' month, and each later point counts the days after the previous point's
+                        ' FindEOCM up to its own. For 31 Jan and 28 Feb, DateDiff gives 28
+                        ' and the count is 28.
                         HistDays(i) = DateDiff(DateInterval.Day, FindSOCM(HistMonth(i)), FindEOCM(HistMonth(i))) + 1
                     Else
-                        HistDays(i) = DateDiff(DateInterval.Day, FindEOCM(HistMonth(i - 1)), FindEOCM(HistMonth(i))) + 1
+                        HistDays(i) = DateDiff(DateInterval.Day, FindEOCM(HistMonth(i - 1)), FindEOCM(HistMonth(i)))
                     End If
 
                     HistCumOilVolume(i) = HistCumOilVolume(i - 1) + HistOilVolume(i)
