@@ -84,17 +84,17 @@ Partial Friend Class frmRevWelge
                     ' takes this branch. The string is still Nothing then, so it ends up holding
                     ' just that one value with no comma.
                     If i = NoHistoryPoints Then
-                        MHStr = MHStr & HistMonth(i).ToString("dd/MM/yyyy")
+                        MHStr = MHStr & HistMonth(i).ToString("dd/MM/yyyy", invC)
                         OHStr = OHStr & HistOilVolume(i).ToString(invC)
                         WHStr = WHStr & HistWaterVolume(i).ToString(invC)
                         WIHStr = WIHStr & HistWIVolume(i).ToString(invC)
                     ElseIf i = 1 Then
-                        MHStr = HistMonth(i).ToString("dd/MM/yyyy") & ","
+                        MHStr = HistMonth(i).ToString("dd/MM/yyyy", invC) & ","
                         OHStr = HistOilVolume(i).ToString(invC) & ","
                         WHStr = HistWaterVolume(i).ToString(invC) & ","
                         WIHStr = HistWIVolume(i).ToString(invC) & ","
                     ElseIf i > 1 And i < NoHistoryPoints Then
-                        MHStr = MHStr & HistMonth(i).ToString("dd/MM/yyyy") & ","
+                        MHStr = MHStr & HistMonth(i).ToString("dd/MM/yyyy", invC) & ","
                         OHStr = OHStr & HistOilVolume(i).ToString(invC) & ","
                         WHStr = WHStr & HistWaterVolume(i).ToString(invC) & ","
                         WIHStr = WIHStr & HistWIVolume(i).ToString(invC) & ","
@@ -113,7 +113,7 @@ Partial Friend Class frmRevWelge
                 ' the nth entry of each belongs to the nth PredMonth.
                 For j = 1 To NoPredictionPoints
                     If j = NoPredictionPoints Then
-                        MPStr = MPStr & PredMonth(j).ToString("dd/MM/yyyy")
+                        MPStr = MPStr & PredMonth(j).ToString("dd/MM/yyyy", invC)
                         OPStr = OPStr & PredOilRate(j).ToString(invC)
                         WPStr = WPStr & PredWaterRate(j).ToString(invC)
                         WIPStr = WIPStr & PredWIRate(j).ToString(invC)
@@ -121,7 +121,7 @@ Partial Friend Class frmRevWelge
                         WCmPStr = WCmPStr & PredCumWaterVolume(j).ToString(invC)
                         WICmPStr = WICmPStr & PredCumWIVolume(j).ToString(invC)
                     ElseIf j = 1 Then
-                        MPStr = PredMonth(j).ToString("dd/MM/yyyy") & ","
+                        MPStr = PredMonth(j).ToString("dd/MM/yyyy", invC) & ","
                         OPStr = PredOilRate(j).ToString(invC) & ","
                         WPStr = PredWaterRate(j).ToString(invC) & ","
                         WIPStr = PredWIRate(j).ToString(invC) & ","
@@ -129,7 +129,7 @@ Partial Friend Class frmRevWelge
                         WCmPStr = PredCumWaterVolume(j).ToString(invC) & ","
                         WICmPStr = PredCumWIVolume(j).ToString(invC) & ","
                     ElseIf j > 1 And j < NoPredictionPoints Then
-                        MPStr = MPStr & PredMonth(j).ToString("dd/MM/yyyy") & ","
+                        MPStr = MPStr & PredMonth(j).ToString("dd/MM/yyyy", invC) & ","
                         OPStr = OPStr & PredOilRate(j).ToString(invC) & ","
                         WPStr = WPStr & PredWaterRate(j).ToString(invC) & ","
                         WIPStr = WIPStr & PredWIRate(j).ToString(invC) & ","
@@ -172,8 +172,8 @@ Partial Friend Class frmRevWelge
             CalcFrequency = lstFrequency.SelectedIndex + 1
             ' StartDate becomes one day after FindEOPM of the picked date. When a date box is
             ' empty its element is left out and the field keeps whatever value it had before.
-            If dtSStartDate.Text.Length > 0 Then StartDate = DateAdd(DateInterval.Day, 1, FindEOPM(dtSStartDate.Value)) : xml_text_writer.WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy"))
-            If dtSEndDate.Text.Length > 0 Then EndDate = FindEOCM(dtSEndDate.Value) : xml_text_writer.WriteElementString("EndDate", EndDate.ToString("dd/MM/yyyy"))
+            If dtSStartDate.Text.Length > 0 Then StartDate = DateAdd(DateInterval.Day, 1, FindEOPM(dtSStartDate.Value)) : xml_text_writer.WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy", invC))
+            If dtSEndDate.Text.Length > 0 Then EndDate = FindEOCM(dtSEndDate.Value) : xml_text_writer.WriteElementString("EndDate", EndDate.ToString("dd/MM/yyyy", invC))
             xml_text_writer.WriteElementString("CalcFrequency", CalcFrequency)
             ' Save Facilities Data
             xml_text_writer.WriteElementString("FacConPoints", FacConPoints)
@@ -181,19 +181,19 @@ Partial Friend Class frmRevWelge
             If FacConPoints > 0 Then
                 For l = 1 To FacConPoints
                     If l = FacConPoints Then
-                        DateStr = DateStr & FacDate(l).ToString("dd/MM/yyyy")
+                        DateStr = DateStr & FacDate(l).ToString("dd/MM/yyyy", invC)
                         OilStr = OilStr & FacOil(l).ToString(invC)
                         WaterStr = WaterStr & FacWater(l).ToString(invC)
                         LiquidStr = LiquidStr & FacLiquid(l).ToString(invC)
                         WaterInjStr = WaterInjStr & FacWaterInj(l).ToString(invC)
                     ElseIf l = 1 Then
-                        DateStr = FacDate(l).ToString("dd/MM/yyyy") & ","
+                        DateStr = FacDate(l).ToString("dd/MM/yyyy", invC) & ","
                         OilStr = FacOil(l).ToString(invC) & ","
                         WaterStr = FacWater(l).ToString(invC) & ","
                         LiquidStr = FacLiquid(l).ToString(invC) & ","
                         WaterInjStr = FacWaterInj(l).ToString(invC) & ","
                     ElseIf l > 1 And l < FacConPoints Then
-                        DateStr = DateStr & FacDate(l).ToString("dd/MM/yyyy") & ","
+                        DateStr = DateStr & FacDate(l).ToString("dd/MM/yyyy", invC) & ","
                         OilStr = OilStr & FacOil(l).ToString(invC) & ","
                         WaterStr = WaterStr & FacWater(l).ToString(invC) & ","
                         LiquidStr = LiquidStr & FacLiquid(l).ToString(invC) & ","
@@ -362,8 +362,9 @@ Partial Friend Class frmRevWelge
         Dim s As String = InputBox("Please input Marker Size", "Change Series Marker Size", MarkerSize)
         ' InputBox returns an empty string when cancelled, so nothing changes.
         If s = "" Then Exit Sub
-        If Double.Parse(s) > 0 Then
-            MarkerSize = CSng(Double.Parse(s))
+        Dim v As Double
+        If Double.TryParse(s, v) AndAlso v > 0 Then
+            MarkerSize = CSng(v)
             My.Settings.MarkerSize = MarkerSize
         End If
         With chartRates
