@@ -132,18 +132,26 @@ Partial Class frmRevWelge
 
         NoHistoryPoints = 0
         ' A row is read only when all four cells are non-empty. NoHistoryPoints becomes the
-        ' highest such row index, not the number of complete rows. An incomplete row below that
-        ' index keeps whatever its array slots held before.
+        ' number of rows read, and they are stored consecutively from array element 1.
         For i As Integer = 1 To GridHistory.Rows.Count - 1
             If CStr(GridHistory(i, 0)) <> "" And CStr(GridHistory(i, 1)) <> "" And CStr(GridHistory(i, 2)) <> "" And CStr(GridHistory(i, 3)) <> "" Then
-                If NoHistoryPoints < i Then NoHistoryPoints = i
                 ' Month names and numbers are parsed with the current culture. Text written by
-                ' Grid_History ("MMM-yyyy", "N4" with group separators) therefore parses back. Any
-                ' other text throws a FormatException from these calls.
-                HistMonth(i) = Date.ParseExact(GridHistory(i, 0), "MMM-yyyy", CultureInfo.CurrentCulture)
-                HistOilVolume(i) = Double.Parse(GridHistory(i, 1))
-                HistWaterVolume(i) = Double.Parse(GridHistory(i, 2))
-                HistWIVolume(i) = Double.Parse(GridHistory(i, 3))
+                ' Grid_History ("MMM-yyyy", "N4" with group separators) therefore parses back. A
+                ' row with any other text is not read.
+                Dim RowMonth As Date
+                Dim RowOil As Double
+                Dim RowWater As Double
+                Dim RowWI As Double
+                If Date.TryParseExact(CStr(GridHistory(i, 0)), "MMM-yyyy", CultureInfo.CurrentCulture, DateTimeStyles.None, RowMonth) _
+                        AndAlso Double.TryParse(CStr(GridHistory(i, 1)), RowOil) _
+                        AndAlso Double.TryParse(CStr(GridHistory(i, 2)), RowWater) _
+                        AndAlso Double.TryParse(CStr(GridHistory(i, 3)), RowWI) Then
+                    NoHistoryPoints += 1
+                    HistMonth(NoHistoryPoints) = RowMonth
+                    HistOilVolume(NoHistoryPoints) = RowOil
+                    HistWaterVolume(NoHistoryPoints) = RowWater
+                    HistWIVolume(NoHistoryPoints) = RowWI
+                End If
             End If
         Next
 
@@ -166,7 +174,7 @@ Partial Class frmRevWelge
                 Else
                     ' Later rows measure from the previous row's FindEOCM. A row that follows a
                     ' gap of missing months therefore spreads its volume over the whole gap.
-                    HistDays(i) = DateDiff(DateInterval.Day, FindEOCM(HistMonth(i - 1)), FindEOCM(HistMonth(i))) + 1
+                    HistDays(i) = DateDiff(DateInterval.Day, FindEOCM(HistMonth(i - 1)), FindEOCM(HistMonth(i)))
                 End If
                 HistCumOilVolume(i) = HistCumOilVolume(i - 1) + HistOilVolume(i)
                 HistCumWaterVolume(i) = HistCumWaterVolume(i - 1) + HistWaterVolume(i)
@@ -284,22 +292,31 @@ Partial Class frmRevWelge
 
         NoPredictionPoints = 0
         ' All seven cells must be non-empty for a row to count. As in the history grid,
-        ' NoPredictionPoints is the highest complete row index.
+        ' NoPredictionPoints is the number of rows read, stored consecutively from element 1.
         For i As Integer = 1 To GridPrediction.Rows.Count - 1
             If CStr(GridPrediction(i, 0)) <> "" And CStr(GridPrediction(i, 1)) <> "" _
                     And CStr(GridPrediction(i, 2)) <> "" And CStr(GridPrediction(i, 3)) <> "" _
                     And CStr(GridPrediction(i, 4)) <> "" And CStr(GridPrediction(i, 5)) <> "" _
                     And CStr(GridPrediction(i, 6)) <> "" Then
-                If NoPredictionPoints < i Then NoPredictionPoints = i
-                PredMonth(i) = Date.ParseExact(GridPrediction(i, 0), "MMM-yyyy", CultureInfo.CurrentCulture)
-                PredOilRate(i) = Double.Parse(GridPrediction(i, 1))
-                PredWaterRate(i) = Double.Parse(GridPrediction(i, 2))
-                PredWIRate(i) = Double.Parse(GridPrediction(i, 3))
-                ' Prediction cumulatives are taken as entered, not summed from the rates, and the
-                ' rows are not sorted.
-                PredCumOilVolume(i) = Double.Parse(GridPrediction(i, 4))
-                PredCumWaterVolume(i) = Double.Parse(GridPrediction(i, 5))
-                PredCumWIVolume(i) = Double.Parse(GridPrediction(i, 6))
+                ' A row with text that does not parse is not read.
+                Dim RowMonth As Date
+                Dim RowValue(6) As Double
+                Dim RowOk As Boolean = Date.TryParseExact(CStr(GridPrediction(i, 0)), "MMM-yyyy", CultureInfo.CurrentCulture, DateTimeStyles.None, RowMonth)
+                For c As Integer = 1 To 6
+                    RowOk = RowOk AndAlso Double.TryParse(CStr(GridPrediction(i, c)), RowValue(c))
+                Next
+                If RowOk Then
+                    NoPredictionPoints += 1
+                    PredMonth(NoPredictionPoints) = RowMonth
+                    PredOilRate(NoPredictionPoints) = RowValue(1)
+                    PredWaterRate(NoPredictionPoints) = RowValue(2)
+                    PredWIRate(NoPredictionPoints) = RowValue(3)
+                    ' Prediction cumulatives are taken as entered, not summed from the rates, and the
+                    ' rows are not sorted.
+                    PredCumOilVolume(NoPredictionPoints) = RowValue(4)
+                    PredCumWaterVolume(NoPredictionPoints) = RowValue(5)
+                    PredCumWIVolume(NoPredictionPoints) = RowValue(6)
+                End If
             End If
         Next
 
