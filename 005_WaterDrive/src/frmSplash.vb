@@ -22,9 +22,15 @@ Public Class frmSplash
             DevComponents.DotNetBar.StyleManager.Style = eStyle.Windows7Blue
         End If
 
+        Me.Opacity = 0
+
+    End Sub
+
+    Private Sub frmSplash_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+
         Dim i As Integer
 
-        ' 301 steps take Opacity from 0 to 1, so Load returns only after the fade ends.
+        ' 301 steps take Opacity from 0 to 1, so Shown returns only after the fade ends.
         For i = 0 To 300
             Me.Opacity = i / 300            ' Set opacity.
             Application.DoEvents()          ' Allow window to update.
