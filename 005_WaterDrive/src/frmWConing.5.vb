@@ -226,7 +226,7 @@ Partial Friend Class frmWConing
                         Call ConingUnits(AppUnits)
                     ElseIf .Name.Equals("PerfThickness") AndAlso .IsStartElement() Then
                         .Read()
-                        PerfThick = Double.Parse(.Value, styles, curC)
+                        PerfThick = Double.Parse(.Value, styles, invC)
                         ' A stored 0 leaves the box blank. A blank box saves as 0, so it reopens
                         ' blank.
                         If PerfThick <> 0 Then
@@ -234,37 +234,37 @@ Partial Friend Class frmWConing
                         End If
                     ElseIf .Name.Equals("OilZoneThickness") AndAlso .IsStartElement() Then
                         .Read()
-                        OilZoneThick = Double.Parse(.Value, styles, curC)
+                        OilZoneThick = Double.Parse(.Value, styles, invC)
                         If OilZoneThick <> 0 Then
                             txtOilZone.Text = OilZoneThick
                         End If
                     ElseIf .Name.Equals("WellRadius") AndAlso .IsStartElement() Then
                         .Read()
-                        WellRadius = Double.Parse(.Value, styles, curC)
+                        WellRadius = Double.Parse(.Value, styles, invC)
                         If WellRadius <> 0 Then
                             txtWellRadius.Text = WellRadius
                         End If
                     ElseIf .Name.Equals("DrainageRadius") AndAlso .IsStartElement() Then
                         .Read()
-                        DrainRadius = Double.Parse(.Value, styles, curC)
+                        DrainRadius = Double.Parse(.Value, styles, invC)
                         If DrainRadius <> 0 Then
                             txtDrainageRadius.Text = DrainRadius
                         End If
                     ElseIf .Name.Equals("RadialPerm") AndAlso .IsStartElement() Then
                         .Read()
-                        RadialPerm = Double.Parse(.Value, styles, curC)
+                        RadialPerm = Double.Parse(.Value, styles, invC)
                         If RadialPerm <> 0 Then
                             txtRadPerm.Text = RadialPerm
                         End If
                     ElseIf .Name.Equals("VerticalPerm") AndAlso .IsStartElement() Then
                         .Read()
-                        VerticalPerm = Double.Parse(.Value, styles, curC)
+                        VerticalPerm = Double.Parse(.Value, styles, invC)
                         If VerticalPerm <> 0 Then
                             txtVertPerm.Text = VerticalPerm
                         End If
                     ElseIf .Name.Equals("EPkro") AndAlso .IsStartElement() Then
                         .Read()
-                        EPkro = Double.Parse(.Value, styles, curC)
+                        EPkro = Double.Parse(.Value, styles, invC)
                         If EPkro <> 0 Then
                             txtEPkro.Text = EPkro
                         End If
@@ -283,61 +283,61 @@ Partial Friend Class frmWConing
                         Me.cboWatDensityRC.SelectedIndex = WatDensUnits
                     ElseIf .Name.Equals("OilDensity") AndAlso .IsStartElement() Then
                         .Read()
-                        OilDens = Double.Parse(.Value, styles, curC)
+                        OilDens = Double.Parse(.Value, styles, invC)
                         If OilDens <> 0 Then
                             txtOilDens.Text = OilDens
                         End If
                     ElseIf .Name.Equals("WatDensity") AndAlso .IsStartElement() Then
                         .Read()
-                        WatDens = Double.Parse(.Value, styles, curC)
+                        WatDens = Double.Parse(.Value, styles, invC)
                         If WatDens <> 0 Then
                             txtWatDens.Text = WatDens
                         End If
                     ElseIf .Name.Equals("OilFVF") AndAlso .IsStartElement() Then
                         .Read()
-                        OilFVF = Double.Parse(.Value, styles, curC)
+                        OilFVF = Double.Parse(.Value, styles, invC)
                         If OilFVF <> 0 Then
                             txtOilBo.Text = OilFVF
                         End If
                     ElseIf .Name.Equals("OilViscosity") AndAlso .IsStartElement() Then
                         .Read()
-                        OilVisc = Double.Parse(.Value, styles, curC)
+                        OilVisc = Double.Parse(.Value, styles, invC)
                         If OilVisc <> 0 Then
                             txtOilUo.Text = OilVisc
                         End If
                     ElseIf .Name.Equals("TotalThickness") AndAlso .IsStartElement() Then
                         .Read()
-                        TotThick = Double.Parse(.Value, styles, curC)
+                        TotThick = Double.Parse(.Value, styles, invC)
                         If TotThick <> 0 Then
                             txtThickness.Text = TotThick
                         End If
                     ElseIf .Name.Equals("Porosity") AndAlso .IsStartElement() Then
                         .Read()
-                        Poro = Double.Parse(.Value, styles, curC)
+                        Poro = Double.Parse(.Value, styles, invC)
                         If Poro <> 0 Then
                             txtPoro.Text = Poro
                         End If
                     ElseIf .Name.Equals("EPkrw") AndAlso .IsStartElement() Then
                         .Read()
-                        EPkrw = Double.Parse(.Value, styles, curC)
+                        EPkrw = Double.Parse(.Value, styles, invC)
                         If EPkrw <> 0 Then
                             txtEPkrw.Text = EPkrw
                         End If
                     ElseIf .Name.Equals("WatFVF") AndAlso .IsStartElement() Then
                         .Read()
-                        WatFVF = Double.Parse(.Value, styles, curC)
+                        WatFVF = Double.Parse(.Value, styles, invC)
                         If WatFVF <> 0 Then
                             txtWatBw.Text = WatFVF
                         End If
                     ElseIf .Name.Equals("WatViscosity") AndAlso .IsStartElement() Then
                         .Read()
-                        WatVisc = Double.Parse(.Value, styles, curC)
+                        WatVisc = Double.Parse(.Value, styles, invC)
                         If WatVisc <> 0 Then
                             txtWatUw.Text = WatVisc
                         End If
                     ElseIf .Name.Equals("OilRate") AndAlso .IsStartElement() Then
                         .Read()
-                        OilRate = Double.Parse(.Value, styles, curC)
+                        OilRate = Double.Parse(.Value, styles, invC)
                         If OilRate <> 0 Then
                             txtOilFlowRate.Text = OilRate
                         End If
