@@ -57,8 +57,8 @@ Partial Friend Class frmWConing
         Dim I As Integer
 
         For I = 1 To C1FlexHistory.Rows.Count - 1
-            ' A row counts as data when its time cell is non-blank or its water cut is above zero.
-            If CStr(C1FlexHistory.Item(I, 0)) <> "" Or CDbl(C1FlexHistory.Item(I, 1)) > 0# Then
+            ' A row counts as data when both its time and its water cut cells hold text.
+            If CStr(C1FlexHistory.Item(I, 0)) <> "" AndAlso CStr(C1FlexHistory.Item(I, 1)) <> "" Then
                 ' NoNpPoints only ever grows here, to the highest non-empty row index seen. It is
                 ' never reduced.
                 If NoNpPoints < I Then NoNpPoints = I
@@ -107,7 +107,7 @@ Partial Friend Class frmWConing
                     ElseIf OLDOilDensity = 3 Then 'lbm/in3
                         txtOilDens.Text = Double.Parse(txtOilDens.Text, Styles, CurC) * 144
                     ElseIf OLDOilDensity = 4 Then 'psi/ft
-                        txtOilDens.Text = Double.Parse(txtOilDens.Text, Styles, CurC) * 32.57360787401574
+                        txtOilDens.Text = Double.Parse(txtOilDens.Text, Styles, CurC) * 4.420756845755182 * 144
                     End If
                 Case 1 'kg/m3
                     If OLDOilDensity = 0 Then 'lb/ft3
@@ -141,7 +141,7 @@ Partial Friend Class frmWConing
                     End If
                 Case 4 'psi/ft
                     If OLDOilDensity = 0 Then 'lb/ft3
-                        txtOilDens.Text = Double.Parse(txtOilDens.Text, Styles, CurC) / 32.57360787401574
+                        txtOilDens.Text = Double.Parse(txtOilDens.Text, Styles, CurC) / 4.420756845755182 / 144
                     ElseIf OLDOilDensity = 1 Then 'kg/m3
                         txtOilDens.Text = Double.Parse(txtOilDens.Text, Styles, CurC) * 0.0000980665
                     ElseIf OLDOilDensity = 2 Then 'g/cm3
@@ -171,7 +171,7 @@ Partial Friend Class frmWConing
                     ElseIf OLDWatDensity = 3 Then 'lbm/in3
                         txtWatDens.Text = Double.Parse(txtWatDens.Text, Styles, CurC) * 144
                     ElseIf OLDWatDensity = 4 Then 'psi/ft
-                        txtWatDens.Text = Double.Parse(txtWatDens.Text, Styles, CurC) * 32.57360787401574
+                        txtWatDens.Text = Double.Parse(txtWatDens.Text, Styles, CurC) * 4.420756845755182 * 144
                     End If
                 Case 1 'kg/m3
                     If OLDWatDensity = 0 Then 'lb/ft3
@@ -205,7 +205,7 @@ Partial Friend Class frmWConing
                     End If
                 Case 4 'psi/ft
                     If OLDWatDensity = 0 Then 'lb/ft3
-                        txtWatDens.Text = Double.Parse(txtWatDens.Text, Styles, CurC) / 32.57360787401574
+                        txtWatDens.Text = Double.Parse(txtWatDens.Text, Styles, CurC) / 4.420756845755182 / 144
                     ElseIf OLDWatDensity = 1 Then 'kg/m3
                         txtWatDens.Text = Double.Parse(txtWatDens.Text, Styles, CurC) * 0.0000980665
                     ElseIf OLDWatDensity = 2 Then 'g/cm3
