@@ -398,6 +398,7 @@ Partial Friend Class frmWConing
 		' The chart is rendered to PNG in memory. The stream stays open while the Bitmap is in
 		' use, as GDI+ requires for bitmaps loaded from a stream.
 		chartMain.SaveImage(strm, DataVisualization.Charting.ChartImageFormat.Png)
+		strm.Position = 0
 		bmp = New Bitmap(strm)
 		' The image is scaled into the 370-point box and centred.
 		_c1pdf.DrawImage(bmp, newrect, ContentAlignment.MiddleCenter, ImageSizeModeEnum.Scale)
@@ -470,6 +471,11 @@ Partial Friend Class frmWConing
 			' while building the document occur before the Try.
 			MessageBox.Show(ex.Message, Text)
 		Finally
+			bmp.Dispose()
+			strm.Dispose()
+			rptFont.Dispose()
+			rptFontBody.Dispose()
+			rptFontBodySmall.Dispose()
 		End Try
 	End Sub
 
