@@ -21,8 +21,9 @@ Partial Friend Class frmWConing
         If LS = "" Then Exit Sub
 
         ' Zero or negative entries are ignored; the setting keeps its previous value.
-        If Double.Parse(LS) > 0 Then
-            MarkerSize = CSng(Double.Parse(LS))
+        Dim parsedSize As Double
+        If Double.TryParse(LS, parsedSize) AndAlso parsedSize > 0 Then
+            MarkerSize = CSng(parsedSize)
             My.Settings.MarkerSize = MarkerSize
         End If
 
