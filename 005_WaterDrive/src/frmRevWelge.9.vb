@@ -33,18 +33,25 @@ Partial Friend Class frmRevWelge
         With gridFacCon
             For fr = 1 To .Rows.Count - 1
                 If ((CStr(.Item(fr, 0)) <> "") And (CStr(.Item(fr, 1)) <> "") And (CStr(.Item(fr, 2)) <> "") And (CStr(.Item(fr, 3)) <> "") And (CStr(.Item(fr, 4)) <> "")) Then
-                    ' FacConPoints ends as the highest complete row index, not a count of complete
-                    ' rows. Incomplete rows below it keep their earlier array values.
-                    If FacConPoints < fr Then FacConPoints = fr
+                    ' FacConPoints counts the rows read, stored consecutively from element 1.
                     ' This must match the "MMM-yyyy" format written in MoveGrid_FacCon, read in
-                    ' the same culture. Any other text throws.
-                    FacDate(fr) = Date.ParseExact(CStr(.Item(fr, 0)), "MMM-yyyy", CultureInfo.CurrentCulture)
-                    ' The "N4" grid text has group separators, which Double.Parse accepts by
+                    ' the same culture. A row with any other text is not read.
+                    ' The "N4" grid text has group separators, which Double.TryParse accepts by
                     ' default, so the round trip holds.
-                    FacOil(fr) = Double.Parse(CStr(.Item(fr, 1)))
-                    FacWater(fr) = Double.Parse(CStr(.Item(fr, 2)))
-                    FacLiquid(fr) = Double.Parse(CStr(.Item(fr, 3)))
-                    FacWaterInj(fr) = Double.Parse(CStr(.Item(fr, 4)))
+                    Dim RowDate As Date
+                    Dim RowOil, RowWater, RowLiquid, RowWaterInj As Double
+                    If Date.TryParseExact(CStr(.Item(fr, 0)), "MMM-yyyy", CultureInfo.CurrentCulture, DateTimeStyles.None, RowDate) _
+                            AndAlso Double.TryParse(CStr(.Item(fr, 1)), RowOil) _
+                            AndAlso Double.TryParse(CStr(.Item(fr, 2)), RowWater) _
+                            AndAlso Double.TryParse(CStr(.Item(fr, 3)), RowLiquid) _
+                            AndAlso Double.TryParse(CStr(.Item(fr, 4)), RowWaterInj) Then
+                        FacConPoints += 1
+                        FacDate(FacConPoints) = RowDate
+                        FacOil(FacConPoints) = RowOil
+                        FacWater(FacConPoints) = RowWater
+                        FacLiquid(FacConPoints) = RowLiquid
+                        FacWaterInj(FacConPoints) = RowWaterInj
+                    End If
                 End If
             Next
 
