@@ -53,4 +53,49 @@ Public Class ExampleTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub ReverseWelgeHistoryRatesUseTheDaysOfEachMonth()
+        Dim f As Form = Opened(GetType(frmRevWelge))
+        Dim csv As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005welgedays.csv")
+        IO.File.WriteAllLines(csv, {"01/01/2005,3100,0,0", "01/02/2005,2800,0,0"})
+        Assert.Empty(Answer(f, "odlgTextFile", csv, "btnImportCSVH_Click"))
+        ' 3100 bbls over the 31 days of January and 2800 over the 28 of February are 100 bbls/d each.
+        Dim rate() As Double = CType(Member(f, "HistOilRate"), Double())
+        Assert.Equal(100, rate(1), 6)
+        Assert.Equal(100, rate(2), 6)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ReverseWelgeHistoryGridLeavesOutARowThatIsNotANumber()
+        Dim f As Form = Opened(GetType(frmRevWelge))
+        Click(f, "btnExample_Click")
+        Dim g = CType(Member(f, "GridHistory"), C1.Win.C1FlexGrid.C1FlexGrid)
+        g(2, 1) = "abc"
+        CallPrivate(f, "GridHistory_Leave", g, EventArgs.Empty)
+        Assert.Equal(35, CInt(Member(f, "NoHistoryPoints")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ReverseWelgeHalfYearReportCoversTheLastMonth()
+        Dim f As Form = Opened(GetType(frmRevWelge))
+        Click(f, "btnExample_Click")
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
+        Dim swe() As Double = CType(Member(f, "HistSwe"), Double()), fwe() As Double = CType(Member(f, "Histfwe"), Double())
+        Dim Sw() As Double = CType(Member(f, "SelectSw"), Double()), fw() As Double = CType(Member(f, "Selectfw"), Double())
+        For k As Integer = 1 To 4
+            Sw(k) = swe(9 * k) : fw(k) = fwe(9 * k)
+        Next
+        SetMember(f, "SelectNumberPoints", 4)
+        ' June 2008 to July 2009 touches four half-years; July 2009 is the fourth.
+        Member(f, "dtSStartDate").Value = New Date(2008, 6, 1)
+        Member(f, "dtSEndDate").Value = New Date(2009, 7, 31)
+        Member(f, "lstFrequency").SelectedIndex = 1
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalcPred_Click")))
+        Dim g = CType(Member(f, "gridWelgePrediction"), C1.Win.C1FlexGrid.C1FlexGrid)
+        Assert.Equal(5, g.Rows.Count)
+        f.Close()
+    End Sub
+
 End Class
