@@ -76,6 +76,38 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    ''' <summary>
+    ''' Issue 46: without initial gas the fill-up table runs from no injection to the breakthrough
+    ''' volume, its first row at the base rate.
+    ''' </summary>
+    <Fact>
+    Sub CraigGeffenMorseWithoutGasEndsTheFillupTableAtBreakthrough()
+        Dim f As Form = Opened(GetType(frmCGMPreds))
+        Click(f, "btnExample_Click")
+        SetText(f, "txtSg", "0")
+        AnswerDialogs(Sub() Click(f, "btnCalculate_Click"))
+        Dim g = Grid(f, "gridBreakthrough")
+        Assert.Equal(0, CDbl(g(1, 0)))
+        Assert.Equal(CStr(Grid(f, "gridPostBreakthrough")(1, 1)), CStr(g(20, 0)))
+        Assert.InRange(CDbl(g(1, 3)), 1, 1000000)
+        f.Close()
+    End Sub
+
+    ''' <summary>Issue 46: an empty or unreadable value leaves the result as it was.</summary>
+    <Fact>
+    Sub UnitConverterIgnoresTextThatIsNoNumber()
+        Dim f As Form = Opened(GetType(frmConvert))
+        SetText(f, "txtLength1", "")
+        SetText(f, "txtLength2", "7")
+        Click(f, "btnCalculate_Click")
+        Assert.Equal("7", Text(f, "txtLength2"))
+        SetText(f, "txtTemp1", "abc")
+        SetText(f, "txtTemp2", "7")
+        CallPrivate(Member(f, "lstTemp2"), "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal("7", Text(f, "txtTemp2"))
+        f.Close()
+    End Sub
+
     <Fact>
     Sub DykstraParsonsRecoveryPrediction()
         Dim f As Form = Opened(GetType(frmDPRecPreds))
