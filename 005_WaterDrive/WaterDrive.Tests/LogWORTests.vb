@@ -127,6 +127,45 @@ Public Class LogWORTests
         Assert.True(New IO.FileInfo(file).Length > 0)
     End Sub
 
+    ''' <summary>
+    ''' Issue 46: a history row left blank or holding text that is no number is passed over when the
+    ''' grid is left, and the rows after it follow on.
+    ''' </summary>
+    <Fact>
+    Sub HistoryGridPassesOverRowsThatAreNotComplete()
+        Dim f As Form = Opened(GetType(frmLogWOR))
+        Dim g = CType(Member(f, "GridHistory"), C1.Win.C1FlexGrid.C1FlexGrid)
+        For i As Integer = 1 To 4
+            g(i, 0) = New Date(2010, i, 1).ToString("d")
+            g(i, 1) = 1000 * i
+            g(i, 2) = 100
+        Next
+        g(2, 1) = "abc"
+        g(3, 2) = ""
+        CallPrivate(f, "GridHistory_Leave", g, EventArgs.Empty)
+        Assert.Equal(2, CInt(Member(f, "NoHistoryPoints")))
+        Assert.Equal(4000, CType(Member(f, "HistOilVolume"), Double())(2))
+        f.Close()
+    End Sub
+
+    ''' <summary>Issue 46: an imported file's dot decimals are read as such where the comma is the decimal mark.</summary>
+    <Fact>
+    Sub ImportReadsDotDecimalsUnderACommaCulture()
+        Dim f As Form = Opened(GetType(frmLogWOR))
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005history.csv")
+        IO.File.WriteAllText(file, "Month,Oil,Water,Gas,Days" & vbLf & "2010-01-01,1234.5,10.25,0,31" & vbLf)
+        Dim was = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            Assert.Empty(Answer(f, "odlgTextFile", file, "btnImportCSVH_Click"))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = was
+        End Try
+        Assert.Equal(1234.5, CType(Member(f, "HistOilVolume"), Double())(1))
+        Assert.Equal(10.25, CType(Member(f, "HistWaterVolume"), Double())(1))
+        f.Close()
+    End Sub
+
     <Fact>
     Sub UnreadableCaseFileLeavesTheRecentList()
         Dim f As Form = Opened(GetType(frmLogWOR))
