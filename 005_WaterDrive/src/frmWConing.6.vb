@@ -56,11 +56,12 @@ Partial Friend Class frmWConing
     Private Sub TabChange_TimeFw()
         Dim I As Integer
 
+        NoNpPoints = 0
         For I = 1 To C1FlexHistory.Rows.Count - 1
             ' A row counts as data when both its time and its water cut cells hold text.
             If CStr(C1FlexHistory.Item(I, 0)) <> "" AndAlso CStr(C1FlexHistory.Item(I, 1)) <> "" Then
-                ' NoNpPoints only ever grows here, to the highest non-empty row index seen. It is
-                ' never reduced.
+                ' NoNpPoints is counted again from the grid, to the highest row index holding
+                ' data, so emptying trailing rows shortens the history.
                 If NoNpPoints < I Then NoNpPoints = I
                 ActTime(I) = Double.Parse(CStr(C1FlexHistory.Item(I, 0)))
                 ActWatercut(I) = Double.Parse(CStr(C1FlexHistory.Item(I, 1)))
