@@ -432,6 +432,7 @@ Partial Friend Class frmHConing
 
             'Save the chart to a memory stream
             chartMain.SaveImage(imgStream, ChartImageFormat.Png)
+            imgStream.Position = 0
             'Get the bitmap image from the memory stream
             img = New Bitmap(imgStream)
 
