@@ -205,6 +205,8 @@ Partial Friend Class frmHConing
 			rc = RenderTableRow(fntTableCell, fnt, rcPage, rc, fields, strRowText)
 		Next
 
+		fntTableCell.Dispose()
+		fnt.Dispose()
 		Return rc
 
 	End Function
@@ -224,6 +226,8 @@ Partial Friend Class frmHConing
 			rc = RenderTableRow(fntTableCell, fnt, rcPage, rc, fields, strRowText)
 		Next
 
+		fntTableCell.Dispose()
+		fnt.Dispose()
 		Return rc
 
 	End Function
@@ -268,11 +272,12 @@ Partial Friend Class frmHConing
 
 		'  Measure the height
 		For Each field As String In fields
-			Dim strRowText = fields(j)
+			Dim strRowText = DataRow.Split(","c)(j)
 
 			Dim szField As SizeF = Me._c1pdf.MeasureString(strRowText, font, R.Width)
 			Dim h As Single = szField.Height
 			R.Height = Math.Max(R.Height, h)
+			j += 1
 		Next
 		R.Inflate(4, 0)
 
@@ -342,13 +347,12 @@ Partial Friend Class frmHConing
 					ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
 						ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Jpeg)
 					End If
+					MessageBox.Show("Saved Chart successfully", APP_NAME)
 				End If
 
 				' The shared dialog's title is restored for its other uses.
 				.Title = "Save As ..."
 			End With
-			' Shown whenever no exception occurs, including when the dialog is cancelled.
-			MessageBox.Show("Saved Chart successfully", APP_NAME)
 		Catch ex As Exception
 			MessageBox.Show(ex.Message, APP_NAME)
 		Finally
@@ -378,10 +382,11 @@ Partial Friend Class frmHConing
 		' The saved size serves as the default shown in the prompt.
 		MarkerSize = My.Settings.MarkerSize
 		Dim SizeItem As String = InputBox("Please input Marker Size", "Change Series Marker Size", MarkerSize)
+		Dim dblSize As Double
 		If SizeItem = "" Then
 			Exit Sub
-		ElseIf Double.Parse(SizeItem) > 0 Then
-			MarkerSize = Double.Parse(SizeItem)
+		ElseIf Double.TryParse(SizeItem, dblSize) AndAlso dblSize > 0 Then
+			MarkerSize = dblSize
 			My.Settings.MarkerSize = MarkerSize
 		End If
 
