@@ -90,6 +90,65 @@ Public Class ConingAndLayerFileTests
     End Sub
 
     <Fact>
+    Sub HorizontalConingVariableOilRimBreakthroughTimes()
+        Dim f As Form = Opened(GetType(frmHConing))
+        Click(f, "btnExample_Click")
+        ' Te = 23 / 92 = 0.25 and log10(beta) = log10(184 / 184 * sqrt(20 / 200)) = -0.5 fall on a
+        ' node of the table, whose value there is -0.97929269.
+        SetText(f, "txtWellLength", "184")
+        SetText(f, "txtOWC", "23")
+        Member(f, "cboCalculate").SelectedIndex = 5
+        AnswerDialogs(Sub() Click(f, "btnCalculate_Click"))
+        Assert.Equal(0.2 * (1 - 0.25 - 0.27) * 92 ^ 3 * 10 ^ -0.97929269 / (5.615 * 5000 * 1.1) * (200 / 20), Number(f, "txtTimeBT1"), 3)
+        ' The water breakthrough time is the one the above-OWC mode gives for the same inputs.
+        Dim water As Double = Number(f, "txtTimeBT2")
+        Member(f, "cboCalculate").SelectedIndex = 2
+        AnswerDialogs(Sub() Click(f, "btnCalculate_Click"))
+        Assert.Equal(Number(f, "txtTimeBT2"), water, 4)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub HorizontalConingVerticalPermeabilityBelowOne()
+        Dim f As Form = Opened(GetType(frmHConing))
+        Click(f, "btnExample_Click")
+        SetText(f, "txtVertPerm", "0.5")
+        AnswerDialogs(Sub() Click(f, "btnCalculate_Click"))
+        Assert.Equal(0.5 / 200, Number(f, "txtkvkh"), 6)
+        Assert.NotEqual("", Text(f, "txtCritRate1"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub ConingHistoryRowLeftWithoutWatercutIsDropped()
+        For Each t As Type In {GetType(frmHConing), GetType(frmWConing)}
+            Dim f As Form = Opened(t)
+            Click(f, "btnExample_Click")
+            Answer(f, "odlgTextFile", History("rows.csv", "20,0.0", "60,0.02", "120,0.06", "400,0.3"), "btnImportCSV_Click")
+            ' The last row keeps its time but loses its water cut; leaving the grid reads it back.
+            Dim grid As Object = Member(f, "C1FlexHistory")
+            grid(4, 1) = Nothing
+            Click(f, "C1FlexHistory_Leave")
+            Assert.Equal(3, CInt(Member(f, "NoNpPoints")))
+            f.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Sub VerticalConingDensityUnitChangeKeepsTheDensity()
+        Dim f As Form = Opened(GetType(frmWConing))
+        Click(f, "btnExample_Click")
+        ' 0.78 g/cc to bar/m and on to lb/ft3.
+        Member(f, "cboOilDensityRC").SelectedIndex = 4
+        Member(f, "cboOilDensityRC").SelectedIndex = 0
+        Assert.Equal(0.78 * 62.428, Number(f, "txtOilDens"), 2)
+        Member(f, "cboWatDensityRC").SelectedIndex = 4
+        Member(f, "cboWatDensityRC").SelectedIndex = 0
+        Assert.Equal(1.03 * 62.428, Number(f, "txtWatDens"), 2)
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub VerticalConingReportsTheCriticalRates()
         Dim f As Form = Opened(GetType(frmWConing))
         Click(f, "btnExample_Click")
