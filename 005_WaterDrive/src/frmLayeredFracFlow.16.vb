@@ -122,6 +122,8 @@ Partial Friend Class frmLayeredFracFlow
                         ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
                     ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Jpeg)
+                    Else
+                        Saved = False
                     End If
                 End If
                 ' The dialog is shared, so its title is reset for other uses.
@@ -147,6 +149,8 @@ Partial Friend Class frmLayeredFracFlow
         ChartImage = New Bitmap(MemoryStream)
         ' True keeps the image on the clipboard after the application exits.
         Clipboard.SetDataObject(ChartImage, True)
+        ChartImage.Dispose()
+        MemoryStream.Dispose()
         MsgBox("Chart copied to clipboard successfully", MsgBoxStyle.OkOnly, "Copy Chart to Clipboard")
     End Sub
 
