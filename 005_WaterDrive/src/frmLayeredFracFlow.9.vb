@@ -281,10 +281,10 @@ Partial Friend Class frmLayeredFracFlow
                 For i = 1 To NoHistoryPoints
                     If i = 1 Then
                         ' The first point measures from FindSOCM of its own month. Later points
-                        ' measure from FindEOCM of the previous point, and both add one day.
+                        ' measure from FindEOCM of the previous point; only the first adds one day.
                         HistDays(i) = DateDiff(DateInterval.Day, FindSOCM(HistMonth(i)), FindEOCM(HistMonth(i))) + 1
                     Else
-                        HistDays(i) = DateDiff(DateInterval.Day, FindEOCM(HistMonth(i - 1)), FindEOCM(HistMonth(i))) + 1
+                        HistDays(i) = DateDiff(DateInterval.Day, FindEOCM(HistMonth(i - 1)), FindEOCM(HistMonth(i)))
                     End If
                     HistCumOilVolume(i) = HistCumOilVolume(i - 1) + HistOilVolume(i)
                     HistCumWaterVolume(i) = HistCumWaterVolume(i - 1) + HistWaterVolume(i)
