@@ -297,15 +297,14 @@ Partial Friend Class frmLayeredFracFlow
                         ' comma splits into extra fields, and the whole row is dropped.
                         If tmpData.Length = 7 And _
                         IsDouble(tmpData(0)) Then
-                            ' An empty field keeps that layer's earlier value instead of setting
-                            ' 0.
+                            ' An empty field is stored as zero.
                             If tmpData(0) <> "" Then Thickness(layno) = Double.Parse(tmpData(0), nStyle, iP)
-                            If tmpData(1) <> "" Then Porosity(layno) = Double.Parse(tmpData(1), nStyle, iP)
-                            If tmpData(2) <> "" Then Permeability(layno) = Double.Parse(tmpData(2), nStyle, iP)
-                            If tmpData(3) <> "" Then Swc(layno) = Double.Parse(tmpData(3), nStyle, iP)
-                            If tmpData(4) <> "" Then Sor(layno) = Double.Parse(tmpData(4), nStyle, iP)
-                            If tmpData(5) <> "" Then kroep(layno) = Double.Parse(tmpData(5), nStyle, iP)
-                            If tmpData(6) <> "" Then krwep(layno) = Double.Parse(tmpData(6), nStyle, iP)
+                            Porosity(layno) = If(tmpData(1) <> "", Double.Parse(tmpData(1), nStyle, iP), 0)
+                            Permeability(layno) = If(tmpData(2) <> "", Double.Parse(tmpData(2), nStyle, iP), 0)
+                            Swc(layno) = If(tmpData(3) <> "", Double.Parse(tmpData(3), nStyle, iP), 0)
+                            Sor(layno) = If(tmpData(4) <> "", Double.Parse(tmpData(4), nStyle, iP), 0)
+                            kroep(layno) = If(tmpData(5) <> "", Double.Parse(tmpData(5), nStyle, iP), 0)
+                            krwep(layno) = If(tmpData(6) <> "", Double.Parse(tmpData(6), nStyle, iP), 0)
                             ' NoLayers ends as the number of accepted rows. If no row was accepted
                             ' it keeps its old value, but the grid is still refreshed.
                             NoLayers = layno
