@@ -243,12 +243,12 @@ Partial Friend Class frmLayeredFracFlow
             btnCalcWelgeDisp_Click(btnCalcWelgeDisp, New System.EventArgs)
 
             ' NumericUpDown rejects a Value outside Minimum..Maximum, so Minimum and Increment are
-            ' set here and Maximum is set before Value below. If STOOIP is below InterSTOOIP,
-            ' setting Value throws and the catch ends loading.
+            ' set here and Maximum is set before Value below. Minimum stays at or below STOOIP,
+            ' so setting Value cannot throw.
             If InterSTOOIP <> 0 Then
                 txtSTOOIPInter.Text = InterSTOOIP
                 udIterate.Increment = InterSTOOIP
-                udIterate.Minimum = InterSTOOIP
+                udIterate.Minimum = Math.Min(InterSTOOIP, STOOIP)
             End If
             If STOOIP <> 0 Then
                 ' Gives the spinner a range of 100 times the saved value, e.g. STOOIP 2,000,000
