@@ -35,7 +35,7 @@ Public Class FracFlowExampleTests
 
     ' Issue 46: the layered tool's history, STOOIP interval and prediction, on plain input.
 
-    Private Shared ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005issue46")
+    Private Shared ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005layeredfracflow46")
 
     Private Shared Function Csv(ByVal name As String, ByVal ParamArray lines() As String) As String
         IO.Directory.CreateDirectory(Folder)
@@ -117,6 +117,12 @@ Public Class FracFlowExampleTests
         Assert.Equal(5D, ud.Value)
         CallPrivate(f, "udIterate_MouseDown", ud, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Assert.Equal(5D, ud.Value)
+        ' The case saved so opens again in full, its history included.
+        Dim file As String = IO.Path.Combine(Folder, "interval.lfm")
+        Answer(f, "sdlgTextFile", file, "btnSave_Click")
+        Click(f, "btnNew_Click")
+        Assert.Empty(Answer(f, "odlgTextFile", file, "btnOpen_Click"))
+        Assert.Equal(2, CInt(Member(f, "NoHistoryPoints")))
         f.Close()
     End Sub
 
