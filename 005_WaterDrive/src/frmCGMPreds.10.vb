@@ -168,7 +168,7 @@ Partial Friend Class frmCGMPreds
             Next Pt
         Else : If ReportFrequency = 1 Then
                 'semi-annual
-                ReportPoints = CInt(DateDiff(DateInterval.Month, StartDate, EndDate) / 6) + 1
+                ReportPoints = DateDiff(DateInterval.Month, FindSOCSY(StartDate), EndDate) \ 6 + 1
                 ' ReportDates gets one extra slot because period k is bounded above by
                 ' ReportDates(k + 1).
                 ReDim ReportDates(ReportPoints + 1), ReportDays(ReportPoints), ReportOilCum(ReportPoints), ReportWaterCum(ReportPoints), ReportWICum(ReportPoints), ReportOilRate(ReportPoints), ReportWaterRate(ReportPoints), ReportWIRate(ReportPoints), ReportWOR(ReportPoints), Reportfw(ReportPoints)
