@@ -28,12 +28,13 @@ Partial Class frmDPRecPreds
         StrTitle = "Please input a value"
         Dim StyleInfo As MsgBoxStyle
         StyleInfo = MsgBoxStyle.Critical
+        Dim lValue As Double
 
         If RelPermInput = 1 Then
             NoPoints = 100
-            ' An empty box prompts for a value, puts the answer in the box and stops. The
-            ' calculation runs only on the next request.
-            If txtCoreyNo.Text <> "" Then
+            ' An empty or non-numeric box prompts for a value, puts the answer in the box and
+            ' stops. The calculation runs only on the next request.
+            If Double.TryParse(txtCoreyNo.Text, styles, curC, lValue) Then
                 CoreyNo = Double.Parse(txtCoreyNo.Text, styles, curC)
             Else
                 StrMsg = "Please input a value for " & lblCoreyNo.Text
@@ -41,7 +42,7 @@ Partial Class frmDPRecPreds
                 ControlSetFocus(txtCoreyNo)
                 Exit Sub
             End If
-            If txtCoreyNw.Text <> "" Then
+            If Double.TryParse(txtCoreyNw.Text, styles, curC, lValue) Then
                 CoreyNw = Double.Parse(txtCoreyNw.Text, styles, curC)
             Else
                 StrMsg = "Please input a value for " & lblCoreyNw.Text
