@@ -317,12 +317,14 @@ Partial Class frmDPRecPreds
                     Initial_OilRate = 0
                     Initial_WOR = 0
                 End If
-                If (OilRate(j) * Bo + WaterRate(j) * Bw - Qi > 0) Then
-                    Initial_OilRate = OilRate(j)
-                    OilRate(j) = (OilRate(j) + Initial_WOR) / 2
-                Else
-                    Initial_WOR = OilRate(j)
-                    OilRate(j) = (OilRate(j) + Initial_OilRate) / 2
+                If Math.Abs(WIRate(j) - Qi) >= 0.01 Then
+                    If (OilRate(j) * Bo + WaterRate(j) * Bw - Qi > 0) Then
+                        Initial_OilRate = OilRate(j)
+                        OilRate(j) = (OilRate(j) + Initial_WOR) / 2
+                    Else
+                        Initial_WOR = OilRate(j)
+                        OilRate(j) = (OilRate(j) + Initial_OilRate) / 2
+                    End If
                 End If
                 Iteration = Iteration + 1
                 If Iteration > 20000 Then
