@@ -325,6 +325,54 @@ Public Class PredictionFileTests
         f.Close()
     End Sub
 
+    '----------------------------------------------------------------- issue 46
+
+    ' On a machine whose decimal separator is ",", a saved case opens with the values it was saved
+    ' with (the file holds "1.35").
+    <Fact>
+    Sub DykstraParsonsExampleAndCaseFileOnACommaDecimalMachine()
+        Dim saved As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture, savedC As Globalization.CultureInfo = WaterDrive._Shared.curC
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        WaterDrive._Shared.curC = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Dim f As Form = Opened(GetType(frmDPRecPreds))
+            Click(f, "btnExample_Click")
+            Dim bo As String = Text(f, "txtBo")
+            Assert.Equal("1,35", bo)
+            RoundTrip(f, TempFile("comma.dpr"), Sub() Assert.Equal(bo, Text(f, "txtBo")))
+            f.Close()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = saved
+            WaterDrive._Shared.curC = savedC
+        End Try
+    End Sub
+
+    ' A stray letter in an input box asks for the value again instead of throwing.
+    <Fact>
+    Sub DykstraParsonsAsksAgainForTextThatIsNotANumber()
+        Dim f As Form = DP()
+        For Each box In {"txtUo", "txtCoreyNo"}
+            Dim good As String = Text(f, box)
+            SetText(f, box, "1x")
+            Assert.Single(AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
+            SetText(f, box, good)
+        Next
+        f.Close()
+    End Sub
+
+    ' With Bo above Bw and the injection rate raised tenfold, the extended profile's surface WOR
+    ' climbs to the top of its table, 100*Bo/Bw = 133.66 in the example, not to 100.
+    <Fact>
+    Sub DykstraParsonsExtendedWORReachesTheSurfaceTableTop()
+        Dim f As Form = DP()
+        SetText(f, "txtQi", "50")
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
+        Dim g As C1.Win.C1FlexGrid.C1FlexGrid = CType(Member(f, "gridExtendedProfile"), C1.Win.C1FlexGrid.C1FlexGrid)
+        Dim top As Double = Enumerable.Range(1, g.Rows.Count - 1).Max(Function(r) Double.Parse(CStr(g(r, 8))))
+        Assert.Equal(100 * 1.35 / 1.01, top, 1)
+        f.Close()
+    End Sub
+
     '----------------------------------------------------------------- rules and error paths
 
     <Fact>
