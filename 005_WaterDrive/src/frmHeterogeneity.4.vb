@@ -55,6 +55,8 @@ Partial Class frmHeterogeneity
             _c1pdf.DrawLine(Pens.Silver, rcPage.Left, rcPage.Bottom, rcPage.Right, rcPage.Bottom)
             _c1pdf.DrawLine(Pens.Silver, rcPage.Right, rcPage.Top, rcPage.Right, rcPage.Bottom)
         Next i
+        fnt.Dispose()
+        fntHdr.Dispose()
     End Sub
 
 #End Region
@@ -84,6 +86,8 @@ Partial Class frmHeterogeneity
             Dim s As String = CStr(DataRow(i))
             rc = RenderTableRow(fontData, font, rcPage, rc, fields, s)
         Next i
+        font.Dispose()
+        fontData.Dispose()
 
         Return rc
 
@@ -108,6 +112,8 @@ Partial Class frmHeterogeneity
             Dim s As String = CStr(DataRow(i))
             rc = RenderTableRow(fontData, font, rcPage, rc, fields, s)
         Next i
+        font.Dispose()
+        fontData.Dispose()
 
         Return rc
 
@@ -174,10 +180,11 @@ Partial Class frmHeterogeneity
 
         For Each s In fields
             ' calculate heigth of the tallest string:
-            Dim sCell As String = CStr(fields(x))
+            Dim sCell As String = CStr(DataRow).Split(";"c)(x)
             Dim sz As SizeF = _c1pdf.MeasureString(sCell, font, rcTable.Width)
             Dim h As Single = sz.Height
             rcTable.Height = Math.Max(rcTable.Height, h)
+            x += 1
         Next s
         ' The full column width is restored so cell borders and offsets use the undented
         ' rectangle.
@@ -260,13 +267,13 @@ Partial Class frmHeterogeneity
                     ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         Call ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
+                    MessageBox.Show("Saved Chart successfully", APP_NAME)
                 End If
                 ' The dialog is the form's shared sdlgTextFile, so its title is set back to the
                 ' generic text after use.
                 .Title = "Save As ..."
             End With
             SaveAsFileName = Nothing
-            MessageBox.Show("Saved Chart successfully", APP_NAME)
         Catch ex As Exception
             MessageBox.Show(ex.Message, APP_NAME)
         Finally
@@ -317,8 +324,9 @@ Partial Class frmHeterogeneity
         Else
             ' A zero or negative entry keeps the previous size, but that size is still reapplied
             ' to both series.
-            If Double.Parse(SizeOfMarker) > 0.0 Then
-                MarkerSize = CSng(Double.Parse(SizeOfMarker))
+            Dim NewMarkerSize As Double
+            If Double.TryParse(SizeOfMarker, NewMarkerSize) AndAlso NewMarkerSize > 0.0 Then
+                MarkerSize = CSng(NewMarkerSize)
                 ' The setting is stored as an integer. CInt rounds to even, so 4.5 is saved as 4
                 ' and 5.5 as 6.
                 My.Settings.MarkerSize = CInt(MarkerSize)
