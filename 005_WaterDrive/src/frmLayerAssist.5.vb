@@ -251,13 +251,16 @@ Partial Friend Class frmLayerAssist
 
                 If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                     ' The format is chosen from the ending of the file name, in either case,
-                    ' matching the three extensions offered in the filter.
+                    ' matching the three extensions offered in the filter; any other ending is
+                    ' saved as PNG.
                     If .FileName.EndsWith("png", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Png)
                     ElseIf .FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Bmp)
                     ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Jpeg)
+                    Else
+                        ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Png)
                     End If
 
                     MessageBox.Show("Saved Chart successfully", APP_NAME)
