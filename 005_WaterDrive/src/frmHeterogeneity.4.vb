@@ -259,13 +259,15 @@ Partial Class frmHeterogeneity
 
                 If .ShowDialog = DialogResult.OK Then
                     ' The image format follows the file name's ending, compared without regard
-                    ' to case.
+                    ' to case; any other ending is saved as PNG.
                     If .FileName.EndsWith("png", StringComparison.OrdinalIgnoreCase) Then
                         Call ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
                     ElseIf .FileName.EndsWith("bmp", StringComparison.OrdinalIgnoreCase) Then
                         Call ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Bmp)
                     ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         Call ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Jpeg)
+                    Else
+                        Call ChartName.SaveImage(.FileName, System.Windows.Forms.DataVisualization.Charting.ChartImageFormat.Png)
                     End If
                     MessageBox.Show("Saved Chart successfully", APP_NAME)
                 End If
