@@ -369,6 +369,8 @@ Partial Friend Class frmLayerAssist
             _c1pdf.DrawLine(Pens.Silver, rcPage.Right, rcPage.Top, rcPage.Right, rcPage.Bottom)
 
         Next
+        fntFooter.Dispose()
+        fntCaption.Dispose()
     End Sub
 
     Private Function RenderResultTable(ByVal rc As RectangleF, ByVal rcPage As RectangleF, _
@@ -386,6 +388,8 @@ Partial Friend Class frmLayerAssist
             '   render row
             rc = RenderTableRow(fnt2, fnt, rcPage, rc, fields, s)
         Next
+        fnt.Dispose()
+        fnt2.Dispose()
 
         Return rc
 
@@ -406,6 +410,8 @@ Partial Friend Class frmLayerAssist
             '   render row
             rc = RenderTableRow(fnt2, fnt, rcPage, rc, fields, s)
         Next
+        fnt.Dispose()
+        fnt2.Dispose()
 
         Return rc
 
