@@ -247,6 +247,9 @@ Partial Friend Class frmLayerAssist
                     '   View result
                     System.Diagnostics.Process.Start(.FileName)
 
+                    fnt.Dispose()
+                    fnt1.Dispose()
+                    fnt2.Dispose()
                     Cursor = Cursors.Default
                 End If
 
