@@ -97,4 +97,47 @@ Public Class TypedInputsAndFitsTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub MarkerSizeTypedAsWordsLeavesTheSizeAsItWas()
+        For Each tool In {Tuple.Create(GetType(frmHeterogeneity), "btnMarkerSizeInput_Click"), Tuple.Create(GetType(frmLayerAssist), "btnMarkerSize_Click")}
+            Dim f As Form = Opened(tool.Item1)
+            Click(f, "btnExample_Click")
+            Dim saved As Integer = CInt(WaterDrive.My.MySettings.Default.MarkerSize)
+            ' The marker-size box is answered with words, as a user may type them.
+            Dim t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       Dim input As TextBox = If(box.Modal, box.Controls.OfType(Of TextBox).FirstOrDefault(), Nothing)
+                                       If input Is Nothing Then Continue For
+                                       input.Text = "large"
+                                       box.DialogResult = DialogResult.OK
+                                   Next
+                               End Sub
+            t.Start()
+            Try
+                Click(f, tool.Item2)
+            Finally
+                t.Stop()
+                t.Dispose()
+            End Try
+            Assert.Equal(saved, CInt(WaterDrive.My.MySettings.Default.MarkerSize))
+            f.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Sub LayerAssistantSaveWithAnUnreadableToleranceKeepsTheFile()
+        Dim f As Form = Opened(GetType(frmLayerAssist))
+        Click(f, "btnExample_Click")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005tolerance.lad")
+        CallPrivate(f, "SaveData", file)
+        ' Saving again over the same file while the tolerance box holds words.
+        SetText(f, "txtLayerTolerance", "one")
+        Assert.Single(AnswerDialogs(Sub() CallPrivate(f, "SaveData", file)))
+        Click(f, "btnNew_Click")
+        AnswerDialogs(Sub() CallPrivate(f, "LoadData", file))
+        Assert.Equal(151, CInt(Member(f, "ImpPoints")))
+        f.Close()
+    End Sub
+
 End Class
