@@ -352,9 +352,9 @@ Partial Class frmDPRecPreds
                 Reportfw(i) = 1 / (1 + 1 / ReportWOR(i))
             Next i
         ElseIf ReportFrequency = 1 Then  'QUARTERLY
-            ' Each report point spans six months: the month count is divided by 6 and each step
-            ' adds two quarters.
-            ReportPoints = CInt(DateDiff(DateInterval.Month, StartDate, EndDate) / 6) + 1
+            ' Each report point spans six months, counted from the start of the half-year holding
+            ' the first period; each step adds two quarters.
+            ReportPoints = DateDiff(DateInterval.Month, FindSOCSY(StartDate), EndDate) \ 6 + 1
             ' ReportDates has one extra slot so the last bucket has an upper bound.
             ReDim ReportDates(ReportPoints + 1), ReportDays(ReportPoints), ReportOilCum(ReportPoints), ReportWaterCum(ReportPoints), ReportWICum(ReportPoints), ReportOilRate(ReportPoints), ReportWaterRate(ReportPoints), ReportWIRate(ReportPoints), ReportWOR(ReportPoints), Reportfw(ReportPoints)
             ReportDates(1) = FindSOCSY(CalcDates(1))
