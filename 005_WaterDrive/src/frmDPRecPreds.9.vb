@@ -358,8 +358,8 @@ Partial Class frmDPRecPreds
             Next i
 
         ElseIf ReportFrequency = 1 Then
-            ' Half-year count: months/6 rounded by CInt, plus one. Example: 18 months gives 4.
-            ReportPoints = CInt(DateDiff(DateInterval.Month, StartDate, EndDate) / 6) + 1
+            ' Half-year count from the start of the half-year holding the first period, plus one.
+            ReportPoints = DateDiff(DateInterval.Month, FindSOCSY(StartDate), EndDate) \ 6 + 1
             ' One extra date, because interval i ends at ReportDates(i + 1).
             ReDim ReportDates(ReportPoints + 1)
             ReDim ReportDays(ReportPoints)
