@@ -50,10 +50,9 @@ Partial Friend Class frmLogWOR
                     ReportMid_fw(i) = 1 / (1 + 1 / ReportMid_WOR(i))
                 Next i
             ElseIf ReportFrequency = 1 Then
-                ' DateDiff counts month boundaries crossed, and CInt rounds half to even. 30
-                ' months gives 5 + 1 = 6 points, while 27 months gives 4.5, which rounds to 4, so
-                ' 5 points.
-                ReportPoints = CInt(DateDiff(DateInterval.Month, StartDate, EndDate) / 6) + 1
+                ' Half-years are counted from the start of the half-year holding the first period,
+                ' so every month up to EndDate falls in a report point.
+                ReportPoints = DateDiff(DateInterval.Month, FindSOCSY(StartDate), EndDate) \ 6 + 1
                 ' The extra date gives ReportDates(i + 1) a value as the upper bound of the last
                 ' interval.
                 ReDim ReportDates(ReportPoints + 1)
@@ -166,7 +165,7 @@ Partial Friend Class frmLogWOR
                     ReportLow_fw(i) = 1 / (1 + 1 / ReportLow_WOR(i))
                 Next i
             ElseIf ReportFrequency = 1 Then
-                ReportPoints = CInt(DateDiff(DateInterval.Month, StartDate, EndDate) / 6) + 1
+                ReportPoints = DateDiff(DateInterval.Month, FindSOCSY(StartDate), EndDate) \ 6 + 1
                 ReDim ReportDates(ReportPoints + 1)
                 ReDim ReportDays(ReportPoints)
                 ReDim ReportLow_OilCum(ReportPoints)
@@ -260,7 +259,7 @@ Partial Friend Class frmLogWOR
                     ReportHigh_fw(i) = 1 / (1 + 1 / ReportHigh_WOR(i))
                 Next i
             ElseIf ReportFrequency = 1 Then
-                ReportPoints = CInt(DateDiff(DateInterval.Month, StartDate, EndDate) / 6) + 1
+                ReportPoints = DateDiff(DateInterval.Month, FindSOCSY(StartDate), EndDate) \ 6 + 1
                 ReDim ReportDates(ReportPoints + 1)
                 ReDim ReportDays(ReportPoints)
                 ReDim ReportHigh_OilCum(ReportPoints)
