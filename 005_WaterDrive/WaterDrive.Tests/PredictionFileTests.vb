@@ -373,6 +373,20 @@ Public Class PredictionFileTests
         f.Close()
     End Sub
 
+    ' June 2008 to July 2009 touches four half-years, so July 2009 needs a fourth report row.
+    <Fact>
+    Sub DykstraParsonsHalfYearReportCoversTheLastMonth()
+        Dim f As Form = DP()
+        Member(f, "dtSStartDate").Value = New Date(2008, 6, 1)
+        Member(f, "dtSEndDate").Value = New Date(2009, 7, 31)
+        Member(f, "cboReport").SelectedIndex = 1
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
+        For Each name In {"gridSimpleProfile", "gridExtendedProfile"}
+            Assert.Equal(5, CType(Member(f, name), C1.Win.C1FlexGrid.C1FlexGrid).Rows.Count)
+        Next
+        f.Close()
+    End Sub
+
     '----------------------------------------------------------------- rules and error paths
 
     <Fact>
