@@ -112,6 +112,8 @@ Partial Friend Class frmHomoFracFlow
             _c1pdf.DrawLine(Pens.Silver, rcPage.Left, rcPage.Bottom, rcPage.Right, rcPage.Bottom)
             _c1pdf.DrawLine(Pens.Silver, rcPage.Right, rcPage.Top, rcPage.Right, rcPage.Bottom)
         Next ip
+        font.Dispose()
+        reporttitleFont.Dispose()
     End Sub
     ''' <summary>
     ''' Same as RenderTable but with fonts 3 and 4 points below the report size, for denser result
@@ -131,6 +133,8 @@ Partial Friend Class frmHomoFracFlow
             ' render row
             rc = Me.RenderTableRow(fontHeader, fontData, rcPage, rc, fields, sLine)
         Next
+        fontData.Dispose()
+        fontHeader.Dispose()
         ' done
         Return rc
     End Function
@@ -149,6 +153,8 @@ Partial Friend Class frmHomoFracFlow
             ' render row
             rc = Me.RenderTableRow(fontHeader, fontData, rcPage, rc, fields, sLine)
         Next
+        fontData.Dispose()
+        fontHeader.Dispose()
 
         ' done
         Return rc
@@ -193,8 +199,9 @@ Partial Friend Class frmHomoFracFlow
 
         ' calculate maximum row height
         For Each field As String In fields
-            Dim h As Single = _c1pdf.MeasureString(fields(i), font, rct.Width).Height
+            Dim h As Single = _c1pdf.MeasureString(DataRow.Split(";")(i), font, rct.Width).Height
             rct.Height = Math.Max(rct.Height, h)
+            i += 1
         Next
 
         rct.Inflate(4, 0)
@@ -248,10 +255,11 @@ Partial Friend Class frmHomoFracFlow
             Exit Sub
         End If
 
-        ' Text that isn't a number makes Double.Parse throw here. Zero or a negative value keeps
-        ' the current size, but it is still reapplied to the charts below.
-        If Double.Parse(m) > 0 Then
-            _Shared.MarkerSize = Double.Parse(m)
+        ' Text that isn't a number, zero or a negative value keeps the current size, but it is
+        ' still reapplied to the charts below.
+        Dim newSize As Double
+        If Double.TryParse(m, newSize) AndAlso newSize > 0 Then
+            _Shared.MarkerSize = newSize
             My.Settings.MarkerSize = _Shared.MarkerSize
         End If
 
@@ -310,10 +318,10 @@ Partial Friend Class frmHomoFracFlow
                     ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, ChartImageFormat.Jpeg)
                     End If
+                    MessageBox.Show("Saved Chart successfully", APP_NAME)
                 End If
                 .Title = "Save As ..."
             End With
-            MessageBox.Show("Saved Chart successfully", APP_NAME)
         Catch ex As Exception
             MessageBox.Show(ex.Message, APP_NAME)
         Finally
@@ -325,11 +333,13 @@ Partial Friend Class frmHomoFracFlow
             Dim ms As New System.IO.MemoryStream
             ChartName.SaveImage(ms, ChartImageFormat.Bmp)
 
-            ' The stream is left open because a Bitmap built from a stream needs that stream for
-            ' its whole lifetime.
+            ' The stream stays open until the bitmap is disposed, because a Bitmap built from a
+            ' stream needs that stream for its whole lifetime.
             Dim bm As New Bitmap(ms)
             ' Passing True keeps the image on the clipboard after the application exits.
             Clipboard.SetDataObject(bm, True)
+            bm.Dispose()
+            ms.Dispose()
             MessageBox.Show("Copied Chart successfully", APP_NAME)
         Catch ex As Exception
             MessageBox.Show(ex.Message, APP_NAME)
