@@ -360,4 +360,89 @@ Public Class FracFlowFileTests
         Assert.True(tool.IsDisposed)
     End Sub
 
+    <Fact>
+    Sub SingleLayerDensityThroughBarPerMetreComesBack()
+        Dim f As Form = SingleLayer()
+        ' 0.8 g/cm³ by way of index 4 to index 0 is 0.8 × 62.428 lb/ft³, whichever way it goes.
+        Member(f, "cboOilDensityRC").SelectedIndex = 4
+        Member(f, "cboOilDensityRC").SelectedIndex = 0
+        Assert.Equal(49.94, Number(f, "txtOilDens"), 2)
+        Member(f, "cboWatDensityRC").SelectedIndex = 0
+        Member(f, "cboWatDensityRC").SelectedIndex = 4
+        Member(f, "cboWatDensityRC").SelectedIndex = 2
+        Assert.Equal(1.0, Number(f, "txtWatDens"), 4)
+    End Sub
+
+    <Fact>
+    Sub SingleLayerCsvWithPeriodsIsReadUnderACommaCulture()
+        Dim f As Form = SingleLayer()
+        Member(f, "rdoRelPerm2").Checked = True
+        Dim table As String = Csv("relperm_de.csv", "0.2,0.8,0", "0.3,0.55,0.02", "0.75,0,0.3")
+        Dim before As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            Assert.Empty(Answer(f, "odlgTextFile", table, "btnImportCSV_Click"))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = before
+        End Try
+        Assert.Equal(0.3, CDbl(Member(f, "Sw")(2)), 6)
+        Assert.Equal(0.55, CDbl(Member(f, "kro")(2)), 6)
+    End Sub
+
+    <Fact>
+    Sub SingleLayerHalfYearReportKeepsTheLastHalfYear()
+        Dim f As Form = SingleLayer()
+        Member(f, "dtSStartDate").Value = New Date(2020, 6, 1)
+        Member(f, "dtSEndDate").Value = New Date(2021, 7, 1)
+        Member(f, "cboReport").SelectedIndex = 1
+        Assert.Empty(AnswerDialogs(Sub() Click(f, "btnCalculate_Click")))
+        ' Jan-2020, Jul-2020, Jan-2021 and Jul-2021, in both profiles.
+        For Each grid In {"gridDiffuseProfile", "gridSegregatedProfile"}
+            Dim g As Object = Member(f, grid)
+            Assert.Equal(5, CInt(g.Rows.Count))
+            Assert.Equal("Jul-2021", CStr(g(4, 0)))
+        Next
+    End Sub
+
+    <Fact>
+    Sub SingleLayerRelativePermeabilityGridDropsClearedAndWrongRows()
+        Dim f As Form = SingleLayer()
+        Member(f, "rdoRelPerm2").Checked = True
+        Dim table As String = Csv("relperm_rows.csv", "0.2,0.8,0", "0.3,0.55,0.02", "0.4,0.33,0.06", "0.5,0.17,0.13", "0.75,0,0.3")
+        Assert.Empty(Answer(f, "odlgTextFile", table, "btnImportCSV_Click"))
+        Dim g As Object = Member(f, "gridRelPerms")
+        ' A row cleared in the middle is gone when the grid is left.
+        g(2, 0) = "" : g(2, 1) = "" : g(2, 2) = ""
+        CallPrivate(f, "gridRelPerms_Leave", g, EventArgs.Empty)
+        Assert.Equal(4, CInt(Member(f, "NoPoints")))
+        Assert.Equal(0.4, Double.Parse(CStr(g(2, 0))), 6)
+        ' A row that is no number is left out, and the form carries on.
+        g(3, 1) = "abc"
+        CallPrivate(f, "gridRelPerms_Leave", g, EventArgs.Empty)
+        Assert.Equal(3, CInt(Member(f, "NoPoints")))
+        Assert.Equal(0.75, Double.Parse(CStr(g(3, 0))), 6)
+    End Sub
+
+    <Fact>
+    Sub SingleLayerMarkerSizeThatIsNoNumberKeepsTheSize()
+        Dim f As Form = SingleLayer()
+        Dim before As Integer = WaterDrive.My.MySettings.Default.MarkerSize
+        Try
+            AnswerInputBox("big", Sub() Click(f, "btnMarkerSizeWelge_Click"))
+            Assert.Equal(before, Series(f, "chartDiffuseWelge", "fw").MarkerSize)
+        Finally
+            WaterDrive.My.MySettings.Default.MarkerSize = before
+            _Shared.MarkerSize = before
+        End Try
+    End Sub
+
+    <Fact>
+    Sub SingleLayerExcelReportHoldsEverySegregatedRow()
+        Dim f As Form = SingleLayer()
+        Dim xls As String = TempFile("single_seg.xls")
+        Assert.Equal({"Microsoft Excel Report saved successfully"}, Answer(f, "sdlgTextFile", xls, "btnExcel_Click"))
+        ' 200 segregated rows under the header in row 5 (index 4), against 100 Corey points.
+        Assert.Equal(4 + 200, Book(xls).GetSheet("Segregated Results").LastRowNum)
+    End Sub
+
 End Class
