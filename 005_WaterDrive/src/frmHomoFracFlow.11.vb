@@ -423,6 +423,7 @@ Partial Friend Class frmHomoFracFlow
 
                     ' From here on, text uses the full ReportFontSize instead of one point
                     ' smaller.
+                    ReportFont10.Dispose()
                     ReportFont10 = New System.Drawing.Font(ReportFont, ReportFontSize, FontStyle.Regular)
                     PageDim2 = GetPageRect()
 
@@ -718,6 +719,9 @@ Partial Friend Class frmHomoFracFlow
                     MemoryStream1.Dispose()
                     Img2.Dispose()
                     MemoryStream2.Dispose()
+                    ReportTitle.Dispose()
+                    ReportFont10.Dispose()
+                    ReportFont9.Dispose()
                     ' Footers are added once after all pages exist, so every page gets one. The
                     ' file is then opened with whatever program the shell associates with .pdf. If
                     ' that launch fails, the exception is caught below, but the file has already
