@@ -106,21 +106,20 @@ Partial Friend Class frmCGMPreds
     Private Sub TabChange_RelPerms()
         ' Get data from grid
         Dim iRow As Integer
+        Dim swVal, kroVal, krwVal As Double
         'Initialise - No Points can vary and therefore must be set to 0 initially
         NoPoints = 0
         ' Row 0 is the header, so data rows start at 1.
         For iRow = 1 To gridRelPerms.Rows.Count - 1
-            If CStr(gridRelPerms.Item(iRow, 0)) <> "" And CStr(gridRelPerms.Item(iRow, 1)) <> "" And CStr(gridRelPerms.Item(iRow, 2)) <> "" Then
-                ' NoPoints ends as the highest row index whose three cells are all filled, not the
-                ' count of filled rows. A partly blank row below that index is skipped, so its Sw,
-                ' kro and krw entries keep whatever they held before.
-                If NoPoints < iRow Then NoPoints = iRow
-                ' Double.Parse uses the current culture and throws FormatException on text that is
-                ' not a number. Sw, kro and krw must be sized to at least gridRelPerms.Rows.Count
-                ' - 1.
-                Sw(iRow) = Double.Parse(CStr(gridRelPerms.Item(iRow, 0)))
-                kro(iRow) = Double.Parse(CStr(gridRelPerms.Item(iRow, 1)))
-                krw(iRow) = Double.Parse(CStr(gridRelPerms.Item(iRow, 2)))
+            If CStr(gridRelPerms.Item(iRow, 0)) <> "" And CStr(gridRelPerms.Item(iRow, 1)) <> "" And CStr(gridRelPerms.Item(iRow, 2)) <> "" _
+                AndAlso Double.TryParse(CStr(gridRelPerms.Item(iRow, 0)), swVal) AndAlso Double.TryParse(CStr(gridRelPerms.Item(iRow, 1)), kroVal) AndAlso Double.TryParse(CStr(gridRelPerms.Item(iRow, 2)), krwVal) Then
+                ' NoPoints counts the rows whose three cells all hold numbers. Rows are compacted,
+                ' so a partly blank or non-numeric row is skipped. Sw, kro and krw must be sized to
+                ' at least gridRelPerms.Rows.Count - 1.
+                NoPoints = NoPoints + 1
+                Sw(NoPoints) = swVal
+                kro(NoPoints) = kroVal
+                krw(NoPoints) = krwVal
             End If
         Next iRow
     End Sub
