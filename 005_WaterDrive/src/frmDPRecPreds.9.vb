@@ -492,17 +492,18 @@ Partial Class frmDPRecPreds
     End Sub
     Private Sub TabChange_RelPerms()
         Dim i As Integer
+        Dim swVal, kroVal, krwVal As Double
         NoPoints = 0
         For i = 1 To gridRelPerms.Rows.Count - 1
-            ' Only rows with all three cells filled are read. NoPoints becomes the last such row,
-            ' and slots for skipped rows keep their previous values.
+            ' Only rows with all three cells holding numbers are read, packed from slot 1.
             If CStr(gridRelPerms(i, 0)) <> "" And _
                CStr(gridRelPerms(i, 1)) <> "" And _
-               CStr(gridRelPerms(i, 2)) <> "" Then
-                If NoPoints < i Then NoPoints = i
-                Sw(i) = Double.Parse(CStr(gridRelPerms(i, 0)))
-                kro(i) = Double.Parse(CStr(gridRelPerms(i, 1)))
-                krw(i) = Double.Parse(CStr(gridRelPerms(i, 2)))
+               CStr(gridRelPerms(i, 2)) <> "" _
+               AndAlso Double.TryParse(CStr(gridRelPerms(i, 0)), swVal) AndAlso Double.TryParse(CStr(gridRelPerms(i, 1)), kroVal) AndAlso Double.TryParse(CStr(gridRelPerms(i, 2)), krwVal) Then
+                NoPoints = NoPoints + 1
+                Sw(NoPoints) = swVal
+                kro(NoPoints) = kroVal
+                krw(NoPoints) = krwVal
             End If
         Next i
     End Sub
