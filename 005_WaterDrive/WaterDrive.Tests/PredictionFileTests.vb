@@ -387,6 +387,22 @@ Public Class PredictionFileTests
         f.Close()
     End Sub
 
+    ' A relative permeability row typed as a word is left out when the grid is left, and the
+    ' rows below it move up.
+    <Fact>
+    Sub RelativePermeabilityRowThatIsNoNumberIsLeftOut()
+        For Each f As Form In {CGM(), DP()}
+            Dim g As C1.Win.C1FlexGrid.C1FlexGrid = CType(Member(f, "gridRelPerms"), C1.Win.C1FlexGrid.C1FlexGrid)
+            Dim n As Integer = CInt(Member(f, "NoPoints"))
+            Dim below As String = CStr(g(3, 0))
+            g(2, 1) = "abc"
+            CallPrivate(f, "gridRelPerms_Leave", g, EventArgs.Empty)
+            Assert.Equal(n - 1, CInt(Member(f, "NoPoints")))
+            Assert.Equal(Double.Parse(below), Double.Parse(CStr(g(2, 0))), 6)
+            f.Close()
+        Next
+    End Sub
+
     '----------------------------------------------------------------- rules and error paths
 
     <Fact>
