@@ -103,16 +103,6 @@ Partial Public Class frmMain
                 ' count of filled rows. A blank row below that row is still within the range.
                 If NoPoints_PD(WellSelect) < i Then NoPoints_PD(WellSelect) = i
                 Checked(WellSelect, i) = gridPressureDepth(i, 0)
-                TestNo(WellSelect, i) = Val(gridPressureDepth(i, 1))
-                DepthMD(WellSelect, i) = Val(gridPressureDepth(i, 2))
-                Depth(WellSelect, i) = Val(gridPressureDepth(i, 3))
-                Pressure(WellSelect, i) = Val(gridPressureDepth(i, 4))
-                HBPressure(WellSelect, i) = Val(gridPressureDepth(i, 5))
-                HAPressure(WellSelect, i) = Val(gridPressureDepth(i, 6))
-                Mobility(WellSelect, i) = Val(gridPressureDepth(i, 7))
-                Temperature(WellSelect, i) = Val(gridPressureDepth(i, 8))
-                ToolTime(WellSelect, i) = Val(gridPressureDepth(i, 9))
-                PDComment(WellSelect, i) = gridPressureDepth(i, 10)
                 'If row deselected, set color to grey
                 CR = gridPressureDepth.GetCellRange(i, 1, i, 10)
                 If Checked(WellSelect, i) = False Then
@@ -121,19 +111,20 @@ Partial Public Class frmMain
                     CR.Style = gridPressureDepth.Styles.Item("Window")
                 End If
             Else
-                ' A row without both depth and pressure takes the grid's values and is not plotted.
+                ' A row without both depth and pressure is not plotted.
                 Checked(WellSelect, i) = False
-                TestNo(WellSelect, i) = Val(gridPressureDepth(i, 1))
-                DepthMD(WellSelect, i) = Val(gridPressureDepth(i, 2))
-                Depth(WellSelect, i) = Val(gridPressureDepth(i, 3))
-                Pressure(WellSelect, i) = Val(gridPressureDepth(i, 4))
-                HBPressure(WellSelect, i) = Val(gridPressureDepth(i, 5))
-                HAPressure(WellSelect, i) = Val(gridPressureDepth(i, 6))
-                Mobility(WellSelect, i) = Val(gridPressureDepth(i, 7))
-                Temperature(WellSelect, i) = Val(gridPressureDepth(i, 8))
-                ToolTime(WellSelect, i) = Val(gridPressureDepth(i, 9))
-                PDComment(WellSelect, i) = gridPressureDepth(i, 10)
             End If
+            ' Every row takes the grid's values.
+            TestNo(WellSelect, i) = Val(gridPressureDepth(i, 1))
+            DepthMD(WellSelect, i) = Val(gridPressureDepth(i, 2))
+            Depth(WellSelect, i) = Val(gridPressureDepth(i, 3))
+            Pressure(WellSelect, i) = Val(gridPressureDepth(i, 4))
+            HBPressure(WellSelect, i) = Val(gridPressureDepth(i, 5))
+            HAPressure(WellSelect, i) = Val(gridPressureDepth(i, 6))
+            Mobility(WellSelect, i) = Val(gridPressureDepth(i, 7))
+            Temperature(WellSelect, i) = Val(gridPressureDepth(i, 8))
+            ToolTime(WellSelect, i) = Val(gridPressureDepth(i, 9))
+            PDComment(WellSelect, i) = gridPressureDepth(i, 10)
         Next
         'Edits PDComment by removing commas (these will corrupt the DataTable)
         For i = 1 To NoPoints_PD(WellSelect)
