@@ -18,75 +18,75 @@ Partial Friend Class frmCO2Flood
         'CO2IN.DAT
         '---------
 
-        Dim oFSquality As New System.IO.StreamWriter(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + "\Petroleum Solutions\EORgui\" & "CO2IN.DAT")
-        oFSquality.WriteLine(CaseTitle)
+        Dim inputWriter As New System.IO.StreamWriter(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + "\Petroleum Solutions\EORgui\" & "CO2IN.DAT")
+        inputWriter.WriteLine(CaseTitle)
 
-        oFSquality.WriteLine(IRES.ToString(invC) & ", " & IOUT.ToString(invC) & ", " & ISOL.ToString(invC) & ", " & IECON.ToString(invC))
-        oFSquality.WriteLine(PRES.ToString(invC) & ", " & TRES.ToString(invC) & ", " & POROS.ToString(invC) & ", " & THICK.ToString(invC) & ", " & AREA.ToString(invC) & ", " & PERM.ToString(invC) & ", " & DEPTH.ToString(invC))
-        oFSquality.WriteLine(XKVH.ToString(invC) & ", " & SALN.ToString(invC) & ", " & BO.ToString(invC) & ", " & RS.ToString(invC) & ", " & BW.ToString(invC) & ", " & BCO2.ToString(invC) & ", " & API.ToString(invC) & ", " & SGG.ToString(invC))
-        oFSquality.WriteLine(FOINIT.ToString(invC) & ", " & DELTR.ToString(invC) & ", " & DELC3.ToString(invC) & ", " & QRES.ToString(invC) & ", " & WAG.ToString(invC) & ", " & HPVWSI.ToString(invC) & ", " & PVMAX.ToString(invC))
-        oFSquality.WriteLine(VWAT.ToString(invC) & ", " & VOIL.ToString(invC) & ", " & VISC.ToString(invC) & ", " & VDP.ToString(invC) & ", " & YK.ToString(invC) & ", " & VDPL.ToString(invC) & ", " & LAYERS.ToString(invC))
-        oFSquality.WriteLine(XNO.ToString(invC) & ", " & XNW.ToString(invC) & ", " & XKROE.ToString(invC) & ", " & XKRWE.ToString(invC) & ", " & SWCN.ToString(invC) & ", " & SORW.ToString(invC))
+        inputWriter.WriteLine(IRES.ToString(invC) & ", " & IOUT.ToString(invC) & ", " & ISOL.ToString(invC) & ", " & IECON.ToString(invC))
+        inputWriter.WriteLine(PRES.ToString(invC) & ", " & TRES.ToString(invC) & ", " & POROS.ToString(invC) & ", " & THICK.ToString(invC) & ", " & AREA.ToString(invC) & ", " & PERM.ToString(invC) & ", " & DEPTH.ToString(invC))
+        inputWriter.WriteLine(XKVH.ToString(invC) & ", " & SALN.ToString(invC) & ", " & BO.ToString(invC) & ", " & RS.ToString(invC) & ", " & BW.ToString(invC) & ", " & BCO2.ToString(invC) & ", " & API.ToString(invC) & ", " & SGG.ToString(invC))
+        inputWriter.WriteLine(FOINIT.ToString(invC) & ", " & DELTR.ToString(invC) & ", " & DELC3.ToString(invC) & ", " & QRES.ToString(invC) & ", " & WAG.ToString(invC) & ", " & HPVWSI.ToString(invC) & ", " & PVMAX.ToString(invC))
+        inputWriter.WriteLine(VWAT.ToString(invC) & ", " & VOIL.ToString(invC) & ", " & VISC.ToString(invC) & ", " & VDP.ToString(invC) & ", " & YK.ToString(invC) & ", " & VDPL.ToString(invC) & ", " & LAYERS.ToString(invC))
+        inputWriter.WriteLine(XNO.ToString(invC) & ", " & XNW.ToString(invC) & ", " & XKROE.ToString(invC) & ", " & XKRWE.ToString(invC) & ", " & SWCN.ToString(invC) & ", " & SORW.ToString(invC))
 
         ' With IECON = 0 the file ends straight after the reservoir and fluid records.
         If IECON = 0 Then
             'No economics desired...
-            oFSquality.WriteLine("END")
+            inputWriter.WriteLine("END")
         End If
 
         If IECON = 1 Then
             'Economic data is continued...
-            oFSquality.WriteLine(CaseTitle)
+            inputWriter.WriteLine(CaseTitle)
 
-            oFSquality.WriteLine(MYears & ", " & ISTATE & ", " & IDIST & ", " & IOUT2 & ", " & IFIT & ", " & IDAT & ", " & NCT & ", " & NCI & ", " & IDISC & ", " & ISO & ", " & ICO2 & ", " & IPLIF & ", " & IYPL & ", " & IYCS & ", " & IDEBT)
+            inputWriter.WriteLine(MYears & ", " & ISTATE & ", " & IDIST & ", " & IOUT2 & ", " & IFIT & ", " & IDAT & ", " & NCT & ", " & NCI & ", " & IDISC & ", " & ISO & ", " & ICO2 & ", " & IPLIF & ", " & IYPL & ", " & IYCS & ", " & IDEBT)
 
             ' This record exists only when IDEBT = 1.
             If IDEBT = 1 Then
-                oFSquality.WriteLine(PCTDBT.ToString(invC) & ", " & DBTINT.ToString(invC) & ", " & NYRRPY.ToString(invC) & ", " & NYPAID.ToString(invC))
+                inputWriter.WriteLine(PCTDBT.ToString(invC) & ", " & DBTINT.ToString(invC) & ", " & NYRRPY.ToString(invC) & ", " & NYPAID.ToString(invC))
             End If
 
-            oFSquality.WriteLine("0, 0, 0, 0")
+            inputWriter.WriteLine("0, 0, 0, 0")
 
             Dim tempWOCOST As Double
             ' For example, 250 thousand $/well is written as 250000.
             tempWOCOST = WOCOST * 1000 'thousand $/well --> $/well : multiplied by 1000
-            oFSquality.WriteLine(CSEP.ToString(invC) & ", " & CSCAP.ToString(invC) & ", " & tempWOCOST.ToString(invC) & ", " & WTCOST.ToString(invC))
+            inputWriter.WriteLine(CSEP.ToString(invC) & ", " & CSCAP.ToString(invC) & ", " & tempWOCOST.ToString(invC) & ", " & WTCOST.ToString(invC))
 
-            oFSquality.WriteLine(WCAP.ToString(invC) & ", " & UNCO.ToString(invC) & ", " & COSTRT.ToString(invC))
-            oFSquality.WriteLine(CPIPL.ToString(invC) & ", " & PIPEL.ToString(invC) & ", " & PCAP.ToString(invC) & ", " & PDPM.ToString(invC) & ", " & PFOC.ToString(invC))
-            oFSquality.WriteLine("0, 0, 0")
-            oFSquality.WriteLine(XDR.ToString(invC) & ", " & XINF.ToString(invC) & ", " & XROY.ToString(invC) & ", " & XSEV.ToString(invC) & ", " & XFIT.ToString(invC) & ", " & XTCR.ToString(invC) & ", " & DTIM.ToString(invC) & ", " & XSTX.ToString(invC))
+            inputWriter.WriteLine(WCAP.ToString(invC) & ", " & UNCO.ToString(invC) & ", " & COSTRT.ToString(invC))
+            inputWriter.WriteLine(CPIPL.ToString(invC) & ", " & PIPEL.ToString(invC) & ", " & PCAP.ToString(invC) & ", " & PDPM.ToString(invC) & ", " & PFOC.ToString(invC))
+            inputWriter.WriteLine("0, 0, 0")
+            inputWriter.WriteLine(XDR.ToString(invC) & ", " & XINF.ToString(invC) & ", " & XROY.ToString(invC) & ", " & XSEV.ToString(invC) & ", " & XFIT.ToString(invC) & ", " & XTCR.ToString(invC) & ", " & DTIM.ToString(invC) & ", " & XSTX.ToString(invC))
             ' Only the start year changes here; the other fields are always written as shown.
-            oFSquality.WriteLine("0, 1991, 1993, " & Year(StartDate) & ", 23.07")
-            oFSquality.WriteLine(ESCPO.ToString(invC) & ", " & ESCPG.ToString(invC) & ", " & ESCPI.ToString(invC) & ", " & ESCFO.ToString(invC) & ", " & ESCTR.ToString(invC) & ", " & ESCCT.ToString(invC) & ", " & ESCCI.ToString(invC) & ", " & ESCWO.ToString(invC))
+            inputWriter.WriteLine("0, 1991, 1993, " & Year(StartDate) & ", 23.07")
+            inputWriter.WriteLine(ESCPO.ToString(invC) & ", " & ESCPG.ToString(invC) & ", " & ESCPI.ToString(invC) & ", " & ESCFO.ToString(invC) & ", " & ESCTR.ToString(invC) & ", " & ESCCT.ToString(invC) & ", " & ESCCI.ToString(invC) & ", " & ESCWO.ToString(invC))
 
             ' One PATI line is written per started 10-year block, so MYears = 25 gives three
             ' lines. MYears outside 1 to 50 writes none.
             If MYears > 0 And MYears <= 10 Then
-                oFSquality.WriteLine(PATI_String1)
+                inputWriter.WriteLine(PATI_String1)
             ElseIf MYears > 10 And MYears <= 20 Then
-                oFSquality.WriteLine(PATI_String1)
-                oFSquality.WriteLine(PATI_String2)
+                inputWriter.WriteLine(PATI_String1)
+                inputWriter.WriteLine(PATI_String2)
             ElseIf MYears > 20 And MYears <= 30 Then
-                oFSquality.WriteLine(PATI_String1)
-                oFSquality.WriteLine(PATI_String2)
-                oFSquality.WriteLine(PATI_String3)
+                inputWriter.WriteLine(PATI_String1)
+                inputWriter.WriteLine(PATI_String2)
+                inputWriter.WriteLine(PATI_String3)
             ElseIf MYears > 30 And MYears <= 40 Then
-                oFSquality.WriteLine(PATI_String1)
-                oFSquality.WriteLine(PATI_String2)
-                oFSquality.WriteLine(PATI_String3)
-                oFSquality.WriteLine(PATI_String4)
+                inputWriter.WriteLine(PATI_String1)
+                inputWriter.WriteLine(PATI_String2)
+                inputWriter.WriteLine(PATI_String3)
+                inputWriter.WriteLine(PATI_String4)
             ElseIf MYears > 40 And MYears <= 50 Then
-                oFSquality.WriteLine(PATI_String1)
-                oFSquality.WriteLine(PATI_String2)
-                oFSquality.WriteLine(PATI_String3)
-                oFSquality.WriteLine(PATI_String4)
-                oFSquality.WriteLine(PATI_String5)
+                inputWriter.WriteLine(PATI_String1)
+                inputWriter.WriteLine(PATI_String2)
+                inputWriter.WriteLine(PATI_String3)
+                inputWriter.WriteLine(PATI_String4)
+                inputWriter.WriteLine(PATI_String5)
             End If
 
-            oFSquality.WriteLine(POL.ToString(invC) & ", " & POM.ToString(invC) & ", " & POH.ToString(invC))
-            oFSquality.WriteLine(PGL.ToString(invC) & ", " & PGM.ToString(invC) & ", " & PGH.ToString(invC))
-            oFSquality.WriteLine(PIL.ToString(invC) & ", " & PIM.ToString(invC) & ", " & PIH.ToString(invC))
+            inputWriter.WriteLine(POL.ToString(invC) & ", " & POM.ToString(invC) & ", " & POH.ToString(invC))
+            inputWriter.WriteLine(PGL.ToString(invC) & ", " & PGM.ToString(invC) & ", " & PGH.ToString(invC))
+            inputWriter.WriteLine(PIL.ToString(invC) & ", " & PIM.ToString(invC) & ", " & PIH.ToString(invC))
 
             'thousand $--> $ : multiplied by 1000
 
@@ -95,9 +95,9 @@ Partial Friend Class frmCO2Flood
             FOCL_temp = FOCL * 1000
             FOCM_temp = FOCM * 1000
             FOCH_temp = FOCH * 1000
-            oFSquality.WriteLine(FOCL_temp.ToString(invC) & ", " & FOCM_temp.ToString(invC) & ", " & FOCH_temp.ToString(invC))
-            oFSquality.WriteLine(OPCL.ToString(invC) & ", " & OPCM.ToString(invC) & ", " & OPCH.ToString(invC))
-            oFSquality.WriteLine(TRPL.ToString(invC) & ", " & TRPM.ToString(invC) & ", " & TRPH.ToString(invC))
+            inputWriter.WriteLine(FOCL_temp.ToString(invC) & ", " & FOCM_temp.ToString(invC) & ", " & FOCH_temp.ToString(invC))
+            inputWriter.WriteLine(OPCL.ToString(invC) & ", " & OPCM.ToString(invC) & ", " & OPCH.ToString(invC))
+            inputWriter.WriteLine(TRPL.ToString(invC) & ", " & TRPM.ToString(invC) & ", " & TRPH.ToString(invC))
 
             Dim CTPL_temp, CTPM_temp, CTPH_temp, CIPL_temp, CIPM_temp, CIPH_temp As Double
             CTPL_temp = CTPL * 1000
@@ -109,16 +109,16 @@ Partial Friend Class frmCO2Flood
 
             ' The CTP and CIP records appear only when NCT or NCI equals 1, and each begins with a
             ' literal 1.
-            If NCT = 1 Then oFSquality.WriteLine("1, " & CTPL_temp.ToString(invC) & ", " & CTPM_temp.ToString(invC) & ", " & CTPH_temp.ToString(invC))
-            If NCI = 1 Then oFSquality.WriteLine("1, " & CIPL_temp.ToString(invC) & ", " & CIPM_temp.ToString(invC) & ", " & CIPH_temp.ToString(invC))
+            If NCT = 1 Then inputWriter.WriteLine("1, " & CTPL_temp.ToString(invC) & ", " & CTPM_temp.ToString(invC) & ", " & CTPH_temp.ToString(invC))
+            If NCI = 1 Then inputWriter.WriteLine("1, " & CIPL_temp.ToString(invC) & ", " & CIPM_temp.ToString(invC) & ", " & CIPH_temp.ToString(invC))
 
-            oFSquality.WriteLine("END")
+            inputWriter.WriteLine("END")
         End If
 
         ' The writer is flushed and closed before the simulator starts, so the input is complete
         ' on disk and no longer held open.
-        oFSquality.Flush()
-        oFSquality.Close()
+        inputWriter.Flush()
+        inputWriter.Close()
 
 
         strFileName = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + "\Petroleum Solutions\EORgui\" & "CO2OUT.DAT"

@@ -20,11 +20,11 @@ Partial Friend Class frmChemicalFlood
 
         ' The user-specified retention, clay content and displacement efficiency may stay empty:
         ' the case files and the example leave them empty for 0, which lets the model work them out.
-        Dim Optional0() As DevComponents.DotNetBar.Controls.TextBoxX = {txtDSIN, txtWCLAY, txtEDIN}
+        Dim MayBeEmpty() As DevComponents.DotNetBar.Controls.TextBoxX = {txtDSIN, txtWCLAY, txtEDIN}
 
         Try
         For i As Integer = 0 To Boxes.Length - 1
-            If Boxes(i).Text = "" And Array.IndexOf(Optional0, Boxes(i)) >= 0 Then
+            If Boxes(i).Text = "" And Array.IndexOf(MayBeEmpty, Boxes(i)) >= 0 Then
                 Values(i) = 0
             ElseIf Boxes(i).Text <> "" Then
                 Values(i) = Double.Parse(Boxes(i).Text, styles, curC)

@@ -19,18 +19,18 @@ Partial Friend Class frmChemicalFlood
         Dim nn, mm As Double
 
         ' The sign (+1 or -1) of xs(2) - xs(1) decides whether xs is read as increasing or
-        ' decreasing, so xs(1) and xs(2) must differ. The same holds for ys with Tempvar2.
-        Dim Tempvar As Double
-        Dim Tempvar2 As Double
+        ' decreasing, so xs(1) and xs(2) must differ. The same holds for ys with sys.
+        Dim sxs As Double
+        Dim sys As Double
         '-----------------------------------------------------------
         '      C*****From table lookup - two dimensional*******************
         '      IMPLICIT REAL*8(A-H,O-Z)
         '      DIMENSION XS(*), YS(*), F(20,20)
         '-----------------------------------------------------------
         ' Is XS increasing or decreasing?
-        Tempvar = (xs(2) - xs(1)) / Math.Abs(xs(2) - xs(1))
+        sxs = (xs(2) - xs(1)) / Math.Abs(xs(2) - xs(1))
         ' Is YS increasing or decreasing?
-        Tempvar2 = (ys(2) - ys(1)) / Math.Abs(ys(2) - ys(1))
+        sys = (ys(2) - ys(1)) / Math.Abs(ys(2) - ys(1))
         ' Finds the first i whose xs(i) lies strictly beyond xarg in the table's direction. A
         ' value equal to xs(i) moves on to i+1, so xarg = xs(1) lands at i = 2 with alp1 = 0. For
         ' a decreasing xs of 30, 20, 10 and xarg = 25, i = 1 gives (25 - 30) * -1 = 5 and is
@@ -38,14 +38,14 @@ Partial Friend Class frmChemicalFlood
         For i = 1 To nx
             nn = i
             ' Is x(i-1)+eps < xarg <= x(i) for XS increasing or x(i-1)+eps > xarg => x(i) for XS decreasing?
-            If ((xarg - xs(i)) * Tempvar < 0) Then
+            If ((xarg - xs(i)) * sxs < 0) Then
                 ' Every branch below exits the function, so this search runs only for the first
                 ' matching i. If no j matches, the outer loop goes on but cannot match either, and
                 ' intValue is left unchanged.
                 For j = 1 To ny
                     mm = j
                     ' Is y(j-1)+eps < yarg <= y(j) for YS increasing or y(j-1)+eps > yarg => y(j) for YS decreasing?
-                    If ((yarg - ys(j)) * Tempvar2 < 0) Then
+                    If ((yarg - ys(j)) * sys < 0) Then
                         i = nn
                         j = mm
                         ' xarg is before xs(1), so x is clamped to row 1. The result is f(1,1) at
