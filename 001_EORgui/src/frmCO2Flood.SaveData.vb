@@ -473,33 +473,33 @@ Partial Friend Class frmCO2Flood
                     ' "a11, a12".
                     If i > 0 And i <= 10 Then
                         If i < 10 And i < MYears Then
-                            PATI_String1 = PATI_String1 & CStr(PATI(i).ToString(invC)) & ", "
+                            PATI_String1 = PATI_String1 & PATI(i).ToString(invC) & ", "
                         Else
-                            PATI_String1 = PATI_String1 & CStr(PATI(i).ToString(invC))
+                            PATI_String1 = PATI_String1 & PATI(i).ToString(invC)
                         End If
                     ElseIf i > 10 And i <= 20 Then
                         If i < 20 And i < MYears Then
-                            PATI_String2 = PATI_String2 & CStr(PATI(i).ToString(invC)) & ", "
+                            PATI_String2 = PATI_String2 & PATI(i).ToString(invC) & ", "
                         Else
-                            PATI_String2 = PATI_String2 & CStr(PATI(i).ToString(invC))
+                            PATI_String2 = PATI_String2 & PATI(i).ToString(invC)
                         End If
                     ElseIf i > 20 And i <= 30 Then
                         If i < 30 And i < MYears Then
-                            PATI_String3 = PATI_String3 & CStr(PATI(i).ToString(invC)) & ", "
+                            PATI_String3 = PATI_String3 & PATI(i).ToString(invC) & ", "
                         Else
-                            PATI_String3 = PATI_String3 & CStr(PATI(i).ToString(invC))
+                            PATI_String3 = PATI_String3 & PATI(i).ToString(invC)
                         End If
                     ElseIf i > 30 And i <= 40 Then
                         If i < 40 And i < MYears Then
-                            PATI_String4 = PATI_String4 & CStr(PATI(i).ToString(invC)) & ", "
+                            PATI_String4 = PATI_String4 & PATI(i).ToString(invC) & ", "
                         Else
-                            PATI_String4 = PATI_String4 & CStr(PATI(i).ToString(invC))
+                            PATI_String4 = PATI_String4 & PATI(i).ToString(invC)
                         End If
                     ElseIf i > 40 And i <= 50 Then
                         If i < MYears Then
-                            PATI_String5 = PATI_String5 & CStr(PATI(i).ToString(invC)) & ", "
+                            PATI_String5 = PATI_String5 & PATI(i).ToString(invC) & ", "
                         Else
-                            PATI_String5 = PATI_String5 & CStr(PATI(i).ToString(invC))
+                            PATI_String5 = PATI_String5 & PATI(i).ToString(invC)
                         End If
                     End If
                 Next

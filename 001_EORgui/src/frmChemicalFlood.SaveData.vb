@@ -339,10 +339,8 @@ Partial Friend Class frmChemicalFlood
 	End Sub
 
 	Private Sub btnScreen_Click(sender As System.Object, e As System.EventArgs) Handles btnScreen.Click
-		Dim mydata As Object = ScreenCapture.GrabWindow(Me.Handle.ToInt32)
-
 		' Passing True keeps the captured image on the clipboard after the application exits.
-		Clipboard.SetDataObject(mydata, True)
+		Clipboard.SetDataObject(ScreenCapture.GrabWindow(Me.Handle.ToInt32), True)
 
 		MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
 	End Sub

@@ -404,7 +404,7 @@ Partial Public Class frmMain
     Private Sub btnScreenCapture_Click(sender As System.Object, e As System.EventArgs) Handles btnScreenCapture.Click
 
         ' Passing True keeps the captured image on the clipboard after the application exits.
-        Using capturedImage As Image = CType(ScreenCapture.GrabWindow(Me.Handle.ToInt32), Image)
+        Using capturedImage As Image = ScreenCapture.GrabWindow(Me.Handle.ToInt32)
             System.Windows.Forms.Clipboard.SetDataObject(capturedImage, True)
         End Using
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", "EORgui", MessageBoxButtons.OK, MessageBoxIcon.Information)
