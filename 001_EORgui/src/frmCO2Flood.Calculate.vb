@@ -121,9 +121,9 @@ Partial Class frmCO2Flood
             If cboArea.SelectedIndex = 0 Then
                 AREA = Val(txtArea.Text)
             ElseIf cboArea.SelectedIndex = 1 Then
-                AREA = (Val(txtArea.Text)) / 43560
+                AREA = (Val(txtArea.Text)) / acrestofeet2
             ElseIf cboArea.SelectedIndex = 2 Then
-                AREA = Val(txtArea.Text) * 10.7639104167097 / 43560
+                AREA = Val(txtArea.Text) * 10.7639104167097 / acrestofeet2
             End If
 
         Else

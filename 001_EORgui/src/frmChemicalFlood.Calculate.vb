@@ -80,9 +80,9 @@ Partial Friend Class frmChemicalFlood
         ' metres are first turned into square feet.
         AREA = Double.Parse(txtArea.Text, styles, curC)
         If cboArea.SelectedIndex = 1 Then
-            AREA = AREA / 43560.0
+            AREA = AREA / acrestofeet2
         ElseIf cboArea.SelectedIndex = 2 Then
-            AREA = AREA * 10.7639104167097 / 43560.0
+            AREA = AREA * 10.7639104167097 / acrestofeet2
         End If
         ' GoFortran writes the start year into the economics block.
         If dtSStartDate.Text.Length > 0 Then
