@@ -21,18 +21,18 @@ Partial Friend Class frmPVT
         Dim Red As System.Drawing.Color
         Dim i, Count As Integer
         Dim rangeCalc As C1.Win.C1FlexGrid.CellRange
-        Dim str, str_prompt As String
-        Dim str_title As MsgBoxStyle
-        str_title = vbCritical + vbOKOnly
-        str_prompt = "Please input a value"
+        Dim MsgText, MsgTitle As String
+        Dim MsgStyle As MsgBoxStyle
+        MsgStyle = vbCritical + vbOKOnly
+        MsgTitle = "Please input a value"
 
         ' Val stops at the first character it cannot read and accepts only a period as the decimal
         ' point. Only empty text is rejected, so non-numeric text becomes 0 and passes.
         If txtAPIGravity1.Text <> "" Then
             APIGravity = Val(txtAPIGravity1.Text)
         Else
-            str = "Please input a value for API Gravity"
-            MsgBox(str, str_title, str_prompt)
+            MsgText = "Please input a value for API Gravity"
+            MsgBox(MsgText, MsgStyle, MsgTitle)
             Call ControlSetFocus(txtAPIGravity1)
             Exit Sub
         End If
@@ -40,8 +40,8 @@ Partial Friend Class frmPVT
         If txtGasGravity1.Text <> "" Then
             GasGravityO = Val(txtGasGravity1.Text)
         Else
-            str = "Please input a value for Gas Gravity"
-            MsgBox(str, str_title, str_prompt)
+            MsgText = "Please input a value for Gas Gravity"
+            MsgBox(MsgText, MsgStyle, MsgTitle)
             Call ControlSetFocus(txtGasGravity1)
             Exit Sub
         End If
@@ -79,8 +79,8 @@ Partial Friend Class frmPVT
                 ResT = Val(txtResT1.Text)
             End If
         Else
-            str = "Please input a value for Reservoir Temperature"
-            MsgBox(str, str_title, str_prompt)
+            MsgText = "Please input a value for Reservoir Temperature"
+            MsgBox(MsgText, MsgStyle, MsgTitle)
             Call ControlSetFocus(txtResT1)
             Exit Sub
         End If
@@ -93,8 +93,8 @@ Partial Friend Class frmPVT
                 GOR = Val(txtGOR1.Text)
             End If
         Else
-            str = "Please input a value for Solution GOR"
-            MsgBox(str, str_title, str_prompt)
+            MsgText = "Please input a value for Solution GOR"
+            MsgBox(MsgText, MsgStyle, MsgTitle)
             Call ControlSetFocus(txtGOR1)
             Exit Sub
         End If
