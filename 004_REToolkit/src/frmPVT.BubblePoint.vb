@@ -52,7 +52,7 @@ Partial Friend Class frmPVT
             If AppUnits = "Metric" Then
                 ' Metric separator pressure in bar is converted to psi, since all correlations and
                 ' range limits work in field units.
-                SepP = Val(txtSepP1.Text) * 14.503795425705976
+                SepP = Val(txtSepP1.Text) * bartopsi
             Else
                 SepP = Val(txtSepP1.Text)
             End If
@@ -324,7 +324,7 @@ Partial Friend Class frmPVT
                 End If
                 If AppUnits = "Metric" Then
                     ' CalcPb is always in psi, so it is converted to bar for metric display only.
-                    gridPbCorrelation(i, 4) = CalcPb(i) * 0.06894747
+                    gridPbCorrelation(i, 4) = CalcPb(i) * psitobar
                 Else
                     gridPbCorrelation(i, 4) = CalcPb(i)
                 End If
@@ -335,10 +335,10 @@ Partial Friend Class frmPVT
         ' ArrayPb holds the selected rows from index 1, and Count is the number of them.
         Call AVEVAR(ArrayPb, Count, Pbavg, Pbvar)
         If AppUnits = "Metric" Then
-            txtAvgPb.Text = Format(Pbavg * 0.06894747, "N2") & " bar"
+            txtAvgPb.Text = Format(Pbavg * psitobar, "N2") & " bar"
             ' Standard deviation scales linearly, so the same psi-to-bar factor applies. For
             ' example, 100 psi becomes 6.89 bar.
-            txtStdPb.Text = Format(Math.Sqrt(Pbvar) * 0.06894747, "N2")
+            txtStdPb.Text = Format(Math.Sqrt(Pbvar) * psitobar, "N2")
         Else
             txtAvgPb.Text = Format(Pbavg, "N2") & " psi"
             txtStdPb.Text = Format(Math.Sqrt(Pbvar), "N2")

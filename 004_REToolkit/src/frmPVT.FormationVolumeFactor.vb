@@ -49,7 +49,7 @@ Partial Friend Class frmPVT
             If AppUnits = "Metric" Then
                 ' Converts bar to psi (1 bar ≈ 14.5038 psi). All range limits below are in field
                 ' units, so metric inputs must be converted first.
-                SepP = Val(txtSepP3.Text) * 14.503795425705976
+                SepP = Val(txtSepP3.Text) * bartopsi
             Else
                 SepP = Val(txtSepP3.Text)
             End If
@@ -70,7 +70,7 @@ Partial Friend Class frmPVT
         'grab values for reservoir conditions
         If txtResP3.Text <> "" Then
             If AppUnits = "Metric" Then
-                ResP = Val(txtResP3.Text) * 14.503795425705976
+                ResP = Val(txtResP3.Text) * bartopsi
             Else
                 ResP = Val(txtResP3.Text)
             End If
@@ -114,7 +114,7 @@ Partial Friend Class frmPVT
         If chkUndersaturated.Checked = True Then
             If txtPb3.Text <> "" Then
                 If AppUnits = "Metric" Then
-                    Pb = Val(txtPb3.Text) * 14.503795425705976
+                    Pb = Val(txtPb3.Text) * bartopsi
                 Else
                     Pb = Val(txtPb3.Text)
                 End If

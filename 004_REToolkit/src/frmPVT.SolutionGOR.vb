@@ -43,7 +43,7 @@ Partial Friend Class frmPVT
             If AppUnits = "Metric" Then
                 ' Metric pressure is scaled to psi so that every correlation and range bound below
                 ' works in field units.
-                SepP = Val(txtSepP2.Text) * 14.503795425705976
+                SepP = Val(txtSepP2.Text) * bartopsi
             Else
                 SepP = Val(txtSepP2.Text)
             End If
@@ -78,7 +78,7 @@ Partial Friend Class frmPVT
         End If
         If txtPb2.Text <> "" Then
             If AppUnits = "Metric" Then
-                Pb = Val(txtPb2.Text) * 14.503795425705976
+                Pb = Val(txtPb2.Text) * bartopsi
             Else
                 Pb = Val(txtPb2.Text)
             End If
