@@ -143,20 +143,20 @@ Partial Friend Class frmCombustion
     ''' </summary>
     Function SDINT(xarg() As Double, yarg() As Double, n As Double, xval As Double, j As Double, jerr As Double)
         jerr = 0
-        Dim kase As Double = 1
-        ' kase = -1 flips the sign of every comparison below, so a descending table is searched
+        Dim direction As Double = 1
+        ' direction = -1 flips the sign of every comparison below, so a descending table is searched
         ' the same way as an ascending one.
-        If xarg(1) >= xarg(n) Then kase = -1
+        If xarg(1) >= xarg(n) Then direction = -1
         Dim nm1 As Double = n
         Dim i As Double
         Dim slope As Double
         For i = 1 To nm1
             j = i
-            If kase * xarg(i) - kase * xval < 0 Then
+            If direction * xarg(i) - direction * xval < 0 Then
                 jerr = 1
-            ElseIf kase * xarg(i) - kase * xval = 0 Then
+            ElseIf direction * xarg(i) - direction * xval = 0 Then
                 Return yarg(j)
-            ElseIf kase * xarg(i) - kase * xval > 0 Then
+            ElseIf direction * xarg(i) - direction * xval > 0 Then
                 If j <= 1 Then
                     jerr = 1
                 End If
@@ -181,22 +181,22 @@ Partial Friend Class frmCombustion
     Function TODINT(xarg As Double, yarg As Double, nx As Double, ny As Double, xs() As Double, ys() As Double, f(,) As Double, ByRef intValue As Double)
         Dim j As Double
         Dim i As Double
-        Dim srange As Double
-        Dim vslope As Double
-        Dim drange As Double
-        Dim hslope As Double
-        ' srange and drange are +1 for an ascending axis and -1 for a descending one, so one "< 0"
+        Dim xSign As Double
+        Dim yFrac As Double
+        Dim ySign As Double
+        Dim xFrac As Double
+        ' xSign and ySign are +1 for an ascending axis and -1 for a descending one, so one "< 0"
         ' test finds the first grid value past the argument either way. The first two values of
         ' each axis must differ, or the sign comes out NaN and no cell ever matches.
-        srange = (xs(2) - xs(1)) / Math.Abs(xs(2) - xs(1))
-        drange = (ys(2) - ys(1)) / Math.Abs(ys(2) - ys(1))
+        xSign = (xs(2) - xs(1)) / Math.Abs(xs(2) - xs(1))
+        ySign = (ys(2) - ys(1)) / Math.Abs(ys(2) - ys(1))
 
         For j = 1 To nx
             ' The test is strict, so an argument equal to xs(j) moves on to j + 1 and is reached
-            ' there with hslope = 0.
-            If (xarg - xs(j)) * srange < 0 Then
+            ' there with xFrac = 0.
+            If (xarg - xs(j)) * xSign < 0 Then
                 For i = 1 To ny
-                    If (yarg - ys(i)) * drange < 0 Then
+                    If (yarg - ys(i)) * ySign < 0 Then
                         ' Before the first x value the result is held at column 1 and interpolated
                         ' only along y.
                         If j <= 1 Then
@@ -204,27 +204,27 @@ Partial Friend Class frmCombustion
                             If i <= 1 Then
                                 Exit Function
                             Else
-                                vslope = (yarg - ys(i - 1)) / (ys(i) - ys(i - 1))
-                                intValue = f(1, i - 1) + vslope * (f(1, i) - f(1, i - 1))
+                                yFrac = (yarg - ys(i - 1)) / (ys(i) - ys(i - 1))
+                                intValue = f(1, i - 1) + yFrac * (f(1, i) - f(1, i - 1))
                             End If
                         ElseIf i <= 1 Then
-                            hslope = (xarg - xs(j - 1)) / (xs(j) - xs(j - 1))
-                            intValue = f(j - 1, 1) + hslope * (f(j, 1) - f(j - 1, 1))
+                            xFrac = (xarg - xs(j - 1)) / (xs(j) - xs(j - 1))
+                            intValue = f(j - 1, 1) + xFrac * (f(j, 1) - f(j - 1, 1))
                         ElseIf j >= nx Then
-                            hslope = (xarg - xs(nx - 1)) / (xs(nx) - xs(nx - 1))
-                            vslope = (yarg - ys(i - 1)) / (ys(i) - ys(i - 1))
-                            intValue = (1 - hslope) * (1 - vslope) * f(nx - 1, i - 1) + vslope * (1 - hslope) * f(nx - 1, i) + hslope * (1 - vslope) * f(nx, i - 1) + hslope * vslope * f(nx, i)
+                            xFrac = (xarg - xs(nx - 1)) / (xs(nx) - xs(nx - 1))
+                            yFrac = (yarg - ys(i - 1)) / (ys(i) - ys(i - 1))
+                            intValue = (1 - xFrac) * (1 - yFrac) * f(nx - 1, i - 1) + yFrac * (1 - xFrac) * f(nx - 1, i) + xFrac * (1 - yFrac) * f(nx, i - 1) + xFrac * yFrac * f(nx, i)
                         ElseIf i >= ny Then
-                            hslope = (xarg - xs(j - 1)) / (xs(j) - xs(j - 1))
-                            vslope = (yarg - ys(ny - 1)) / (ys(ny) - ys(ny - 1))
-                            intValue = (1 - hslope) * (1 - vslope) * f(j - 1, ny - 1) + vslope * (1 - hslope) * f(j - 1, ny) + hslope * (1 - vslope) * f(j, ny - 1) + hslope * vslope * f(j, ny)
+                            xFrac = (xarg - xs(j - 1)) / (xs(j) - xs(j - 1))
+                            yFrac = (yarg - ys(ny - 1)) / (ys(ny) - ys(ny - 1))
+                            intValue = (1 - xFrac) * (1 - yFrac) * f(j - 1, ny - 1) + yFrac * (1 - xFrac) * f(j - 1, ny) + xFrac * (1 - yFrac) * f(j, ny - 1) + xFrac * yFrac * f(j, ny)
                         Else
-                            hslope = (xarg - xs(j - 1)) / (xs(j) - xs(j - 1))
-                            vslope = (yarg - ys(i - 1)) / (ys(i) - ys(i - 1))
-                            ' Bilinear blend of the four corners. With hslope = 0.25 and vslope =
+                            xFrac = (xarg - xs(j - 1)) / (xs(j) - xs(j - 1))
+                            yFrac = (yarg - ys(i - 1)) / (ys(i) - ys(i - 1))
+                            ' Bilinear blend of the four corners. With xFrac = 0.25 and yFrac =
                             ' 0.5 the weights are 0.375 for f(j-1, i-1), 0.375 for f(j-1, i),
                             ' 0.125 for f(j, i-1) and 0.125 for f(j, i), summing to 1.
-                            intValue = (1 - hslope) * (1 - vslope) * f(j - 1, i - 1) + vslope * (1 - hslope) * f(j - 1, i) + hslope * (1 - vslope) * f(j, i - 1) + hslope * vslope * f(j, i)
+                            intValue = (1 - xFrac) * (1 - yFrac) * f(j - 1, i - 1) + yFrac * (1 - xFrac) * f(j - 1, i) + xFrac * (1 - yFrac) * f(j, i - 1) + xFrac * yFrac * f(j, i)
                         End If
                         ' The first bracketing cell decides the result; later cells are not
                         ' examined.

@@ -16,27 +16,27 @@ Partial Friend Class frmSteamFlood
     Public Function SDINT(ByRef xarg() As Double, ByRef yarg() As Double, ByRef n As Double, ByRef xval As Double, ByRef j As Double, ByRef jerr As Double)
 
         'j is a working integer that ranges between 1 and n
-        Dim m As Double
+        Dim slope As Double
         jerr = 0
-        Dim x2 As Double
-        Dim s As Double = 1
+        Dim i As Double
+        Dim direction As Double = 1
 
-        ' A first x at or above the last marks a descending table. Multiplying by s = -1 flips
+        ' A first x at or above the last marks a descending table. Multiplying by direction = -1 flips
         ' every comparison below, so one loop serves both orders. The arrays are read from index
         ' 1, and index 0 is never used.
         If xarg(1) >= xarg(n) Then
-            s = -1
+            direction = -1
         End If
 
         ' j is ByRef, so the caller gets back the index where the search stopped.
-        For x2 = 1 To n
-            j = x2
-            If ((s * xarg(j) - s * xval) < 0) Then
+        For i = 1 To n
+            j = i
+            If ((direction * xarg(j) - direction * xval) < 0) Then
                 If j >= n Then jerr = 1
-            ElseIf ((s * xarg(j) - s * xval) = 0) Then
+            ElseIf ((direction * xarg(j) - direction * xval) = 0) Then
                 SDINT = yarg(j)
                 Exit Function
-            ElseIf ((s * xarg(j) - s * xval) > 0) Then
+            ElseIf ((direction * xarg(j) - direction * xval) > 0) Then
                 ' When xval lies before the first table entry, the result is held at yarg(1) and
                 ' jerr is set to 1.
                 If j <= 1 Then jerr = 1
@@ -45,10 +45,10 @@ Partial Friend Class frmSteamFlood
                     Exit Function
                 Else
                     ' Linear step between entries j-1 and j. For x = {1,2,4}, y = {10,20,40} and
-                    ' xval = 3, the search stops at j = 3, m = (40-20)/(4-2) = 10 and the result
+                    ' xval = 3, the search stops at j = 3, slope = (40-20)/(4-2) = 10 and the result
                     ' is 40 - 10*(4-3) = 30.
-                    m = (yarg(j) - yarg(j - 1)) / (xarg(j) - xarg(j - 1))
-                    SDINT = yarg(j) - m * (xarg(j) - xval)
+                    slope = (yarg(j) - yarg(j - 1)) / (xarg(j) - xarg(j - 1))
+                    SDINT = yarg(j) - slope * (xarg(j) - xval)
                     Exit Function
                 End If
             End If
@@ -65,24 +65,24 @@ Partial Friend Class frmSteamFlood
         Dim q As Double
         Dim jx As Double
         Dim jy As Double
-        Dim a1 As Double
-        Dim a2 As Double
-        Dim a3 As Double
-        Dim a4 As Double
+        Dim xSign As Double
+        Dim ySign As Double
+        Dim xFrac As Double
+        Dim yFrac As Double
 
         'determine whether x values are ascending or descending
-        a1 = (xs(2) - xs(1)) / Math.Abs(xs(2) - xs(1))
-        a2 = (ys(2) - ys(1)) / Math.Abs(ys(2) - ys(1))
+        xSign = (xs(2) - xs(1)) / Math.Abs(xs(2) - xs(1))
+        ySign = (ys(2) - ys(1)) / Math.Abs(ys(2) - ys(1))
         For p = 1 To nx
             jx = p
             ' jx is the first column whose x lies strictly past xarg in table order. An xarg equal
-            ' to a grid point moves on to the next point, and then a3 = 0 at xs(jx-1). If xarg is
+            ' to a grid point moves on to the next point, and then xFrac = 0 at xs(jx-1). If xarg is
             ' past every entry, no branch runs and intValue keeps the value it came in with.
-            If (xarg - xs(jx)) * a1 < 0 Then
+            If (xarg - xs(jx)) * xSign < 0 Then
                 For q = 1 To ny
                     jy = q
                     'determine whether y values are ascending or descending
-                    If (yarg - ys(jy)) * a2 < 0 Then
+                    If (yarg - ys(jy)) * ySign < 0 Then
                         p = jx
                         q = jy
                         ' The edge branches handle a point on the first or last row or column.
@@ -92,34 +92,34 @@ Partial Friend Class frmSteamFlood
                             intValue = f(1, 1)
                             If q <= 1 Then Exit Function
                             'y is between closest data points and x is equal to smallest x in table
-                            a4 = (yarg - ys(jy - 1)) / (ys(jy) - ys(jy - 1))
-                            intValue = f(1, jy - 1) + a4 * (f(1, jy) - f(1, jy - 1))
+                            yFrac = (yarg - ys(jy - 1)) / (ys(jy) - ys(jy - 1))
+                            intValue = f(1, jy - 1) + yFrac * (f(1, jy) - f(1, jy - 1))
                             Exit Function
                         ElseIf q <= 1 Then
                             'x is between closest data points and y is equal to smallest y in table
-                            a3 = (xarg - xs(jx - 1)) / (xs(jx) - xs(jx - 1))
-                            intValue = f(jx - 1, 1) + a3 * (f(jx, 1) - f(jx - 1, 1))
+                            xFrac = (xarg - xs(jx - 1)) / (xs(jx) - xs(jx - 1))
+                            intValue = f(jx - 1, 1) + xFrac * (f(jx, 1) - f(jx - 1, 1))
                             Exit Function
                         ElseIf p > nx Then
                             intValue = f(nx, ny)
                             If q >= ny Then Exit Function
                             'y is between closest data points and x is equal to largest x in table
-                            a4 = (yarg - ys(jy - 1)) / (ys(jy) - ys(jy - 1))
-                            intValue = f(nx, jy - 1) + a4 * (f(nx, jy) - f(nx, jy - 1))
+                            yFrac = (yarg - ys(jy - 1)) / (ys(jy) - ys(jy - 1))
+                            intValue = f(nx, jy - 1) + yFrac * (f(nx, jy) - f(nx, jy - 1))
                             Exit Function
                         ElseIf q > ny Then
                             'x is between closest data points and y is equal to largest y in table
-                            a3 = (xarg - xs(jx - 1)) / (xs(jx) - xs(jx - 1))
-                            intValue = f(jx - 1, ny) + a3 * (f(jx, ny) - f(jx - 1, ny))
+                            xFrac = (xarg - xs(jx - 1)) / (xs(jx) - xs(jx - 1))
+                            intValue = f(jx - 1, ny) + xFrac * (f(jx, ny) - f(jx - 1, ny))
                             Exit Function
                         Else
                             'both x is between closest data points and y is  between closest data points
-                            a3 = (xarg - xs(jx - 1)) / (xs(jx) - xs(jx - 1))
-                            a4 = (yarg - ys(jy - 1)) / (ys(jy) - ys(jy - 1))
-                            ' Bilinear blend of the four surrounding corners. With a3 = 0.5, a4 =
+                            xFrac = (xarg - xs(jx - 1)) / (xs(jx) - xs(jx - 1))
+                            yFrac = (yarg - ys(jy - 1)) / (ys(jy) - ys(jy - 1))
+                            ' Bilinear blend of the four surrounding corners. With xFrac = 0.5, yFrac =
                             ' 0.25 and corners f(jx-1,jy-1) = 0, f(jx-1,jy) = 10, f(jx,jy-1) = 20,
                             ' f(jx,jy) = 30, the result is 0 + 1.25 + 7.5 + 3.75 = 12.5.
-                            intValue = (1 - a3) * (1 - a4) * f(jx - 1, jy - 1) + a4 * (1 - a3) * f(jx - 1, jy) + a3 * (1 - a4) * f(jx, jy - 1) + a3 * a4 * f(jx, jy)
+                            intValue = (1 - xFrac) * (1 - yFrac) * f(jx - 1, jy - 1) + yFrac * (1 - xFrac) * f(jx - 1, jy) + xFrac * (1 - yFrac) * f(jx, jy - 1) + xFrac * yFrac * f(jx, jy)
                             Exit Function
                         End If
                     End If
