@@ -147,10 +147,9 @@ Partial Friend Class frmCombustion
         ' direction = -1 flips the sign of every comparison below, so a descending table is searched
         ' the same way as an ascending one.
         If xarg(1) >= xarg(n) Then direction = -1
-        Dim nm1 As Double = n
         Dim i As Double
         Dim slope As Double
-        For i = 1 To nm1
+        For i = 1 To n
             j = i
             If direction * xarg(i) - direction * xval < 0 Then
                 jerr = 1
