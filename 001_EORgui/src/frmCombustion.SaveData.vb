@@ -384,7 +384,7 @@ Partial Friend Class frmCombustion
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub frmPolymer_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmCombustion_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Resize can fire before sbcProgressBar is assigned, so the Nothing check keeps that from
         ' throwing.
         If Not sbcProgressBar Is Nothing Then sbcProgressBar.Resize()

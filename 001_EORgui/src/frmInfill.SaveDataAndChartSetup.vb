@@ -232,7 +232,7 @@ Partial Class frmInfill
     End Sub
 
 
-    Private Sub frmPolymer_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmInfill_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' sbcProgressBar may not be assigned yet when a resize event arrives, such as during form
         ' setup.
         If Not sbcProgressBar Is Nothing Then sbcProgressBar.Resize()

@@ -493,7 +493,7 @@ Partial Friend Class frmSteamFlood
     ''' This handles this form's own Resize event despite the handler's name. The Nothing check is
     ''' needed because Resize can be raised while sbcProgressBar is still Nothing.
     ''' </summary>
-    Private Sub frmPolymer_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmSteamFlood_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Not sbcProgressBar Is Nothing Then
             sbcProgressBar.Resize()
         End If

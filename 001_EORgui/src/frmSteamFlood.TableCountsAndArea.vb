@@ -36,7 +36,7 @@ Partial Friend Class frmSteamFlood
     End Sub
 
 
-    Private Sub cboNWT_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboNVT.SelectedIndexChanged
+    Private Sub cboNVT_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboNVT.SelectedIndexChanged
         Call Init_gridViscosity()
         Call GridFill_gridViscosity()
     End Sub
