@@ -204,8 +204,8 @@ Partial Friend Class frmInfill
     ''' </summary>
     Private Sub Calculate_Report(ByVal CalcFrequency As Integer)
         Dim ret As Object
-        Dim qq As Integer
-        Dim qq2 As Integer
+        Dim monthIndex As Integer
+        Dim tableIndex As Integer
         Dim ErrStr As String
         Dim Style As MsgBoxStyle
         Dim Msg As String
@@ -229,8 +229,8 @@ Partial Friend Class frmInfill
                    "or decreasing injection rates.")
             Exit Sub
         End If
-        qq = 1
-        qq2 = 1
+        monthIndex = 1
+        tableIndex = 1
 
         ReDim CalcDates(NumCalcPeriods)
         ReDim CalcDays(NumCalcPeriods)
@@ -256,23 +256,23 @@ Partial Friend Class frmInfill
         ' Inclusive day count for the first month. A start on the 1st of a 31-day month gives 31.
         CalcDays(1) = DateDiff(DateInterval.Day, CalcDates(1), FindEOCM(CalcDates(1))) + 1
         cTimeDays(1) = CalcDays(1)
-        Do While qq < NumCalcPeriods
-            qq += 1
+        Do While monthIndex < NumCalcPeriods
+            monthIndex += 1
             ' Each month is offset from StartDate rather than from the previous month, so month
             ' lengths do not accumulate drift.
-            CalcDates(qq) = DateAdd(DateInterval.Month, qq - 1, StartDate)
-            CalcDays(qq) = DateDiff(DateInterval.Day, CalcDates(qq), FindEOCM(CalcDates(qq))) + 1
+            CalcDates(monthIndex) = DateAdd(DateInterval.Month, monthIndex - 1, StartDate)
+            CalcDays(monthIndex) = DateDiff(DateInterval.Day, CalcDates(monthIndex), FindEOCM(CalcDates(monthIndex))) + 1
             ' cTimeDays is the running day count at each month end. Starting in January of a
             ' non-leap year gives 31, then 59.
-            cTimeDays(qq) = cTimeDays(qq - 1) + CalcDays(qq)
+            cTimeDays(monthIndex) = cTimeDays(monthIndex - 1) + CalcDays(monthIndex)
         Loop
 
         For i = 1 To NumCalcPeriods
             ' Rates are sampled at the month-end day, not averaged over the month.
-            cOilRate(i) = SDINT(TimeDays, OilRate, NoCalcPoints, cTimeDays(i), qq2, ret)
-            cWaterRate(i) = SDINT(TimeDays, WaterRate, NoCalcPoints, cTimeDays(i), qq2, ret)
-            cPVInj(i) = SDINT(TimeDays, PVInj, NoCalcPoints, cTimeDays(i), qq2, ret)
-            cOilRec(i) = SDINT(TimeDays, OilRec, NoCalcPoints, cTimeDays(i), qq2, ret)
+            cOilRate(i) = SDINT(TimeDays, OilRate, NoCalcPoints, cTimeDays(i), tableIndex, ret)
+            cWaterRate(i) = SDINT(TimeDays, WaterRate, NoCalcPoints, cTimeDays(i), tableIndex, ret)
+            cPVInj(i) = SDINT(TimeDays, PVInj, NoCalcPoints, cTimeDays(i), tableIndex, ret)
+            cOilRec(i) = SDINT(TimeDays, OilRec, NoCalcPoints, cTimeDays(i), tableIndex, ret)
             ' Index 0 is left at 0, so it is the starting point for the running totals. Volumes
             ' are in thousands. A rate of 500 over 31 days adds 15.5.
             cCumOil(i) = cCumOil(i - 1) + (cOilRate(i) * CalcDays(i)) / 1000
@@ -281,10 +281,10 @@ Partial Friend Class frmInfill
             ' Before the first infill time, the infill values stay 0 and the infill cumulatives do
             ' not grow.
             If cTimeDays(i) >= infTimeDays(1) Then
-                cinfOilRate(i) = SDINT(infTimeDays, infOilRate, infNoCalcPoints, cTimeDays(i), qq2, ret)
-                cinfWaterRate(i) = SDINT(infTimeDays, infWaterRate, infNoCalcPoints, cTimeDays(i), qq2, ret)
-                cinfPVInj(i) = SDINT(infTimeDays, infPVInj, infNoCalcPoints, cTimeDays(i), qq2, ret)
-                cinfOilRec(i) = SDINT(infTimeDays, infOilRec, infNoCalcPoints, cTimeDays(i), qq2, ret)
+                cinfOilRate(i) = SDINT(infTimeDays, infOilRate, infNoCalcPoints, cTimeDays(i), tableIndex, ret)
+                cinfWaterRate(i) = SDINT(infTimeDays, infWaterRate, infNoCalcPoints, cTimeDays(i), tableIndex, ret)
+                cinfPVInj(i) = SDINT(infTimeDays, infPVInj, infNoCalcPoints, cTimeDays(i), tableIndex, ret)
+                cinfOilRec(i) = SDINT(infTimeDays, infOilRec, infNoCalcPoints, cTimeDays(i), tableIndex, ret)
                 cinfCumOil(i) = cinfCumOil(i - 1) + (cinfOilRate(i) * CalcDays(i)) / 1000
                 cinfCumWater(i) = cinfCumWater(i - 1) + (cinfWaterRate(i) * CalcDays(i)) / 1000
             End If
