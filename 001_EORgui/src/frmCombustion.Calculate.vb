@@ -171,9 +171,9 @@ Partial Friend Class frmCombustion
             If cboArea.SelectedIndex = 0 Then
                 AREA = Double.Parse(txtArea.Text, styles, curC)
             ElseIf cboArea.SelectedIndex = 1 Then
-                AREA = Double.Parse(txtArea.Text, styles, curC) / 43560.0
+                AREA = Double.Parse(txtArea.Text, styles, curC) / acrestofeet2
             ElseIf cboArea.SelectedIndex = 2 Then
-                AREA = Double.Parse(txtArea.Text, styles, curC) * 10.7639104167097 / 43560.0
+                AREA = Double.Parse(txtArea.Text, styles, curC) * metre2tofeet2 / acrestofeet2
             End If
         Else
             ERMSGB = "Please input a value for " & lblArea.Text

@@ -331,21 +331,21 @@ Partial Friend Class frmCombustion
             'Covert from Area to new selection
             If cboArea.SelectedIndex = AreaType.Acres Then
                 If OldArea = AreaType.Hectares Then
-                    txtArea.Text = Val(txtArea.Text) / 43560.0#
+                    txtArea.Text = Val(txtArea.Text) / acrestofeet2
                 ElseIf OldArea = AreaType.Section Then
                     txtArea.Text = Val(txtArea.Text) * 0.00024710538146716484
                 End If
             ElseIf cboArea.SelectedIndex = AreaType.Hectares Then
                 If OldArea = AreaType.Acres Then
-                    txtArea.Text = Val(txtArea.Text) * 43560.0#
+                    txtArea.Text = Val(txtArea.Text) * acrestofeet2
                 ElseIf OldArea = AreaType.Section Then
-                    txtArea.Text = Val(txtArea.Text) * 10.7639104167097
+                    txtArea.Text = Val(txtArea.Text) * metre2tofeet2
                 End If
             ElseIf cboArea.SelectedIndex = AreaType.Section Then
                 If OldArea = AreaType.Acres Then
                     txtArea.Text = Val(txtArea.Text) / 0.00024710538146716484
                 ElseIf OldArea = AreaType.Hectares Then
-                    txtArea.Text = Val(txtArea.Text) / 10.7639104167097
+                    txtArea.Text = Val(txtArea.Text) / metre2tofeet2
                 End If
             End If
 

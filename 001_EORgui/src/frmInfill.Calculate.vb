@@ -79,11 +79,11 @@ Partial Friend Class frmInfill
                 VAREA = Double.Parse(txtArea.Text, styles, curC)
             ElseIf cboArea.SelectedIndex = 1 Then
                 ' 43560 ft2 per acre, so 87120 ft2 gives 2 acres.
-                VAREA = Double.Parse(txtArea.Text, styles, curC) / 43560.0  'Convert ft2 to acres
+                VAREA = Double.Parse(txtArea.Text, styles, curC) / acrestofeet2  'Convert ft2 to acres
             ElseIf cboArea.SelectedIndex = 2 Then
                 ' m2 to ft2, then to acres; 4046.86 m2 gives about 1.0 acre. Any other unit
                 ' index leaves VAREA unchanged from its previous value.
-                VAREA = Double.Parse(txtArea.Text, styles, curC) * 10.7639104167097 / 43560.0  'Convert m2 to acres
+                VAREA = Double.Parse(txtArea.Text, styles, curC) * metre2tofeet2 / acrestofeet2  'Convert m2 to acres
             End If
         Else
             SCREEN = "Please input a value for " & lblArea.Text

@@ -155,21 +155,21 @@ Partial Class frmInfill
                     ' Index 0 is acres and index 1 is square feet (43560 ft² per acre). The
                     ' factors below put index 2 at square metres: 1 m² = 10.7639 ft² = 0.000247105
                     ' acre.
-                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / 43560.0#
+                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / acrestofeet2
                 ElseIf OldArea = 2 Then
                     txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * 0.00024710538146716484
                 End If
             ElseIf cboArea.SelectedIndex = 1 Then
                 If OldArea = 0 Then
-                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * 43560.0#
+                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * acrestofeet2
                 ElseIf OldArea = 2 Then
-                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * 10.7639104167097
+                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * metre2tofeet2
                 End If
             ElseIf cboArea.SelectedIndex = 2 Then
                 If OldArea = 0 Then
                     txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / 0.00024710538146716484
                 ElseIf OldArea = 1 Then
-                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / 10.7639104167097
+                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / metre2tofeet2
                 End If
             End If
         End If

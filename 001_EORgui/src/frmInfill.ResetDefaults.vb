@@ -156,11 +156,11 @@ Partial Friend Class frmInfill
             If cboArea.SelectedIndex = 0 Then 'acres
                 VAREA = Double.Parse(txtArea.Text, styles, curC)
             ElseIf cboArea.SelectedIndex = 1 Then 'ft^2
-                VAREA = Double.Parse(txtArea.Text, styles, curC) / 43560
+                VAREA = Double.Parse(txtArea.Text, styles, curC) / acrestofeet2
             ElseIf cboArea.SelectedIndex = 2 Then 'm^2
                 ' This converts square metres to square feet and then to acres. For example,
                 ' 4046.86 m² gives about 43560 ft², which is 1 acre.
-                VAREA = Double.Parse(txtArea.Text, styles, curC) * 10.7639104167097 / 43560
+                VAREA = Double.Parse(txtArea.Text, styles, curC) * metre2tofeet2 / acrestofeet2
             End If
         Else
             msgstr = "Please input a value for " & lblArea.Text

@@ -109,12 +109,12 @@ Partial Friend Class frmPolymer
                 APAT = Double.Parse(txtArea.Text, styles, curC)
             ElseIf cboArea.SelectedIndex = 1 Then
                 ' Square feet to acres, at 43,560 square feet per acre.
-                APAT = Double.Parse(txtArea.Text, styles, curC) / 43560
+                APAT = Double.Parse(txtArea.Text, styles, curC) / acrestofeet2
             ElseIf cboArea.SelectedIndex = 2 Then
                 ' Square metres to square feet, then to acres. For example, 10,000 m² is about
                 ' 107,639 ft², or about 2.47 acres. If no unit is selected, APAT keeps its
                 ' previous value.
-                APAT = Double.Parse(txtArea.Text, styles, curC) * 10.7639104167097 / 43560
+                APAT = Double.Parse(txtArea.Text, styles, curC) * metre2tofeet2 / acrestofeet2
             End If
         Else
             strMsg = "Please input a value for " & lblArea.Text

@@ -281,7 +281,7 @@ Partial Friend Class frmPolymer
             If cboArea.SelectedIndex = 0 Then
                 If OldArea = 1 Then
                     ' There are 43560 square feet in one acre.
-                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / 43560
+                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / acrestofeet2
                 ElseIf OldArea = 2 Then
                     ' There are 0.000247105... acres in one square metre. The reverse conversion
                     ' below divides by the same factor.
@@ -289,16 +289,16 @@ Partial Friend Class frmPolymer
                 End If
             ElseIf cboArea.SelectedIndex = 1 Then
                 If OldArea = 0 Then
-                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * 43560
+                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * acrestofeet2
                 ElseIf OldArea = 2 Then
                     ' There are 10.7639... square feet in one square metre.
-                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * 10.7639104167097
+                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * metre2tofeet2
                 End If
             ElseIf cboArea.SelectedIndex = 2 Then
                 If OldArea = 0 Then
                     txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / 0.00024710538146716484
                 ElseIf OldArea = 1 Then
-                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / 10.7639104167097
+                    txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / metre2tofeet2
                 End If
             End If
         End If

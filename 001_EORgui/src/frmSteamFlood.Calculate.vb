@@ -140,12 +140,12 @@ Partial Friend Class frmSteamFlood
             ElseIf cboArea.SelectedIndex = 1 Then
                 ' Index 1 is square feet, at 43560 per acre. For example, 87120 square feet gives
                 ' 2 acres.
-                ACRES = Double.Parse(txtArea.Text, styles, curC) / 43560
+                ACRES = Double.Parse(txtArea.Text, styles, curC) / acrestofeet2
             ElseIf cboArea.SelectedIndex = 2 Then
                 ' Index 2 is square metres, converted to square feet (10.7639104167097 per m²) and
                 ' then to acres. For example, 10000 m² gives 107639.1 ft², which is about 2.471
                 ' acres.
-                ACRES = Double.Parse(txtArea.Text, styles, curC) * 10.7639104167097 / 43560
+                ACRES = Double.Parse(txtArea.Text, styles, curC) * metre2tofeet2 / acrestofeet2
             End If
         Else
             MsgBoxText = "Please input a value for " & lblArea.Text

@@ -313,11 +313,11 @@ Partial Friend Class frmSteamFlood
 				ACRES = Double.Parse(txtArea.Text, styles, curC)
 			ElseIf cboArea.SelectedIndex = 1 Then
 				' Square feet to acres at 43560 per acre.
-				ACRES = Double.Parse(txtArea.Text, styles, curC) / 43560
+				ACRES = Double.Parse(txtArea.Text, styles, curC) / acrestofeet2
 			ElseIf cboArea.SelectedIndex = 2 Then 
 				' Square metres to square feet, then to acres, so 10000 gives about 2.471. Any
 				' other selection leaves ACRES unchanged.
-				ACRES = Double.Parse(txtArea.Text, styles, curC) * 10.7639104167097 / 43560
+				ACRES = Double.Parse(txtArea.Text, styles, curC) * metre2tofeet2 / acrestofeet2
 			End If
 		Else
 			Prompt = "Please input a value for " & lblArea.Text

@@ -138,17 +138,17 @@ Partial Friend Class frmSteamFlood
             If cboArea.SelectedIndex = 0 Then
                 If OldArea = 1 Then
                     ' 43560 square feet per acre, e.g. 87120 sq ft becomes 2 acres.
-                    txtArea.Text = CStr((Double.Parse(txtArea.Text, styles, curC)) / 43560)
+                    txtArea.Text = CStr((Double.Parse(txtArea.Text, styles, curC)) / acrestofeet2)
                 ElseIf OldArea = 2 Then
                     ' Acres per square metre, e.g. 10000 m² becomes about 2.471 acres.
                     txtArea.Text = CStr((Double.Parse(txtArea.Text, styles, curC)) * 0.00024710538146716484)
                 End If
             ElseIf cboArea.SelectedIndex = 1 Then
                 If OldArea = 0 Then
-                    txtArea.Text = CStr((Double.Parse(txtArea.Text, styles, curC)) * 43560)
+                    txtArea.Text = CStr((Double.Parse(txtArea.Text, styles, curC)) * acrestofeet2)
                 ElseIf OldArea = 2 Then
                     ' Square feet per square metre, e.g. 1000 m² becomes about 10763.9 sq ft.
-                    txtArea.Text = CStr((Double.Parse(txtArea.Text, styles, curC)) * 10.7639104167097)
+                    txtArea.Text = CStr((Double.Parse(txtArea.Text, styles, curC)) * metre2tofeet2)
                 End If
             ElseIf cboArea.SelectedIndex = 2 Then
                 If OldArea = 0 Then
@@ -156,7 +156,7 @@ Partial Friend Class frmSteamFlood
                     ' 4046.86 m².
                     txtArea.Text = CStr((Double.Parse(txtArea.Text, styles, curC)) / 0.00024710538146716484)
                 ElseIf OldArea = 1 Then
-                    txtArea.Text = CStr((Double.Parse(txtArea.Text, styles, curC)) / 10.7639104167097)
+                    txtArea.Text = CStr((Double.Parse(txtArea.Text, styles, curC)) / metre2tofeet2)
                 End If
             End If
             ' Recorded only after a conversion, so the next change converts from this unit.
