@@ -208,9 +208,7 @@ Partial Public Class frmProfile
                     .Read()
                     BUString = .Value
                     If BUString <> "" Then
-                        Dim str1 As String = BUString
-                        Dim chararr1() As Char = {","c}
-                        BUArr = str1.Split(chararr1)
+                        BUArr = BUString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("FieldFacAband") AndAlso .IsStartElement Then
@@ -279,93 +277,73 @@ Partial Public Class frmProfile
                     .Read()
                     WellNameString = .Value
                     If WellNameString <> "" Then
-                        Dim str1 As String = WellNameString
-                        Dim chararr1() As Char = {","c}
                         ' Lists are split on commas with no escaping. A well name containing a
                         ' comma would shift every later name and put this list out of step with
                         ' the other per-well lists.
-                        WellNameArr = str1.Split(chararr1)
+                        WellNameArr = WellNameString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("WellQiString") AndAlso .IsStartElement Then
                     .Read()
                     WellQiString = .Value
                     If WellQiString <> "" Then
-                        Dim str1 As String = WellQiString
-                        Dim chararr1() As Char = {","c}
-                        WellQiArr = str1.Split(chararr1)
+                        WellQiArr = WellQiString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("WYearsString") AndAlso .IsStartElement Then
                     .Read()
                     WYearsString = .Value
                     If WYearsString <> "" Then
-                        Dim str1 As String = WYearsString
-                        Dim chararr1() As Char = {","c}
-                        WYearsArr = str1.Split(chararr1)
+                        WYearsArr = WYearsString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("WDecTypeString") AndAlso .IsStartElement Then
                     .Read()
                     WDecTypeString = .Value
                     If WDecTypeString <> "" Then
-                        Dim str1 As String = WDecTypeString
-                        Dim chararr1() As Char = {","c}
-                        WDecTypeArr = str1.Split(chararr1)
+                        WDecTypeArr = WDecTypeString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("WDeclineString") AndAlso .IsStartElement Then
                     .Read()
                     WDeclineString = .Value
                     If WDeclineString <> "" Then
-                        Dim str1 As String = WDeclineString
-                        Dim chararr1() As Char = {","c}
-                        WDeclineArr = str1.Split(chararr1)
+                        WDeclineArr = WDeclineString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("WnfactorString") AndAlso .IsStartElement Then
                     .Read()
                     WnfactorString = .Value
                     If WnfactorString <> "" Then
-                        Dim str1 As String = WnfactorString
-                        Dim chararr1() As Char = {","c}
-                        WnfactorArr = str1.Split(chararr1)
+                        WnfactorArr = WnfactorString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("WQaString") AndAlso .IsStartElement Then
                     .Read()
                     WQaString = .Value
                     If WQaString <> "" Then
-                        Dim str1 As String = WQaString
-                        Dim chararr1() As Char = {","c}
-                        WQaArr = str1.Split(chararr1)
+                        WQaArr = WQaString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("SchedEnableString") AndAlso .IsStartElement Then
                     .Read()
                     SchedEnableString = .Value
                     If SchedEnableString <> "" Then
-                        Dim str1 As String = SchedEnableString
-                        Dim chararr1() As Char = {","c}
-                        SchedEnableArr = str1.Split(chararr1)
+                        SchedEnableArr = SchedEnableString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("calcDateString") AndAlso .IsStartElement Then
                     .Read()
                     calcDateString = .Value
                     If calcDateString <> "" Then
-                        Dim str1 As String = calcDateString
-                        Dim chararr1() As Char = {","c}
-                        calcDateArr = str1.Split(chararr1)
+                        calcDateArr = calcDateString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("calcWellNameString") AndAlso .IsStartElement Then
                     .Read()
                     calcWellNameString = .Value
                     If calcWellNameString <> "" Then
-                        Dim str1 As String = calcWellNameString
-                        Dim chararr1() As Char = {","c}
-                        calcWellNameArr = str1.Split(chararr1)
+                        calcWellNameArr = calcWellNameString.Split(","c)
 
                     End If
 
@@ -373,9 +351,7 @@ Partial Public Class frmProfile
                     .Read()
                     calcNoWellsString = .Value
                     If calcNoWellsString <> "" Then
-                        Dim str1 As String = calcNoWellsString
-                        Dim chararr1() As Char = {","c}
-                        calcNoWellsArr = str1.Split(chararr1)
+                        calcNoWellsArr = calcNoWellsString.Split(","c)
 
                     End If
 
@@ -660,72 +636,56 @@ Partial Public Class frmProfile
                     .Read()
                     YearString = .Value
                     If YearString <> "" Then
-                        Dim str1 As String = YearString
-                        Dim chararr1() As Char = {","c}
-                        YearArr = str1.Split(chararr1)
+                        YearArr = YearString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("DowntimeString") AndAlso .IsStartElement Then
                     .Read()
                     DowntimeString = .Value
                     If DowntimeString <> "" Then
-                        Dim str1 As String = DowntimeString
-                        Dim chararr1() As Char = {","c}
-                        DowntimeArr = str1.Split(chararr1)
+                        DowntimeArr = DowntimeString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("OilSepString") AndAlso .IsStartElement Then
                     .Read()
                     OilSepString = .Value
                     If OilSepString <> "" Then
-                        Dim str1 As String = OilSepString
-                        Dim chararr1() As Char = {","c}
-                        OilSepArr = str1.Split(chararr1)
+                        OilSepArr = OilSepString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("TotLiqString") AndAlso .IsStartElement Then
                     .Read()
                     TotLiqString = .Value
                     If TotLiqString <> "" Then
-                        Dim str1 As String = TotLiqString
-                        Dim chararr1() As Char = {","c}
-                        TotLiqArr = str1.Split(chararr1)
+                        TotLiqArr = TotLiqString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("WatProdString") AndAlso .IsStartElement Then
                     .Read()
                     WatProdString = .Value
                     If WatProdString <> "" Then
-                        Dim str1 As String = WatProdString
-                        Dim chararr1() As Char = {","c}
-                        WatProdArr = str1.Split(chararr1)
+                        WatProdArr = WatProdString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("WatInjString") AndAlso .IsStartElement Then
                     .Read()
                     WatInjString = .Value
                     If WatInjString <> "" Then
-                        Dim str1 As String = WatInjString
-                        Dim chararr1() As Char = {","c}
-                        WatInjArr = str1.Split(chararr1)
+                        WatInjArr = WatInjString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("GasInjString") AndAlso .IsStartElement Then
                     .Read()
                     GasInjString = .Value
                     If GasInjString <> "" Then
-                        Dim str1 As String = GasInjString
-                        Dim chararr1() As Char = {","c}
-                        GasInjArr = str1.Split(chararr1)
+                        GasInjArr = GasInjString.Split(","c)
                     End If
 
                 ElseIf .Name.Equals("GasCompString") AndAlso .IsStartElement Then
                     .Read()
                     GasCompString = .Value
                     If GasCompString <> "" Then
-                        Dim str1 As String = GasCompString
-                        Dim chararr1() As Char = {","c}
-                        GasCompArr = str1.Split(chararr1)
+                        GasCompArr = GasCompString.Split(","c)
                     End If
 
                 End If
