@@ -61,7 +61,7 @@ Partial Public Class frmProfile
                 If ProfileUnits = "Metric" Then
                     FieldArea = (mArea) / 0.0038610215854244503
                 Else
-                    FieldArea = (mArea * (640 * 43560)) / 43560
+                    FieldArea = (mArea * (640 * acrestofeet2)) / acrestofeet2
                 End If
 
             ElseIf cboArea.SelectedIndex = 1 Then
@@ -74,25 +74,25 @@ Partial Public Class frmProfile
                 If ProfileUnits = "Metric" Then
                     FieldArea = (mArea) / 107639.104167097
                 Else
-                    FieldArea = (mArea / 43560)
+                    FieldArea = (mArea / acrestofeet2)
                 End If
             ElseIf cboArea.SelectedIndex = 3 Then
                 If ProfileUnits = "Metric" Then
                     FieldArea = (mArea * 100)
                 Else
-                    FieldArea = (mArea * 10.7639104167097 * 1000000) / 43560
+                    FieldArea = (mArea * metre2tofeet2 * 1000000) / acrestofeet2
                 End If
             ElseIf cboArea.SelectedIndex = 4 Then
                 If ProfileUnits = "Metric" Then
                     FieldArea = (mArea)
                 Else
-                    FieldArea = (mArea * 10.7639104167097 * 10000) / 43560
+                    FieldArea = (mArea * metre2tofeet2 * 10000) / acrestofeet2
                 End If
             ElseIf cboArea.SelectedIndex = 5 Then
                 If ProfileUnits = "Metric" Then
                     FieldArea = (mArea) / 10000
                 Else
-                    FieldArea = (mArea * 10.7639104167097) / 43560
+                    FieldArea = (mArea * metre2tofeet2) / acrestofeet2
                 End If
             End If
         Else

@@ -515,7 +515,7 @@ Partial Public Class frmProfile
                             If SepP > 0 Then
                                 ' The imperial branch writes SepP as psi; multiplying by
                                 ' 0.06894747 gives bar. For example, 100 psi gives 6.89 bar.
-                                Sheet12(9, 3).Value = SepP * 0.06894747
+                                Sheet12(9, 3).Value = SepP * psitobar
                             End If
 
                             Sheet12(10, 2).Value = "Separator T [deg C]  "
@@ -524,7 +524,7 @@ Partial Public Class frmProfile
                                 Sheet12(10, 3).Value = DegFtoDegC(SepT)
                             End If
                             Sheet12(11, 2).Value = "Reservoir Pi [bar]  "
-                            Sheet12(11, 3).Value = ResPi * 0.06894747
+                            Sheet12(11, 3).Value = ResPi * psitobar
 
                             Sheet12(12, 2).Value = "Reservoir T [deg C]  "
                             Sheet12(12, 3).Value = DegFtoDegC(ResTi)

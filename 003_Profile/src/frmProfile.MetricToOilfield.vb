@@ -28,7 +28,7 @@ Partial Public Class frmProfile
             For i = 1 To BUPeriods + 1
                 ' Passing through Format rounds each stored value to four decimals, so each switch
                 ' rounds the arrays again.
-                BU(i) = Format(BU(i) * 6.2898104115282, "F4")
+                BU(i) = Format(BU(i) * metre3tobbl, "F4")
             Next i
 
             ' The array is converted before the grid refill so the grid shows the new units.
@@ -37,7 +37,7 @@ Partial Public Class frmProfile
             ' monthly_WWellQi is read from index 1 to NoWell, so it needs at least NoWell + 1
             ' elements.
             For i = 1 To NoWell
-                monthly_WWellQi(i) = Format(monthly_WWellQi(i) * 6.2898104115282, "F4")
+                monthly_WWellQi(i) = Format(monthly_WWellQi(i) * metre3tobbl, "F4")
             Next i
 
             ' The wells grid is filled from the converted array before it is read back, so its
@@ -68,12 +68,12 @@ Partial Public Class frmProfile
             ' Facility liquid limits use the barrel factor and gas limits use the ft3 factor.
             ' These factors are the same for both field types.
             For i = 1 To NoFacPoints
-                facOilSep(i) = Format(facOilSep(i) * 6.2898104115282, "F4")
-                facTotLiq(i) = Format(facTotLiq(i) * 6.2898104115282, "F4")
-                facWatProd(i) = Format(facWatProd(i) * 6.2898104115282, "F4")
-                facWatInj(i) = Format(facWatInj(i) * 6.2898104115282, "F4")
-                facGasInj(i) = Format(facGasInj(i) * 35.3146667214886, "F4")
-                facGasComp(i) = Format(facGasComp(i) * 35.3146667214886, "F4")
+                facOilSep(i) = Format(facOilSep(i) * metre3tobbl, "F4")
+                facTotLiq(i) = Format(facTotLiq(i) * metre3tobbl, "F4")
+                facWatProd(i) = Format(facWatProd(i) * metre3tobbl, "F4")
+                facWatInj(i) = Format(facWatInj(i) * metre3tobbl, "F4")
+                facGasInj(i) = Format(facGasInj(i) * metre3tofeet3, "F4")
+                facGasComp(i) = Format(facGasComp(i) * metre3tofeet3, "F4")
             Next i
 
             ' The refill runs after all six facility arrays are converted, so no row mixes units.
@@ -88,13 +88,13 @@ Partial Public Class frmProfile
             If txtFWellQf.Text <> "" AndAlso Double.TryParse(txtFWellQf.Text, AllNumberStyles, curC, dubFWellQf) Then txtFWellQf.Text = Format(dubFWellQf * 35.3146667214886D, "F4")
 
             For i = 1 To BUPeriods + 1
-                BU(i) = Format(BU(i) * 35.3146667214886, "F4")
+                BU(i) = Format(BU(i) * metre3tofeet3, "F4")
             Next i
 
             Call GridFill_Buildup()
 
             For i = 1 To NoWell
-                monthly_WWellQi(i) = Format(monthly_WWellQi(i) * 35.3146667214886, "F4")
+                monthly_WWellQi(i) = Format(monthly_WWellQi(i) * metre3tofeet3, "F4")
             Next i
 
             Call GridFill_Wells1()
@@ -119,12 +119,12 @@ Partial Public Class frmProfile
             If txtGasFuelFlare.Text <> "" AndAlso Double.TryParse(txtGasFuelFlare.Text, AllNumberStyles, curC, dubGasFuel) Then txtGasFuelFlare.Text = Format(dubGasFuel * 35.3146667214886D, "F4")
 
             For i = 1 To NoFacPoints
-                facOilSep(i) = Format(facOilSep(i) * 6.2898104115282, "F4")
-                facTotLiq(i) = Format(facTotLiq(i) * 6.2898104115282, "F4")
-                facWatProd(i) = Format(facWatProd(i) * 6.2898104115282, "F4")
-                facWatInj(i) = Format(facWatInj(i) * 6.2898104115282, "F4")
-                facGasInj(i) = Format(facGasInj(i) * 35.3146667214886, "F4")
-                facGasComp(i) = Format(facGasComp(i) * 35.3146667214886, "F4")
+                facOilSep(i) = Format(facOilSep(i) * metre3tobbl, "F4")
+                facTotLiq(i) = Format(facTotLiq(i) * metre3tobbl, "F4")
+                facWatProd(i) = Format(facWatProd(i) * metre3tobbl, "F4")
+                facWatInj(i) = Format(facWatInj(i) * metre3tobbl, "F4")
+                facGasInj(i) = Format(facGasInj(i) * metre3tofeet3, "F4")
+                facGasComp(i) = Format(facGasComp(i) * metre3tofeet3, "F4")
             Next i
 
             Call GridFill_FacConst()
@@ -139,7 +139,7 @@ Partial Public Class frmProfile
 
         ' GOR uses the same m3/m3 to scf/bbl factor (5.6146) for either field type.
         If GOR <> Nothing Then
-            GOR = GOR * 35.3146667214886 / 6.2898104115282
+            GOR = GOR * metre3tofeet3 / metre3tobbl
         End If
 
         ' Compressibility is per unit pressure, so it is divided: 4.5E-05 1/bar becomes about

@@ -59,9 +59,9 @@ Partial Public Class frmProfile
 
             If txtSRecovery.Text <> "" Then txtSRecovery.Text = Format(If(Double.TryParse(txtSRecovery.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 0.028316846591999994, "F6")
 
-            If txtRsi.Text <> "" Then txtRsi.Text = Format(If(Double.TryParse(txtRsi.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 6.2898104115282 / 35.3146667214886, "F6")
+            If txtRsi.Text <> "" Then txtRsi.Text = Format(If(Double.TryParse(txtRsi.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * metre3tobbl / metre3tofeet3, "F6")
 
-            If txtRsf.Text <> "" Then txtRsf.Text = Format(If(Double.TryParse(txtRsf.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * 6.2898104115282 / 35.3146667214886, "F6")
+            If txtRsf.Text <> "" Then txtRsf.Text = Format(If(Double.TryParse(txtRsf.Text, AllNumberStyles, curC, parsed), parsed, 0.0) * metre3tobbl / metre3tofeet3, "F6")
 
             ' Barrels per million standard cubic feet to m³/m³: ×0.158987 / (0.0283168 ×
             ' 1,000,000). For example, 100 becomes about 0.00056146. F8 keeps digits that F6 would
@@ -165,7 +165,7 @@ Partial Public Class frmProfile
         ' A Double equals Nothing only when it is 0, so these checks skip zero values. For the
         ' multiplications that changes nothing, but a temperature of 0 is left unconverted. Here
         ' psi becomes bar: 3000 × 0.06894747 ≈ 206.84.
-        If ResPi <> Nothing Then ResPi = ResPi * 0.06894747
+        If ResPi <> Nothing Then ResPi = ResPi * psitobar
         If ResTi <> Nothing Then ResTi = DegFtoDegC(ResTi)
         ' scf/bbl becomes m³/m³ because one barrel is 5.614584 ft³: 1000 becomes about 178.11.
         If GOR <> Nothing Then GOR = GOR / 5.614583653707997

@@ -918,7 +918,7 @@ Partial Public Class frmProfile
                                 ' Pressure goes from psi to bar by multiplying, so 3000 psi prints
                                 ' as about 206.84 bar. The number becomes text through implicit
                                 ' conversion and is not rounded.
-                                _c1pdf.DrawString(ResPi * 0.06894747, fontRegular, _
+                                _c1pdf.DrawString(ResPi * psitobar, fontRegular, _
                                                  Brushes.Black, rcLayout)
                                 rcLayout.Y = rcLayout.Y + (fontRegular.Size + 6)
                                 rcLayout.Height = rectPage.Height - rcLayout.Y

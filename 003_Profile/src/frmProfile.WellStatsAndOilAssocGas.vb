@@ -245,7 +245,7 @@ Partial Public Class frmProfile
                         ' later runs.
                         If ResPi <> 0 Then ResPi = ResPi * 14.503795425705976
                         If ResTi <> 0 Then ResTi = DegCtoDegF(ResTi)
-                        If GOR <> 0 Then GOR = GOR * 35.3146667214886 / 6.2898104115282
+                        If GOR <> 0 Then GOR = GOR * metre3tofeet3 / metre3tobbl
                         If Cw <> 0 Then Cw = Cw / 14.503795425705976
                         If Cf <> 0 Then Cf = Cf / 14.503795425705976
                         If ResPa <> 0 Then ResPa = ResPa * 14.503795425705976
@@ -320,7 +320,7 @@ Partial Public Class frmProfile
                     If ProfileUnits = "Metric" Then
                         ' This reverses the earlier conversion. For example, 14.5037954 *
                         ' 0.06894747 is about 1, and 35.3147 / 6.2898 = 5.6146.
-                        If ResPi <> 0 Then ResPi = ResPi * 0.06894747
+                        If ResPi <> 0 Then ResPi = ResPi * psitobar
                         If ResTi <> 0 Then ResTi = DegFtoDegC(ResTi)
                         If GOR <> 0 Then GOR = GOR / 5.614583653707997
                         If Cw <> 0 Then Cw = Cw * 14.503795425705976
