@@ -10,7 +10,7 @@ Partial Public Class frmMain
     Inherits C1.Win.C1Ribbon.C1RibbonForm
 
     Private Sub btnImportCSV3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportCSV3.Click
-        Dim subran As StreamReader = Nothing
+        Dim rdr As StreamReader = Nothing
 
         ' A negative index means no well is selected, so there is nothing to attach the log to.
         If lstWellName.SelectedIndex < 0 Then 'is this the new well??
@@ -71,12 +71,12 @@ Partial Public Class frmMain
                     ' empty.
                     NoPoints_Logs(LogSelect) = 0
 
-                    subran = New StreamReader(.OpenFile())
-                    subran.BaseStream.Seek(0, SeekOrigin.Begin)
+                    rdr = New StreamReader(.OpenFile())
+                    rdr.BaseStream.Seek(0, SeekOrigin.Begin)
                     NoPoints_RawLogs(LogSelect) = 0
                     Zn = 1
-                    While subran.Peek() > -1
-                        StrLine = subran.ReadLine
+                    While rdr.Peek() > -1
+                        StrLine = rdr.ReadLine
 
                         childSplits = Split_String(StrLine, " ")
 
@@ -119,13 +119,13 @@ Partial Public Class frmMain
                     If MinLayerDepth(LogSelect) > 0 And MaxLayerDepth(LogSelect) > 0 Then
                         ' The clip prompt appears only when both layer bounds are positive.
                         ' Otherwise every reading is copied unclipped.
-                        Dim Promt As String
+                        Dim Prompt As String
                         Dim response As MsgBoxResult
                         Dim D_Style As MsgBoxStyle
                         Dim Dtitle As String
 
-                        '     Set Promt message.
-                        Promt = "Do you want to clip the Log Data to the Layer Data ? "
+                        '     Set Prompt message.
+                        Prompt = "Do you want to clip the Log Data to the Layer Data ? "
 
                         '// Define buttons.
                         D_Style = MsgBoxStyle.YesNo
@@ -133,7 +133,7 @@ Partial Public Class frmMain
                         '// Set title.
                         Dtitle = "Clip Log Data"
                         'Display message.
-                        response = MsgBox(Promt, D_Style, Dtitle)
+                        response = MsgBox(Prompt, D_Style, Dtitle)
 
                         If response = MsgBoxResult.Yes Then
                             'Find the minimum and maximum depths are in this well
@@ -196,8 +196,8 @@ Partial Public Class frmMain
         Finally
             ' The reader is closed on both success and failure, which also closes the stream from
             ' OpenFile.
-            If Not (subran Is Nothing) Then
-                subran.Close()
+            If Not (rdr Is Nothing) Then
+                rdr.Close()
             End If
         End Try
     End Sub

@@ -172,15 +172,15 @@ Partial Public Class frmMain
                         PDiff = Math.Abs(Pressure1 - Pressure2)
                         If PressureUnits = 1 Then PDiff = (PDiff * 0.06894747)
 
-                        Dim preMdt As String
-                        Dim pronMc As MsgBoxStyle
-                        Dim cotit As String
-                        preMdt = "Pressure Difference between Fluid Gradients : " + PVTName(SelectGradient1) + " , and " _
+                        Dim DiffMessage As String
+                        Dim DiffStyle As MsgBoxStyle
+                        Dim DiffTitle As String
+                        DiffMessage = "Pressure Difference between Fluid Gradients : " + PVTName(SelectGradient1) + " , and " _
                                                        + PVTName(SelectGradient2) + " , is" + vbNewLine & _
                                                        Format(PDiff, "0.0000") + " " & If(PressureUnits = 0, "psi", "bar")
-                        pronMc = MsgBoxStyle.OkOnly
-                        cotit = "Pressure Difference between 2 parallel Gradients"
-                        MsgBox(preMdt, pronMc, cotit)
+                        DiffStyle = MsgBoxStyle.OkOnly
+                        DiffTitle = "Pressure Difference between 2 parallel Gradients"
+                        MsgBox(DiffMessage, DiffStyle, DiffTitle)
                     End If
                 Else
                     'Same fluid gradients seleted
