@@ -1,6 +1,6 @@
 Imports PressureDepth
 
-' The Excess chart (issue 27): the intersection in metres and bar, the logs after Import and
+' The Excess chart: the intersection in metres and bar, the logs after Import and
 ' Delete Log, and the Ghost series after a units switch.
 Public Class ExcessChartTests
 
