@@ -300,7 +300,7 @@ Public Class frmGasCalc
         Else
             ' Bar is converted to psi for the calculation. Example: 100 bar / 0.06894747 = 1450.4
             ' psi.
-            PressurePVT(n, 2) = Val(txtPressure.Text) * (1 / 0.06894747)
+            PressurePVT(n, 2) = Val(txtPressure.Text) * (1 / psitobar)
         End If
         If txtTemperature.Text = "" Then
             txtMsg = "Please input Reservoir Temperature"
@@ -333,7 +333,7 @@ Public Class frmGasCalc
         ' chosen in the lists. The stored values are in field units only while the calculation
         ' above runs.
         If Not lstPressure.SelectedIndex = 0 Then
-            PressurePVT(n, 2) = PressurePVT(n, 2) * 0.06894747
+            PressurePVT(n, 2) = PressurePVT(n, 2) * psitobar
         End If
         If Not lstTemperature.SelectedIndex = 0 Then
             TempPVT(n) = (TempPVT(n) - 32) / 1.8

@@ -259,18 +259,18 @@ Partial Public Class frmMain
             MaxDiffDepth = Abs(MaxDepth(PVTWell(PVTSelect)) - MinDepth(PVTWell(PVTSelect)))
         Else
             ' 3.280839895013123 ft per metre. Paired with 0.3048 further down.
-            DepthPVT(PVTSelect, 2) = Val(txtDepthPVT.Text) * 3.280839895013123
-            MaxDiffDepth = Abs(MaxDepth(PVTWell(PVTSelect)) - MinDepth(PVTWell(PVTSelect))) * 3.280839895013123
+            DepthPVT(PVTSelect, 2) = Val(txtDepthPVT.Text) * metretofeet
+            MaxDiffDepth = Abs(MaxDepth(PVTWell(PVTSelect)) - MinDepth(PVTWell(PVTSelect))) * metretofeet
         End If
         If PressureUnits = 0 Then
             PressurePVT(PVTSelect, 2) = Val(txtPressurePVT.Text)
             MaxDiffPressure = Abs(MaxPressure(PVTWell(PVTSelect)) - MinPressure(PVTWell(PVTSelect)))
         Else
             ' 14.503795425705976 psi per bar. Paired with 0.06894747 further down.
-            PressurePVT(PVTSelect, 2) = Val(txtPressurePVT.Text) * 14.503795425705976
-            MaxDiffPressure = Abs(MaxPressure(PVTWell(PVTSelect)) - MinPressure(PVTWell(PVTSelect))) * 14.503795425705976
-            PressurePVT(PVTSelect, 1) = PressurePVT(PVTSelect, 1) * 14.503795425705976
-            PressurePVT(PVTSelect, 3) = PressurePVT(PVTSelect, 3) * 14.503795425705976
+            PressurePVT(PVTSelect, 2) = Val(txtPressurePVT.Text) * bartopsi
+            MaxDiffPressure = Abs(MaxPressure(PVTWell(PVTSelect)) - MinPressure(PVTWell(PVTSelect))) * bartopsi
+            PressurePVT(PVTSelect, 1) = PressurePVT(PVTSelect, 1) * bartopsi
+            PressurePVT(PVTSelect, 3) = PressurePVT(PVTSelect, 3) * bartopsi
         End If
 
         ' The line is stored as depth = C + pressure / gradient, in feet and psi. For example,
@@ -281,8 +281,8 @@ Partial Public Class frmMain
         ' An end pressure of 0 means it was never set. It becomes the well's pressure range
         ' widened by the tolerance fraction, e.g. 2000 to 3000 psi with 0.1 gives 1900 and 3100. A
         ' non-zero end pressure is kept.
-        If PressurePVT(PVTSelect, 1) = 0 Then PressurePVT(PVTSelect, 1) = (MinPressure(PVTWell(PVTSelect)) * If(PressureUnits = 1, 14.503795425705976, 1) - PVTGradXTolerance * MaxDiffPressure)
-        If PressurePVT(PVTSelect, 3) = 0 Then PressurePVT(PVTSelect, 3) = (MaxPressure(PVTWell(PVTSelect)) * If(PressureUnits = 1, 14.503795425705976, 1) + PVTGradXTolerance * MaxDiffPressure)
+        If PressurePVT(PVTSelect, 1) = 0 Then PressurePVT(PVTSelect, 1) = (MinPressure(PVTWell(PVTSelect)) * If(PressureUnits = 1, bartopsi, 1) - PVTGradXTolerance * MaxDiffPressure)
+        If PressurePVT(PVTSelect, 3) = 0 Then PressurePVT(PVTSelect, 3) = (MaxPressure(PVTWell(PVTSelect)) * If(PressureUnits = 1, bartopsi, 1) + PVTGradXTolerance * MaxDiffPressure)
 
         ' Abs keeps point 1 shallower and point 3 deeper than the reference point, whichever end
         ' pressure is larger.
@@ -298,14 +298,14 @@ Partial Public Class frmMain
                 ' The text converts implicitly and raises an error on a non-numeric entry.
                 DepthPVT(PVTSelect, 3) = txtGradMaxDepth.Text
             Else
-                DepthPVT(PVTSelect, 3) = txtGradMaxDepth.Text * 3.280839895013123
+                DepthPVT(PVTSelect, 3) = txtGradMaxDepth.Text * metretofeet
             End If
             PressurePVT(PVTSelect, 3) = PressurePVT(PVTSelect, 2) + (DepthPVT(PVTSelect, 3) - DepthPVT(PVTSelect, 2)) / (1 / WellPVTGradient(PVTSelect))
         ElseIf txtGradMinDepth.Text <> "" And txtGradMaxDepth.Text = "" Then
             If DepthUnits = 0 Then
                 DepthPVT(PVTSelect, 1) = txtGradMinDepth.Text
             Else
-                DepthPVT(PVTSelect, 1) = txtGradMinDepth.Text * 3.280839895013123
+                DepthPVT(PVTSelect, 1) = txtGradMinDepth.Text * metretofeet
             End If
             PressurePVT(PVTSelect, 1) = PressurePVT(PVTSelect, 2) + (DepthPVT(PVTSelect, 1) - DepthPVT(PVTSelect, 2)) / (1 / WellPVTGradient(PVTSelect))
         ElseIf txtGradMinDepth.Text <> "" And txtGradMaxDepth.Text <> "" Then
@@ -313,8 +313,8 @@ Partial Public Class frmMain
                 DepthPVT(PVTSelect, 3) = txtGradMaxDepth.Text
                 DepthPVT(PVTSelect, 1) = txtGradMinDepth.Text
             Else
-                DepthPVT(PVTSelect, 3) = txtGradMaxDepth.Text * 3.280839895013123
-                DepthPVT(PVTSelect, 1) = txtGradMinDepth.Text * 3.280839895013123
+                DepthPVT(PVTSelect, 3) = txtGradMaxDepth.Text * metretofeet
+                DepthPVT(PVTSelect, 1) = txtGradMinDepth.Text * metretofeet
             End If
             PressurePVT(PVTSelect, 3) = PressurePVT(PVTSelect, 2) + (DepthPVT(PVTSelect, 3) - DepthPVT(PVTSelect, 2)) / (1 / WellPVTGradient(PVTSelect))
             PressurePVT(PVTSelect, 1) = PressurePVT(PVTSelect, 2) + (DepthPVT(PVTSelect, 1) - DepthPVT(PVTSelect, 2)) / (1 / WellPVTGradient(PVTSelect))
@@ -322,14 +322,14 @@ Partial Public Class frmMain
         ' Everything above works in feet and psi, so the end points go back to the display units
         ' only after the depth-limit block.
         If DepthUnits = 1 Then
-            DepthPVT(PVTSelect, 1) = DepthPVT(PVTSelect, 1) * 0.3048
-            DepthPVT(PVTSelect, 2) = DepthPVT(PVTSelect, 2) * 0.3048
-            DepthPVT(PVTSelect, 3) = DepthPVT(PVTSelect, 3) * 0.3048
+            DepthPVT(PVTSelect, 1) = DepthPVT(PVTSelect, 1) * feettometre
+            DepthPVT(PVTSelect, 2) = DepthPVT(PVTSelect, 2) * feettometre
+            DepthPVT(PVTSelect, 3) = DepthPVT(PVTSelect, 3) * feettometre
         End If
         If PressureUnits = 1 Then
-            PressurePVT(PVTSelect, 1) = PressurePVT(PVTSelect, 1) * 0.06894747
-            PressurePVT(PVTSelect, 2) = PressurePVT(PVTSelect, 2) * 0.06894747
-            PressurePVT(PVTSelect, 3) = PressurePVT(PVTSelect, 3) * 0.06894747
+            PressurePVT(PVTSelect, 1) = PressurePVT(PVTSelect, 1) * psitobar
+            PressurePVT(PVTSelect, 2) = PressurePVT(PVTSelect, 2) * psitobar
+            PressurePVT(PVTSelect, 3) = PressurePVT(PVTSelect, 3) * psitobar
         End If
         Display_PVT_Data(PVTSelect)
 

@@ -70,12 +70,12 @@ Partial Public Class frmMain
                 ' → 1450.38 psi.
                 If DepthUnits = 1 Then
                     For i = 1 To SelectNumberPoints
-                        SelectDepth(i) = SelectDepth(i) * 3.280839895013123
+                        SelectDepth(i) = SelectDepth(i) * metretofeet
                     Next i
                 End If
                 If PressureUnits = 1 Then
                     For i = 1 To SelectNumberPoints
-                        SelectPressure(i) = SelectPressure(i) * 14.503795425705976
+                        SelectPressure(i) = SelectPressure(i) * bartopsi
                     Next i
                 End If
                 BGrad = 0.0
@@ -93,12 +93,12 @@ Partial Public Class frmMain
                 ' Turns the selection arrays back into the chart's units after the fit.
                 If DepthUnits = 1 Then
                     For i = 1 To SelectNumberPoints
-                        SelectDepth(i) = SelectDepth(i) / 3.280839895013123
+                        SelectDepth(i) = SelectDepth(i) / metretofeet
                     Next i
                 End If
                 If PressureUnits = 1 Then
                     For i = 1 To SelectNumberPoints
-                        SelectPressure(i) = SelectPressure(i) / 14.503795425705976
+                        SelectPressure(i) = SelectPressure(i) / bartopsi
                     Next i
                 End If
             End If
@@ -229,7 +229,7 @@ Partial Public Class frmMain
                 P = Math.Min(P, chartMain.ChartAreas("Default").AxisY.Maximum)
                 P = Math.Max(P, chartMain.ChartAreas("Default").AxisY.Minimum)
                 If DepthUnits = 1 Then
-                    P = P * 3.280839895013123 ' ft
+                    P = P * metretofeet ' ft
                 End If
                 ' Keeps the dragged point on its fluid line: pressure = (depth − CConstant) ×
                 ' WellPVTGradient, with depth in ft and the gradient in psi/ft. For example,
@@ -238,12 +238,12 @@ Partial Public Class frmMain
                 If DepthUnits = 1 Then
                     ' 3.280839895013123 × 0.3048 = 1, so this turns P back into the metres it was
                     ' read in. The stored Y value is unchanged apart from rounding.
-                    P = P * 0.3048  ' m
+                    P = P * feettometre  ' m
                 End If
                 If PressureUnits = 1 Then
                     ' 4500 psi × 0.06894747 ≈ 310.26 bar. Depth and pressure are worked out in ft
                     ' and psi first, then converted back to the chart's own units.
-                    Wghted_PressureATZ = Wghted_PressureATZ * 0.06894747  ' convert from psia to barsa
+                    Wghted_PressureATZ = Wghted_PressureATZ * psitobar  ' convert from psia to barsa
                 End If
                 selectedDataPoint.YValues(0) = P
                 selectedDataPoint.XValue = Wghted_PressureATZ
@@ -388,9 +388,9 @@ Partial Public Class frmMain
                 Dim PP3 As Double
                 ' Depths are converted to ft so they match the ft-based CConstant and gradient.
                 If DepthUnits = 1 Then
-                    PP1 = chartExcess.Series(PVTSeriesName(selectedPVTSeries)).Points(0).YValues(0) * 3.280839895013123
-                    PP2 = chartExcess.Series(PVTSeriesName(selectedPVTSeries)).Points(1).YValues(0) * 3.280839895013123
-                    PP3 = chartExcess.Series(PVTSeriesName(selectedPVTSeries)).Points(2).YValues(0) * 3.280839895013123
+                    PP1 = chartExcess.Series(PVTSeriesName(selectedPVTSeries)).Points(0).YValues(0) * metretofeet
+                    PP2 = chartExcess.Series(PVTSeriesName(selectedPVTSeries)).Points(1).YValues(0) * metretofeet
+                    PP3 = chartExcess.Series(PVTSeriesName(selectedPVTSeries)).Points(2).YValues(0) * metretofeet
                 Else
                     PP1 = chartExcess.Series(PVTSeriesName(selectedPVTSeries)).Points(0).YValues(0)
                     PP2 = chartExcess.Series(PVTSeriesName(selectedPVTSeries)).Points(1).YValues(0)
@@ -404,14 +404,14 @@ Partial Public Class frmMain
                 ' Depths go back to metres for storage and display, and pressures go to bar below
                 ' when bar is the active unit.
                 If DepthUnits = 1 Then
-                    PP1 = PP1 * 0.3048
-                    PP2 = PP2 * 0.3048
-                    PP3 = PP3 * 0.3048
+                    PP1 = PP1 * feettometre
+                    PP2 = PP2 * feettometre
+                    PP3 = PP3 * feettometre
                 End If
                 If PressureUnits = 1 Then
-                    Wghted_PressureATZ = Wghted_PressureATZ * 0.06894747  ' convert from psia to barsa
-                    Wghted_PressureATZ1 = Wghted_PressureATZ1 * 0.06894747  ' convert from psia to barsa
-                    Wghted_PressureATZ2 = Wghted_PressureATZ2 * 0.06894747  ' convert from psia to barsa
+                    Wghted_PressureATZ = Wghted_PressureATZ * psitobar  ' convert from psia to barsa
+                    Wghted_PressureATZ1 = Wghted_PressureATZ1 * psitobar  ' convert from psia to barsa
+                    Wghted_PressureATZ2 = Wghted_PressureATZ2 * psitobar  ' convert from psia to barsa
                 End If
                 ' PVT slots are 1-based (1..3) and chart points are 0-based (0..2). This series is
                 ' expected to hold exactly three points.

@@ -263,15 +263,15 @@ Partial Public Class frmMain
                         ' gives zero anyway.
                         If DepthMD(i, j) <> 0 Then
                             ' Metres to feet. For example, 304.8 m / 0.3048 = 1000 ft.
-                            DepthMD(i, j) = DepthMD(i, j) / 0.3048
+                            DepthMD(i, j) = DepthMD(i, j) / feettometre
                         End If
                         If Depth(i, j) <> 0 Then
-                            Depth(i, j) = Depth(i, j) / 0.3048
+                            Depth(i, j) = Depth(i, j) / feettometre
                         End If
                     Next j
                     For j = 1 To NoPoints_PD(i)
                         If LDepth(i, j) <> 0 Then
-                            LDepth(i, j) = LDepth(i, j) / 0.3048
+                            LDepth(i, j) = LDepth(i, j) / feettometre
                         End If
                     Next j
                     ' Each well's series is rebuilt right after its own arrays are converted, so
@@ -287,7 +287,7 @@ Partial Public Class frmMain
                     ' Each PVT fluid holds exactly three depths. They are converted without a zero
                     ' check.
                     For j = 1 To 3
-                        DepthPVT(i, j) = DepthPVT(i, j) / 0.3048
+                        DepthPVT(i, j) = DepthPVT(i, j) / feettometre
                     Next j
                     Display_PVT_Data(i)
                 Next i
@@ -298,7 +298,7 @@ Partial Public Class frmMain
                     For j = 1 To NoPoints_Logs(i)
                         ' Log depths are converted without a zero check, over NoPoints_Logs(i)
                         ' entries per log.
-                        LogDepth(i, j) = LogDepth(i, j) / 0.3048
+                        LogDepth(i, j) = LogDepth(i, j) / feettometre
                     Next j
                     Display_Log_Data(LogWell(i), i)
                 Next i
@@ -309,7 +309,7 @@ Partial Public Class frmMain
 
                     ' 3.280839895013123 equals 1 / 0.3048, so this matches the division used for
                     ' the other depth arrays.
-                    YInter(i) = YInter(i) * 3.280839895013123
+                    YInter(i) = YInter(i) * metretofeet
 
                     chartMain.Series(IntersectName(i)).Points.Clear()
                     chartMain.Series(IntersectName(i)).Points.AddXY(XInter(i), YInter(i))
@@ -345,16 +345,16 @@ Partial Public Class frmMain
                     For j = 1 To NoPoints_PD(i)
                         If DepthMD(i, j) <> 0 Then
                             ' Feet to metres. For example, 1000 ft * 0.3048 = 304.8 m.
-                            DepthMD(i, j) = DepthMD(i, j) * 0.3048
+                            DepthMD(i, j) = DepthMD(i, j) * feettometre
                         End If
                         If Depth(i, j) <> 0 Then
-                            Depth(i, j) = Depth(i, j) * 0.3048
+                            Depth(i, j) = Depth(i, j) * feettometre
                         End If
                     Next j
 
                     For j = 1 To NoPoints_PD(i)
                         If LDepth(i, j) <> 0 Then
-                            LDepth(i, j) = LDepth(i, j) * 0.3048
+                            LDepth(i, j) = LDepth(i, j) * feettometre
                         End If
                     Next j
                     Series_AddXY(i)
@@ -365,7 +365,7 @@ Partial Public Class frmMain
             If NoPVTFluids > 0 Then
                 For j = 1 To NoPVTFluids
                     For k = 1 To 3
-                        DepthPVT(j, k) = DepthPVT(j, k) * 0.3048
+                        DepthPVT(j, k) = DepthPVT(j, k) * feettometre
                     Next k
                     Display_PVT_Data(j)
                 Next j
@@ -374,7 +374,7 @@ Partial Public Class frmMain
             If NoLogs > 0 Then
                 For j = 1 To NoLogs
                     For k = 1 To NoPoints_Logs(j)
-                        LogDepth(j, k) = LogDepth(j, k) * 0.3048
+                        LogDepth(j, k) = LogDepth(j, k) * feettometre
                     Next k
                     Display_Log_Data(LogWell(j), j)
                 Next j
@@ -384,7 +384,7 @@ Partial Public Class frmMain
                 For j = 1 To NoIntersects
                     ' Intersection depth goes from feet to metres using the same factor as the
                     ' arrays above.
-                    YInter(j) = YInter(j) * 0.3048
+                    YInter(j) = YInter(j) * feettometre
                     chartMain.Series(IntersectName(j)).Points.Clear()
                     chartMain.Series(IntersectName(j)).Points.AddXY(XInter(j), YInter(j))
                     IntersectLabel(j) = Format(XInter(j), "0.0000") & " " & If(PressureUnits = 0, "psi", "bar") & " " & Format(YInter(j), "0.0000") & " " & If(DepthUnits = 0, "feet", "metres")
@@ -488,13 +488,13 @@ Partial Public Class frmMain
                     For j = 1 To NoPoints_PD(i)
                         If Pressure(i, j) <> 0 Then
                             ' Bar to psi. For example, 100 bar * 14.503795425705976 ≈ 1450.38 psi.
-                            Pressure(i, j) = Pressure(i, j) * 14.503795425705976
+                            Pressure(i, j) = Pressure(i, j) * bartopsi
                         End If
                         If HBPressure(i, j) <> 0 Then
-                            HBPressure(i, j) = HBPressure(i, j) * 14.503795425705976
+                            HBPressure(i, j) = HBPressure(i, j) * bartopsi
                         End If
                         If HAPressure(i, j) <> 0 Then
-                            HAPressure(i, j) = HAPressure(i, j) * 14.503795425705976
+                            HAPressure(i, j) = HAPressure(i, j) * bartopsi
                         End If
                     Next j
                     Series_AddXY(i)
@@ -507,7 +507,7 @@ Partial Public Class frmMain
                 For k = 1 To NoPVTFluids
                     For l = 1 To 3
                         ' PVT pressures are converted without a zero check, three per fluid.
-                        PressurePVT(k, l) = PressurePVT(k, l) * 14.503795425705976
+                        PressurePVT(k, l) = PressurePVT(k, l) * bartopsi
                     Next l
                     Display_PVT_Data(k)
                 Next k
@@ -525,7 +525,7 @@ Partial Public Class frmMain
                 For o = 1 To NoIntersects
                     ' Only the pressure coordinate of an intersection changes; its depth stays as
                     ' it is.
-                    XInter(o) = XInter(o) * 14.503795425705976
+                    XInter(o) = XInter(o) * bartopsi
                     chartMain.Series(IntersectName(o)).Points.Clear()
                     chartMain.Series(IntersectName(o)).Points.AddXY(XInter(o), YInter(o))
                     IntersectLabel(o) = Format(XInter(o), "0.0000") & " " & If(PressureUnits = 0, "psi", "bar") & " " & Format(YInter(o), "0.0000") & " " & If(DepthUnits = 0, "feet", "metres")
@@ -551,13 +551,13 @@ Partial Public Class frmMain
                     For j = 1 To NoPoints_PD(i)
                         If Pressure(i, j) <> 0 Then
                             ' Psi to bar, the inverse of the multiplication in the psi branch.
-                            Pressure(i, j) = Pressure(i, j) / 14.503795425705976
+                            Pressure(i, j) = Pressure(i, j) / bartopsi
                         End If
                         If HBPressure(i, j) <> 0 Then
-                            HBPressure(i, j) = HBPressure(i, j) / 14.503795425705976
+                            HBPressure(i, j) = HBPressure(i, j) / bartopsi
                         End If
                         If HAPressure(i, j) <> 0 Then
-                            HAPressure(i, j) = HAPressure(i, j) / 14.503795425705976
+                            HAPressure(i, j) = HAPressure(i, j) / bartopsi
                         End If
 
                     Next j
@@ -570,7 +570,7 @@ Partial Public Class frmMain
                 'Convert from psi to bar
                 For j = 1 To NoPVTFluids
                     For k = 1 To 3
-                        PressurePVT(j, k) = PressurePVT(j, k) / 14.503795425705976
+                        PressurePVT(j, k) = PressurePVT(j, k) / bartopsi
                     Next k
                     Display_PVT_Data(j)
                 Next j
@@ -587,7 +587,7 @@ Partial Public Class frmMain
                 For m = 1 To NoIntersects
                     ' 0.06894747 is close to 1 / 14.503795425705976, so 1450.38 psi becomes about
                     ' 100.0 bar. A round trip may still drift slightly in the last digits.
-                    XInter(m) = XInter(m) * 0.06894747
+                    XInter(m) = XInter(m) * psitobar
                     chartMain.Series(IntersectName(m)).Points.Clear()
                     chartMain.Series(IntersectName(m)).Points.AddXY(XInter(m), YInter(m))
                     IntersectLabel(m) = Format(XInter(m), "0.0000") & " " & If(PressureUnits = 0, "psi", "bar") & " " & Format(YInter(m), "0.0000") & " " & If(DepthUnits = 0, "feet", "metres")

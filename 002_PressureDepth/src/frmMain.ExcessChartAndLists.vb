@@ -81,11 +81,11 @@ Partial Public Class frmMain
         For j = 1 To NoPoints_PD(ExcessWell)
             'this converts the depths to feet if needed to
             If Shared_Variables.DepthUnits = 1 Then
-                Depth(ExcessWell, j) = Depth(ExcessWell, j) * 3.280839895013123
+                Depth(ExcessWell, j) = Depth(ExcessWell, j) * metretofeet
             End If
             'this converts pressures to psi if needed to
             If Shared_Variables.PressureUnits = 1 Then
-                Pressure(ExcessWell, j) = Pressure(ExcessWell, j) * 14.503795425705976
+                Pressure(ExcessWell, j) = Pressure(ExcessWell, j) * bartopsi
             End If
             ' Dividing by 1/gradient is multiplying by the gradient, giving pressure on the fluid
             ' line: depth 5000 ft, CConstant 1000, gradient 0.433 psi/ft gives 4000 * 0.433 = 1732
@@ -94,14 +94,14 @@ Partial Public Class frmMain
             ExcessPressure(ExcessWell, j) = Pressure(ExcessWell, j) - ExcessPressureCalc(ExcessWell, j)
             'Converts the depths back to meters if it is in feet
             If Shared_Variables.DepthUnits = 1 Then
-                Depth(ExcessWell, j) = Depth(ExcessWell, j) * 0.3048
+                Depth(ExcessWell, j) = Depth(ExcessWell, j) * feettometre
             End If
             'Convert the pressure back to kpa if needed
             If Shared_Variables.PressureUnits = 1 Then
-                Pressure(ExcessWell, j) = Pressure(ExcessWell, j) * 0.06894747
+                Pressure(ExcessWell, j) = Pressure(ExcessWell, j) * psitobar
                 ' Excess pressure is converted with the same factor as the measured pressure so
                 ' both are plotted in the stored pressure units.
-                ExcessPressure(ExcessWell, j) = ExcessPressure(ExcessWell, j) * 0.06894747
+                ExcessPressure(ExcessWell, j) = ExcessPressure(ExcessWell, j) * psitobar
             End If
             Me.chartExcess.Series(WellName(ExcessWell)).Points.AddXY(ExcessPressure(ExcessWell, j), Depth(ExcessWell, j))
             ' Marker size scales with mobility: min 1, max 11, marker sizes 4 to 14 and mobility 6
@@ -131,17 +131,17 @@ Partial Public Class frmMain
             Me.chartExcess.Series("Ghost" + PVTSeriesName(j)).Points.Clear()
             For i = 1 To 3
                 If Shared_Variables.DepthUnits = 1 Then
-                    DepthPVT(j, i) = DepthPVT(j, i) * 3.280839895013123
+                    DepthPVT(j, i) = DepthPVT(j, i) * metretofeet
                 End If
                 ' The pressure on fluid j's line minus the pressure on the selected line at the
                 ' same depth, so each fluid is drawn relative to the selected one; the selected
                 ' fluid itself gives zero.
                 ExcessPVTPressureCalc(j, i) = ((DepthPVT(j, i) - CConstant(j)) / (1 / WellPVTGradient(j))) - ((DepthPVT(j, i) - CConstant(ExcessGradient)) / (1 / WellPVTGradient(ExcessGradient)))
                 If Shared_Variables.DepthUnits = 1 Then
-                    DepthPVT(j, i) = DepthPVT(j, i) * 0.3048
+                    DepthPVT(j, i) = DepthPVT(j, i) * feettometre
                 End If
                 If Shared_Variables.PressureUnits = 1 Then
-                    ExcessPVTPressureCalc(j, i) = ExcessPVTPressureCalc(j, i) * 0.06894747
+                    ExcessPVTPressureCalc(j, i) = ExcessPVTPressureCalc(j, i) * psitobar
                 End If
                 Me.chartExcess.Series(PVTSeriesName(j)).Points.AddXY(ExcessPVTPressureCalc(j, i), DepthPVT(j, i))
                 Me.chartExcess.Series("Ghost" + PVTSeriesName(j)).Points.AddXY(0.1, DepthPVT(j, i))
@@ -159,14 +159,14 @@ Partial Public Class frmMain
             Dim XInterPsi As Double = XInter(j)
             Dim YInterFt As Double = YInter(j)
             If Shared_Variables.PressureUnits = 1 Then
-                XInterPsi = XInter(j) * 14.503795425705976
+                XInterPsi = XInter(j) * bartopsi
             End If
             If Shared_Variables.DepthUnits = 1 Then
-                YInterFt = YInter(j) * 3.280839895013123
+                YInterFt = YInter(j) * metretofeet
             End If
             ExcessInterPressure(j) = XInterPsi - ((YInterFt - CConstant(ExcessGradient)) / (1 / WellPVTGradient(ExcessGradient)))
             If Shared_Variables.PressureUnits = 1 Then
-                ExcessInterPressure(j) = ExcessInterPressure(j) * 0.06894747
+                ExcessInterPressure(j) = ExcessInterPressure(j) * psitobar
             End If
             Me.chartExcess.Series(IntersectName(j)).Points.AddXY(ExcessInterPressure(j), YInter(j))
             Me.chartExcess.Series(IntersectName(j)).Points(0).Label = IntersectLabel(j)

@@ -37,7 +37,7 @@ Partial Public Class frmMain
             ' ft per metre) so that the fit and the stored constants are always in feet.
             If DepthUnits = 1 Then
                 For XVariable = 1 To SelectNumberPoints
-                    SelectDepth(XVariable) = SelectDepth(XVariable) * 3.280839895013123
+                    SelectDepth(XVariable) = SelectDepth(XVariable) * metretofeet
                 Next
             End If
 
@@ -45,7 +45,7 @@ Partial Public Class frmMain
             ' (14.5038 psi per bar), so CConstant and WellPVTGradient always stay in feet and psi.
             If PressureUnits = 1 Then
                 For XVariable = 1 To SelectNumberPoints
-                    SelectPressure(XVariable) = SelectPressure(XVariable) * 14.503795425705976
+                    SelectPressure(XVariable) = SelectPressure(XVariable) * bartopsi
                 Next
             End If
 
@@ -115,15 +115,15 @@ Partial Public Class frmMain
             ' constant and gradient stay in feet and psi for later calculations such as the
             ' pressure difference.
             If DepthUnits = 1 Then
-                DepthPVT(NoPVTFluids, 1) = MinPointDepth * 0.3048
-                DepthPVT(NoPVTFluids, 2) = MidPointDepth * 0.3048
-                DepthPVT(NoPVTFluids, 3) = MaxPointDepth * 0.3048
+                DepthPVT(NoPVTFluids, 1) = MinPointDepth * feettometre
+                DepthPVT(NoPVTFluids, 2) = MidPointDepth * feettometre
+                DepthPVT(NoPVTFluids, 3) = MaxPointDepth * feettometre
             End If
 
             If PressureUnits = 1 Then
-                PressurePVT(NoPVTFluids, 1) = PressurePVT(NoPVTFluids, 1) * 0.06894747
-                PressurePVT(NoPVTFluids, 2) = PressurePVT(NoPVTFluids, 2) * 0.06894747
-                PressurePVT(NoPVTFluids, 3) = PressurePVT(NoPVTFluids, 3) * 0.06894747
+                PressurePVT(NoPVTFluids, 1) = PressurePVT(NoPVTFluids, 1) * psitobar
+                PressurePVT(NoPVTFluids, 2) = PressurePVT(NoPVTFluids, 2) * psitobar
+                PressurePVT(NoPVTFluids, 3) = PressurePVT(NoPVTFluids, 3) * psitobar
             End If
 
             ' The fluid-type dialog hands back its choice through SharedPVTType. Only "Gas", "Oil"
@@ -541,7 +541,7 @@ Partial Public Class frmMain
                     ' The typed depth is converted to feet because the stored constants are in
                     ' feet.
                     If DepthUnits = 1 Then
-                        DepthValue = Val(DepthText) * 3.280839895013123
+                        DepthValue = Val(DepthText) * metretofeet
                     Else
                         DepthValue = Val(DepthText)
                     End If
@@ -562,7 +562,7 @@ Partial Public Class frmMain
                     DistanceDP = Math.Abs(Pressure1 - Pressure2)
 
                     If PressureUnits = 1 Then
-                        DistanceDP = DistanceDP * 0.06894747
+                        DistanceDP = DistanceDP * psitobar
                     End If
                     If PressureUnits = 0 Then
                         PressureUnitText = "psi"

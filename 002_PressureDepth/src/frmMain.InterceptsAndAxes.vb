@@ -39,8 +39,8 @@ Partial Public Class frmMain
                         ' before pressure is converted. From here on both values are in display
                         ' units (feet to metres, psi to bar), and those converted values are what
                         ' get stored and plotted.
-                        If DepthUnits = 1 Then Yintersect = (Yintersect * 0.3048)
-                        If PressureUnits = 1 Then Xintersect = (Xintersect * 0.06894747)
+                        If DepthUnits = 1 Then Yintersect = (Yintersect * feettometre)
+                        If PressureUnits = 1 Then Xintersect = (Xintersect * psitobar)
 
                         'Results are displayed to the user
                         Dim StrPressureUnits As String
@@ -170,7 +170,7 @@ Partial Public Class frmMain
                         Pressure1 = -CConstant(SelectGradient1) / (1 / WellPVTGradient(SelectGradient1))
                         Pressure2 = -CConstant(SelectGradient2) / (1 / WellPVTGradient(SelectGradient2))
                         PDiff = Math.Abs(Pressure1 - Pressure2)
-                        If PressureUnits = 1 Then PDiff = (PDiff * 0.06894747)
+                        If PressureUnits = 1 Then PDiff = (PDiff * psitobar)
 
                         Dim DiffMessage As String
                         Dim DiffStyle As MsgBoxStyle

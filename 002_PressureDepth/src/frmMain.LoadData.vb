@@ -847,13 +847,13 @@ Partial Public Class frmMain
 
                     'Convert TVD and Pressures if required
                     If (DepthUnits = 1) Then
-                        DepthPVT(g, 2) = DepthPVT(g, 2) * 3.280839895013123 ' Convert to feet
+                        DepthPVT(g, 2) = DepthPVT(g, 2) * metretofeet ' Convert to feet
                     End If
 
                     If (PressureUnits = 1) Then
-                        PressurePVT(g, 1) = PressurePVT(g, 1) * 14.503795425705976 ' Convert to psi
-                        PressurePVT(g, 2) = PressurePVT(g, 2) * 14.503795425705976 ' Convert to psi
-                        PressurePVT(g, 3) = PressurePVT(g, 3) * 14.503795425705976 ' Convert to psi
+                        PressurePVT(g, 1) = PressurePVT(g, 1) * bartopsi ' Convert to psi
+                        PressurePVT(g, 2) = PressurePVT(g, 2) * bartopsi ' Convert to psi
+                        PressurePVT(g, 3) = PressurePVT(g, 3) * bartopsi ' Convert to psi
                     End If
 
                     'Calculate other parameters
@@ -868,15 +868,15 @@ Partial Public Class frmMain
 
                     ' Only the three line depths go back to metres; CConstant stays in feet.
                     If (DepthUnits = 1) Then
-                        DepthPVT(g, 1) = DepthPVT(g, 1) * 0.3048 ' Convert to meters
-                        DepthPVT(g, 2) = DepthPVT(g, 2) * 0.3048 ' Convert to meters
-                        DepthPVT(g, 3) = DepthPVT(g, 3) * 0.3048 ' Convert to meters
+                        DepthPVT(g, 1) = DepthPVT(g, 1) * feettometre ' Convert to meters
+                        DepthPVT(g, 2) = DepthPVT(g, 2) * feettometre ' Convert to meters
+                        DepthPVT(g, 3) = DepthPVT(g, 3) * feettometre ' Convert to meters
                     End If
 
                     If (PressureUnits = 1) Then
-                        PressurePVT(g, 1) = PressurePVT(g, 1) * 0.06894747 ' Convert to bar
-                        PressurePVT(g, 2) = PressurePVT(g, 2) * 0.06894747 ' Convert to bar
-                        PressurePVT(g, 3) = PressurePVT(g, 3) * 0.06894747 ' Convert to bar
+                        PressurePVT(g, 1) = PressurePVT(g, 1) * psitobar ' Convert to bar
+                        PressurePVT(g, 2) = PressurePVT(g, 2) * psitobar ' Convert to bar
+                        PressurePVT(g, 3) = PressurePVT(g, 3) * psitobar ' Convert to bar
                     End If
 
                     'Update gradient

@@ -641,15 +641,15 @@ Partial Public Class frmMain
                 ' feet (3.28084 = 1 / 0.3048) before the line math. It is converted back right
                 ' after.
                 If (DepthUnits = 1) Then
-                    DepthPVT(index, 2) *= 3.280839895013123
+                    DepthPVT(index, 2) *= metretofeet
                 End If
 
                 ' The pressures are taken from bar into psi (14.5038 psi per bar) for the same
                 ' reason, and are converted back at the end of this loop.
                 If (PressureUnits = 1) Then
-                    PressurePVT(index, 1) *= 14.503795425705976
-                    PressurePVT(index, 2) *= 14.503795425705976
-                    PressurePVT(index, 3) *= 14.503795425705976
+                    PressurePVT(index, 1) *= bartopsi
+                    PressurePVT(index, 2) *= bartopsi
+                    PressurePVT(index, 3) *= bartopsi
                 End If
 
                 ' The line is depth = CConstant + P / gradient. For the water example, 7660 -
@@ -667,15 +667,15 @@ Partial Public Class frmMain
                 ' This returns the depths to metres once the ends have been placed, so the values
                 ' shown are in the units currently selected.
                 If (DepthUnits = 1) Then
-                    DepthPVT(index, 1) *= 0.3048
-                    DepthPVT(index, 2) *= 0.3048
-                    DepthPVT(index, 3) *= 0.3048
+                    DepthPVT(index, 1) *= feettometre
+                    DepthPVT(index, 2) *= feettometre
+                    DepthPVT(index, 3) *= feettometre
                 End If
 
                 If (PressureUnits = 1) Then
-                    PressurePVT(index, 1) *= 0.06894747
-                    PressurePVT(index, 2) *= 0.06894747
-                    PressurePVT(index, 3) *= 0.06894747
+                    PressurePVT(index, 1) *= psitobar
+                    PressurePVT(index, 2) *= psitobar
+                    PressurePVT(index, 3) *= psitobar
                 End If
 
 

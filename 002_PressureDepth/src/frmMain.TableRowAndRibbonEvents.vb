@@ -133,42 +133,42 @@ Partial Public Class frmMain
                     ' "12.500000".
                     txtGradientValueTo.Text = Format(doubleValueFrom, "F6")
                 ElseIf (cboGradientFrom.SelectedIndex = 1) Then
-                    txtGradientValueTo.Text = Format(doubleValueFrom / 0.3048, "F6")
+                    txtGradientValueTo.Text = Format(doubleValueFrom / feettometre, "F6")
                 ElseIf (cboGradientFrom.SelectedIndex = 2) Then
-                    txtGradientValueTo.Text = Format(doubleValueFrom * 0.06894747, "F6")
+                    txtGradientValueTo.Text = Format(doubleValueFrom * psitobar, "F6")
                 ElseIf (cboGradientFrom.SelectedIndex = 3) Then
-                    txtGradientValueTo.Text = Format(doubleValueFrom * 0.06894747 / 0.3048, "F6")
+                    txtGradientValueTo.Text = Format(doubleValueFrom * psitobar / feettometre, "F6")
                 End If
             ElseIf (cboGradientTo.SelectedIndex = 1) Then
                 ' bar/ft
                 If (cboGradientFrom.SelectedIndex = 0) Then
-                    txtGradientValueTo.Text = Format(doubleValueFrom / 3.280839895013123, "F6")
+                    txtGradientValueTo.Text = Format(doubleValueFrom / metretofeet, "F6")
                 ElseIf (cboGradientFrom.SelectedIndex = 1) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom, "F6")
                 ElseIf (cboGradientFrom.SelectedIndex = 2) Then
-                    txtGradientValueTo.Text = Format(doubleValueFrom * 0.06894747 / 3.280839895013123, "F6")
+                    txtGradientValueTo.Text = Format(doubleValueFrom * psitobar / metretofeet, "F6")
                 ElseIf (cboGradientFrom.SelectedIndex = 3) Then
-                    txtGradientValueTo.Text = Format(doubleValueFrom * 0.06894747, "F6")
+                    txtGradientValueTo.Text = Format(doubleValueFrom * psitobar, "F6")
                 End If
             ElseIf (cboGradientTo.SelectedIndex = 2) Then
                 ' psi/m
                 If (cboGradientFrom.SelectedIndex = 0) Then
-                    txtGradientValueTo.Text = Format(doubleValueFrom * 14.503795425705976, "F6")
+                    txtGradientValueTo.Text = Format(doubleValueFrom * bartopsi, "F6")
                 ElseIf (cboGradientFrom.SelectedIndex = 1) Then
-                    txtGradientValueTo.Text = Format(doubleValueFrom * 14.503795425705976 / 0.3048, "F6")
+                    txtGradientValueTo.Text = Format(doubleValueFrom * bartopsi / feettometre, "F6")
                 ElseIf (cboGradientFrom.SelectedIndex = 2) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom, "F6")
                 ElseIf (cboGradientFrom.SelectedIndex = 3) Then
-                    txtGradientValueTo.Text = Format(doubleValueFrom / 0.3048, "F6")
+                    txtGradientValueTo.Text = Format(doubleValueFrom / feettometre, "F6")
                 End If
             ElseIf (cboGradientTo.SelectedIndex = 3) Then
                 ' psi/ft
                 If (cboGradientFrom.SelectedIndex = 0) Then
-                    txtGradientValueTo.Text = Format(doubleValueFrom * 14.503795425705976 / 3.280839895013123, "F6")
+                    txtGradientValueTo.Text = Format(doubleValueFrom * bartopsi / metretofeet, "F6")
                 ElseIf (cboGradientFrom.SelectedIndex = 1) Then
-                    txtGradientValueTo.Text = Format(doubleValueFrom * 14.503795425705976, "F6")
+                    txtGradientValueTo.Text = Format(doubleValueFrom * bartopsi, "F6")
                 ElseIf (cboGradientFrom.SelectedIndex = 2) Then
-                    txtGradientValueTo.Text = Format(doubleValueFrom / 3.280839895013123, "F6")
+                    txtGradientValueTo.Text = Format(doubleValueFrom / metretofeet, "F6")
                 ElseIf (cboGradientFrom.SelectedIndex = 3) Then
                     txtGradientValueTo.Text = Format(doubleValueFrom, "F6")
                 End If
