@@ -496,7 +496,7 @@ Partial Public Class frmMain
     End Function
 
     Private Sub lstWellName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstWellName.SelectedIndexChanged
-        WellSelect = CInt(Me.lstWellName.SelectedIndex) + 1
+        WellSelect = Me.lstWellName.SelectedIndex + 1
         ' Only direct children of the panel are reset; text boxes and check boxes inside nested
         ' containers keep their values.
         For Each ctrl As Object In Me.TabPanelPressure.Controls

@@ -81,10 +81,10 @@ Partial Public Class frmMain
                         childSplits = Split_String(StrLine, " ")
 
                         If CStr(childSplits(0)) <> "" Then
-                            RawLogDepth(Zn) = CDbl(Double.Parse(CStr(childSplits(0)), style, provider))
+                            RawLogDepth(Zn) = Double.Parse(CStr(childSplits(0)), style, provider)
                         End If
                         If CStr(childSplits(1)) <> "" Then
-                            RawLogValue(Zn) = CDbl(Double.Parse(CStr(childSplits(1)), style, provider))
+                            RawLogValue(Zn) = Double.Parse(CStr(childSplits(1)), style, provider)
                         End If
 
                         ' The count is set to the index of the last line with both fields, so
