@@ -13,8 +13,7 @@ Partial Public Class frmMain
     ' Zoom via mouse selection
 #End Region
     Private Sub ChartMain_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles chartMain.MouseDown
-        Dim Chart1 As DataVisualization.Charting.Chart = chartMain
-        Dim HTR As HitTestResult = Chart1.HitTest(e.X, e.Y)
+        Dim HTR As HitTestResult = chartMain.HitTest(e.X, e.Y)
         ' A click on any scroll-bar element does nothing here, so scrolling never toggles a point
         ' or starts a drag.
         If HTR.ChartElementType = DataVisualization.Charting.ChartElementType.ScrollBarLargeDecrement Then
@@ -120,8 +119,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub chartExcess_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles chartExcess.MouseDown
-        Dim Chart1 As DataVisualization.Charting.Chart = chartExcess
-        Dim HTR As HitTestResult = Chart1.HitTest(e.X, e.Y)
+        Dim HTR As HitTestResult = chartExcess.HitTest(e.X, e.Y)
         If HTR.ChartElementType = DataVisualization.Charting.ChartElementType.ScrollBarLargeDecrement Then
         ElseIf HTR.ChartElementType = DataVisualization.Charting.ChartElementType.ScrollBarLargeIncrement Then
             Exit Sub
@@ -157,8 +155,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub ChartLog_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles ChartLog.MouseDown
-        Dim Chart1 As DataVisualization.Charting.Chart = ChartLog
-        Dim HTR As HitTestResult = Chart1.HitTest(e.X, e.Y)
+        Dim HTR As HitTestResult = ChartLog.HitTest(e.X, e.Y)
         If HTR.ChartElementType = DataVisualization.Charting.ChartElementType.ScrollBarLargeDecrement Then
         ElseIf HTR.ChartElementType = DataVisualization.Charting.ChartElementType.ScrollBarLargeIncrement Then
             Exit Sub
@@ -197,8 +194,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub ChartMain_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles chartMain.MouseMove
-        Dim Chart1 As DataVisualization.Charting.Chart = chartMain
-        Dim HTR As HitTestResult = Chart1.HitTest(e.X, e.Y)
+        Dim HTR As HitTestResult = chartMain.HitTest(e.X, e.Y)
         If HTR.ChartElementType = DataVisualization.Charting.ChartElementType.ScrollBarLargeDecrement Then
         ElseIf HTR.ChartElementType = DataVisualization.Charting.ChartElementType.ScrollBarLargeIncrement Then
             Exit Sub
@@ -260,8 +256,7 @@ Partial Public Class frmMain
     Private Sub chartExcess_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles chartExcess.MouseMove
         Try
             Dim i As Integer = 1
-            Dim Chart1 As DataVisualization.Charting.Chart = chartExcess
-            Dim HTR As HitTestResult = Chart1.HitTest(e.X, e.Y)
+            Dim HTR As HitTestResult = chartExcess.HitTest(e.X, e.Y)
             If HTR.ChartElementType = DataVisualization.Charting.ChartElementType.ScrollBarLargeDecrement Then
                 Exit Sub
             ElseIf HTR.ChartElementType = DataVisualization.Charting.ChartElementType.ScrollBarLargeIncrement Then
@@ -295,8 +290,7 @@ Partial Public Class frmMain
         End Try
     End Sub
     Private Sub ChartLog_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles ChartLog.MouseMove
-        Dim Chart1 As DataVisualization.Charting.Chart = ChartLog
-        Dim HTR As HitTestResult = Chart1.HitTest(e.X, e.Y)
+        Dim HTR As HitTestResult = ChartLog.HitTest(e.X, e.Y)
         Dim i As Integer = 1
         If (SelectPoints And HTR.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint) Then
             Cursor = Cursors.Hand

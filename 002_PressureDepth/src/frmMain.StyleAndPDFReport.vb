@@ -715,8 +715,7 @@ Partial Public Class frmMain
             ' Each caption is measured at the column width so wrapped captions count toward the
             ' row height.
             Dim sz As SizeF = _c1pdf.MeasureString(field, font, colWidth.Width)
-            Dim h As Single = sz.Height
-            colWidth.Height = Math.Max(colWidth.Height, h)
+            colWidth.Height = Math.Max(colWidth.Height, sz.Height)
 
         Next
 
