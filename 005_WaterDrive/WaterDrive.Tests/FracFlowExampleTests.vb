@@ -33,9 +33,9 @@ Public Class FracFlowExampleTests
         Assert.True(Member(f, "chartWelge").Series("Layer Calculation").Points.Count > 0)
     End Sub
 
-    ' Issue 46: the layered tool's history, STOOIP interval and prediction, on plain input.
+    ' The layered tool's history, STOOIP interval and prediction, on plain input.
 
-    Private Shared ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005layeredfracflow46")
+    Private Shared ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005layeredfracflow")
 
     Private Shared Function Csv(ByVal name As String, ByVal ParamArray lines() As String) As String
         IO.Directory.CreateDirectory(Folder)

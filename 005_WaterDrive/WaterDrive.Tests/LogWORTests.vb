@@ -128,7 +128,7 @@ Public Class LogWORTests
     End Sub
 
     ''' <summary>
-    ''' Issue 46: a history row left blank or holding text that is no number is passed over when the
+    ''' A history row left blank or holding text that is no number is passed over when the
     ''' grid is left, and the rows after it follow on.
     ''' </summary>
     <Fact>
@@ -148,7 +148,7 @@ Public Class LogWORTests
         f.Close()
     End Sub
 
-    ''' <summary>Issue 46: an imported file's dot decimals are read as such where the comma is the decimal mark.</summary>
+    ''' <summary>An imported file's dot decimals are read as such where the comma is the decimal mark.</summary>
     <Fact>
     Sub ImportReadsDotDecimalsUnderACommaCulture()
         Dim f As Form = Opened(GetType(frmLogWOR))

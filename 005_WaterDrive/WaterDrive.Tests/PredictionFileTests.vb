@@ -325,7 +325,7 @@ Public Class PredictionFileTests
         f.Close()
     End Sub
 
-    '----------------------------------------------------------------- issue 46
+    '----------------------------------------------------------------- Dykstra-Parsons input and reports
 
     ' On a machine whose decimal separator is ",", a saved case opens with the values it was saved
     ' with (the file holds "1.35").

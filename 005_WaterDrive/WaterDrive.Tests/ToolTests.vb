@@ -51,7 +51,7 @@ Public Class ToolTests
     End Sub
 
     ''' <summary>
-    ''' Issue 44: text that is no number gets a message, not an end; each semi-annual report period
+    ''' Text that is no number gets a message, not an end; each semi-annual report period
     ''' keeps its own rates; the metric table shows the dimensionless pore volumes unscaled.
     ''' </summary>
     <Fact>
@@ -77,7 +77,7 @@ Public Class ToolTests
     End Sub
 
     ''' <summary>
-    ''' Issue 46: without initial gas the fill-up table runs from no injection to the breakthrough
+    ''' Without initial gas the fill-up table runs from no injection to the breakthrough
     ''' volume, its first row at the base rate.
     ''' </summary>
     <Fact>
@@ -93,7 +93,7 @@ Public Class ToolTests
         f.Close()
     End Sub
 
-    ''' <summary>Issue 46: an empty or unreadable value leaves the result as it was.</summary>
+    ''' <summary>An empty or unreadable value leaves the result as it was.</summary>
     <Fact>
     Sub UnitConverterIgnoresTextThatIsNoNumber()
         Dim f As Form = Opened(GetType(frmConvert))
