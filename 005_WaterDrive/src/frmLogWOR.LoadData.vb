@@ -25,7 +25,7 @@ Partial Friend Class frmLogWOR
         objReader = New XmlTextReader(file_name) With {.WhitespaceHandling = WhitespaceHandling.None, .XmlResolver = Nothing}
         Dim MonthBuffer() As DateTime
         Dim FullDateBuffer() As DateTime
-        Dim dummy1, dummy4, dummy5, dummy6, dummy13, dummy14, dummy15, dummy16, dummy17 As Object
+        Dim monthHString, npLowString, npHighString, npMidString, worLowString, worMidString, oilHString, waterHString, worHighString As Object
         Dim i As Integer
         Try
             Do While objReader.Read()
@@ -57,40 +57,40 @@ Partial Friend Class frmLogWOR
                         NoHistoryPoints = CInt(.Value)
                     ElseIf .Name.Equals("MonthHString") AndAlso .IsStartElement() Then
                         .Read()
-                        dummy1 = .Value
+                        monthHString = .Value
                     ElseIf .Name.Equals("OilHString") AndAlso .IsStartElement() Then
                         .Read()
-                        dummy15 = .Value
+                        oilHString = .Value
                     ElseIf .Name.Equals("WaterHString") AndAlso .IsStartElement() Then
                         .Read()
-                        dummy16 = .Value
+                        waterHString = .Value
                     ElseIf .Name.Equals("SelectMIDPoints") AndAlso .IsStartElement() Then
                         .Read()
                         SelectMIDPoints = CInt(.Value)
                     ElseIf .Name.Equals("NpMIDString") AndAlso .IsStartElement() Then
                         .Read()
-                        dummy6 = .Value
+                        npMidString = .Value
                     ElseIf .Name.Equals("WORMIDString") AndAlso .IsStartElement() Then
                         .Read()
-                        dummy14 = .Value
+                        worMidString = .Value
                     ElseIf .Name.Equals("SelectLOWPoints") AndAlso .IsStartElement() Then
                         .Read()
                         SelectLOWPoints = CInt(.Value)
                     ElseIf .Name.Equals("NpLOWString") AndAlso .IsStartElement() Then
                         .Read()
-                        dummy4 = .Value
+                        npLowString = .Value
                     ElseIf .Name.Equals("WORLOWString") AndAlso .IsStartElement() Then
                         .Read()
-                        dummy13 = .Value
+                        worLowString = .Value
                     ElseIf .Name.Equals("SelectHIGHPoints") AndAlso .IsStartElement() Then
                         .Read()
                         SelectHIGHPoints = CInt(.Value)
                     ElseIf .Name.Equals("NpHIGHString") AndAlso .IsStartElement() Then
                         .Read()
-                        dummy5 = .Value
+                        npHighString = .Value
                     ElseIf .Name.Equals("WORHIGHString") AndAlso .IsStartElement() Then
                         .Read()
-                        dummy17 = .Value
+                        worHighString = .Value
                     ElseIf .Name.Equals("Calc_MID") AndAlso .IsStartElement() Then
                         .Read()
                         Calc_MID = CBool(.Value)
@@ -218,9 +218,9 @@ Partial Friend Class frmLogWOR
             If NoHistoryPoints > 0 Then
                 ' Split entry i-1 fills 1-based slot i. If a string has fewer entries than
                 ' NoHistoryPoints, the loop throws and loading stops part-way.
-                Dim arrayMonth() As Object = dummy1.Split(",")
-                Dim arrayOil() As Object = dummy15.Split(",")
-                Dim arrayWater() As Object = dummy16.Split(",")
+                Dim arrayMonth() As Object = monthHString.Split(",")
+                Dim arrayOil() As Object = oilHString.Split(",")
+                Dim arrayWater() As Object = waterHString.Split(",")
                 ' NoHistoryPoints + 1 elements are allocated so indices match the 1-based history
                 ' arrays. Slot 0 is unused.
                 ReDim MonthBuffer(NoHistoryPoints)
@@ -287,8 +287,8 @@ Partial Friend Class frmLogWOR
             ' Each trend's Np and WOR lists are read even when no history was loaded. They must
             ' hold at least SelectMIDPoints entries each.
             If SelectMIDPoints > 0 Then
-                Dim arrayMIDNp() As Object = dummy6.Split(",")
-                Dim arrayMIDWOR() As Object = dummy14.Split(",")
+                Dim arrayMIDNp() As Object = npMidString.Split(",")
+                Dim arrayMIDWOR() As Object = worMidString.Split(",")
                 For i = 1 To SelectMIDPoints
                     SelectMID_Np(i) = Double.Parse(arrayMIDNp(i - 1), _Shared.styles, _Shared.invC)
                     SelectMID_WOR(i) = Double.Parse(arrayMIDWOR(i - 1), _Shared.styles, _Shared.invC)
@@ -322,8 +322,8 @@ Partial Friend Class frmLogWOR
                 End If
             End If
             If SelectLOWPoints > 0 Then
-                Dim arrayLOWNp() As Object = dummy4.Split(",")
-                Dim arrayLOWWOR() As Object = dummy13.Split(",")
+                Dim arrayLOWNp() As Object = npLowString.Split(",")
+                Dim arrayLOWWOR() As Object = worLowString.Split(",")
                 For i = 1 To SelectLOWPoints
                     SelectLOW_Np(i) = Double.Parse(arrayLOWNp(i - 1), _Shared.styles, _Shared.invC)
                     SelectLOW_WOR(i) = Double.Parse(arrayLOWWOR(i - 1), _Shared.styles, _Shared.invC)
@@ -350,8 +350,8 @@ Partial Friend Class frmLogWOR
                 End If
             End If
             If SelectHIGHPoints > 0 Then
-                Dim arrayHIGHNp() As Object = dummy5.Split(",")
-                Dim arrayHIGHWOR() As Object = dummy17.Split(",")
+                Dim arrayHIGHNp() As Object = npHighString.Split(",")
+                Dim arrayHIGHWOR() As Object = worHighString.Split(",")
                 For i = 1 To SelectHIGHPoints
                     SelectHIGH_Np(i) = Double.Parse(arrayHIGHNp(i - 1), _Shared.styles, _Shared.invC)
                     SelectHIGH_WOR(i) = Double.Parse(arrayHIGHWOR(i - 1), _Shared.styles, _Shared.invC)
