@@ -36,15 +36,15 @@ Partial Friend Class frmLayeredFracFlow
             btPoint = 0.0#
             Dim i As Integer
             For i = 1 To NoLayers
-                Dim smm As Double
-                Dim agz As Double
-                ' The line through point 0 with slope smm (intercept agz, taken through (Sw(0),
+                Dim slope As Double
+                Dim intercept As Double
+                ' The line through point 0 with this slope (and intercept, taken through (Sw(0),
                 ' 0)) reaches fw = 1 at mSw. The lowest mSw marks the Welge tangent point.
-                ' Example: Sw(0)=0.2, Sw(i)=0.5, fwe(i)-fwe(0)=0.6 gives smm=2, agz=-0.4, mSw=0.7,
+                ' Example: Sw(0)=0.2, Sw(i)=0.5, fwe(i)-fwe(0)=0.6 gives slope=2, intercept=-0.4, mSw=0.7,
                 ' Widbt=0.5 PV.
-                smm = (fwe(i) - fwe(0)) / (Sw(i) - Sw(0))
-                agz = -smm * Sw(0)
-                mSw(i) = (1 - agz) / smm
+                slope = (fwe(i) - fwe(0)) / (Sw(i) - Sw(0))
+                intercept = -slope * Sw(0)
+                mSw(i) = (1 - intercept) / slope
                 If mSw(i) < Swbarmin Then
                     Swbarmin = mSw(i)
                     Widbt = (Sw(i) - Sw(0)) / (fwe(i) - fwe(0))

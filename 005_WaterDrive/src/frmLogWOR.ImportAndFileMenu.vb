@@ -22,7 +22,7 @@ Partial Friend Class frmLogWOR
         ' and the Catch reports it.
         Dim i As Integer = 1
         Dim sLine As String
-        Dim India_Culture As IFormatProvider = CultureInfo.CreateSpecificCulture("en-US")
+        Dim enUsCulture As IFormatProvider = CultureInfo.CreateSpecificCulture("en-US")
         Dim arrText() As Object
         Dim fileOK As Boolean
 
@@ -71,10 +71,10 @@ Partial Friend Class frmLogWOR
                             ' A blank oil or water field leaves whatever that slot already held,
                             ' including a value from an earlier import.
                             If arrText(1) <> "" Then
-                                HistOilVolume(i) = Double.Parse(CType(arrText(1), String), NumberStyles, India_Culture)
+                                HistOilVolume(i) = Double.Parse(CType(arrText(1), String), NumberStyles, enUsCulture)
                             End If
                             If arrText(2) <> "" Then
-                                HistWaterVolume(i) = Double.Parse(CType(arrText(2), String), NumberStyles, India_Culture)
+                                HistWaterVolume(i) = Double.Parse(CType(arrText(2), String), NumberStyles, enUsCulture)
                             End If
                             ' This only changes when a row is accepted. A file with no valid rows
                             ' keeps the previous count, which is then passed to the grid.
