@@ -124,7 +124,7 @@ Partial Friend Class frmLayeredFracFlow : Inherits System.Windows.Forms.Form : I
 
         ' render table
         Dim i As Integer, Record As String
-        For i = 0 To CInt(DataRow.Length - 1)
+        For i = 0 To DataRow.Length - 1
             Record = DataRow(i)
             rc = RenderTableRow(font, boldFont, rcPage, rc, fields, Record)
         Next
@@ -148,7 +148,7 @@ Partial Friend Class frmLayeredFracFlow : Inherits System.Windows.Forms.Form : I
 
         ' render table
         Dim i As Integer, Record As String
-        For i = 0 To CInt(DataRow.Length - 1)
+        For i = 0 To DataRow.Length - 1
             Record = DataRow(i)
             rc = RenderTableRow(font, boldFont, rcPage, rc, fields, Record)
         Next

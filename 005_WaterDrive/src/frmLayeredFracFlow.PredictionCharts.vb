@@ -387,7 +387,7 @@ Partial Friend Class frmLayeredFracFlow
                 End With
 
                 'Create the data series
-                For i = 1 To CInt(NoLayers)
+                For i = 1 To NoLayers
                     ' Each point puts the cumulative rate on X and the cumulative thickness down
                     ' to layer i on Y, so the profile reads downward through the layers.
                     .Series("Liquid Rate").Points.AddXY(PLTCumLiquidRate(LayerValue, i), unSumh(i))
