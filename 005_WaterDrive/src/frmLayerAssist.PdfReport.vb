@@ -461,8 +461,7 @@ Partial Friend Class frmLayerAssist
         rcFld.Inflate(-4, 0)
 
         For Each fld As String In DataRow.Split(New String() {", "}, StringSplitOptions.None)
-            Dim s As String = fld
-            Dim height As Single = _c1pdf.MeasureString(s, font, rcFld.Width).Height
+            Dim height As Single = _c1pdf.MeasureString(fld, font, rcFld.Width).Height
             rcFld.Height = Max(rcFld.Height, height)
         Next
 

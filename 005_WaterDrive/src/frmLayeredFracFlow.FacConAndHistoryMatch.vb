@@ -51,10 +51,7 @@ Partial Friend Class frmLayeredFracFlow
             ' On reversed dates the grid stays cleared and grpConstraints keeps its previous
             ' enabled state.
             If StartDate > EndDate Then
-                Dim sMsg As String = "Start Date cannot be greater than End Date"
-                Dim Style As MsgBoxStyle = MsgBoxStyle.Critical
-                Dim Title As String = "Start Date greater than End Date"
-                MsgBox(sMsg, Style, Title)
+                MsgBox("Start Date cannot be greater than End Date", MsgBoxStyle.Critical, "Start Date greater than End Date")
                 ControlSetFocus(dtSStartDate)
                 Exit Sub
             End If
@@ -143,10 +140,7 @@ Partial Friend Class frmLayeredFracFlow
             StartDate = DateAdd(DateInterval.Day, 1, FindEOPM(dtSStartDate.Value))
             EndDate = FindEOCM(dtSEndDate.Value)
             If StartDate > EndDate Then
-                Dim sMsg As String = "Start Date cannot be greater than End Date"
-                Dim Style As MsgBoxStyle = MsgBoxStyle.Critical
-                Dim Title As String = "Start Date greater than End Date"
-                MsgBox(sMsg, Style, Title)
+                MsgBox("Start Date cannot be greater than End Date", MsgBoxStyle.Critical, "Start Date greater than End Date")
                 ControlSetFocus(dtSStartDate)
                 Exit Sub
             End If
@@ -172,10 +166,7 @@ Partial Friend Class frmLayeredFracFlow
             StartDate = DateAdd(DateInterval.Day, 1, FindEOPM(dtSStartDate.Value))
             EndDate = FindEOCM(dtSEndDate.Value)
             If StartDate > EndDate Then
-                Dim sMsg As String = "Start Date cannot be greater than End Date"
-                Dim Style As MsgBoxStyle = MsgBoxStyle.Critical
-                Dim Title As String = "Start Date greater than End Date"
-                MsgBox(sMsg, Style, Title)
+                MsgBox("Start Date cannot be greater than End Date", MsgBoxStyle.Critical, "Start Date greater than End Date")
                 ControlSetFocus(dtSStartDate)
                 Exit Sub
             End If

@@ -369,8 +369,7 @@ Partial Class frmRevWelge
             ' The grid has already been cleared at this point. Exiting leaves it without a month
             ' list and leaves grpConstraints as it was.
             If StartDate > EndDate Then
-                Dim s As String = "Start Date cannot be greater than End Date"
-                MsgBox(s, MsgBoxStyle.Critical, "Start Date greater than End Date")
+                MsgBox("Start Date cannot be greater than End Date", MsgBoxStyle.Critical, "Start Date greater than End Date")
                 ControlSetFocus(dtSStartDate)
                 Exit Sub
             End If
