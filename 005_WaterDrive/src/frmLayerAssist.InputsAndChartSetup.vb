@@ -185,14 +185,14 @@ Partial Class frmLayerAssist
                 For i = 1 To ImpPoints
                     ' There are 0.3048 m per ft, so 304.8 m becomes 1000 ft and 1000 ft becomes
                     ' 304.8 m. Only depths change, since the other logs carry no length unit.
-                    impDepth(i) = impDepth(i) / 0.3048   ' Depth (meter to ft)
+                    impDepth(i) = impDepth(i) / feettometre   ' Depth (meter to ft)
                 Next
             End If
         ElseIf cboAppUnits.SelectedIndex = 1 And AppUnits = "Metric" Then
             'Input Change to Metric Units
             If ImpPoints > 0 Then
                 For i = 1 To ImpPoints
-                    impDepth(i) = impDepth(i) * 0.3048   ' Depth (ft to meter)
+                    impDepth(i) = impDepth(i) * feettometre   ' Depth (ft to meter)
                 Next
             End If
         End If

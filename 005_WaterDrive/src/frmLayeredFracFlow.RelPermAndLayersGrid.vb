@@ -170,7 +170,7 @@ Partial Friend Class frmLayeredFracFlow
             Else
                 ' The s-arrays keep thickness in feet whatever the units, e.g. 3.048 m becomes 10
                 ' ft.
-                sThickness(R) = Thickness(R) / 0.3048
+                sThickness(R) = Thickness(R) / feettometre
             End If
             sPorosity(R) = Porosity(R)
             sPermeability(R) = Permeability(R)
@@ -238,7 +238,7 @@ Partial Friend Class frmLayeredFracFlow
                 Else
                     ' Metric lengths are held in feet for the calculation, e.g. 304.8 m becomes
                     ' 1000 ft.
-                    ResLength = Double.Parse(Me.txtLength.Text, styles, curC) / 0.3048
+                    ResLength = Double.Parse(Me.txtLength.Text, styles, curC) / feettometre
                 End If
             Else
                 sMsg = "Please input a value for " & Me.lblLength.Text
@@ -252,7 +252,7 @@ Partial Friend Class frmLayeredFracFlow
                 If AppUnits = "Oilfield" Then
                     ResWidth = Double.Parse(Me.txtWidth.Text, styles, curC)
                 Else
-                    ResWidth = Double.Parse(Me.txtWidth.Text, styles, curC) / 0.3048
+                    ResWidth = Double.Parse(Me.txtWidth.Text, styles, curC) / feettometre
                 End If
             Else
                 sMsg = "Please input a value for " & Me.lblWidth.Text
@@ -338,7 +338,7 @@ Partial Friend Class frmLayeredFracFlow
         Else
             ' Converts back from feet to metres for display. Format returns a string, which is
             ' converted to a number before the multiply.
-            Me.txthThickness.Text = Format(Sumh(NoLayers), "N4") * 0.3048
+            Me.txthThickness.Text = Format(Sumh(NoLayers), "N4") * feettometre
         End If
         Me.txthPorosity.Text = Format(AvgPoro, "N6")
         Me.txthPermeability.Text = Format(AvgPerm, "N2")

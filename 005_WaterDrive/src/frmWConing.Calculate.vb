@@ -48,7 +48,7 @@ Partial Friend Class frmWConing
                 Exit Sub
             End Try
             ' The correlations are in oilfield units: ft, bbl/d, g/cm3.
-            Dim LengthFactor As Double = If(AppUnits = "Oilfield", 1.0, 1 / 0.3048)
+            Dim LengthFactor As Double = If(AppUnits = "Oilfield", 1.0, 1 / feettometre)
             Dim RateFactor As Double = If(AppUnits = "Oilfield", 1.0, 1 / 0.158987304)
             Dim h As Double = OilZoneThick * LengthFactor
             Dim hp As Double = PerfThick * LengthFactor

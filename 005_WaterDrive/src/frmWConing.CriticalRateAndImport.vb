@@ -93,9 +93,9 @@ Partial Friend Class frmWConing
             ' There are 0.3048 m per foot, so metric lengths become feet before entering the
             ' correlations. The absolute Math.Log(LegendreDrainradius) in the isotropic Bournazel
             ' branch depends on this.
-            LegendreOilZoneThick = OilZoneThick / 0.3048
-            LegendrePerfThick = PerfThick / 0.3048
-            LegendreDrainradius = Drainradius / 0.3048
+            LegendreOilZoneThick = OilZoneThick / feettometre
+            LegendrePerfThick = PerfThick / feettometre
+            LegendreDrainradius = Drainradius / feettometre
         End If
 
         If Method = 1 Then 'Merovoy and Chierici Method

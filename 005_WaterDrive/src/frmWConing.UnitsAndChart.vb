@@ -30,27 +30,27 @@ Partial Friend Class frmWConing
                 ' There are 0.3048 metres in a foot, so dividing gives feet: 100 m / 0.3048 =
                 ' 328.0840 ft. The next switch parses this text back, so the parse styles must
                 ' accept the group separators that "N" formatting writes.
-                txtPerf.Text = Format((Double.Parse(txtPerf.Text, styles, curC)) / 0.3048, "N4")
+                txtPerf.Text = Format((Double.Parse(txtPerf.Text, styles, curC)) / feettometre, "N4")
             End If
 
             lblOilZone.Text = "Thickness of Oil Zone, ft"
             If txtOilZone.Text <> "" Then
-                txtOilZone.Text = Format((Double.Parse(txtOilZone.Text, styles, curC)) / 0.3048, "N4")
+                txtOilZone.Text = Format((Double.Parse(txtOilZone.Text, styles, curC)) / feettometre, "N4")
             End If
 
             lblThickness.Text = "Total Thickness, ft"
             If txtThickness.Text <> "" Then
-                txtThickness.Text = Format((Double.Parse(txtThickness.Text, styles, curC)) / 0.3048, "N4")
+                txtThickness.Text = Format((Double.Parse(txtThickness.Text, styles, curC)) / feettometre, "N4")
             End If
 
             lblWellRadius.Text = "Wellbore Radius, ft"
             If txtWellRadius.Text <> "" Then
-                txtWellRadius.Text = Format((Double.Parse(txtWellRadius.Text, styles, curC)) / 0.3048, "N4")
+                txtWellRadius.Text = Format((Double.Parse(txtWellRadius.Text, styles, curC)) / feettometre, "N4")
             End If
 
             lblDrainageRadius.Text = "Drainage Boundary Radius, ft"
             If txtDrainageRadius.Text <> "" Then
-                txtDrainageRadius.Text = Format((Double.Parse(txtDrainageRadius.Text, styles, curC)) / 0.3048, "N4")
+                txtDrainageRadius.Text = Format((Double.Parse(txtDrainageRadius.Text, styles, curC)) / feettometre, "N4")
             End If
 
             ' FVF is a reservoir-to-surface volume ratio, so its value is the same in both systems
@@ -85,29 +85,29 @@ Partial Friend Class frmWConing
             If txtPerf.Text <> "" Then
                 ' The metric side rounds to N2. A metres-to-feet-to-metres round trip therefore
                 ' loses anything below 0.01 m.
-                txtPerf.Text = Format((Double.Parse(txtPerf.Text, styles, curC)) * 0.3048, "N2")
+                txtPerf.Text = Format((Double.Parse(txtPerf.Text, styles, curC)) * feettometre, "N2")
             End If
 
             lblOilZone.Text = "Thickness of Oil Zone, m"
             If txtOilZone.Text <> "" Then
-                txtOilZone.Text = Format((Double.Parse(txtOilZone.Text, styles, curC)) * 0.3048, "N2")
+                txtOilZone.Text = Format((Double.Parse(txtOilZone.Text, styles, curC)) * feettometre, "N2")
             End If
 
             lblWellRadius.Text = "Wellbore Radius, m"
             If txtWellRadius.Text <> "" Then
                 ' The well radius keeps N4 because it is small: 0.3 ft is 0.0914 m, and N2 would
                 ' cut it to 0.09.
-                txtWellRadius.Text = Format((Double.Parse(txtWellRadius.Text, styles, curC)) * 0.3048, "N4")
+                txtWellRadius.Text = Format((Double.Parse(txtWellRadius.Text, styles, curC)) * feettometre, "N4")
             End If
 
             lblThickness.Text = "Total Thickness, m"
             If txtThickness.Text <> "" Then
-                txtThickness.Text = Format((Double.Parse(txtThickness.Text, styles, curC)) * 0.3048, "N2")
+                txtThickness.Text = Format((Double.Parse(txtThickness.Text, styles, curC)) * feettometre, "N2")
             End If
 
             lblDrainageRadius.Text = "Drainage Boundary Radius, m"
             If txtDrainageRadius.Text <> "" Then
-                txtDrainageRadius.Text = Format((Double.Parse(txtDrainageRadius.Text, styles, curC)) * 0.3048, "N2")
+                txtDrainageRadius.Text = Format((Double.Parse(txtDrainageRadius.Text, styles, curC)) * feettometre, "N2")
             End If
 
             lblOilBo.Text = "Oil FVF, Bo rm³/sm³"
