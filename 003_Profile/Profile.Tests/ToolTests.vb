@@ -12,7 +12,7 @@ Public Class ToolTests
         main.Close()
     End Sub
 
-    ''' <summary>Issue 7: the fit returns the decline of points made from a known exponential decline.</summary>
+    ''' <summary>The fit returns the decline of points made from a known exponential decline.</summary>
     <Fact>
     Sub ActualProfileDeclineFitFindsTheDeclineRate()
         Dim f As New frmActual
@@ -96,7 +96,7 @@ Public Class ToolTests
         f.Close()
     End Sub
 
-    ''' <summary>Issue 28 item 6: OK with an empty box leaves the dialog open with its inputs.</summary>
+    ''' <summary>OK with an empty box leaves the dialog open with its inputs.</summary>
     <Fact>
     Sub WellPIOkWithAnEmptyBoxKeepsTheDialog()
         Dim f As New frmWellPI
@@ -121,7 +121,7 @@ Public Class ToolTests
         f.Dispose()
     End Sub
 
-    ''' <summary>Issue 28 item 5: the surface row (MD and TVD of 0) is converted with the others.</summary>
+    ''' <summary>The surface row (MD and TVD of 0) is converted with the others.</summary>
     <Fact>
     Sub QuicklookSurfaceRowConvertsToMetric()
         Dim f = Shown(Of frmQuickVLPIPR)()
@@ -203,7 +203,7 @@ Public Class ToolTests
         End Try
     End Sub
 
-    ''' <summary>Issue 44: the bubble-point statistics cover the checked rows, and a separator cleared between runs corrects nothing.</summary>
+    ''' <summary>The bubble-point statistics cover the checked rows, and a separator cleared between runs corrects nothing.</summary>
     <Fact>
     Sub PvtBubblePointStatisticsAndClearedSeparator()
         Pvt("Oilfield", Sub(f)
@@ -222,7 +222,7 @@ Public Class ToolTests
                         End Sub)
     End Sub
 
-    ''' <summary>Issue 44: McCain's compressibility is Vasquez and Beggs' form, and De Ghetto's oil thickens above the bubble point.</summary>
+    ''' <summary>McCain's compressibility is Vasquez and Beggs' form, and De Ghetto's oil thickens above the bubble point.</summary>
     <Fact>
     Sub PvtCompressibilityAndUndersaturatedViscosity()
         Pvt("Oilfield", Sub(f)
@@ -238,7 +238,7 @@ Public Class ToolTests
                         End Sub)
     End Sub
 
-    ''' <summary>Issue 44: in metric units the compressibility average is in 1/bar like its rows, and water properties read bar and °C.</summary>
+    ''' <summary>In metric units the compressibility average is in 1/bar like its rows, and water properties read bar and °C.</summary>
     <Fact>
     Sub PvtMetricCompressibilityAverageAndWater()
         Pvt("Metric", Sub(f)
@@ -457,7 +457,7 @@ Public Class ToolTests
         f.Close()
     End Sub
 
-    ''' <summary>Issue 44: semi-annual periods reach the last month, a new case takes months typed into its grid.</summary>
+    ''' <summary>Semi-annual periods reach the last month, a new case takes months typed into its grid.</summary>
     <Fact>
     Sub ActualProfileSemiAnnualAndTypedHistory()
         Dim csv As String = Path.Combine(Path.GetTempPath(), "ProfileTests", "junejuly.csv")
@@ -481,7 +481,7 @@ Public Class ToolTests
         f.Close()
     End Sub
 
-    ''' <summary>Issue 44: a harmonic fit reaches the last selected time and dates its abandonment.</summary>
+    ''' <summary>A harmonic fit reaches the last selected time and dates its abandonment.</summary>
     <Fact>
     Sub ActualProfileHarmonicAbandonment()
         Dim f As frmActual = ImportedHistory()
@@ -507,7 +507,7 @@ Public Class ToolTests
         f.Close()
     End Sub
 
-    ''' <summary>Issue 44: earth temperatures keep every survey node and the metric gradient.</summary>
+    ''' <summary>Earth temperatures keep every survey node and the metric gradient.</summary>
     <Fact>
     Sub QuicklookEarthTemperatures()
         For Each metric As Boolean In {False, True}
@@ -543,7 +543,7 @@ Public Class ToolTests
         Next
     End Sub
 
-    ''' <summary>Issue 44: a rate that does not read as a number stops the back-calculation.</summary>
+    ''' <summary>A rate that does not read as a number stops the back-calculation.</summary>
     <Fact>
     Sub BackCalculateStopsAtAnUnreadableInput()
         Dim f = Shown(Of frmBackCalcDecline)()
