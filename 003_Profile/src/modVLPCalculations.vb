@@ -7,8 +7,8 @@ Module modVLPCalculations
     ByVal wqo, ByVal wRp, ByVal wRs, ByVal wBo, ByVal wMuo, ByVal wPpc, ByVal wTpc, ByVal wDiam, ByVal OilGrav, ByVal GasGrav)
 
         Dim cA, cB, cC, cD, cE, cF, cG, cH As Double
-        Dim zzz, concf, dy As Double
-        Dim UbLow, UbHigh, UbPrev, iselec As Double
+        Dim riseCoef, concf, dy As Double
+        Dim UbLow, UbHigh, UbPrev, Ub As Double
         Dim Pavg, Davg, Tpr, Ppr, Zft As Double
         Dim Ql, Qg, Qt, wl, wg, wt, RhoL, RhoG, Vm, Sigma, Ngv As Double
         Dim L1, L2, L3 As Double
@@ -76,23 +76,23 @@ Module modVLPCalculations
         ' guess.
         UbHigh = Ngv
         UbLow = 0
-        iselec = 1.75
+        Ub = 1.75
 
         Do
-            UbPrev = iselec
-            nstar = 1488 * iselec * wDiam * RhoL / wMuo
+            UbPrev = Ub
+            nstar = 1488 * Ub * wDiam * RhoL / wMuo
             ' nuv depends only on Vm, so it is the same on every pass; only nstar follows the
             ' guess.
             nuv = 1488 * Vm * wDiam * RhoL / wMuo
 
             If nuv > 6000 Then
                 If nstar <= 3000 Then
-                    iselec = (0.546 + 0.00000874 * nuv) * Math.Sqrt(32.174 * wDiam)
+                    Ub = (0.546 + 0.00000874 * nuv) * Math.Sqrt(32.174 * wDiam)
                 ElseIf nstar >= 8000 Then
-                    iselec = (0.35 + 0.00000874 * nuv) * Math.Sqrt(32.174 * wDiam)
+                    Ub = (0.35 + 0.00000874 * nuv) * Math.Sqrt(32.174 * wDiam)
                 Else
-                    iselec = (0.251 + 0.00000874 * nuv) * Math.Sqrt(32.174 * wDiam)
-                    iselec = 0.5 * iselec + Math.Sqrt(iselec ^ 2 + 13.59 * wMuo / (RhoL * Math.Sqrt(wDiam)))
+                    Ub = (0.251 + 0.00000874 * nuv) * Math.Sqrt(32.174 * wDiam)
+                    Ub = 0.5 * Ub + Math.Sqrt(Ub ^ 2 + 13.59 * wMuo / (RhoL * Math.Sqrt(wDiam)))
                 End If
             Else
                 cA = -7.0222E-07
@@ -103,7 +103,7 @@ Module modVLPCalculations
                 cF = 0.004291806
                 cG = -0.00041937
                 cH = 1.58768E-05
-                zzz = cA + cB * nstar ^ 0.5 + cC * nstar + cD * nstar ^ 1.5 + cE * nstar ^ 2 + _
+                riseCoef = cA + cB * nstar ^ 0.5 + cC * nstar + cD * nstar ^ 1.5 + cE * nstar ^ 2 + _
                       cF * nstar ^ 2.5 + cG * nstar ^ 3 + cH * nstar ^ 3.5
 
                 If nstar <= 3000 Then
@@ -183,22 +183,22 @@ Module modVLPCalculations
 
                     Call Shared_Variables.RATINT(fstar, func, 5, nstar, concf, dy)
                 End If
-                iselec = zzz * concf * Math.Sqrt(32.174 * wDiam)
+                Ub = riseCoef * concf * Math.Sqrt(32.174 * wDiam)
             End If
 
-            If UbPrev - iselec > 0 Then
-                UbHigh = iselec
-                iselec = (iselec + UbLow) / 2
+            If UbPrev - Ub > 0 Then
+                UbHigh = Ub
+                Ub = (Ub + UbLow) / 2
             Else
-                UbLow = iselec
-                iselec = (iselec + UbHigh) / 2
+                UbLow = Ub
+                Ub = (Ub + UbHigh) / 2
             End If
-            ' Once J passes 5000 a message shows and the loop ends with iselec as it stands.
+            ' Once J passes 5000 a message shows and the loop ends with Ub as it stands.
             If J > 5000 Then MsgBox("Exiting Do Loop")
             If J > 5000 Then Exit Do
 
             J = J + 1
-        Loop Until Math.Abs(UbPrev - iselec) < 0.01
+        Loop Until Math.Abs(UbPrev - Ub) < 0.01
 
         cE = 0.0006
         ' Explicit friction factor from relative roughness cE/wDiam and nuv, which must be
@@ -214,7 +214,7 @@ Module modVLPCalculations
             fret = 0.0274 * Math.Log10(wMuo + 1) / wDiam ^ 1.371 _
        + 0.161 + 0.569 * Math.Log10(wDiam) - Math.Log10(Vm) * _
        (0.01 * Math.Log10(wMuo + 1) / wDiam ^ 1.571 + 0.397 + 0.63 * Math.Log10(wDiam))
-            If fret < -iselec * Area / (Qt + iselec * Area) * (1 - Vsl / RhoL) Then
+            If fret < -Ub * Area / (Qt + Ub * Area) * (1 - Vsl / RhoL) Then
 
             End If
         End If
