@@ -47,14 +47,14 @@ Partial Public Class frmPVT
                 End If
                 Pb = (GOR / (a * GasGravity * Math.Exp((c * APIGravity) / (ResT + 460)))) ^ (1 / bExp)
             Case "Glaso"
-                Dim Pbox As Object
+                Dim PbStar As Object
 
-                Pbox = (GOR / GasGravity) ^ 0.816 * ResT ^ 0.172 / APIGravity ^ 0.989
-                ' This is quadratic in log10(Pbox) and peaks at log10(Pbox) = 1.7447 / (2 ×
-                ' 0.30218) ≈ 2.89, that is Pbox ≈ 770 and Pb ≈ 19,300. Above that Pb falls as GOR
+                PbStar = (GOR / GasGravity) ^ 0.816 * ResT ^ 0.172 / APIGravity ^ 0.989
+                ' This is quadratic in log10(PbStar) and peaks at log10(PbStar) = 1.7447 / (2 ×
+                ' 0.30218) ≈ 2.89, that is PbStar ≈ 770 and Pb ≈ 19,300. Above that Pb falls as GOR
                 ' rises, so the Glaso bisection cannot reach a larger Pbub and runs to its pass
-                ' limit. Log10 also needs Pbox > 0.
-                Pb = 10 ^ (1.7669 + 1.7447 * Math.Log10(Pbox) - 0.30218 * (Math.Log10(Pbox)) ^ 2)
+                ' limit. Log10 also needs PbStar > 0.
+                Pb = 10 ^ (1.7669 + 1.7447 * Math.Log10(PbStar) - 0.30218 * (Math.Log10(PbStar)) ^ 2)
             Case "Al-Marhoun"
                 Pb = 0.00538088 * GOR ^ 0.715082 * GasGravity ^ -1.87784 * PseudoOilGravity ^ 3.1437 * (ResT + 460) ^ 1.32657
             Case "McCain"
