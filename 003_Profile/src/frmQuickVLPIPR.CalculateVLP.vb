@@ -398,7 +398,7 @@ Partial Public Class frmQuickVLPIPR
         Dim Complete As Boolean = False
         Dim Max As Object = 500
         Dim LioT As Double
-        Dim hlvT, VelTr, AuxOut As Decimal
+        Dim hlvT, VelTr, Gradient As Decimal
 
         For I = 1 To LiqPoints
             ' Pressure is marched in the opposite direction, from the wellhead at station 1 down
@@ -481,7 +481,7 @@ Partial Public Class frmQuickVLPIPR
                     Call Pcalc_HagedornBrown2(OilRate(I), WaterRate(I), Watercut, ProdGOR, nRsp(I, J), nRswp(I, J), _
                     nBop(I, J), nBwp(I, J), nBg(I, J), nUop(I, J), nUwp(I, J), nUg(I, J), nRhop(I, J), _
                     nRhwp(I, J), nDensg(I, J), nSTop(I, J), nSTwp(I, J), MDSegment(J), Inclination(J), _
-                    CalcID(J), Pfl(I, J - 1), Pfl(I, J), Complete, VelTr, hlvT, AuxOut)
+                    CalcID(J), Pfl(I, J - 1), Pfl(I, J), Complete, VelTr, hlvT, Gradient)
 
                     If COV = Max Then
                         Complete = True

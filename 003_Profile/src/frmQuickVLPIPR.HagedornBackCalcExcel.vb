@@ -14,13 +14,13 @@ Partial Public Class frmQuickVLPIPR
     ''' correlation charts (fnCNL, fnHL, fnPSI), no lower than the no-slip holdup, and friction from
     ''' FricFact with a 0.00015 ft roughness. Pout takes the new end pressure, and Complete turns
     ''' True once it moves less than 0.01 psi from the guess; VelTr is the mixture velocity (ft/s),
-    ''' hlvT the holdup and AuxOut the gradient (psi/ft).
+    ''' hlvT the holdup and Gradient the pressure gradient (psi/ft).
     ''' </summary>
     Private Sub Pcalc_HagedornBrown2(ByVal qo As Double, ByVal qw As Double, ByVal Watercut As Double, ByVal ProdGOR As Double, _
         ByVal Rs As Double, ByVal Rsw As Double, ByVal Bo As Double, ByVal Bw As Double, ByVal GasBg As Double, _
         ByVal Muo As Double, ByVal Muw As Double, ByVal Mug As Double, ByVal Rhoo As Double, ByVal Rhow As Double, ByVal Rhog As Double, _
         ByVal STo As Double, ByVal STw As Double, ByVal MDSegment As Double, ByVal Inclination As Double, ByVal ID As Double, _
-        ByVal Pin As Double, ByRef Pout As Double, ByRef Complete As Boolean, ByRef VelTr As Decimal, ByRef hlvT As Decimal, ByRef AuxOut As Decimal)
+        ByVal Pin As Double, ByRef Pout As Double, ByRef Complete As Boolean, ByRef VelTr As Decimal, ByRef hlvT As Decimal, ByRef Gradient As Decimal)
 
         Dim d As Double = ID / 12
         Dim area As Double = PI * d ^ 2 / 4
@@ -66,7 +66,7 @@ Partial Public Class frmQuickVLPIPR
         Pout = pNew
         VelTr = CDec(vm)
         hlvT = CDec(HL)
-        AuxOut = CDec(dPdz)
+        Gradient = CDec(dPdz)
     End Sub
 
 #End Region
