@@ -55,14 +55,14 @@ Public Class frmAreaRadius
             If cboRadius.SelectedIndex = 0 Then     'Return radius in ft.
                 Radius = Math.Sqrt(Area / Math.PI)
             ElseIf cboRadius.SelectedIndex = 1 Then 'Return radius in m
-                Radius = Math.Sqrt(Area / Math.PI) * 0.3048
+                Radius = Math.Sqrt(Area / Math.PI) * feettometre
             End If
             txtRadius.Text = Radius
 
             If cboLength.SelectedIndex = 0 Then      'Return length in ft.
                 Length = Math.Sqrt(Area)
             ElseIf cboLength.SelectedIndex = 1 Then 'Return length in m.
-                Length = Math.Sqrt(Area) * 0.3048
+                Length = Math.Sqrt(Area) * feettometre
             End If
             txtLength.Text = Length
 
@@ -74,7 +74,7 @@ Public Class frmAreaRadius
             If cboRadius.SelectedIndex = 0 Then 'Use radius in ft
                 Radius = ReadNumber(txtRadius.Text)
             ElseIf cboRadius.SelectedIndex = 1 Then 'Convert radius from m to ft
-                Radius = ReadNumber(txtRadius.Text) / 0.3048
+                Radius = ReadNumber(txtRadius.Text) / feettometre
             End If
 
             If cboArea.SelectedIndex = 0 Then   'Convert area to acres
@@ -90,7 +90,7 @@ Public Class frmAreaRadius
                 ' Side of the square with the same area, √(πr²); r = 100 ft gives about 177.25 ft.
                 Length = Math.Sqrt((Math.PI * (Radius ^ 2)))
             Else
-                Length = Math.Sqrt((Math.PI * (Radius ^ 2))) * 0.3048
+                Length = Math.Sqrt((Math.PI * (Radius ^ 2))) * feettometre
             End If
             txtLength.Text = Length
 
@@ -103,7 +103,7 @@ Public Class frmAreaRadius
             If cboLength.SelectedIndex = 0 Then 'Use length in ft
                 Length = ReadNumber(txtLength.Text)
             ElseIf cboLength.SelectedIndex = 1 Then 'Convert length from m to ft
-                Length = ReadNumber(txtLength.Text) / 0.3048
+                Length = ReadNumber(txtLength.Text) / feettometre
             End If
 
             If cboArea.SelectedIndex = 0 Then   'Convert area to acres
@@ -119,7 +119,7 @@ Public Class frmAreaRadius
                 ' Radius of the circle with the same area, L/√π.
                 Radius = Math.Sqrt((Length ^ 2) / Math.PI)
             Else
-                Radius = Math.Sqrt((Length ^ 2) / Math.PI) * 0.3048
+                Radius = Math.Sqrt((Length ^ 2) / Math.PI) * feettometre
             End If
             txtRadius.Text = Radius
 
