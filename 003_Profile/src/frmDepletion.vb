@@ -95,7 +95,7 @@ Public Class frmDepletion
 
         ' Back to the profile's units, in which the Material Balance option reads them.
         If ProfileUnits = "Metric" Then
-            ResPi = ResPi * 0.06894747
+            ResPi = ResPi * psitobar
             ResTi = DegFtoDegC(ResTi)
             GOR = GOR / 5.614583653707997
             Cw = Cw * 14.503795425705976

@@ -176,7 +176,7 @@ Partial Public Class frmPVT
                 Me.lblGasCompressibilty.Text = Format((GasComp(1) * 14.503795425705976), "0.000E00")
                 ' Gradient in psi/ft times 0.06894747 bar per psi, divided by 0.3048 m per ft,
                 ' gives bar/m. Example: 0.1 psi/ft shows as 0.022621.
-                Me.lblGasGradient.Text = Format(((GasGrad(1) * 0.06894747) / 0.3048), "0.000000")
+                Me.lblGasGradient.Text = Format(((GasGrad(1) * psitobar) / feettometre), "0.000000")
             Else
                 Me.lblGasCompressibilty.Text = Format(GasComp(1), "0.000E00")
                 Me.lblGasGradient.Text = Format(GasGrad(1), "0.000000")
@@ -291,7 +291,7 @@ Partial Public Class frmPVT
         Me.lblGasViscosity.Text = Format(GasVisc(1), "0.000000")
         If ProfileUnits = "Metric" Then
             Me.lblGasCompressibilty.Text = Format((GasComp(1) * 14.503795425705976), "0.000E00")
-            Me.lblGasGradient.Text = Format(((GasGrad(1) * 0.06894747) / 0.3048), "0.000000")
+            Me.lblGasGradient.Text = Format(((GasGrad(1) * psitobar) / feettometre), "0.000000")
         Else
             Me.lblGasCompressibilty.Text = Format(GasComp(1), "0.000E00")
             Me.lblGasGradient.Text = Format(GasGrad(1), "0.000000")

@@ -149,7 +149,7 @@ Partial Public Class frmPVT
                 count = count + 1
                 ArrayPb(count) = CalcPb(i)
                 If ProfileUnits = "Metric" Then
-                    gridPbCorrelation(i, 4) = Format(CalcPb(i) * 0.06894747, "0.00")
+                    gridPbCorrelation(i, 4) = Format(CalcPb(i) * psitobar, "0.00")
                 Else
                     gridPbCorrelation(i, 4) = Format(CalcPb(i), "0.00")
                 End If
@@ -162,8 +162,8 @@ Partial Public Class frmPVT
         ' is a linear scale, so the standard deviation is scaled by the same factor after the
         ' square root.
         If ProfileUnits = "Metric" Then
-            txtAvgPb.Text = Format(Pbavg * 0.06894747, "0.00") & " bar"
-            txtStdPb.Text = Format(Math.Sqrt(Pbvar) * 0.06894747, "0.00")
+            txtAvgPb.Text = Format(Pbavg * psitobar, "0.00") & " bar"
+            txtStdPb.Text = Format(Math.Sqrt(Pbvar) * psitobar, "0.00")
         Else
             txtAvgPb.Text = Format(Pbavg, "0.00") & " psi"
             txtStdPb.Text = Format(Math.Sqrt(Pbvar), "0.00")

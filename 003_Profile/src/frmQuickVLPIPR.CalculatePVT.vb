@@ -116,7 +116,7 @@ Partial Public Class frmQuickVLPIPR
         Pb_Calculated = PbCalc(APIGravity, GasGravity, ResTi, GOR, PbCorrelation)
         ' The bubble point is held in psi for every later call. The factor converts it back to bar
         ' only for display.
-        If AppUnits = "Metric" Then lblPbCalc.Text = Format(Pb_Calculated * 0.06894747, "0.00") Else lblPbCalc.Text = Format(Pb_Calculated, "0.00")
+        If AppUnits = "Metric" Then lblPbCalc.Text = Format(Pb_Calculated * psitobar, "0.00") Else lblPbCalc.Text = Format(Pb_Calculated, "0.00")
 
         'Calculate Oil Bob
         BoCorrelation = BoString2(lstBoCorrelation.SelectedIndex + 1)
