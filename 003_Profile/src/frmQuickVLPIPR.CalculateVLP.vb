@@ -218,7 +218,7 @@ Partial Public Class frmQuickVLPIPR
                     ' Converts metres to feet and divides ID by 2.54 (centimetres per inch).
                     MD(I) = Round(gridWellInput(I, 0) * 3.280839895013123, 6)
                     TVD(I) = Round(gridWellInput(I, 1) * 3.280839895013123, 6)
-                    ID(I) = (gridWellInput(I, 2) / 2.54)
+                    ID(I) = (gridWellInput(I, 2) / inchtocm)
                 Next
             End If
         Else

@@ -235,7 +235,7 @@ Partial Public Class frmQuickVLPIPR
                 For x = 1 To NoNodePoints Step 1
                     gridWellInput(x, 0) = gridWellInput(x, 0) * 3.280839895013123
                     gridWellInput(x, 1) = gridWellInput(x, 1) * 3.280839895013123
-                    gridWellInput(x, 2) = gridWellInput(x, 2) / 2.54
+                    gridWellInput(x, 2) = gridWellInput(x, 2) / inchtocm
                 Next
             End If
 
@@ -243,7 +243,7 @@ Partial Public Class frmQuickVLPIPR
                 For j = 1 To RateBHP_Points Step 1
                     ' Column 0 holds rates (m³ to bbl) and column 1 holds pressures (bar to psi).
                     ' Both are rounded to 6 decimals.
-                    gridRateBHP(j, 0) = Math.Round(gridRateBHP(j, 0) * 6.2898104115282D, 6)
+                    gridRateBHP(j, 0) = Math.Round(gridRateBHP(j, 0) * metre3tobbl, 6)
                     gridRateBHP(j, 1) = Math.Round(gridRateBHP(j, 1) * 14.503795425705976, 6)
                 Next
             End If
@@ -291,13 +291,13 @@ Partial Public Class frmQuickVLPIPR
                 For c = 1 To NoNodePoints Step 1
                     gridWellInput(c, 0) = gridWellInput(c, 0) / 3.280839895013123
                     gridWellInput(c, 1) = gridWellInput(c, 1) / 3.280839895013123
-                    gridWellInput(c, 2) = gridWellInput(c, 2) * 2.54
+                    gridWellInput(c, 2) = gridWellInput(c, 2) * inchtocm
                 Next
             End If
 
             If RateBHP_Points > 0 Then
                 For d = 1 To RateBHP_Points Step 1
-                    gridRateBHP(d, 0) = Math.Round(gridRateBHP(d, 0) / 6.2898104115282D, 6)
+                    gridRateBHP(d, 0) = Math.Round(gridRateBHP(d, 0) / metre3tobbl, 6)
                     gridRateBHP(d, 1) = Math.Round(gridRateBHP(d, 1) / 14.503795425705976, 6)
                 Next
             End If
