@@ -493,7 +493,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartAxisLabelColor = CType(value, Color)
+            ChartAxisLabelColor = value
             frmProfile.setAxisLabelColor(ChartAxisLabelColor)
         End Set
 
@@ -507,7 +507,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartAxisXLineColor = CType(value, Color)
+            ChartAxisXLineColor = value
             frmProfile.setXAxisColor(ChartAxisXLineColor)
         End Set
 
@@ -569,7 +569,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartAxisXMajorGridLineColor = CType(value, Color)
+            ChartAxisXMajorGridLineColor = value
             frmProfile.setXAxisGridColor(ChartAxisXMajorGridLineColor)
         End Set
 
@@ -622,7 +622,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartAxisYLineColor = CType(value, Color)
+            ChartAxisYLineColor = value
             frmProfile.setYAxisColor(ChartAxisYLineColor)
         End Set
 
@@ -674,7 +674,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartAxisYMajorGridLineColor = CType(value, Color)
+            ChartAxisYMajorGridLineColor = value
             frmProfile.setYAxisGridColor(ChartAxisYMajorGridLineColor)
         End Set
 
@@ -741,7 +741,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartChartBackColor = CType(value, Color)
+            ChartChartBackColor = value
             frmProfile.setChartBackColor(ChartChartBackColor)
         End Set
 
@@ -758,7 +758,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartChartBackGradientEndColor = CType(value, Color)
+            ChartChartBackGradientEndColor = value
             frmProfile.setChartGradForeColor(ChartChartBackGradientEndColor)
         End Set
 
@@ -818,7 +818,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartBorderColor = CType(value, Color)
+            ChartBorderColor = value
             frmProfile.setChartBorderColor(ChartBorderColor)
         End Set
 
@@ -878,7 +878,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartBackColor = CType(value, Color)
+            ChartBackColor = value
             frmProfile.setChartBorderBackColor(ChartBackColor)
         End Set
 
@@ -892,7 +892,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartBackGradientEndColor = CType(value, Color)
+            ChartBackGradientEndColor = value
             frmProfile.setChartBorderForeColor(ChartBackGradientEndColor)
         End Set
 
@@ -959,7 +959,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartTitleFontColor = CType(value, Color)
+            ChartTitleFontColor = value
             frmProfile.setTitleFontColor(ChartTitleFontColor)
         End Set
 
@@ -998,7 +998,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartTitleBorderColor = CType(value, Color)
+            ChartTitleBorderColor = value
             frmProfile.setTitleBorderColor(ChartTitleBorderColor)
         End Set
 
@@ -1043,7 +1043,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartTitleBackColor = CType(value, Color)
+            ChartTitleBackColor = value
             frmProfile.setTitleBackColor(ChartTitleBackColor)
         End Set
 
@@ -1108,7 +1108,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartTitleSkinStartColor = CType(value, Color)
+            ChartTitleSkinStartColor = value
             frmProfile.setTitleSkinStartColor(ChartTitleSkinStartColor)
         End Set
 
@@ -1122,7 +1122,7 @@ Public Class AppSettings
         End Get
 
         Set(ByVal value As Color)
-            ChartTitleSkinEndColor = CType(value, Color)
+            ChartTitleSkinEndColor = value
             frmProfile.setTitleSkinEndColor(ChartTitleSkinEndColor)
         End Set
 
