@@ -151,11 +151,11 @@ Partial Public Class frmActual
 
         If Me.chkChart.Checked Then
             With Me.chartMain
-                Dim nSeries As Integer = CInt(.Series.IndexOf("Decline Fit"))
+                Dim nSeries As Integer = .Series.IndexOf("Decline Fit")
                 ' Any earlier fit series is removed first, because the chart rejects a second
                 ' series with the same name.
                 If nSeries > -1 Then
-                    .Series.RemoveAt(CInt(.Series.IndexOf("Decline Fit")))
+                    .Series.RemoveAt(.Series.IndexOf("Decline Fit"))
                 End If
                 .Series.Add("Decline Fit")
                 .Series("Decline Fit").IsVisibleInLegend = False
