@@ -78,9 +78,9 @@ Partial Public Class frmPVT
             oBo = 1.122018 + 0.00000141 * (GOR * ResT / GR ^ 2)
         ElseIf Correlation = "Hanafy-Macary" Then
             Dim ExpTerm As Double
-            ' GR and GasGravity are Decimal and Exp takes Double, so the terms are converted
+            ' GR and GasGravity are Decimal and Exp takes Double, so their quotient is converted
             ' first.
-            ExpTerm = Exp(0.0004 * CDbl(GOR) + 0.0006 * CDbl(GR / GasGravity))
+            ExpTerm = Exp(0.0004 * GOR + 0.0006 * CDbl(GR / GasGravity))
             oBo = ExpTerm * (1.0031 + 0.0008 * ResT)
         ElseIf Correlation = "Petrosky" Then
             oBo = 1.0113 + 0.0000720046 * (((GOR ^ 0.3738) * (GasGravity ^ 0.2914 / GR ^ 0.6265) + 0.24626 * (ResT ^ 0.5371)) ^ 3.0936)
