@@ -188,8 +188,8 @@ Partial Public Class frmQuickVLPIPR
             End If
             For I = 0 To .Cols.Count - 1
                 .Cols(I).Width = -1
-                CType(.Cols(I), Column).TextAlignFixed = TextAlignEnum.CenterCenter
-                CType(.Cols(I), Column).TextAlign = TextAlignEnum.RightCenter
+                .Cols(I).TextAlignFixed = TextAlignEnum.CenterCenter
+                .Cols(I).TextAlign = TextAlignEnum.RightCenter
             Next
         End With
     End Sub
@@ -208,8 +208,8 @@ Partial Public Class frmQuickVLPIPR
             End If
             For I = 0 To .Cols.Count - 1
                 .Cols(I).Width = -1
-                CType(.Cols(I), Column).TextAlignFixed = TextAlignEnum.CenterCenter
-                CType(.Cols(I), Column).TextAlign = TextAlignEnum.RightCenter
+                .Cols(I).TextAlignFixed = TextAlignEnum.CenterCenter
+                .Cols(I).TextAlign = TextAlignEnum.RightCenter
             Next
         End With
     End Sub
