@@ -158,7 +158,6 @@ Public Class frmRF
     End Sub
 
     Private Sub frmRF_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
-        Dim color As Color = My.Settings.ResultBoxColor
-        lblRF.BackColor = color
+        lblRF.BackColor = My.Settings.ResultBoxColor
     End Sub
 End Class
