@@ -198,7 +198,7 @@ Partial Public Class frmMain
     ''' As a class field this starts at 0 when the form is created. It is not reset unless code sets
     ''' it.
     ''' </summary>
-    Dim DaMagicCounta As Integer
+    Dim LogoPaintsToSkip As Integer
     ''' <summary>
     ''' As a class field this starts as False when the form is created.
     ''' </summary>

@@ -130,6 +130,6 @@ Partial Public Class frmMain
     ''' whatever code assigns it must dispose it.
     ''' </summary>
     Dim MyBitmap As Bitmap
-    Dim DaMagicCounta As Integer
+    Dim LogoPaintsToSkip As Integer
     Dim ItsThere As Boolean
 End Class

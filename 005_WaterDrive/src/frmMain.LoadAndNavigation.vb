@@ -181,14 +181,14 @@ Partial Public Class frmMain
         ' 1, so the next Paint lowers it to 0 and invalidates the whole client. The Paint after
         ' that then draws the logo over a fully repainted background instead of a partly clipped
         ' one.
-        If DaMagicCounta = 0 Then
+        If LogoPaintsToSkip = 0 Then
             Dim canvasG As Graphics = e.Graphics
             ' Draws the logo 20 pixels in from the bottom-right corner of the MDI client. For
             ' example, a 200x100 logo in an 800x600 client lands at (580, 480).
             canvasG.DrawImage(MyBitmap, New RectangleF(cli.Size.Width - MyBitmap.Width - 20, cli.Size.Height - MyBitmap.Height - 20, MyBitmap.Width, MyBitmap.Height))
-            DaMagicCounta = 1
+            LogoPaintsToSkip = 1
         Else
-            DaMagicCounta = DaMagicCounta - 1
+            LogoPaintsToSkip = LogoPaintsToSkip - 1
             cli.Invalidate()
         End If
 

@@ -207,7 +207,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Both start at their type defaults, 0 and False, each time a form is created.
     ''' </summary>
-    Private DaMagicCounta As Integer
+    Private LogoPaintsToSkip As Integer
     Private ItsThere As Boolean
 
 #End Region
