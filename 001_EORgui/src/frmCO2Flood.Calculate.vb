@@ -123,7 +123,7 @@ Partial Class frmCO2Flood
             ElseIf cboArea.SelectedIndex = 1 Then
                 AREA = (Val(txtArea.Text)) / acrestofeet2
             ElseIf cboArea.SelectedIndex = 2 Then
-                AREA = Val(txtArea.Text) * 10.7639104167097 / acrestofeet2
+                AREA = Val(txtArea.Text) * metre2tofeet2 / acrestofeet2
             End If
 
         Else

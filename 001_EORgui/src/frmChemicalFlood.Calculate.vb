@@ -82,7 +82,7 @@ Partial Friend Class frmChemicalFlood
         If cboArea.SelectedIndex = 1 Then
             AREA = AREA / acrestofeet2
         ElseIf cboArea.SelectedIndex = 2 Then
-            AREA = AREA * 10.7639104167097 / acrestofeet2
+            AREA = AREA * metre2tofeet2 / acrestofeet2
         End If
         ' GoFortran writes the start year into the economics block.
         If dtSStartDate.Text.Length > 0 Then
