@@ -179,8 +179,7 @@ Partial Friend Class frmCGMPreds
 
         ' render rows
         For i As Integer = 0 To DataRow.Length - 1
-            Dim table As String = DataRow(i)
-            rc = RenderTableRow(tableFont, hdrFont, rcPage, rc, fields, table)
+            rc = RenderTableRow(tableFont, hdrFont, rcPage, rc, fields, DataRow(i))
         Next
 
         Return rc
@@ -196,8 +195,7 @@ Partial Friend Class frmCGMPreds
 
         ' render rows
         For i As Integer = 0 To DataRow.Length - 1
-            Dim table As String = DataRow(i)
-            rc = RenderTableRow(tableFont, hdrFont, rcPage, rc, fields, table)
+            rc = RenderTableRow(tableFont, hdrFont, rcPage, rc, fields, DataRow(i))
         Next
 
         Return rc

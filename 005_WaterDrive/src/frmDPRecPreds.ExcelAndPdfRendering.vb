@@ -96,9 +96,9 @@ Partial Friend Class frmDPRecPreds
                     XLSheet1(8, 2).Value = lblCoreyNo.Text
                     ' The Corey exponents are written as numbers, not text. If a box cannot be
                     ' parsed, the export stops and the message box shows the error.
-                    XLSheet1(8, 3).Value = CDbl(Double.Parse(txtCoreyNo.Text, Styles, CurC))
+                    XLSheet1(8, 3).Value = Double.Parse(txtCoreyNo.Text, Styles, CurC)
                     XLSheet1(9, 2).Value = lblCoreyNw.Text
-                    XLSheet1(9, 3).Value = CDbl(Double.Parse(txtCoreyNw.Text, Styles, CurC))
+                    XLSheet1(9, 3).Value = Double.Parse(txtCoreyNw.Text, Styles, CurC)
                     XLSheet1(10, 2).Value = lblMobility.Text
                     XLSheet1(10, 3).Value = txtMobility.Text
                     XLSheet1(11, 2).Value = lblDykstra.Text
@@ -155,9 +155,9 @@ Partial Friend Class frmDPRecPreds
                         For a = 1 To NoPoints
                             ' These cells must parse as numbers under the current culture, or the
                             ' whole export fails.
-                            XLSheet1(6 + a, 5).Value = CDbl(Double.Parse(gridRelPerms(a, 0)))
-                            XLSheet1(6 + a, 6).Value = CDbl(Double.Parse(gridRelPerms(a, 1)))
-                            XLSheet1(6 + a, 7).Value = CDbl(Double.Parse(gridRelPerms(a, 2)))
+                            XLSheet1(6 + a, 5).Value = Double.Parse(gridRelPerms(a, 0))
+                            XLSheet1(6 + a, 6).Value = Double.Parse(gridRelPerms(a, 1))
+                            XLSheet1(6 + a, 7).Value = Double.Parse(gridRelPerms(a, 2))
                         Next a
                     End If
 
@@ -485,8 +485,7 @@ Partial Friend Class frmDPRecPreds
         Dim text As String
         For Each text In fields
             Dim sz As SizeF = _c1pdf.MeasureString(text, font, rcCell.Width)
-            Dim cellHgt As Single = sz.Height
-            rcCell.Height = Math.Max(rcCell.Height, cellHgt)
+            rcCell.Height = Math.Max(rcCell.Height, sz.Height)
         Next
         ' render table header cells
         For Each text In fields
@@ -519,8 +518,7 @@ Partial Friend Class frmDPRecPreds
         Dim text As String
         For Each text In fields
             Dim sz As SizeF = _c1pdf.MeasureString(text, font, rcCell.Width)
-            Dim cellHgt As Single = sz.Height
-            rcCell.Height = Math.Max(rcCell.Height, cellHgt)
+            rcCell.Height = Math.Max(rcCell.Height, sz.Height)
         Next
         rcCell.Inflate(4, 0)
         ' check page overflow

@@ -243,8 +243,7 @@ Partial Friend Class frmHConing
 		For Each field As String In fields
 			Dim szField As SizeF = Me._c1pdf.MeasureString(field, font, r.Width)
 			'Take the maximum height
-			Dim h As Single = szField.Height
-			r.Height = Math.Max(r.Height, h)
+			r.Height = Math.Max(r.Height, szField.Height)
 		Next
 
 		'  Now render real fields
@@ -275,8 +274,7 @@ Partial Friend Class frmHConing
 			Dim strRowText = DataRow.Split(","c)(j)
 
 			Dim szField As SizeF = Me._c1pdf.MeasureString(strRowText, font, R.Width)
-			Dim h As Single = szField.Height
-			R.Height = Math.Max(R.Height, h)
+			R.Height = Math.Max(R.Height, szField.Height)
 			j += 1
 		Next
 		R.Inflate(4, 0)

@@ -83,8 +83,7 @@ Partial Class frmHeterogeneity
         ' Each entry in DataRow becomes one table row, and the running rectangle carries the Y
         ' position down.
         For i = 0 To DataRow.Length - 1 Step 1
-            Dim s As String = CStr(DataRow(i))
-            rc = RenderTableRow(fontData, font, rcPage, rc, fields, s)
+            rc = RenderTableRow(fontData, font, rcPage, rc, fields, DataRow(i))
         Next i
         font.Dispose()
         fontData.Dispose()
@@ -109,8 +108,7 @@ Partial Class frmHeterogeneity
         ' render table:
         rc = RenderTableHeader(font, rc, fields)
         For i = 0 To DataRow.Length - 1 Step 1
-            Dim s As String = CStr(DataRow(i))
-            rc = RenderTableRow(fontData, font, rcPage, rc, fields, s)
+            rc = RenderTableRow(fontData, font, rcPage, rc, fields, DataRow(i))
         Next i
         font.Dispose()
         fontData.Dispose()
@@ -136,10 +134,9 @@ Partial Class frmHeterogeneity
         For Each s In fields
             ' calculate heigth of the tallest string:
             Dim sz As SizeF = _c1pdf.MeasureString(s, font, rcTable.Width)
-            Dim h As Single = sz.Height
             ' The header band is as tall as the tallest wrapped header text, so every header cell
             ' is the same height.
-            rcTable.Height = Math.Max(rcTable.Height, h)
+            rcTable.Height = Math.Max(rcTable.Height, sz.Height)
         Next s
 
         ' draw table headers:
@@ -180,10 +177,9 @@ Partial Class frmHeterogeneity
 
         For Each s In fields
             ' calculate heigth of the tallest string:
-            Dim sCell As String = CStr(DataRow).Split(";"c)(x)
+            Dim sCell As String = DataRow.Split(";"c)(x)
             Dim sz As SizeF = _c1pdf.MeasureString(sCell, font, rcTable.Width)
-            Dim h As Single = sz.Height
-            rcTable.Height = Math.Max(rcTable.Height, h)
+            rcTable.Height = Math.Max(rcTable.Height, sz.Height)
             x += 1
         Next s
         ' The full column width is restored so cell borders and offsets use the undented

@@ -128,10 +128,8 @@ Partial Friend Class frmHomoFracFlow
         rc = Me.RenderTableHeader(fontData, rc, fields)
 
         For ctr As Integer = 0 To DataRow.Length - 1
-            Dim sLine As String = DataRow(ctr)
-
             ' render row
-            rc = Me.RenderTableRow(fontHeader, fontData, rcPage, rc, fields, sLine)
+            rc = Me.RenderTableRow(fontHeader, fontData, rcPage, rc, fields, DataRow(ctr))
         Next
         fontData.Dispose()
         fontHeader.Dispose()
@@ -148,10 +146,8 @@ Partial Friend Class frmHomoFracFlow
         rc = Me.RenderTableHeader(fontData, rc, fields)
 
         For ctr As Integer = 0 To DataRow.Length - 1
-            Dim sLine As String = DataRow(ctr)
-
             ' render row
-            rc = Me.RenderTableRow(fontHeader, fontData, rcPage, rc, fields, sLine)
+            rc = Me.RenderTableRow(fontHeader, fontData, rcPage, rc, fields, DataRow(ctr))
         Next
         fontData.Dispose()
         fontHeader.Dispose()
