@@ -23,10 +23,10 @@ Partial Friend Class frmHConing
         Dim MsgText As String
         Dim Title As String = "Please input a value"
         Dim Style As MsgBoxStyle = MsgBoxStyle.Critical
-        Dim Tst, Tst2, Tst3, Tst4 As Double
+        Dim DensityRatio, Tst2, Tst3, Tst4 As Double
         Dim Tst5, Tst6, Tst7, Tst8, Tst9, Tst10, Tst11, Tst12 As Double
-        Dim TstVal As Double
-        Dim TstValue As Double
+        Dim OptHeightRatio As Double
+        Dim BoundedDensityRatio As Double
         Dim i As Integer
         Dim Hstar As Double
 
@@ -440,22 +440,22 @@ Partial Friend Class frmHConing
 
             ' This is the ratio of the water-oil to the oil-gas density difference. It is clamped
             ' to 0.2 to 2 so that RATINT is never asked to extrapolate beyond its 10 points.
-            Tst = (Rhow - Rhoo) / (Rhoo - Rhog)
+            DensityRatio = (Rhow - Rhoo) / (Rhoo - Rhog)
             'check for out of bounds and reset to boundary
-            If Tst < 0.2 Then
-                TstValue = 0.2
-            ElseIf Tst > 2 Then
-                TstValue = 2
+            If DensityRatio < 0.2 Then
+                BoundedDensityRatio = 0.2
+            ElseIf DensityRatio > 2 Then
+                BoundedDensityRatio = 2
             Else
-                TstValue = Tst
+                BoundedDensityRatio = DensityRatio
             End If
 
             'Interpolate polynomial coefficients with RATINT
             'Since x-values are unequaly spaced, use RATINT which is Stoer and Bulrich equal weights algorithm. 
-            RATINT(DensD, C0, 10, TstValue, Tst2, Tst9)
-            RATINT(DensD, C1a, 10, TstValue, Tst4, Tst9)
-            RATINT(DensD, C2, 10, TstValue, Tst6, Tst9)
-            RATINT(DensD, C3, 10, TstValue, Tst8, Tst9)
+            RATINT(DensD, C0, 10, BoundedDensityRatio, Tst2, Tst9)
+            RATINT(DensD, C1a, 10, BoundedDensityRatio, Tst4, Tst9)
+            RATINT(DensD, C2, 10, BoundedDensityRatio, Tst6, Tst9)
+            RATINT(DensD, C3, 10, BoundedDensityRatio, Tst8, Tst9)
 
             'Calculate polynomial regression equation
             Tst5 = Math.Log(BOR)
@@ -477,17 +477,17 @@ Partial Friend Class frmHConing
 
             'Interpolate polynomial coefficients with RATINT
             'Since x-values are unequaly spaced, use RATINT which is Stoer and Bulrich equal weights algorithm. 
-            RATINT(DensD, C0B, 10, TstValue, Tst10, Tst9)
-            RATINT(DensD, C1B, 10, TstValue, Tst11, Tst9)
-            RATINT(DensD, C2B, 10, TstValue, Tst3, Tst9)
-            RATINT(DensD, C3B, 10, TstValue, Tst12, Tst9)
+            RATINT(DensD, C0B, 10, BoundedDensityRatio, Tst10, Tst9)
+            RATINT(DensD, C1B, 10, BoundedDensityRatio, Tst11, Tst9)
+            RATINT(DensD, C2B, 10, BoundedDensityRatio, Tst3, Tst9)
+            RATINT(DensD, C3B, 10, BoundedDensityRatio, Tst12, Tst9)
 
             'Calculate polynomial regression equation
-            TstVal = Tst10 + Tst11 * Tst5 + Tst3 * (Tst5 ^ 2) + Tst12 * (Tst5 ^ 3)
+            OptHeightRatio = Tst10 + Tst11 * Tst5 + Tst3 * (Tst5 ^ 2) + Tst12 * (Tst5 ^ 3)
 
 
             'Calculate the optimum cresting height
-            Hstar = Thickness * TstVal
+            Hstar = Thickness * OptHeightRatio
 
             'Fill Optimum cresting height or critical coning rate in Looks textboxes with value
             If AppUnits = "Oilfield" Then
