@@ -411,22 +411,22 @@ Partial Friend Class frmHeterogeneity
                 .FileName = ""
                 If .ShowDialog = Windows.Forms.DialogResult.OK Then
 
-                    Dim rti As New C1XLBook()
+                    Dim book As New C1XLBook()
                     ' Sheets 0, 1 and 2 are used below, so the book must hold at least three
                     ' sheets.
                     For iii = 1 To 5
-                        rti.Sheets.Add()
+                        book.Sheets.Add()
                     Next
 
                     ' The wait cursor is set only after the dialog closes, so it does not show
                     ' while the user picks a file.
                     Cursor = Cursors.WaitCursor
 
-                    Dim sheet As XLSheet = rti.Sheets(0)
-                    Dim sheet_p As XLSheet = rti.Sheets(1)
-                    Dim sheet_c As XLSheet = rti.Sheets(2)
+                    Dim sheet As XLSheet = book.Sheets(0)
+                    Dim sheet_p As XLSheet = book.Sheets(1)
+                    Dim sheet_c As XLSheet = book.Sheets(2)
 
-                    Dim myformat As New XLStyle(rti)
+                    Dim myformat As New XLStyle(book)
                     myformat.BorderBottom = XLLineStyleEnum.Medium
                     myformat.AlignHorz = XLAlignHorzEnum.Left
 
@@ -536,7 +536,7 @@ Partial Friend Class frmHeterogeneity
                     End With
 
                     Cursor = Cursors.Default
-                    rti.Save(.FileName)
+                    book.Save(.FileName)
 
                     MessageBox.Show("Microsoft Excel Report saved successfully", APP_NAME)
                 End If
