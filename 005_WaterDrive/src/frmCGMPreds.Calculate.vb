@@ -248,7 +248,7 @@ Partial Friend Class frmCGMPreds
                 ResThickness = Double.Parse(txtThickness.Text, styles, curC)
             Else
                 'Convert to feet
-                ResThickness = Double.Parse(txtThickness.Text, styles, curC) / 0.3048
+                ResThickness = Double.Parse(txtThickness.Text, styles, curC) / feettometre
             End If
         Else
             msg = "Please input a value for " & lblThickness.Text
@@ -262,7 +262,7 @@ Partial Friend Class frmCGMPreds
                 rwell = Double.Parse(txtWellRadius.Text, styles, curC)
             Else
                 'Convert to feet
-                rwell = Double.Parse(txtWellRadius.Text, styles, curC) / 0.3048
+                rwell = Double.Parse(txtWellRadius.Text, styles, curC) / feettometre
             End If
         Else
             msg = "Please input a value for " & lblWellRadius.Text
@@ -276,7 +276,7 @@ Partial Friend Class frmCGMPreds
                 PressDP = Double.Parse(txtDP.Text, styles, curC)
             Else
                 'Convert bar to psi
-                PressDP = Double.Parse(txtDP.Text, styles, curC) * 14.503795425705976
+                PressDP = Double.Parse(txtDP.Text, styles, curC) * bartopsi
             End If
         Else
             msg = "Please input a value for " & lblDP.Text
@@ -290,7 +290,7 @@ Partial Friend Class frmCGMPreds
                 DistInjInj = Double.Parse(txtrei.Text, styles, curC)
             Else
                 'Convert to feet
-                DistInjInj = Double.Parse(txtrei.Text, styles, curC) / 0.3048
+                DistInjInj = Double.Parse(txtrei.Text, styles, curC) / feettometre
             End If
         Else
             msg = "Please input a value for " & lblrei.Text
@@ -305,7 +305,7 @@ Partial Friend Class frmCGMPreds
                 DistProdInj = Double.Parse(txtDistinjprod.Text, styles, curC)
             Else
                 'Convert to feet
-                DistProdInj = Double.Parse(txtDistinjprod.Text, styles, curC) / 0.3048
+                DistProdInj = Double.Parse(txtDistinjprod.Text, styles, curC) / feettometre
             End If
         Else
             msg = "Please input a value for " & lblDistinjprod.Text

@@ -195,18 +195,18 @@ Partial Class frmCGMPreds
             ' Converts a metric value back to feet by dividing by 0.3048 m/ft, e.g. 10 m becomes
             ' 32.8084 ft. The text is assumed to hold the previous unit system, so this must run
             ' only when the system actually changes.
-            If txtThickness.Text <> "" Then txtThickness.Text = Format(Double.Parse(txtThickness.Text, styles, curC) / 0.3048, "N4")
+            If txtThickness.Text <> "" Then txtThickness.Text = Format(Double.Parse(txtThickness.Text, styles, curC) / feettometre, "N4")
             lblWellRadius.Text = "Injector wellbore radius [ft]"
-            If txtWellRadius.Text <> "" Then txtWellRadius.Text = Format(Double.Parse(txtWellRadius.Text, styles, curC) / 0.3048, "N4")
+            If txtWellRadius.Text <> "" Then txtWellRadius.Text = Format(Double.Parse(txtWellRadius.Text, styles, curC) / feettometre, "N4")
             lblrei.Text = "Half distance between injectors [ft]"
-            If txtrei.Text <> "" Then txtrei.Text = Format(Double.Parse(txtrei.Text, styles, curC) / 0.3048, "N4")
+            If txtrei.Text <> "" Then txtrei.Text = Format(Double.Parse(txtrei.Text, styles, curC) / feettometre, "N4")
             lblDistinjprod.Text = "Distance injector to producer [ft]"
-            If txtDistinjprod.Text <> "" Then txtDistinjprod.Text = Format(Double.Parse(txtDistinjprod.Text, styles, curC) / 0.3048, "N4")
+            If txtDistinjprod.Text <> "" Then txtDistinjprod.Text = Format(Double.Parse(txtDistinjprod.Text, styles, curC) / feettometre, "N4")
             lblDP.Text = "Pressure difference injector-producer [psi]"
             ' Converts bar to psi (1 bar = 14.5038 psi), e.g. 6.8948 bar becomes 100.0000 psi. The
             ' metric branch divides by the same factor, so a round trip returns the value up to
             ' the four-decimal rounding of "N4".
-            If txtDP.Text <> "" Then txtDP.Text = Format(Double.Parse(txtDP.Text, styles, curC) * 14.503795425705976, "N4")
+            If txtDP.Text <> "" Then txtDP.Text = Format(Double.Parse(txtDP.Text, styles, curC) * bartopsi, "N4")
             lblQwiInter.Text = "Water injection rate at interference [bbl/d]"
             lblQwiFillup.Text = "Water injection rate at fillup [bbl/d]"
             lblQwiBreakthrough.Text = "Water injection rate breakthrough [bbl/d]"
@@ -218,7 +218,7 @@ Partial Class frmCGMPreds
             ' Layer thicknesses are kept 1-based from 1 to NoLayers in the current display units.
             ' They are converted here before GridFill_Layers, so the grid shows the new units.
             For i = 1 To NoLayers
-                lThickness(i) = lThickness(i) / 0.3048
+                lThickness(i) = lThickness(i) / feettometre
             Next
             GridFill_Layers()
             chartBaseProfile.ChartAreas("ChartArea1").AxisY.Title = "Production and Injection Rates [ bbl/d ]"
@@ -229,15 +229,15 @@ Partial Class frmCGMPreds
             lblBo.Text = "Oil FVF, Bo [rm³/sm³]"
             lblBw.Text = "Water FVF, Bw [rm³/sm³]"
             lblThickness.Text = "Base Layer Reservoir Thickness [m]"
-            If txtThickness.Text <> "" Then txtThickness.Text = Format(Double.Parse(txtThickness.Text, styles, curC) * 0.3048, "N4")
+            If txtThickness.Text <> "" Then txtThickness.Text = Format(Double.Parse(txtThickness.Text, styles, curC) * feettometre, "N4")
             lblWellRadius.Text = "Injector wellbore radius [m]"
-            If txtWellRadius.Text <> "" Then txtWellRadius.Text = Format(Double.Parse(txtWellRadius.Text, styles, curC) * 0.3048, "N4")
+            If txtWellRadius.Text <> "" Then txtWellRadius.Text = Format(Double.Parse(txtWellRadius.Text, styles, curC) * feettometre, "N4")
             lblrei.Text = "Half distance between injectors [m]"
-            If txtrei.Text <> "" Then txtrei.Text = Format(Double.Parse(txtrei.Text, styles, curC) * 0.3048, "N4")
+            If txtrei.Text <> "" Then txtrei.Text = Format(Double.Parse(txtrei.Text, styles, curC) * feettometre, "N4")
             lblDistinjprod.Text = "Distance injector to producer [m]"
-            If txtDistinjprod.Text <> "" Then txtDistinjprod.Text = Format(Double.Parse(txtDistinjprod.Text, styles, curC) * 0.3048, "N4")
+            If txtDistinjprod.Text <> "" Then txtDistinjprod.Text = Format(Double.Parse(txtDistinjprod.Text, styles, curC) * feettometre, "N4")
             lblDP.Text = "Pressure difference injector-producer [bar]"
-            If txtDP.Text <> "" Then txtDP.Text = Format(Double.Parse(txtDP.Text, styles, curC) / 14.503795425705976, "N4")
+            If txtDP.Text <> "" Then txtDP.Text = Format(Double.Parse(txtDP.Text, styles, curC) / bartopsi, "N4")
             lblQwiInter.Text = "Water injection rate at interference [m³/d]"
             lblQwiFillup.Text = "Water injection rate at fillup [m³/d]"
             lblQwiBreakthrough.Text = "Water injection rate breakthrough [m³/d]"
@@ -247,7 +247,7 @@ Partial Class frmCGMPreds
             lblWif.Text = "Cumulative Water Injected at fillup [m³]"
             lblQwi_fu.Text = "Initial water injection rate  [m³/d]"
             For i = 1 To NoLayers
-                lThickness(i) = lThickness(i) * 0.3048
+                lThickness(i) = lThickness(i) * feettometre
             Next
             GridFill_Layers()
             chartBaseProfile.ChartAreas("ChartArea1").AxisY.Title = "Production and Injection Rates [ m³/d ]"

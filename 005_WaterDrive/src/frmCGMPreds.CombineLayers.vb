@@ -48,7 +48,7 @@ Partial Friend Class frmCGMPreds
             txtLayerSTOOIP.Text = Format(LayerSTOOIP / 1000000, "#,##0.0000")
         Else
             For i = 1 To NoLayers
-                LayerSTOOIP += 7758.366904237324 * AreaAcres * (lThickness(i) / 0.3048) * lPorosity(i) * (1 - Sgi - Swc) / Bo
+                LayerSTOOIP += 7758.366904237324 * AreaAcres * (lThickness(i) / feettometre) * lPorosity(i) * (1 - Sgi - Swc) / Bo
             Next i
             txtLayerSTOOIP.Text = Format(LayerSTOOIP / 1000000 / 6.2898104115282, "#,##0.0000")
         End If

@@ -165,8 +165,8 @@ Partial Class frmCGMPreds
                 ' 0.158987304 m³ per barrel and 0.3048 m per foot, so 1,000 bbl shows as 158.99 m³
                 ' and 500 ft as 152.40 m.
                 gridInterference(ir, 0) = Format(s_Winj(ir) * 0.15898730400000016, "N2")
-                gridInterference(ir, 1) = Format(s_ro(ir) * 0.3048, "N2")
-                gridInterference(ir, 2) = Format(s_r(ir) * 0.3048, "N2")
+                gridInterference(ir, 1) = Format(s_ro(ir) * feettometre, "N2")
+                gridInterference(ir, 2) = Format(s_r(ir) * feettometre, "N2")
                 gridInterference(ir, 3) = Format(s_iw(ir) * 0.15898730400000016, "N2")
                 gridInterference(ir, 4) = Format(s_iwbar(ir) * 0.15898730400000016, "N2")
             End If
