@@ -44,7 +44,7 @@ Partial Friend Class frmHConing
             Else
                 ' 3.280839895013123 ft per metre. Every formula below expects feet, so 10 m is
                 ' stored as 32.81 ft.
-                Thickness = Double.Parse(txtOilZone.Text, styles, curC) * 3.280839895013123
+                Thickness = Double.Parse(txtOilZone.Text, styles, curC) * metretofeet
             End If
         Else
             MsgText = "Please input a value for " & lblOilZone.Text
@@ -61,7 +61,7 @@ Partial Friend Class frmHConing
             If AppUnits = "Oilfield" Then
                 GOCThickness = Double.Parse(txtGOC.Text, styles, curC)
             Else
-                GOCThickness = Double.Parse(txtGOC.Text, styles, curC) * 3.280839895013123
+                GOCThickness = Double.Parse(txtGOC.Text, styles, curC) * metretofeet
             End If
         ElseIf cboCalculate.SelectedIndex = 1 And txtGOC.Text = "" Then
             MsgText = "Please input a value for " & lblGOC.Text
@@ -76,7 +76,7 @@ Partial Friend Class frmHConing
             If AppUnits = "Oilfield" Then
                 OWCThickness = Double.Parse(txtOWC.Text, styles, curC)
             Else
-                OWCThickness = Double.Parse(txtOWC.Text, styles, curC) * 3.280839895013123
+                OWCThickness = Double.Parse(txtOWC.Text, styles, curC) * metretofeet
             End If
         ElseIf (cboCalculate.SelectedIndex = 0 Or cboCalculate.SelectedIndex = 2 Or cboCalculate.SelectedIndex = 5) And txtOWC.Text = "" Then
             MsgText = "Please input a value for " & lblOWC.Text
@@ -91,7 +91,7 @@ Partial Friend Class frmHConing
             If AppUnits = "Oilfield" Then
                 WellLength = Double.Parse(txtWellLength.Text, styles, curC)
             Else
-                WellLength = Double.Parse(txtWellLength.Text, styles, curC) * 3.280839895013123
+                WellLength = Double.Parse(txtWellLength.Text, styles, curC) * metretofeet
             End If
         Else
             MsgText = "Please input a value for " & lblWellLength.Text
@@ -106,7 +106,7 @@ Partial Friend Class frmHConing
             If AppUnits = "Oilfield" Then
                 WellRadius = Double.Parse(txtWellRadius.Text, styles, curC)
             Else
-                WellRadius = Double.Parse(txtWellRadius.Text, styles, curC) * 3.280839895013123
+                WellRadius = Double.Parse(txtWellRadius.Text, styles, curC) * metretofeet
             End If
         ElseIf (cboCalculate.SelectedIndex = 0 Or cboCalculate.SelectedIndex = 1) And txtWellRadius.Text = "" Then
             MsgText = "Please input a value for " & lblWellRadius.Text
@@ -121,7 +121,7 @@ Partial Friend Class frmHConing
             If AppUnits = "Oilfield" Then
                 Xe = Double.Parse(txtXe.Text, styles, curC)
             Else
-                Xe = Double.Parse(txtXe.Text, styles, curC) * 3.280839895013123
+                Xe = Double.Parse(txtXe.Text, styles, curC) * metretofeet
             End If
         ElseIf (cboCalculate.SelectedIndex = 0 Or cboCalculate.SelectedIndex = 1) And txtXe.Text = "" Then
             MsgText = "Please input a value for " & lblXe.Text
@@ -136,7 +136,7 @@ Partial Friend Class frmHConing
             If AppUnits = "Oilfield" Then
                 Ye = Double.Parse(txtYe.Text, styles, curC)
             Else
-                Ye = Double.Parse(txtYe.Text, styles, curC) * 3.280839895013123
+                Ye = Double.Parse(txtYe.Text, styles, curC) * metretofeet
             End If
         ElseIf (cboCalculate.SelectedIndex = 0 Or cboCalculate.SelectedIndex = 1) And txtYe.Text = "" Then
             MsgText = "Please input a value for " & lblYe.Text
@@ -493,7 +493,7 @@ Partial Friend Class frmHConing
             If AppUnits = "Oilfield" Then
                 txtOptHeight.Text = Format(Hstar, "N4")
             Else
-                txtOptHeight.Text = Format(Hstar * 0.3048, "N4")
+                txtOptHeight.Text = Format(Hstar * feettometre, "N4")
             End If
 
         ElseIf cboCalculate.SelectedIndex = 5 Then 'Calculate Breakthrough time and rates for variable oil rim thickness case

@@ -31,37 +31,37 @@ Partial Friend Class frmHConing
             If txtOilZone.Text <> "" Then
                 ' Each switch rounds to 4 decimals, so toggling back and forth can shift the last
                 ' digits. For example, 100 ft becomes 30.4800 m.
-                txtOilZone.Text = Format(Double.Parse(txtOilZone.Text, styles, curC) / 0.3048, "N4")
+                txtOilZone.Text = Format(Double.Parse(txtOilZone.Text, styles, curC) / feettometre, "N4")
             End If
 
             lblGOC.Text = "Height - GOC and Well, ft"
             If txtGOC.Text <> "" Then
-                txtGOC.Text = Format(Double.Parse(txtGOC.Text, styles, curC) / 0.3048, "N4")
+                txtGOC.Text = Format(Double.Parse(txtGOC.Text, styles, curC) / feettometre, "N4")
             End If
 
             lblOWC.Text = "Height - OWC and Well, ft"
             If txtOWC.Text <> "" Then
-                txtOWC.Text = Format(Double.Parse(txtOWC.Text, styles, curC) / 0.3048, "N4")
+                txtOWC.Text = Format(Double.Parse(txtOWC.Text, styles, curC) / feettometre, "N4")
             End If
 
             lblWellLength.Text = "Well Length [L], ft"
             If txtWellLength.Text <> "" Then
-                txtWellLength.Text = Format(Double.Parse(txtWellLength.Text, styles, curC) / 0.3048, "N4")
+                txtWellLength.Text = Format(Double.Parse(txtWellLength.Text, styles, curC) / feettometre, "N4")
             End If
 
             lblWellRadius.Text = "Well Radius, ft"
             If txtWellRadius.Text <> "" Then
-                txtWellRadius.Text = Format(Double.Parse(txtWellRadius.Text, styles, curC) / 0.3048, "N4")
+                txtWellRadius.Text = Format(Double.Parse(txtWellRadius.Text, styles, curC) / feettometre, "N4")
             End If
 
             lblXe.Text = "Major Length [xe], ft"
             If txtXe.Text <> "" Then
-                txtXe.Text = Format(Double.Parse(txtXe.Text, styles, curC) / 0.3048, "N4")
+                txtXe.Text = Format(Double.Parse(txtXe.Text, styles, curC) / feettometre, "N4")
             End If
 
             lblYe.Text = "Minor Length [ye], ft"
             If txtYe.Text <> "" Then
-                txtYe.Text = Format(Double.Parse(txtYe.Text, styles, curC) / 0.3048, "N4")
+                txtYe.Text = Format(Double.Parse(txtYe.Text, styles, curC) / feettometre, "N4")
             End If
 
             ' Bo is a ratio of reservoir to surface volume, so the same number holds in both unit
@@ -83,37 +83,37 @@ Partial Friend Class frmHConing
 
             lblOilZone.Text = "Thickness of Oil Zone, m"
             If txtOilZone.Text <> "" Then
-                txtOilZone.Text = Format(Double.Parse(txtOilZone.Text, styles, curC) * 0.3048, "N4")
+                txtOilZone.Text = Format(Double.Parse(txtOilZone.Text, styles, curC) * feettometre, "N4")
             End If
 
             lblGOC.Text = "Height - GOC and Well, m"
             If txtGOC.Text <> "" Then
-                txtGOC.Text = Format(Double.Parse(txtGOC.Text, styles, curC) * 0.3048, "N4")
+                txtGOC.Text = Format(Double.Parse(txtGOC.Text, styles, curC) * feettometre, "N4")
             End If
 
             lblOWC.Text = "Height - OWC and Well, m"
             If txtOWC.Text <> "" Then
-                txtOWC.Text = Format(Double.Parse(txtOWC.Text, styles, curC) * 0.3048, "N4")
+                txtOWC.Text = Format(Double.Parse(txtOWC.Text, styles, curC) * feettometre, "N4")
             End If
 
             lblWellLength.Text = "Well Length [L], m"
             If txtWellLength.Text <> "" Then
-                txtWellLength.Text = Format(Double.Parse(txtWellLength.Text, styles, curC) * 0.3048, "N4")
+                txtWellLength.Text = Format(Double.Parse(txtWellLength.Text, styles, curC) * feettometre, "N4")
             End If
 
             lblWellRadius.Text = "Well Radius, m"
             If txtWellRadius.Text <> "" Then
-                txtWellRadius.Text = Format(Double.Parse(txtWellRadius.Text, styles, curC) * 0.3048, "N4")
+                txtWellRadius.Text = Format(Double.Parse(txtWellRadius.Text, styles, curC) * feettometre, "N4")
             End If
 
             lblXe.Text = "Major Length [xe], m"
             If txtXe.Text <> "" Then
-                txtXe.Text = Format(Double.Parse(txtXe.Text, styles, curC) * 0.3048, "N4")
+                txtXe.Text = Format(Double.Parse(txtXe.Text, styles, curC) * feettometre, "N4")
             End If
 
             lblYe.Text = "Minor Length [ye], m"
             If txtYe.Text <> "" Then
-                txtYe.Text = Format(Double.Parse(txtYe.Text, styles, curC) * 0.3048, "N4")
+                txtYe.Text = Format(Double.Parse(txtYe.Text, styles, curC) * feettometre, "N4")
             End If
 
             lblOilBo.Text = "Oil FVF, Bo rm³/sm³"
