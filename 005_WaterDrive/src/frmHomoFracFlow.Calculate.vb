@@ -163,7 +163,7 @@ Partial Class frmHomoFracFlow
             Else
                 ' Metric lengths are divided by 0.3048 to turn metres into feet, so the formulas
                 ' below always work in feet.
-                ResThickness = Double.Parse(txtThickness.Text, styles, curC) / 0.3048
+                ResThickness = Double.Parse(txtThickness.Text, styles, curC) / feettometre
             End If
         Else
             Msg = "Please input a value for " & lblThickness.Text
@@ -175,7 +175,7 @@ Partial Class frmHomoFracFlow
             If AppUnits = "Oilfield" Then
                 ResLength = Double.Parse(txtLength.Text, styles, curC)
             Else
-                ResLength = Double.Parse(txtLength.Text, styles, curC) / 0.3048
+                ResLength = Double.Parse(txtLength.Text, styles, curC) / feettometre
             End If
         Else
             Msg = "Please input a value for " & lblLength.Text
@@ -188,7 +188,7 @@ Partial Class frmHomoFracFlow
             If AppUnits = "Oilfield" Then
                 ResWidth = Double.Parse(txtWidth.Text, styles, curC)
             Else
-                ResWidth = Double.Parse(txtWidth.Text, styles, curC) / 0.3048
+                ResWidth = Double.Parse(txtWidth.Text, styles, curC) / feettometre
             End If
         Else
             Msg = "Please input a value for " & lblWidth.Text

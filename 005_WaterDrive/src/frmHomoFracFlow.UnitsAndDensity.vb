@@ -35,11 +35,11 @@ Partial Friend Class frmHomoFracFlow
             lblThickness.Text = "Reservoir Thickness [ft]"
             ' Metres to feet, rounded to four decimals. For example, 10 m gives 32.8084 ft, so
             ' switching back and forth can drift in the last digits.
-            If txtThickness.Text <> "" Then txtThickness.Text = Format(Double.Parse(txtThickness.Text, _Shared.styles, _Shared.curC) / 0.3048, "N4")
+            If txtThickness.Text <> "" Then txtThickness.Text = Format(Double.Parse(txtThickness.Text, _Shared.styles, _Shared.curC) / feettometre, "N4")
             lblLength.Text = "Reservoir Length [ft]"
-            If txtLength.Text <> "" Then txtLength.Text = Format(Double.Parse(txtLength.Text, _Shared.styles, _Shared.curC) / 0.3048, "N4")
+            If txtLength.Text <> "" Then txtLength.Text = Format(Double.Parse(txtLength.Text, _Shared.styles, _Shared.curC) / feettometre, "N4")
             lblWidth.Text = "Reservoir Width [ft]"
-            If txtWidth.Text <> "" Then txtWidth.Text = Format(Double.Parse(txtWidth.Text, _Shared.styles, _Shared.curC) / 0.3048, "N4")
+            If txtWidth.Text <> "" Then txtWidth.Text = Format(Double.Parse(txtWidth.Text, _Shared.styles, _Shared.curC) / feettometre, "N4")
 
             lblBoi.Text = "Initial Oil FVF, Boi [rb/stb]"
             lblBo.Text = "Current Oil FVF, Bo [rb/stb]"
@@ -62,11 +62,11 @@ Partial Friend Class frmHomoFracFlow
         Else
 
             lblThickness.Text = "Reservoir Thickness [m]"
-            If txtThickness.Text <> "" Then txtThickness.Text = Format(Double.Parse(txtThickness.Text, _Shared.styles, _Shared.curC) * 0.3048, "N4")
+            If txtThickness.Text <> "" Then txtThickness.Text = Format(Double.Parse(txtThickness.Text, _Shared.styles, _Shared.curC) * feettometre, "N4")
             lblLength.Text = "Reservoir Length [m]"
-            If txtLength.Text <> "" Then txtLength.Text = Format(Double.Parse(txtLength.Text, _Shared.styles, _Shared.curC) * 0.3048, "N4")
+            If txtLength.Text <> "" Then txtLength.Text = Format(Double.Parse(txtLength.Text, _Shared.styles, _Shared.curC) * feettometre, "N4")
             lblWidth.Text = "Reservoir Width [m]"
-            If txtWidth.Text <> "" Then txtWidth.Text = Format(Double.Parse(txtWidth.Text, _Shared.styles, _Shared.curC) * 0.3048, "N4")
+            If txtWidth.Text <> "" Then txtWidth.Text = Format(Double.Parse(txtWidth.Text, _Shared.styles, _Shared.curC) * feettometre, "N4")
 
             lblBoi.Text = "Initial Oil FVF, Boi [rm³/sm³]"
             lblBo.Text = "Current Oil FVF, Bo [rm³/sm³]"
