@@ -379,22 +379,22 @@ Partial Friend Class frmConvert
 
     ''' <summary>
     ''' Converts a density value between six list positions. Its factors are kg/m³ per unit, the
-    ''' inverse of the Volume and Mass scheme, so the caller's source index is taken as the outer
-    ''' Select's ConvertTo: ConvertNum1 * factor(source) / factor(target). Example: 1 from position
+    ''' inverse of the Volume and Mass scheme, so the outer Select is on the source index,
+    ''' ConvertFrom: ConvertNum1 * factor(source) / factor(target). Example: 1 from position
     ''' 4 to position 0 gives 1 * 16.018... / 1 ≈ 16.018. Unlike Volume and Mass, the inner Selects have
     ''' no Case Else. A source index outside 0 to 5 therefore matches nothing, Convert is not
     ''' assigned, and the caller's variable keeps whatever value it held before the call.
     ''' </summary>
-    Public Sub Density(ByVal ConvertTo As Integer, ByVal ConvertFrom As Integer, ByVal ConvertNum1 As Double, ByRef Convert As Double)
+    Public Sub Density(ByVal ConvertFrom As Integer, ByVal ConvertTo As Integer, ByVal ConvertNum1 As Double, ByRef Convert As Double)
 
-        Select Case (ConvertTo)
+        Select Case (ConvertFrom)
             ' A source index below 0 or above 5 falls into this branch and is treated as position
             ' 0. The target index gets no such mapping, so only the source argument has a
             ' fallback.
             Case 0, Is < 0, Is > 5
                 ' Position 0 has factor 1 here, so this branch is a plain division by the target
                 ' factor.
-                Select Case (ConvertFrom)
+                Select Case (ConvertTo)
                     Case 0
                         Convert = ConvertNum1 * 1 / 1
                     Case 1
@@ -412,7 +412,7 @@ Partial Friend Class frmConvert
                         Convert = ConvertNum1 * 1 / 1000
                 End Select
             Case 1
-                Select Case (ConvertFrom)
+                Select Case (ConvertTo)
                     Case 0
                         ' A source factor of 1000 over a target factor of 1 scales up by exactly
                         ' 1000. For example, 0.85 from position 1 to position 0 gives 850.
@@ -431,7 +431,7 @@ Partial Friend Class frmConvert
             ' This row repeats the position 1 row because both sources share factor 1000. Changing
             ' one factor without the other would make the two positions disagree.
             Case 2
-                Select Case (ConvertFrom)
+                Select Case (ConvertTo)
                     Case 0
                         Convert = ConvertNum1 * 1000 / 1
                     Case 1
@@ -446,7 +446,7 @@ Partial Friend Class frmConvert
                         Convert = ConvertNum1 * 1000 / 1000
                 End Select
             Case 3
-                Select Case (ConvertFrom)
+                Select Case (ConvertTo)
                     Case 0
                         Convert = ConvertNum1 * 119.82634765697553 / 1
                     Case 1
@@ -464,7 +464,7 @@ Partial Friend Class frmConvert
                 End Select
 
             Case 4
-                Select Case (ConvertFrom)
+                Select Case (ConvertTo)
                     Case 0
                         Convert = ConvertNum1 * 16.018453258153393 / 1
                     Case 1
@@ -481,7 +481,7 @@ Partial Friend Class frmConvert
             ' This row repeats the position 1 and position 2 rows, since position 5 also uses
             ' factor 1000.
             Case 5
-                Select Case (ConvertFrom)
+                Select Case (ConvertTo)
                     Case 0
                         Convert = ConvertNum1 * 1000 / 1
                     Case 1
