@@ -129,7 +129,7 @@ Public Class ModelFormTests
 
     <Fact>
     Sub AnAreaTypedAfterTheUnitChangedIsConvertedFromThatUnit()
-        For Each t In New Type() {GetType(frmCombustion), GetType(frmInfill), GetType(frmPolymer)}
+        For Each t In New Type() {GetType(frmCombustion), GetType(frmInfill), GetType(frmPolymer), GetType(frmSteamFlood)}
             Dim f As Form = Opened(t)
             Dim area As TextBox = CType(Member(f, "txtArea"), TextBox)
             Dim unit As ComboBox = CType(Member(f, "cboArea"), ComboBox)

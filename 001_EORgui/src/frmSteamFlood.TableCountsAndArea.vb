@@ -159,8 +159,9 @@ Partial Friend Class frmSteamFlood
                     txtArea.Text = CStr((Double.Parse(txtArea.Text, styles, curC)) / metre2tofeet2)
                 End If
             End If
-            ' Recorded only after a conversion, so the next change converts from this unit.
-            OldArea = cboArea.SelectedIndex
         End If
+        ' Recorded on every change, an empty box included, so the next change converts from the
+        ' unit the text is now in.
+        OldArea = cboArea.SelectedIndex
     End Sub
 End Class
