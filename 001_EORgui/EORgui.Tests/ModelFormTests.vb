@@ -118,12 +118,15 @@ Public Class ModelFormTests
     <InlineData(GetType(frmChemicalFlood))>
     <InlineData(GetType(frmCombustion))>
     <InlineData(GetType(frmPolymer))>
-    Sub ANegativeProjectLifeLeavesThePatternTableItsHeader(ByVal t As Type)
+    Sub AProjectLifeThatIsNoPositiveNumberLeavesThePatternTableItsHeader(ByVal t As Type)
         Dim f As Form = Opened(t)
-        CType(Member(f, "txtM"), TextBox).Text = "-3"
-        CallPrivate(f, "txtM_Leave", Nothing, EventArgs.Empty)
-        CallPrivate(f, "txtM_LostFocus", Nothing, EventArgs.Empty)
-        Assert.Equal(1, Member(f, "tblPatternPerYear").Rows.Count)
+        For Each years In {"-3", "ten", ""}
+            CType(Member(f, "txtM"), TextBox).Text = years
+            CallPrivate(f, "txtM_Leave", Nothing, EventArgs.Empty)
+            CallPrivate(f, "txtM_LostFocus", Nothing, EventArgs.Empty)
+            ' An empty box gives the table for the most years, 50.
+            Assert.Equal(If(years = "", 51, 1), Member(f, "tblPatternPerYear").Rows.Count)
+        Next
         f.Close()
     End Sub
 

@@ -135,8 +135,8 @@ Partial Friend Class frmChemicalFlood
     End Sub
 
     Private Sub txtM_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtM.Leave
-        ' The text is converted to Integer implicitly, so text that is not a number throws here.
-        MYears = Me.txtM.Text
+        ' Val reads empty or non-numeric text as 0, so the table is left with its header row.
+        MYears = Val(Me.txtM.Text)
         ' The project life is capped at fifty years. The capped value is written back so the box
         ' shows the value in use.
         If MYears > 50 Then
@@ -157,7 +157,7 @@ Partial Friend Class frmChemicalFlood
     ''' result.
     ''' </summary>
     Private Sub txtM_LostFocus(sender As Object, e As System.EventArgs) Handles txtM.LostFocus
-        MYears = Me.txtM.Text
+        MYears = Val(Me.txtM.Text)
         If MYears > 50 Then
             MYears = 50
             Me.txtM.Text = MYears

@@ -534,9 +534,9 @@ Partial Friend Class frmChemicalFlood
             .Cols(1).Caption = "Time" & vbCrLf & "[Years]"
             .Cols(2).Caption = "Number of" & vbCrLf & "Patterns Per Year"
             If Not txtM.Text = "" Then
-                ' Row 0 is the header, so "12" gives 13 rows. CDbl uses the current culture rather
-                ' than curC.
-                .Rows.Count = CInt(CDbl(txtM.Text) + 1)
+                ' Row 0 is the header, so "12" gives 13 rows. Val reads text that is no number
+                ' as 0, leaving the header alone.
+                .Rows.Count = CInt(Val(txtM.Text) + 1)
             Else
                 ' A blank field allows the maximum of 50 years plus the header row.
                 .Rows.Count = 51

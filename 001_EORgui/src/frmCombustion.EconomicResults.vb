@@ -127,10 +127,10 @@ Partial Friend Class frmCombustion
     End Sub
 
     Private Sub txtM_Leave(sender As System.Object, e As System.EventArgs) Handles txtM.Leave
-        ' CInt throws on empty or non-numeric text, and it rounds fractions to the nearest even
+        ' Val reads empty or non-numeric text as 0, and CInt rounds fractions to the nearest even
         ' number, so "12.5" gives 12. Values above 50 are capped at 50 and written back to the
         ' box, so the grids never get more than 51 rows.
-        MYears = CInt(txtM.Text)
+        MYears = CInt(Val(txtM.Text))
         If MYears > 50 Then
             MYears = 50
             txtM.Text = CStr(MYears)
@@ -149,7 +149,7 @@ Partial Friend Class frmCombustion
     ''' and ends in the same state.
     ''' </summary>
     Private Sub txtM_LostFocus(sender As System.Object, e As System.EventArgs) Handles txtM.LostFocus
-        MYears = CInt(txtM.Text)
+        MYears = CInt(Val(txtM.Text))
         If MYears > 50 Then
             MYears = 50
             txtM.Text = CStr(MYears)

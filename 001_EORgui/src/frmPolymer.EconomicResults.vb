@@ -110,12 +110,12 @@ Partial Friend Class frmPolymer
 
     ''' <summary>
     ''' Leave and LostFocus both run this same code, so the pattern grid is rebuilt each time.
-    ''' Double.Parse throws on empty or non-numeric text. CInt rounds half to even, so 2.5 gives 2
+    ''' Val reads empty or non-numeric text as 0. CInt rounds half to even, so 2.5 gives 2
     ''' and 3.5 gives 4.
     ''' </summary>
     Private Sub txtM_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtM.Leave
 #Region "CallgridEconomicSetupTable"
-        MYears = CInt(Double.Parse(txtM.Text, styles, curC))
+        MYears = CInt(Val(txtM.Text))
         ' The count is held to 0 to 50, and the text box is rewritten so it shows the capped
         ' value.
         If MYears > 50 Then
@@ -135,7 +135,7 @@ Partial Friend Class frmPolymer
 
     Private Sub txtM_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtM.LostFocus
 #Region "CallgridEconomicSetupTable"
-        MYears = CInt(Double.Parse(txtM.Text, styles, curC))
+        MYears = CInt(Val(txtM.Text))
         If MYears > 50 Then
             MYears = 50
             txtM.Text = MYears
