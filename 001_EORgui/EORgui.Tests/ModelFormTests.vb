@@ -48,6 +48,28 @@ Public Class ModelFormTests
         f.Close()
     End Sub
 
+    <Theory>
+    <InlineData(GetType(frmCombustion), ".icm")>
+    <InlineData(GetType(frmInfill), ".ifm")>
+    Sub ACaseSavedWhereTheDecimalSeparatorIsACommaBringsItsNumbersBack(ByVal t As Type, ByVal ext As String)
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Dim comma As New Globalization.CultureInfo("de-DE")
+        Threading.Thread.CurrentThread.CurrentCulture = comma
+        Try
+            Dim f As Form = Opened(t)
+            Dim file As String = Path.Combine(Path.GetTempPath(), "p001comma" & ext)
+            Dim box As TextBox = CType(Member(f, "txtArea"), TextBox)
+            box.Text = "123,5"
+            Assert.Empty(AnswerDialogs(Sub() CallPrivate(f, "SaveData", file)))
+            CallPrivate(f, "NewFile")
+            Assert.Empty(AnswerDialogs(Sub() CallPrivate(f, "LoadData", file)))
+            Assert.Equal(123.5, Double.Parse(box.Text, comma))
+            f.Close()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
     <Fact>
     Sub ARecentFileOpensItsCase()
         Dim f As Form = Opened(GetType(frmPolymer))

@@ -51,68 +51,67 @@ Partial Friend Class frmCombustion
             ' When parsing fails, TryParse sets the field to 0, so a blank or unreadable box is
             ' saved as 0 rather than skipped. User text is read in the current culture (curC).
             Double.TryParse(txtDEPTH.Text, styles, curC, DEPTH)
-            ' Under Option Strict Off the Double is turned into text implicitly, in the current
-            ' culture. Only the start date and the pattern strings are written with the invariant
-            ' culture.
-            xml_file.WriteElementString("DEPTH", DEPTH)
+            ' Numbers are written in the invariant culture, as LoadData reads them, like the start
+            ' date and the pattern strings.
+            xml_file.WriteElementString("DEPTH", DEPTH.ToString(invC))
 
             Double.TryParse(txtPFORM.Text, styles, curC, PFORM)
-            xml_file.WriteElementString("PFORM", PFORM)
+            xml_file.WriteElementString("PFORM", PFORM.ToString(invC))
 
             Double.TryParse(txtTFORM.Text, styles, curC, TFORM)
-            xml_file.WriteElementString("TFORM", TFORM)
+            xml_file.WriteElementString("TFORM", TFORM.ToString(invC))
 
             Double.TryParse(txtTNET.Text, styles, curC, TNET)
-            xml_file.WriteElementString("TNET", TNET)
+            xml_file.WriteElementString("TNET", TNET.ToString(invC))
 
             Double.TryParse(txtPERM.Text, styles, curC, PERM)
-            xml_file.WriteElementString("PERM", PERM)
+            xml_file.WriteElementString("PERM", PERM.ToString(invC))
 
             Double.TryParse(txtPOROS.Text, styles, curC, POROS)
-            xml_file.WriteElementString("POROS", POROS)
+            xml_file.WriteElementString("POROS", POROS.ToString(invC))
 
             Double.TryParse(txtSOI.Text, styles, curC, SOI)
-            xml_file.WriteElementString("SOI", SOI)
+            xml_file.WriteElementString("SOI", SOI.ToString(invC))
 
             Double.TryParse(txtSGI.Text, styles, curC, SGI)
-            xml_file.WriteElementString("SGI", SGI)
+            xml_file.WriteElementString("SGI", SGI.ToString(invC))
 
             Double.TryParse(txtSWI.Text, styles, curC, SWI)
-            xml_file.WriteElementString("SWI", SWI)
+            xml_file.WriteElementString("SWI", SWI.ToString(invC))
 
             Double.TryParse(txtAPI.Text, styles, curC, API)
-            xml_file.WriteElementString("API", API)
+            xml_file.WriteElementString("API", API.ToString(invC))
 
             Double.TryParse(txtVISO.Text, styles, curC, VISO)
-            xml_file.WriteElementString("VISO", VISO)
+            xml_file.WriteElementString("VISO", VISO.ToString(invC))
 
             Double.TryParse(txtBOI.Text, styles, curC, BOI)
-            xml_file.WriteElementString("BOI", BOI)
+            xml_file.WriteElementString("BOI", BOI.ToString(invC))
 
             Double.TryParse(txtBWI.Text, styles, curC, BWI)
-            xml_file.WriteElementString("BWI", BWI)
+            xml_file.WriteElementString("BWI", BWI.ToString(invC))
 
             Double.TryParse(txtArea.Text, styles, curC, AREAINP)
-            xml_file.WriteElementString("AREAINP", AREAINP)
+            xml_file.WriteElementString("AREAINP", AREAINP.ToString(invC))
 
             ' SelectedIndex is -1 when nothing is chosen, and that -1 is saved as is.
             AreaUnits = cboArea.SelectedIndex
             xml_file.WriteElementString("AreaUnits", AreaUnits)
 
             Double.TryParse(txtWELLSP.Text, styles, curC, WELLSP)
-            xml_file.WriteElementString("WELLSP", WELLSP)
+            xml_file.WriteElementString("WELLSP", WELLSP.ToString(invC))
 
             Double.TryParse(txtARIN.Text, styles, curC, ARIN)
-            xml_file.WriteElementString("ARIN", ARIN)
+            xml_file.WriteElementString("ARIN", ARIN.ToString(invC))
 
             Double.TryParse(txtFWA.Text, styles, curC, FWA)
-            xml_file.WriteElementString("FWA", FWA)
+            xml_file.WriteElementString("FWA", FWA.ToString(invC))
 
             Double.TryParse(txtSWEEP.Text, styles, curC, SWEEP)
-            xml_file.WriteElementString("SWEEP", SWEEP)
+            xml_file.WriteElementString("SWEEP", SWEEP.ToString(invC))
 
             Double.TryParse(txtBRNMX.Text, styles, curC, BRNMX)
-            xml_file.WriteElementString("BRNMX", BRNMX)
+            xml_file.WriteElementString("BRNMX", BRNMX.ToString(invC))
 
 
             ' With an empty picker no StartDate element is written at all, so a reader must treat
@@ -151,143 +150,143 @@ Partial Friend Class frmCombustion
                 xml_file.WriteElementString("IPLIF", IPLIF)
 
                 Double.TryParse(txtCCOST.Text, styles, curC, CCOST)
-                xml_file.WriteElementString("CCOST", CCOST)
+                xml_file.WriteElementString("CCOST", CCOST.ToString(invC))
 
                 Double.TryParse(txtGTRT.Text, styles, curC, GTRT)
-                xml_file.WriteElementString("GTRT", GTRT)
+                xml_file.WriteElementString("GTRT", GTRT.ToString(invC))
 
                 Double.TryParse(txtWTRT.Text, styles, curC, WTRT)
-                xml_file.WriteElementString("WTRT", WTRT)
+                xml_file.WriteElementString("WTRT", WTRT.ToString(invC))
 
                 Double.TryParse(txtCTACR.Text, styles, curC, CTACR)
-                xml_file.WriteElementString("CTACR", CTACR)
+                xml_file.WriteElementString("CTACR", CTACR.ToString(invC))
 
                 Double.TryParse(txtDCE.Text, styles, curC, DCE)
-                xml_file.WriteElementString("DCE", DCE)
+                xml_file.WriteElementString("DCE", DCE.ToString(invC))
 
                 Double.TryParse(txtPLANT.Text, styles, curC, PLANT)
-                xml_file.WriteElementString("PLANT", PLANT)
+                xml_file.WriteElementString("PLANT", PLANT.ToString(invC))
 
                 Double.TryParse(txtWOCOST.Text, styles, curC, WOCOST)
-                xml_file.WriteElementString("WOCOST", WOCOST)
+                xml_file.WriteElementString("WOCOST", WOCOST.ToString(invC))
 
                 Double.TryParse(txtWTCOST.Text, styles, curC, WTCOST)
-                xml_file.WriteElementString("WTCOST", WTCOST)
+                xml_file.WriteElementString("WTCOST", WTCOST.ToString(invC))
 
                 Double.TryParse(txtWDCOST.Text, styles, curC, WDCOST)
-                xml_file.WriteElementString("WDCOST", WDCOST)
+                xml_file.WriteElementString("WDCOST", WDCOST.ToString(invC))
 
                 Double.TryParse(txtCOSTML.Text, styles, curC, COSTML)
-                xml_file.WriteElementString("COSTML", COSTML)
+                xml_file.WriteElementString("COSTML", COSTML.ToString(invC))
 
                 Double.TryParse(txtCOSTTI.Text, styles, curC, COSTTI)
-                xml_file.WriteElementString("COSTTI", COSTTI)
+                xml_file.WriteElementString("COSTTI", COSTTI.ToString(invC))
 
                 Double.TryParse(txtWCAP.Text, styles, curC, WCAP)
-                xml_file.WriteElementString("WCAP", WCAP)
+                xml_file.WriteElementString("WCAP", WCAP.ToString(invC))
 
                 Double.TryParse(txtUNCO.Text, styles, curC, UNCO)
-                xml_file.WriteElementString("UNCO", UNCO)
+                xml_file.WriteElementString("UNCO", UNCO.ToString(invC))
 
                 Double.TryParse(txtCOSTRT.Text, styles, curC, COSTRT)
-                xml_file.WriteElementString("COSTRT", COSTRT)
+                xml_file.WriteElementString("COSTRT", COSTRT.ToString(invC))
 
                 Double.TryParse(txtXDR.Text, styles, curC, XDR)
-                xml_file.WriteElementString("XDR", XDR)
+                xml_file.WriteElementString("XDR", XDR.ToString(invC))
 
                 Double.TryParse(txtXINF.Text, styles, curC, XINF)
-                xml_file.WriteElementString("XINF", XINF)
+                xml_file.WriteElementString("XINF", XINF.ToString(invC))
 
                 Double.TryParse(txtXROY.Text, styles, curC, XROY)
-                xml_file.WriteElementString("XROY", XROY)
+                xml_file.WriteElementString("XROY", XROY.ToString(invC))
 
                 Double.TryParse(txtXSEV.Text, styles, curC, XSEV)
-                xml_file.WriteElementString("XSEV", XSEV)
+                xml_file.WriteElementString("XSEV", XSEV.ToString(invC))
 
                 Double.TryParse(txtXFIT.Text, styles, curC, XFIT)
-                xml_file.WriteElementString("XFIT", XFIT)
+                xml_file.WriteElementString("XFIT", XFIT.ToString(invC))
 
                 Double.TryParse(txtDTIM.Text, styles, curC, DTIM)
-                xml_file.WriteElementString("DTIM", DTIM)
+                xml_file.WriteElementString("DTIM", DTIM.ToString(invC))
 
                 Double.TryParse(txtXSTX.Text, styles, curC, XSTX)
-                xml_file.WriteElementString("XSTX", XSTX)
+                xml_file.WriteElementString("XSTX", XSTX.ToString(invC))
 
                 Double.TryParse(txtESCPO.Text, styles, curC, ESCPO)
-                xml_file.WriteElementString("ESCPO", ESCPO)
+                xml_file.WriteElementString("ESCPO", ESCPO.ToString(invC))
 
                 Double.TryParse(txtESCPG.Text, styles, curC, ESCPG)
-                xml_file.WriteElementString("ESCPG", ESCPG)
+                xml_file.WriteElementString("ESCPG", ESCPG.ToString(invC))
 
                 Double.TryParse(txtESCFO.Text, styles, curC, ESCFO)
-                xml_file.WriteElementString("ESCFO", ESCFO)
+                xml_file.WriteElementString("ESCFO", ESCFO.ToString(invC))
 
                 Double.TryParse(txtESCED.Text, styles, curC, ESCED)
-                xml_file.WriteElementString("ESCED", ESCED)
+                xml_file.WriteElementString("ESCED", ESCED.ToString(invC))
 
                 Double.TryParse(txtESCCT.Text, styles, curC, ESCCT)
-                xml_file.WriteElementString("ESCCT", ESCCT)
+                xml_file.WriteElementString("ESCCT", ESCCT.ToString(invC))
 
                 Double.TryParse(txtESCCI.Text, styles, curC, ESCCI)
-                xml_file.WriteElementString("ESCCI", ESCCI)
+                xml_file.WriteElementString("ESCCI", ESCCI.ToString(invC))
 
                 Double.TryParse(txtESCWO.Text, styles, curC, ESCWO)
-                xml_file.WriteElementString("ESCWO", ESCWO)
+                xml_file.WriteElementString("ESCWO", ESCWO.ToString(invC))
 
 
                 Double.TryParse(txtPOM.Text, styles, curC, POM)
-                xml_file.WriteElementString("POM", POM)
+                xml_file.WriteElementString("POM", POM.ToString(invC))
 
                 Double.TryParse(txtPOL.Text, styles, curC, POL)
-                xml_file.WriteElementString("POL", POL)
+                xml_file.WriteElementString("POL", POL.ToString(invC))
 
                 Double.TryParse(txtPOH.Text, styles, curC, POH)
-                xml_file.WriteElementString("POH", POH)
+                xml_file.WriteElementString("POH", POH.ToString(invC))
 
                 Double.TryParse(txtFOCM.Text, styles, curC, FOCM)
-                xml_file.WriteElementString("FOCM", FOCM)
+                xml_file.WriteElementString("FOCM", FOCM.ToString(invC))
 
                 Double.TryParse(txtFOCL.Text, styles, curC, FOCL)
-                xml_file.WriteElementString("FOCL", FOCL)
+                xml_file.WriteElementString("FOCL", FOCL.ToString(invC))
 
                 Double.TryParse(txtFOCH.Text, styles, curC, FOCH)
-                xml_file.WriteElementString("FOCH", FOCH)
+                xml_file.WriteElementString("FOCH", FOCH.ToString(invC))
 
                 Double.TryParse(txtOPCM.Text, styles, curC, OPCM)
-                xml_file.WriteElementString("OPCM", OPCM)
+                xml_file.WriteElementString("OPCM", OPCM.ToString(invC))
 
                 Double.TryParse(txtOPCL.Text, styles, curC, OPCL)
-                xml_file.WriteElementString("OPCL", OPCL)
+                xml_file.WriteElementString("OPCL", OPCL.ToString(invC))
 
                 Double.TryParse(txtOPCH.Text, styles, curC, OPCH)
-                xml_file.WriteElementString("OPCH", OPCH)
+                xml_file.WriteElementString("OPCH", OPCH.ToString(invC))
 
                 Double.TryParse(txtEDPM.Text, styles, curC, EDPM)
-                xml_file.WriteElementString("EDPM", EDPM)
+                xml_file.WriteElementString("EDPM", EDPM.ToString(invC))
 
                 Double.TryParse(txtEDPL.Text, styles, curC, EDPL)
-                xml_file.WriteElementString("EDPL", EDPL)
+                xml_file.WriteElementString("EDPL", EDPL.ToString(invC))
 
                 Double.TryParse(txtEDPH.Text, styles, curC, EDPH)
-                xml_file.WriteElementString("EDPH", EDPH)
+                xml_file.WriteElementString("EDPH", EDPH.ToString(invC))
 
                 Double.TryParse(txtCTPM.Text, styles, curC, CTPM)
-                xml_file.WriteElementString("CTPM", CTPM)
+                xml_file.WriteElementString("CTPM", CTPM.ToString(invC))
 
                 Double.TryParse(txtCTPL.Text, styles, curC, CTPL)
-                xml_file.WriteElementString("CTPL", CTPL)
+                xml_file.WriteElementString("CTPL", CTPL.ToString(invC))
 
                 Double.TryParse(txtCTPH.Text, styles, curC, CTPH)
-                xml_file.WriteElementString("CTPH", CTPH)
+                xml_file.WriteElementString("CTPH", CTPH.ToString(invC))
 
                 Double.TryParse(txtCIPM.Text, styles, curC, CIPM)
-                xml_file.WriteElementString("CIPM", CIPM)
+                xml_file.WriteElementString("CIPM", CIPM.ToString(invC))
 
                 Double.TryParse(txtCIPL.Text, styles, curC, CIPL)
-                xml_file.WriteElementString("CIPL", CIPL)
+                xml_file.WriteElementString("CIPL", CIPL.ToString(invC))
 
                 Double.TryParse(txtCIPH.Text, styles, curC, CIPH)
-                xml_file.WriteElementString("CIPH", CIPH)
+                xml_file.WriteElementString("CIPH", CIPH.ToString(invC))
 
 
                 ' These are class fields, so they are cleared here to keep a second save from

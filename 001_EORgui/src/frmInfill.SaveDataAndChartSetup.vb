@@ -35,10 +35,10 @@ Partial Class frmInfill
             ' sets the value to 0, so 0 is written without any warning. The same holds for every
             ' TryParse below.
             Double.TryParse(txtNUMTUB.Text, styles, curC, NUMTUB)
-            textWriter.WriteElementString("NUMTUB", NUMTUB)
+            textWriter.WriteElementString("NUMTUB", NUMTUB.ToString(invC))
 
             Double.TryParse(txtDYKST.Text, styles, curC, DYKST)
-            textWriter.WriteElementString("DYKST", DYKST)
+            textWriter.WriteElementString("DYKST", DYKST.ToString(invC))
 
             IGOIN = cboIGOIN.SelectedIndex
             textWriter.WriteElementString("IGOIN", IGOIN)
@@ -49,111 +49,111 @@ Partial Class frmInfill
             textWriter.WriteElementString("ILAYER", ILAYER)
 
             Double.TryParse(txtNX.Text, styles, curC, NX)
-            textWriter.WriteElementString("NX", NX)
+            textWriter.WriteElementString("NX", NX.ToString(invC))
 
             Double.TryParse(txtVANIS.Text, styles, curC, VANIS)
-            textWriter.WriteElementString("VANIS", VANIS)
+            textWriter.WriteElementString("VANIS", VANIS.ToString(invC))
 
             Double.TryParse(txtVKZKH.Text, styles, curC, VKZKH)
-            textWriter.WriteElementString("VKZKH", VKZKH)
+            textWriter.WriteElementString("VKZKH", VKZKH.ToString(invC))
 
             IPAT9V = cboIPAT9V.SelectedIndex
             textWriter.WriteElementString("IPAT9V", IPAT9V)
 
             Double.TryParse(txtArea.Text, styles, curC, AREA)
-            textWriter.WriteElementString("AREA", AREA)
+            textWriter.WriteElementString("AREA", AREA.ToString(invC))
 
             AreaUnits = cboArea.SelectedIndex
             textWriter.WriteElementString("AreaUnits", AreaUnits)
 
             Double.TryParse(txtVDW100.Text, styles, curC, VDW100)
-            textWriter.WriteElementString("VDW100", VDW100)
+            textWriter.WriteElementString("VDW100", VDW100.ToString(invC))
 
             Double.TryParse(txtVDBWLS.Text, styles, curC, VDBWLS)
-            textWriter.WriteElementString("VDBWLS", VDBWLS)
+            textWriter.WriteElementString("VDBWLS", VDBWLS.ToString(invC))
 
             Double.TryParse(txtVCONEC.Text, styles, curC, VCONEC)
-            textWriter.WriteElementString("VCONEC", VCONEC)
+            textWriter.WriteElementString("VCONEC", VCONEC.ToString(invC))
 
             Double.TryParse(txtVRATE.Text, styles, curC, VRATE)
-            textWriter.WriteElementString("VRATE", VRATE)
+            textWriter.WriteElementString("VRATE", VRATE.ToString(invC))
 
             Double.TryParse(txtVRATE1.Text, styles, curC, VRATE1)
-            textWriter.WriteElementString("VRATE1", VRATE1)
+            textWriter.WriteElementString("VRATE1", VRATE1.ToString(invC))
 
             Double.TryParse(txtVCUT.Text, styles, curC, VCUT)
-            textWriter.WriteElementString("VCUT", VCUT)
+            textWriter.WriteElementString("VCUT", VCUT.ToString(invC))
 
             Double.TryParse(txtCUTMAX.Text, styles, curC, CUTMAX)
-            textWriter.WriteElementString("CUTMAX", CUTMAX)
+            textWriter.WriteElementString("CUTMAX", CUTMAX.ToString(invC))
 
             Double.TryParse(txtDTMAX.Text, styles, curC, DTMAX)
-            textWriter.WriteElementString("DTMAX", DTMAX)
+            textWriter.WriteElementString("DTMAX", DTMAX.ToString(invC))
 
             Double.TryParse(txtVCROC.Text, styles, curC, VCROC)
-            textWriter.WriteElementString("VCROC", VCROC)
+            textWriter.WriteElementString("VCROC", VCROC.ToString(invC))
 
             Double.TryParse(txtVREFP.Text, styles, curC, VREFP)
-            textWriter.WriteElementString("VREFP", VREFP)
+            textWriter.WriteElementString("VREFP", VREFP.ToString(invC))
 
             Double.TryParse(txtVRESP.Text, styles, curC, VRESP)
-            textWriter.WriteElementString("VRESP", VRESP)
+            textWriter.WriteElementString("VRESP", VRESP.ToString(invC))
 
             Double.TryParse(txtVTOP.Text, styles, curC, VTOP)
-            textWriter.WriteElementString("VTOP", VTOP)
+            textWriter.WriteElementString("VTOP", VTOP.ToString(invC))
             Double.TryParse(txtVTEMP.Text, styles, curC, VTEMP)
-            textWriter.WriteElementString("VTEMP", VTEMP)
+            textWriter.WriteElementString("VTEMP", VTEMP.ToString(invC))
 
             Double.TryParse(txtDENWST.Text, styles, curC, DENWST)
-            textWriter.WriteElementString("DENWST", DENWST)
+            textWriter.WriteElementString("DENWST", DENWST.ToString(invC))
 
             Double.TryParse(txtBWI.Text, styles, curC, BWI)
-            textWriter.WriteElementString("BWI", BWI)
+            textWriter.WriteElementString("BWI", BWI.ToString(invC))
 
             Double.TryParse(txtCMPWTR.Text, styles, curC, CMPWTR)
-            textWriter.WriteElementString("CMPWTR", CMPWTR)
+            textWriter.WriteElementString("CMPWTR", CMPWTR.ToString(invC))
 
             Double.TryParse(txtVISWTR.Text, styles, curC, VISWTR)
-            textWriter.WriteElementString("VISWTR", VISWTR)
+            textWriter.WriteElementString("VISWTR", VISWTR.ToString(invC))
 
             Double.TryParse(txtSGGV.Text, styles, curC, SGGV)
-            textWriter.WriteElementString("SGGV", SGGV)
+            textWriter.WriteElementString("SGGV", SGGV.ToString(invC))
 
             Double.TryParse(txtAPI.Text, styles, curC, APIV)
-            textWriter.WriteElementString("APIV", APIV)
+            textWriter.WriteElementString("APIV", APIV.ToString(invC))
 
             Double.TryParse(txtBOI.Text, styles, curC, BOI)
-            textWriter.WriteElementString("BOI", BOI)
+            textWriter.WriteElementString("BOI", BOI.ToString(invC))
 
             Double.TryParse(txtCMPOIL.Text, styles, curC, CMPOIL)
-            textWriter.WriteElementString("CMPOIL", CMPOIL)
+            textWriter.WriteElementString("CMPOIL", CMPOIL.ToString(invC))
 
             Double.TryParse(txtVISOIL.Text, styles, curC, VISOIL)
-            textWriter.WriteElementString("VISOIL", VISOIL)
+            textWriter.WriteElementString("VISOIL", VISOIL.ToString(invC))
 
             Double.TryParse(txtGORV.Text, styles, curC, GORV)
-            textWriter.WriteElementString("GORV", GORV)
+            textWriter.WriteElementString("GORV", GORV.ToString(invC))
 
             Double.TryParse(txtVSWC.Text, styles, curC, VSWC)
-            textWriter.WriteElementString("VSWC", VSWC)
+            textWriter.WriteElementString("VSWC", VSWC.ToString(invC))
 
             Double.TryParse(txtVSORW.Text, styles, curC, VSORW)
-            textWriter.WriteElementString("VSORW", VSORW)
+            textWriter.WriteElementString("VSORW", VSORW.ToString(invC))
 
             Double.TryParse(txtXKROE.Text, styles, curC, VXKROE)
-            textWriter.WriteElementString("VXKROE", VXKROE)
+            textWriter.WriteElementString("VXKROE", VXKROE.ToString(invC))
 
             Double.TryParse(txtXKRWE.Text, styles, curC, VXKRWE)
-            textWriter.WriteElementString("VXKRWE", VXKRWE)
+            textWriter.WriteElementString("VXKRWE", VXKRWE.ToString(invC))
 
             Double.TryParse(txtVXNO.Text, styles, curC, VXNO)
-            textWriter.WriteElementString("VXNO", VXNO)
+            textWriter.WriteElementString("VXNO", VXNO.ToString(invC))
 
             Double.TryParse(txtVXNW.Text, styles, curC, VXNW)
-            textWriter.WriteElementString("VXNW", VXNW)
+            textWriter.WriteElementString("VXNW", VXNW.ToString(invC))
 
             Double.TryParse(txtSOI.Text, styles, curC, SOI)
-            textWriter.WriteElementString("SOI", SOI)
+            textWriter.WriteElementString("SOI", SOI.ToString(invC))
 
             ' SelectedIndex is zero-based here too. Index 0 is stored as 1, and no selection is
             ' stored as 0.
