@@ -194,4 +194,34 @@ Public Class CalculateTests
         f.Close()
     End Sub
 
+    <Theory>
+    <InlineData(GetType(frmCO2Flood))>
+    <InlineData(GetType(frmChemicalFlood))>
+    <InlineData(GetType(frmCombustion))>
+    <InlineData(GetType(frmPolymer))>
+    Sub ARatePointShowsTheMonthItIsDrawnForAfterAnotherFrequencyIsSaved(ByVal t As Type)
+        Dim f As Form = ModelFormTests.Opened(t)
+        CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        Member(f, "lstFrequency").SelectedIndex = 0
+        Run(f)
+        Member(f, "lstFrequency").SelectedIndex = 3
+        CallPrivate(f, "SaveData", Path.Combine(Path.GetTempPath(), "p001tip." & t.Name))
+        ' The chart's tabs are brought to the front, so that it is laid out as a user sees it.
+        Dim c As Control = CType(Member(f, "ChartPrediction"), Control)
+        Do While c.Parent IsNot Nothing
+            Dim tab = c.GetType().GetProperty("TabItem")
+            If tab IsNot Nothing Then CObj(c.Parent).SelectedTab = tab.GetValue(c, Nothing)
+            c = c.Parent
+        Loop
+        Application.DoEvents()
+        Dim chart As Object = Member(f, "ChartPrediction")
+        Dim p As Object = chart.Series("Rate").Points(chart.Series("Rate").Points.Count - 2)
+        Dim x As Integer = CInt(chart.ChartAreas(0).AxisX.ValueToPixelPosition(p.XValue))
+        Dim y As Integer = CInt(chart.ChartAreas(0).AxisY.ValueToPixelPosition(p.YValues(0) / 2))
+        Dim tip As Object = Activator.CreateInstance(chart.GetType().Assembly.GetType("System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs"), x, y, "", chart.HitTest(x, y))
+        CallPrivate(f, "chartPrediction_GetToolTipText", chart, tip)
+        Assert.StartsWith("Date : " & Format(Date.FromOADate(p.XValue), "dd-MMM-yyyy"), CStr(tip.Text))
+        f.Close()
+    End Sub
+
 End Class

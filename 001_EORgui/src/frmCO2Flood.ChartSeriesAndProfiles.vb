@@ -142,9 +142,9 @@ Partial Friend Class frmCO2Flood
                 If r.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint Then
 
                     ' Chart points are numbered from 0 but the arrays are read from index 1, hence
-                    ' PointIndex + 1 throughout. When CalcFrequency is 2 or less, the Report
-                    ' arrays must hold an entry for every plotted point at that 1-based position.
-                    If r.Series.Name = "Rate" And CalcFrequency <= 2 Then
+                    ' PointIndex + 1 throughout. A dated Rate series is the report chart, whose
+                    ' points are the Report arrays at that 1-based position.
+                    If r.Series.Name = "Rate" And r.Series.XValueType = DataVisualization.Charting.ChartValueType.Date Then
                         'produce tooltip
 
                         If NumCalcPeriods > 0 Then
@@ -179,7 +179,7 @@ Partial Friend Class frmCO2Flood
 
                         End If
 
-                    ElseIf r.Series.Name = "Rate" And CalcFrequency > 2 Then
+                    ElseIf r.Series.Name = "Rate" And r.Series.XValueType <> DataVisualization.Charting.ChartValueType.Date Then
 
                         If NumCalcPeriods > 0 Then
 

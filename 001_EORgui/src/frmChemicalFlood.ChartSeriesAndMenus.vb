@@ -150,10 +150,10 @@ Partial Friend Class frmChemicalFlood
                 k = 1 : tmpHitTestResult = ChartPrediction.HitTest(e.X, e.Y)
                 ' Check selected chart element and set tooltip text
                 If tmpHitTestResult.ChartElementType = ChartElementType.DataPoint Then
-                    ' At a report frequency of 2 or less, the tooltip reads the dated report
-                    ' arrays. Above 2, it reads the per-period arrays, matching the two charting
-                    ' paths in cboPredictionChart_SelectedIndexChanged.
-                    If tmpHitTestResult.Series.Name = "Rate" And CalcFrequency <= 2 Then
+                    ' A dated Rate series is the report chart, so the tooltip reads the dated
+                    ' report arrays; otherwise it reads the per-period arrays, matching the two
+                    ' charting paths in cboPredictionChart_SelectedIndexChanged.
+                    If tmpHitTestResult.Series.Name = "Rate" And tmpHitTestResult.Series.XValueType = DataVisualization.Charting.ChartValueType.Date Then
                         If NumCalcPeriods > 0 Then
                             ' The point index is shifted by one because plotting starts at array
                             ' element 1, so chart point 0 is element 1.
@@ -174,7 +174,7 @@ Partial Friend Class frmChemicalFlood
                             sToolTip = sToolTip & "Watercut : " & Format(ReportWaterRate(tmpHitTestResult.PointIndex + 1) / (ReportWaterRate(tmpHitTestResult.PointIndex + 1) + ReportOilRate(tmpHitTestResult.PointIndex + 1)), "0.0000")
                             e.Text = sToolTip
                         End If
-                    ElseIf tmpHitTestResult.Series.Name = "Rate" And CalcFrequency > 2 Then
+                    ElseIf tmpHitTestResult.Series.Name = "Rate" And tmpHitTestResult.Series.XValueType <> DataVisualization.Charting.ChartValueType.Date Then
                         If NumCalcPeriods > 0 Then
                             ' k holds the array index so the surfactant and polymer rates below
                             ' can difference element k against element k - 1.

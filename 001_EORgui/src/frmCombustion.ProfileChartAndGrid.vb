@@ -151,15 +151,15 @@ Partial Friend Class frmCombustion
                     Case DataVisualization.Charting.ChartElementType.DataPoint
                         ' Only the Rate series gets a tooltip; hovering a Cumulative point leaves
                         ' the text empty. PointIndex is zero-based while the arrays are read from
-                        ' index 1, hence the +1.
-                        If hti.Series.Name = "Rate" And CalcFrequency <= 2 Then
+                        ' index 1, hence the +1. The series, not CalcFrequency, tells which arrays
+                        ' are drawn: a save or the example sets CalcFrequency from the list.
+                        If hti.Series.Name = "Rate" And hti.Series.XValueType = DataVisualization.Charting.ChartValueType.Date Then
                             ' No text is set when NumCalcPeriods is 0 or less, even if points are
                             ' drawn.
                             If NumCalcPeriods > 0 Then
-                                ' With CalcFrequency of 2 or less the text is read from the
+                                ' On the dated report chart the text is read from the
                                 ' report-date arrays, so point k of the Rate series is taken as
-                                ' report entry k+1. Those arrays must hold at least as many
-                                ' entries as the series has points.
+                                ' report entry k+1, the entry that was plotted.
                                 e.Text = "Date : " & Format(ReportDates(hti.PointIndex + 1), "dd-MMM-yyyy") & vbCrLf
                                 e.Text += "Oil Rate: " & Format(ReportOilRate(hti.PointIndex + 1), "0.0") & vbCrLf
                                 e.Text += "Waste Gas Rate : " & Format(ReportWasteGas(hti.PointIndex + 1), "0.0") & vbCrLf
@@ -176,7 +176,7 @@ Partial Friend Class frmCombustion
                                 e.Text += "Oil Recovery Factor: " & Format(ReportOilRec(hti.PointIndex + 1), "0.0000") & vbCrLf
                                 e.Text += "Fraction of Pattern Burned : " & Format(ReportFracPatBurned(hti.PointIndex + 1), "0.0000")
                             End If
-                        ElseIf hti.Series.Name = "Rate" And CalcFrequency > 2 Then
+                        ElseIf hti.Series.Name = "Rate" And hti.Series.XValueType <> DataVisualization.Charting.ChartValueType.Date Then
                             If NumCalcPeriods > 0 Then
                                 ' Here the chart's own arrays are used, so point k maps to
                                 ' TimeYRS(k+1), the same entry that was plotted.

@@ -281,7 +281,7 @@ Partial Friend Class frmInfill
                 If test.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint Then
                     ' Only points of the "Rate" series get a tooltip, so hovering a "Cumulative"
                     ' point sets no text.
-                    If test.Series.Name = "Rate" And CalcFrequency <= 2 Then
+                    If test.Series.Name = "Rate" And test.Series.XValueType = DataVisualization.Charting.ChartValueType.Date Then
                         If NumCalcPeriods > 0 Then
                             ' Chart point indexes start at 0 while the report arrays are read from
                             ' 1, so PointIndex + 1 picks the matching report. Point 0 shows report
@@ -299,7 +299,7 @@ Partial Friend Class frmInfill
                             ' 0.0000.
                             e.Text = e.Text + "Watercut : " + Format$(1 / (1 + 1 / ReportWOR(test.PointIndex + 1)), "0.0000")
                         End If
-                    ElseIf test.Series.Name = "Rate" And CalcFrequency > 2 Then
+                    ElseIf test.Series.Name = "Rate" And test.Series.XValueType <> DataVisualization.Charting.ChartValueType.Date Then
                         ' Without reporting periods no text is set.
                         If NumCalcPeriods > 0 Then
                             ' This branch reads the per-step arrays by point index, so it only

@@ -11,10 +11,10 @@ Partial Friend Class frmPolymer
                 Dim Result As DataVisualization.Charting.HitTestResult
                 Result = ChartPrediction.HitTest(e.X, e.Y)
                 If Result.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint Then
-                    ' CalcFrequency 1 or 2 reads the Report arrays, which are keyed by calendar
-                    ' date. Higher values read the raw arrays against time in years. Only the
-                    ' "Rate" series gets a tooltip.
-                    If Result.Series.Name = "Rate" And CalcFrequency <= 2 Then
+                    ' A dated Rate series (the report chart) reads the Report arrays, which are
+                    ' keyed by calendar date. The raw chart reads the raw arrays against time in
+                    ' years. Only the "Rate" series gets a tooltip.
+                    If Result.Series.Name = "Rate" And Result.Series.XValueType = DataVisualization.Charting.ChartValueType.Date Then
                         If NumCalcPeriods > 0 Then
                             Dim tt As String
                             ' The profile arrays are read from index 1, so chart point 0 maps to
@@ -42,7 +42,7 @@ Partial Friend Class frmPolymer
 
                             e.Text = tt
                         End If
-                    ElseIf Result.Series.Name = "Rate" And CalcFrequency > 2 Then
+                    ElseIf Result.Series.Name = "Rate" And Result.Series.XValueType <> DataVisualization.Charting.ChartValueType.Date Then
                         If NumCalcPeriods > 0 Then
                             Dim tt As String
                             tt = "Time (years) : " & Format(TimeYRS(Result.PointIndex + 1), "N2") & vbNewLine

@@ -5,8 +5,8 @@ Partial Class frmSteamFlood
     Implements DocumentInterface
 
     ''' <summary>
-    ''' Builds the tooltip for a hovered point on the "Rate" series. When CalcFrequency is 2 or less
-    ''' it reads the report arrays; otherwise it reads the time-step arrays.
+    ''' Builds the tooltip for a hovered point on the "Rate" series. On the dated report chart it
+    ''' reads the report arrays; otherwise it reads the time-step arrays.
     ''' </summary>
     Private Sub chartPrediction_GetToolTipText(sender As Object, _
                                            e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) _
@@ -20,7 +20,7 @@ Partial Class frmSteamFlood
                 Dim vText As String
 
                 If vResult.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint Then
-                    If vResult.Series.Name = "Rate" And CalcFrequency <= 2 Then
+                    If vResult.Series.Name = "Rate" And vResult.Series.XValueType = DataVisualization.Charting.ChartValueType.Date Then
                         ' No tooltip text is set until a calculation has produced periods.
                         If NumCalcPeriods > 0 Then
                             ' Chart point 0 maps to array slot 1, since the arrays are read from
@@ -39,7 +39,7 @@ Partial Class frmSteamFlood
                             vText = vText & "Oil Recovery Factor: " & Format(ReportOilCum(vResult.PointIndex + 1) / STOOIP * 1000, "0.0000") & vbCrLf
                             e.Text = vText
                         End If
-                    ElseIf vResult.Series.Name = "Rate" And CalcFrequency > 2 Then
+                    ElseIf vResult.Series.Name = "Rate" And vResult.Series.XValueType <> DataVisualization.Charting.ChartValueType.Date Then
                         If NumCalcPeriods > 0 Then
                             ' In this branch the arrays are indexed by time step, so the label
                             ' shows elapsed years instead of a date.
