@@ -330,7 +330,7 @@ Partial Friend Class frmPolymer
         If QRES <> 0 Then txtQRES.Text = QRES
 
         ' The exact format pattern fixes day-month order whatever the culture's own date order is.
-        StartDate = DateTime.ParseExact("01/01/2008", "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+        StartDate = DateTime.ParseExact("01/01/2008", "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
         dtSStartDate.Value = StartDate
         CalcFrequency = 2
         lstFrequency.SelectedIndex = CalcFrequency
