@@ -169,6 +169,25 @@ Public Class CalculateTests
         f.Close()
     End Sub
 
+    <Theory>
+    <InlineData(GetType(frmChemicalFlood), "CHEMOUT.DAT")>
+    <InlineData(GetType(frmCombustion), "INSITUOUT.DAT")>
+    Sub ASimulatorThatWritesNoReportIsReported(ByVal t As Type, ByVal report As String)
+        Dim f As Form = ModelFormTests.Opened(t)
+        CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        ' A folder in the report's place: the simulator fails and leaves no report.
+        Dim blocked As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "Petroleum Solutions", "EORgui", report)
+        File.Delete(blocked)
+        Directory.CreateDirectory(blocked)
+        Try
+            Assert.Single(Run(f))
+        Finally
+            Directory.Delete(blocked)
+        End Try
+        Assert.Equal(Cursors.Default, f.Cursor)
+        f.Close()
+    End Sub
+
     <Fact>
     Sub TheYearlyChemicalFloodReportEndsOnTheLastMonthsCumulative()
         Dim f As Form = ModelFormTests.Opened(GetType(frmChemicalFlood))

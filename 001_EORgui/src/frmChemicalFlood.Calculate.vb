@@ -96,6 +96,7 @@ Partial Friend Class frmChemicalFlood
             Exit Sub
         End Try
 
+        Try
         Me.Cursor = Cursors.WaitCursor
         GoFortran()
         ImportOutput(System.Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Petroleum Solutions\EORgui\CHEMOUT.DAT")
@@ -117,6 +118,10 @@ Partial Friend Class frmChemicalFlood
             chartPrediction_AddXY("Oil")
         End If
         Me.Cursor = Cursors.Default
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message, Me.Text)
+        End Try
     End Sub
 
 End Class

@@ -231,6 +231,7 @@ Partial Friend Class frmCombustion
         End Try
 
         '******Data Transfer
+        Try
         Me.Cursor = Cursors.WaitCursor
 
         ' The simulator must finish before INSITUOUT.DAT is read below.
@@ -262,6 +263,10 @@ Partial Friend Class frmCombustion
         End If
 
         Me.Cursor = Cursors.Default
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message, Me.Text)
+        End Try
 
     End Sub
 
