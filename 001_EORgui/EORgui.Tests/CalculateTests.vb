@@ -144,7 +144,7 @@ Public Class CalculateTests
     Sub CO2FloodReportsAnUnreadableInputAndRunsNothing()
         Dim f As Form = ModelFormTests.Opened(GetType(frmCO2Flood))
         CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
-        For Each box In New String() {"txtPERM", "txtM"}
+        For Each box In New String() {"txtPERM", "txtM", "cboLayers"}
             Dim old As String = Text(f, box).Text
             Text(f, box).Text = "1O0"
             Assert.Single(Run(f))

@@ -44,6 +44,7 @@ Partial Class frmCO2Flood
             IRES = 2
         End If
 
+        Try
         LAYERS = Double.Parse(cboLayers.Text, styles, curC)
         ' A single layer is always passed on as two layers. Any other count is passed as entered.
         If LAYERS = 1 Then LAYERS = 2
@@ -67,7 +68,6 @@ Partial Class frmCO2Flood
         IECON = cboIECON.SelectedIndex
         ' The economics inputs are checked before any reservoir field. This routine reads no
         ' result from that check.
-        Try
         If IECON = 1 Then Economics_Validation()
 
 
