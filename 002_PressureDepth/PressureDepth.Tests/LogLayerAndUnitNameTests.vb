@@ -1,7 +1,7 @@
 Imports PressureDepth
 
-' Logs on a new case, Delete Log of the Excess chart's log, layer colours in a saved case and the
-' unit names in the intersection labels and the Gradients DP prompt.
+' Logs on a new case, Delete Log of the Excess chart's log, layer colours in a saved case, a layer
+' name in use and the unit names in the intersection labels and the Gradients DP prompt.
 Public Class LogLayerAndUnitNameTests
 
     Private ReadOnly tmp As String = Path.Combine(Path.GetTempPath(), "pdtests-" & Guid.NewGuid().ToString("N"))
@@ -51,6 +51,19 @@ Public Class LogLayerAndUnitNameTests
             Assert.Equal(2, f.NoWells)
             Assert.Equal(drawn.ToArgb(), f.chartMain.Series(f.LayerSeriesName(2, 1)).Color.ToArgb())
             Assert.Equal(255, f.chartMain.Series(f.LayerSeriesName(1, 1)).Color.A)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddLayer_WithANameInUse_IsRefusedAndTheLayersStay()
+        Using f = Started()
+            Answer(Sub() Press(f.btnAddWell), Steps(Typing("W1"), Typing("01-Jan-2020")))
+            Answer(Sub() Press(f.btnAddLayer), Typing("Sand"))
+            Answer(Sub() Press(f.btnAddLayer), Typing("Sand"))
+            Assert.Contains(Messages, Function(m) m.Contains("Layer name already exists"))
+            Assert.Equal(1, NoLayers)
+            Assert.Equal(1, f.chkListLayerDisplay.Items.Count)
+            Assert.Equal(1, f.chartMain.Series.Cast(Of DataVisualization.Charting.Series).Count(Function(s) s.Name = "W1 Sand"))
         End Using
     End Sub
 

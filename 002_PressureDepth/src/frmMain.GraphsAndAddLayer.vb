@@ -401,6 +401,12 @@ Partial Public Class frmMain
             NewLayerName = Replace(NewLayerName, ",", " ")
         End While
 
+        If chkListLayerDisplay.Items.IndexOf(NewLayerName) <> -1 Then
+            MsgBox("Layer name already exists" & vbCrLf & vbCrLf & _
+                    "Please input a unique Layer name", vbExclamation, "Add Layer")
+            Exit Sub
+        End If
+
         'Add a marker for every well and layer.
 
         LabelFont = My.Settings.LabelFont
