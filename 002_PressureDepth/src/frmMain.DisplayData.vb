@@ -69,17 +69,17 @@ Partial Public Class frmMain
             If LogScale = False Then
                 'NLog values if using normal scale (not log scale)
                 For cnt As Integer = 1 To NoPoints_Logs(LogSelect)
-                    ' Linear mapping of the log value onto the well's pressure range. The outer
-                    ' brackets make LogsXTolerance scale the whole result, MinPressure included.
+                    ' Linear mapping of the log value onto the well's pressure range.
+                    ' LogsXTolerance scales only the offset, not MinPressure.
                     ' Example: pressures 1000 to 3000, log values 0 to 150, value 75 gives
-                    ' fraction 0.5, so 2000 × LogsXTolerance. Equal min and max log values divide
-                    ' by zero and give NaN rather than an error.
+                    ' fraction 0.5, so 1000 + 1000 × LogsXTolerance. Equal min and max log values
+                    ' divide by zero and give NaN rather than an error.
                     NLogValue(LogSelect, cnt) = (MinPressure(WellSelect) + (((LogValue(LogSelect, cnt) - MinLogValue(LogSelect)) / (MaxLogValue(LogSelect) - MinLogValue(LogSelect))) * (MaxPressure(WellSelect) - MinPressure(WellSelect))) * LogsXTolerance)
                 Next cnt
             ElseIf LogScale = True Then
                 'NLog values if using Log scale (NOT normal scale)
                 For cnt As Integer = 1 To NoPoints_Logs(LogSelect)
-                    ' Same mapping done on Log10 values, but here LogsXTolerance scales only the
+                    ' Same mapping done on Log10 values, LogsXTolerance again scaling only the
                     ' offset, not MinPressure. Example: log values 1 to 100, value 10 gives (1 -
                     ' 0) / (2 - 0) = 0.5 of the range. Zero or negative log values give -Infinity
                     ' or NaN.
