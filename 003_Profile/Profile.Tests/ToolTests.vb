@@ -275,6 +275,17 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    ''' <summary>A well count that is not a number is reported as missing by both handlers.</summary>
+    <Fact>
+    Sub WellSchedulerUnreadableWellCount()
+        Dim f = Shown(Of frmWellScheduler)()
+        f.txtNoWells.Text = "three"
+        f.txtDrillFirstWell.Text = "50" : f.txtDrillLastWell.Text = "30"
+        f.txtCompFirstWell.Text = "10" : f.txtCompLastWell.Text = "10"
+        Assert.Equal({"Please input Number of Wells", "Please input Number of Wells"}, Answer(Sub() Click(f, "btnCalculate_Click")))
+        f.Close()
+    End Sub
+
     Private Function ImportedHistory() As frmActual
         Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
         Directory.CreateDirectory(dir)

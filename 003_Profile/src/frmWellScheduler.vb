@@ -83,7 +83,7 @@ Public Class frmWellScheduler
         Dim LastWell As Double
         Dim DrillChart As DataVisualization.Charting.Chart
 
-        NoWell = txtNoWells.Text
+        NoWell = Val(txtNoWells.Text)
         ' Arrays are 1-based by well number; index 0 is unused.
         ReDim WellDDays(NoWell)
 
