@@ -425,6 +425,21 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    ''' <summary>Stored zeroes are shown again, in place of what the form showed before.</summary>
+    <Fact>
+    Sub QuicklookCaseOpensItsZeroes()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "ProfileTests", "zeroes.ipr")
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        f.txtN2.Text = "0" : f.txtWatercut.Text = "0" : f.txtMinRate.Text = "0"
+        Assert.Empty(Answer(Sub() Click(f, "btnSave_Click"), file))
+        f.txtN2.Text = "5" : f.txtWatercut.Text = "0.2" : f.txtMinRate.Text = "200"
+        Assert.Empty(Answer(Sub() Click(f, "btnOpen_Click"), file))
+        Assert.Equal({"0", "0", "0"}, {f.txtN2.Text, f.txtWatercut.Text, f.txtMinRate.Text})
+        f.Close()
+    End Sub
+
     <Fact>
     Sub IprBackCalculatedFromTestPoints()
         Dim f = Shown(Of frmQuickVLPIPR)()

@@ -41,11 +41,9 @@ Partial Public Class frmQuickVLPIPR
                             If .IsStartElement() Then
                                 .Read()
                                 ' TryParse uses the invariant culture, so the file always has a
-                                ' dot decimal separator. A value that fails to parse becomes 0.
-                                Double.TryParse(.Value, AllNumberStyles, invC, ResPi)
-                                ' For a Double, Nothing is 0. A stored zero and an unparsable
-                                ' value both leave the text box with whatever it held before.
-                                If ResPi <> Nothing Then
+                                ' dot decimal separator. A value that fails to parse becomes 0
+                                ' and leaves the text box with whatever it held before.
+                                If Double.TryParse(.Value, AllNumberStyles, invC, ResPi) Then
                                     ' Assigning the Double to Text converts it with the current
                                     ' culture, so the box may show a comma where the file had a
                                     ' dot.
@@ -55,48 +53,42 @@ Partial Public Class frmQuickVLPIPR
                         Case "ResTi"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, ResTi)
-                                If ResTi <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, ResTi) Then
                                     Me.txtResT.Text = ResTi
                                 End If
                             End If
                         Case "SepP"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, SepP)
-                                If SepP <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, SepP) Then
                                     Me.txtSepP.Text = SepP
                                 End If
                             End If
                         Case "SepT"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, SepT)
-                                If SepT <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, SepT) Then
                                     Me.txtSepT.Text = SepT
                                 End If
                             End If
                         Case "APIGravity"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, APIGravity)
-                                If APIGravity <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, APIGravity) Then
                                     Me.txtAPIGravity.Text = APIGravity
                                 End If
                             End If
                         Case "GOR"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, GOR)
-                                If GOR <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, GOR) Then
                                     Me.txtGOR.Text = GOR
                                 End If
                             End If
                         Case "GasGravity"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, GasGravity)
-                                If GasGravity <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, GasGravity) Then
                                     Me.txtGasGravity.Text = GasGravity
                                 End If
                             End If
@@ -126,56 +118,49 @@ Partial Public Class frmQuickVLPIPR
                         Case "N2"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, N2)
-                                If N2 <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, N2) Then
                                     Me.txtN2.Text = N2
                                 End If
                             End If
                         Case "H2S"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, H2S)
-                                If H2S <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, H2S) Then
                                     Me.txtH2S.Text = H2S
                                 End If
                             End If
                         Case "CO2"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, CO2)
-                                If CO2 <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, CO2) Then
                                     Me.txtCO2.Text = CO2
                                 End If
                             End If
                         Case "Salinity"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, Salinity)
-                                If Salinity <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, Salinity) Then
                                     Me.txtSalinity.Text = Salinity
                                 End If
                             End If
                         Case "WHP"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, WHP)
-                                If WHP <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, WHP) Then
                                     Me.txtWHP.Text = WHP
                                 End If
                             End If
                         Case "Watercut"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, Watercut)
-                                If Watercut <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, Watercut) Then
                                     Me.txtWatercut.Text = Watercut
                                 End If
                             End If
                         Case "ProdGOR"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, ProdGOR)
-                                If ProdGOR <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, ProdGOR) Then
                                     Me.txtProdGOR.Text = ProdGOR
                                 End If
                             End If
@@ -189,32 +174,28 @@ Partial Public Class frmQuickVLPIPR
                         Case "GeoGrad"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, GeoGrad)
-                                If GeoGrad <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, GeoGrad) Then
                                     Me.txtGeoGrad.Text = GeoGrad
                                 End If
                             End If
                         Case "HeatTransC"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, HeatTransC)
-                                If HeatTransC <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, HeatTransC) Then
                                     Me.txtHeatTrans.Text = HeatTransC
                                 End If
                             End If
                         Case "MinRate"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, MinRate)
-                                If MinRate <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, MinRate) Then
                                     Me.txtMinRate.Text = MinRate
                                 End If
                             End If
                         Case "MaxRate"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, MaxRate)
-                                If MaxRate <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, MaxRate) Then
                                     Me.txtMaxRate.Text = MaxRate
                                 End If
                             End If
@@ -258,40 +239,35 @@ Partial Public Class frmQuickVLPIPR
                         Case "PresIPR"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, IPRPres)
-                                If IPRPres <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, IPRPres) Then
                                     Me.txtIPRPres.Text = IPRPres
                                 End If
                             End If
                         Case "ConstPI"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, ConstPI)
-                                If ConstPI <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, ConstPI) Then
                                     Me.txtConstPI.Text = ConstPI
                                 End If
                             End If
                         Case "Qmax"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, Qmax)
-                                If Qmax <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, Qmax) Then
                                     Me.txtVQmax.Text = Qmax
                                 End If
                             End If
                         Case "Fet_C"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, Fet_C)
-                                If Fet_C <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, Fet_C) Then
                                     Me.txtFetC.Text = Fet_C
                                 End If
                             End If
                         Case "Fet_n"
                             If .IsStartElement() Then
                                 .Read()
-                                Double.TryParse(.Value, AllNumberStyles, invC, Fet_n)
-                                If Fet_n <> Nothing Then
+                                If Double.TryParse(.Value, AllNumberStyles, invC, Fet_n) Then
                                     Me.txtFetn.Text = Fet_n
                                 End If
                             End If
