@@ -28,7 +28,7 @@ Partial Public Class frmQuickVLPIPR
         Dim i As Integer
         Dim Tpr, Ppr, Zavg, Tavg, Tpc, Ppc, Pavg As Object
         Dim UgasAvg, GasDens, OilSpG, WaterGrav, GLR, qo As Double
-        Dim Pcalc, Reno, Tr, Rhor, Term1, Term2, Term3, Term4 As Double
+        Dim Pcalc, Pprev, Reno, Tr, Rhor, Term1, Term2, Term3, Term4 As Double
         Dim A1, A2, A3, A5, A8, roughness, Earg, eStarg, PTerm1, PTerm2 As Double
         Dim CompLineDens_kgm3, Tstd, Pstd As Double
 
@@ -147,12 +147,13 @@ Partial Public Class frmQuickVLPIPR
             PTerm2 = 667 * A2 * (qo ^ 2) * (Tavg ^ 2) * (Zavg ^ 2) * (Math.Exp(eStarg) - 1) / (ID ^ 5)
             Pcalc = Math.Sqrt(PTerm1 + PTerm2)
             ' The mean of the inlet and computed pressures becomes the pressure at which Z is
-            ' evaluated on the next pass.
+            ' evaluated on the next pass. The walk ends once that mean stops changing.
+            Pprev = Pavg
             Pavg = (Pcalc + Pin) / 2
 
             'Correcting for error ensure unit consistency
-            If Math.Abs(Pavg - Pin) < 0.001 Then
-                Pfl = Pavg
+            If Math.Abs(Pavg - Pprev) < 0.001 Then
+                Pfl = Pcalc
                 Exit Do
             End If
             i += 1
