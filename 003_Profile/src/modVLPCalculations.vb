@@ -44,7 +44,11 @@ Module modVLPCalculations
 
         Vm = Qt / Area
 
-        Ngv = Qg * Math.Sqrt(RhoL / (32.174 * Sigma)) / Area
+        ' Oil surface tension in dyn/cm, from the API gravity of OilGrav, times 0.0022046 gives
+        ' lbm/s². With g = 32.174 ft/s², the fourth root makes the gas velocity number
+        ' dimensionless, 1.938 Vsg (RhoL / dyn/cm)^0.25 in field units.
+        Sigma = Shared_Variables.OilSurfTens(Pavg, Tbar, 141.5 / OilGrav - 131.5) * 0.0022046
+        Ngv = Qg * (RhoL / (32.174 * Sigma)) ^ 0.25 / Area
 
         ' L1 is floored at 0.13: Vm 2 and wDiam 0.2 give -3.365, which becomes 0.13.
         L1 = 1.071 - 0.2218 * Vm ^ 2 / wDiam
