@@ -64,27 +64,20 @@ Partial Public Class frmQuickVLPIPR
             xml_tw.WriteElementString("Salinity", Salinity.ToString(invC))
 
             Double.TryParse(txtWHP.Text, AllNumberStyles, curC, WHP)
-            WHP = Val(txtWHP.Text)
             xml_tw.WriteElementString("WHP", WHP.ToString(invC))
             Double.TryParse(txtWatercut.Text, AllNumberStyles, curC, Watercut)
-            Watercut = Val(txtWatercut.Text)
             xml_tw.WriteElementString("Watercut", Watercut.ToString(invC))
             Double.TryParse(txtProdGOR.Text, AllNumberStyles, curC, ProdGOR)
-            ProdGOR = Val(txtProdGOR.Text)
             xml_tw.WriteElementString("ProdGOR", ProdGOR.ToString(invC))
             Roughness = udRoughness.Value
             xml_tw.WriteElementString("Roughness", Roughness.ToString(invC))
             Double.TryParse(txtGeoGrad.Text, AllNumberStyles, curC, GeoGrad)
-            GeoGrad = Val(txtGeoGrad.Text)
             xml_tw.WriteElementString("GeoGrad", GeoGrad.ToString(invC))
             Double.TryParse(txtHeatTrans.Text, AllNumberStyles, curC, HeatTransC)
-            HeatTransC = Val(txtHeatTrans.Text)
             xml_tw.WriteElementString("HeatTransC", HeatTransC.ToString(invC))
             Double.TryParse(txtMinRate.Text, AllNumberStyles, curC, MinRate)
-            MinRate = Val(txtMinRate.Text)
             xml_tw.WriteElementString("MinRate", MinRate.ToString(invC))
             Double.TryParse(txtMaxRate.Text, AllNumberStyles, curC, MaxRate)
-            MaxRate = Val(txtMaxRate.Text)
             xml_tw.WriteElementString("MaxRate", MaxRate.ToString(invC))
 
             ' Any other index leaves LiqPoints at its previous value.
