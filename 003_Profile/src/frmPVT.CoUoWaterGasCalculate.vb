@@ -394,10 +394,9 @@ Partial Public Class frmPVT
     ''' </summary>
     Private Sub lstRsResT_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstRsResT.SelectedIndexChanged
 
-        ' OLDlstRsResT holds the last index applied. Reselecting the same unit then changes
+        ' OLDlstRsResT holds the last index selected. Reselecting the same unit then changes
         ' nothing, and each switch converts the text only once.
         If txtResT2.Text <> "" And OLDlstRsResT <> lstRsResT.SelectedIndex Then
-            OLDlstRsResT = lstRsResT.SelectedIndex
             If lstRsResT.SelectedIndex = 0 Then
                 ' The text is parsed with curC, as in the calculate handlers.
                 txtResT2.Text = DegCtoDegF(ParseCurC(txtResT2.Text))
@@ -405,6 +404,7 @@ Partial Public Class frmPVT
                 txtResT2.Text = DegFtoDegC(ParseCurC(txtResT2.Text))
             End If
         End If
+        OLDlstRsResT = lstRsResT.SelectedIndex
 
     End Sub
 
@@ -417,7 +417,6 @@ Partial Public Class frmPVT
     Private Sub lstRsPb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstRsPb.SelectedIndexChanged
 
         If txtPb2.Text <> "" And OLDlstRsPb <> lstRsPb.SelectedIndex Then
-            OLDlstRsPb = lstRsPb.SelectedIndex
             If lstRsPb.SelectedIndex = 0 Then
                 ' Index 0 is psi, so switching to it multiplies by the bar-to-psi factor. Index 1
                 ' is bar and divides by it.
@@ -426,26 +425,26 @@ Partial Public Class frmPVT
                 txtPb2.Text = ParseCurC(txtPb2.Text) / 14.503795425705976
             End If
         End If
+        OLDlstRsPb = lstRsPb.SelectedIndex
 
     End Sub
 
     Private Sub lstPbResT_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstPbResT.SelectedIndexChanged
 
         If txtResT1.Text <> "" And OLDlstPbResT <> lstPbResT.SelectedIndex Then
-            OLDlstPbResT = lstPbResT.SelectedIndex
             If lstPbResT.SelectedIndex = 0 Then
                 txtResT1.Text = DegCtoDegF(ParseCurC(txtResT1.Text))
             ElseIf lstPbResT.SelectedIndex = 1 Then
                 txtResT1.Text = DegFtoDegC(ParseCurC(txtResT1.Text))
             End If
         End If
+        OLDlstPbResT = lstPbResT.SelectedIndex
 
     End Sub
 
     Private Sub lstPbGOR_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstPbGOR.SelectedIndexChanged
 
         If txtGOR1.Text <> "" And OLDlstPbGOR <> lstPbGOR.SelectedIndex Then
-            OLDlstPbGOR = lstPbGOR.SelectedIndex
             If lstPbGOR.SelectedIndex = 0 Then
                 ' Index 0 is scf/STB, so switching to it multiplies by 5.6146. Index 1 is sm3/sm3
                 ' and divides by it.
@@ -454,71 +453,72 @@ Partial Public Class frmPVT
                 txtGOR1.Text = ParseCurC(txtGOR1.Text) / 5.614583653707997
             End If
         End If
+        OLDlstPbGOR = lstPbGOR.SelectedIndex
 
     End Sub
 
     Private Sub lstBoResP_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstBoResP.SelectedIndexChanged
 
         If txtResP3.Text <> "" And OLDlstBoResP <> lstBoResP.SelectedIndex Then
-            OLDlstBoResP = lstBoResP.SelectedIndex
             If lstBoResP.SelectedIndex = 0 Then
                 txtResP3.Text = ParseCurC(txtResP3.Text) * 14.503795425705976
             ElseIf lstBoResP.SelectedIndex = 1 Then
                 txtResP3.Text = ParseCurC(txtResP3.Text) / 14.503795425705976
             End If
         End If
+        OLDlstBoResP = lstBoResP.SelectedIndex
 
     End Sub
 
     Private Sub lstBoResT_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstBoResT.SelectedIndexChanged
 
         If txtResT3.Text <> "" And OLDlstBoResT <> lstBoResT.SelectedIndex Then
-            OLDlstBoResT = lstBoResT.SelectedIndex
             If lstBoResT.SelectedIndex = 0 Then
                 txtResT3.Text = DegCtoDegF(ParseCurC(txtResT3.Text))
             ElseIf lstBoResT.SelectedIndex = 1 Then
                 txtResT3.Text = DegFtoDegC(ParseCurC(txtResT3.Text))
             End If
         End If
+        OLDlstBoResT = lstBoResT.SelectedIndex
 
     End Sub
 
     Private Sub lstBoGOR_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstBoGOR.SelectedIndexChanged
 
         If txtGOR3.Text <> "" And OLDlstBoGOR <> lstBoGOR.SelectedIndex Then
-            OLDlstBoGOR = lstBoGOR.SelectedIndex
             If lstBoGOR.SelectedIndex = 0 Then
                 txtGOR3.Text = ParseCurC(txtGOR3.Text) * 5.614583653707997
             ElseIf lstBoGOR.SelectedIndex = 1 Then
                 txtGOR3.Text = ParseCurC(txtGOR3.Text) / 5.614583653707997
             End If
         End If
+        OLDlstBoGOR = lstBoGOR.SelectedIndex
 
     End Sub
 
     Private Sub lstBoPb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstBoPb.SelectedIndexChanged
 
         If txtPb3.Text <> "" And OLDlstBoPb <> lstBoPb.SelectedIndex Then
-            OLDlstBoPb = lstBoPb.SelectedIndex
             If lstBoPb.SelectedIndex = 0 Then
                 txtPb3.Text = ParseCurC(txtPb3.Text) * 14.503795425705976
             ElseIf lstBoPb.SelectedIndex = 1 Then
                 txtPb3.Text = ParseCurC(txtPb3.Text) / 14.503795425705976
             End If
         End If
+        OLDlstBoPb = lstBoPb.SelectedIndex
 
     End Sub
 
     Private Sub lstUoResP_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstUoResP.SelectedIndexChanged
 
         If txtResP4.Text <> "" And OLDlstUoResP <> lstUoResP.SelectedIndex Then
-            OLDlstUoResP = lstUoResP.SelectedIndex
             If lstUoResP.SelectedIndex = 0 Then
                 txtResP4.Text = ParseCurC(txtResP4.Text) * 14.503795425705976
             ElseIf lstUoResP.SelectedIndex = 1 Then
                 txtResP4.Text = ParseCurC(txtResP4.Text) / 14.503795425705976
             End If
         End If
+        OLDlstUoResP = lstUoResP.SelectedIndex
 
     End Sub
 
