@@ -222,7 +222,7 @@ Partial Public Class frmPVT
                         BplSheet(7, 3).Value = txtSepT1.Text
                         BplSheet(7, 4).Value = " deg. F"
                     End If
-                    If Me.lstPbSepT.SelectedIndex = 1 Then
+                    If Me.lstPbResT.SelectedIndex = 1 Then
                         BplSheet(8, 2).Value = lblResT1.Text
                         BplSheet(8, 3).Value = txtResT1.Text
                         BplSheet(8, 4).Value = " deg. C"
