@@ -312,7 +312,7 @@ Partial Public Class frmActual
                         StringIn = StringIn & "PD Gas rate : " & Format(CalcPDGasRate(HitTest.PointIndex + DataIndex), "#,##0.0") & vbCrLf
                         StringIn = StringIn & "PD Water rate : " & Format(CalcPDWaterRate(HitTest.PointIndex + DataIndex), "#,##0.0") & vbCrLf
                         StringIn = StringIn & "PD Liquid rate : " & Format(CalcPDLiquidRate(HitTest.PointIndex + DataIndex), "#,##0.0") & vbCrLf
-                        StringIn = StringIn & "Watercut : " & Format(CalcPDLiquidRate(HitTest.PointIndex + DataIndex), "#,##0.0") & vbCrLf
+                        StringIn = StringIn & "Watercut : " & Format(CalcWatercut(HitTest.PointIndex + DataIndex), "#,##0.0") & vbCrLf
                         StringIn = StringIn & "GOR : " & Format(CalcGOR(HitTest.PointIndex + DataIndex), "0.000") & vbCrLf
                         StringIn = StringIn & "CGR : " & Format(CalcCGR(HitTest.PointIndex + DataIndex), "0.000") & vbCrLf
                         StringIn = StringIn & "Offtake Rate : " & Format(CalcOfftakeRate(HitTest.PointIndex + DataIndex), "0.0000%") & vbCrLf
