@@ -225,9 +225,9 @@ Partial Class frmProfile
 							If Not rpt_WIRate(result.PointIndex + 1) = 0 Then ToolTipText = ToolTipText & _
 							ControlChars.NewLine & " Water Injection : " & Format(rpt_CumWI(result.PointIndex + 1), "0.0")
 							If Not monthly_GIRate(result.PointIndex + 1) = 0 Then ToolTipText = ToolTipText & _
-							ControlChars.NewLine & " Gas Injection : " & Format(monthly_CumGI(result.PointIndex + 1), "0.0")
+							ControlChars.NewLine & " Gas Injection : " & Format(rpt_CumGI(result.PointIndex + 1), "0.0")
 							If Not monthly_GasSales(result.PointIndex + 1) = 0 Then ToolTipText = ToolTipText & _
-							ControlChars.NewLine & " Gas Sales : " & Format(monthly_CumGasSales(result.PointIndex + 1), "0.0")
+							ControlChars.NewLine & " Gas Sales : " & Format(rpt_CumGasSales(result.PointIndex + 1), "0.0")
 						Else
 							ToolTipText = ToolTipText & _
 							ControlChars.NewLine & " Gas : " & Format(rpt_CumOilProd(result.PointIndex + 1), "0.0")
