@@ -599,4 +599,26 @@ Public Class ProfileTests
         f.Close()
     End Sub
 
+    ''' <summary>In an annual report the cumulative tooltip gives the year's cumulative gas sales, not a month's.</summary>
+    <Fact>
+    Sub CumulativeTooltipOfAnAnnualProfileGivesTheYearsGasSales()
+        Dim f As frmProfile = FieldCase(0)
+        Assert.Empty(Answer(Sub() Click(f, "btnCalculate_Click")))
+        Dim chart = f.chartMain
+        For x As Integer = 0 To chart.Width - 1 Step 2
+            For y As Integer = 0 To chart.Height - 1 Step 2
+                Dim hit = chart.HitTest(x, y)
+                If hit.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint AndAlso hit.Series.Name = "Cumulative" AndAlso hit.PointIndex > 0 Then
+                    Dim e As New DataVisualization.Charting.ToolTipEventArgs(x, y, "", hit)
+                    CallPrivate(f, "chartMain_GetToolTipText", chart, e)
+                    Dim sales() As Double = Member(f, "rpt_CumGasSales")
+                    Assert.Contains(" Gas Sales : " & Format(sales(hit.PointIndex + 1), "0.0"), e.Text)
+                    f.Close()
+                    Return
+                End If
+            Next
+        Next
+        Throw New Exception("No cumulative point on the chart")
+    End Sub
+
 End Class

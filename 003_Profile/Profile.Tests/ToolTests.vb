@@ -581,4 +581,82 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    ''' <summary>The CD Rate tooltip's watercut line shows the watercut.</summary>
+    <Fact>
+    Sub ActualProfileTooltipShowsTheWatercut()
+        Dim f As frmActual = ImportedHistory()
+        f.txtInPlace.Text = "1000"
+        f.txtRecovery.Text = "300"
+        Answer(Sub() Click(f, "btnCalculate_Click"))
+        Dim chart = f.chartMain
+        For x As Integer = 0 To chart.Width - 1 Step 2
+            For y As Integer = 0 To chart.Height - 1 Step 2
+                Dim hit = chart.HitTest(x, y)
+                If hit.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint AndAlso hit.Series.Name = "CD Rate" Then
+                    Dim e As New DataVisualization.Charting.ToolTipEventArgs(x, y, "", hit)
+                    CallPrivate(f, "chartMain_GetToolTipText", chart, e)
+                    ' 310 of water to 3100 of oil each month: a watercut of 0.09, not the liquid rate of 113.7.
+                    Assert.Contains("Watercut : 0.1" & vbCrLf, e.Text)
+                    f.Close()
+                    Return
+                End If
+            Next
+        Next
+        Throw New Exception("No CD Rate point on the chart")
+    End Sub
+
+    ''' <summary>A unit chosen over an empty box is the unit that a value typed after it is converted from.</summary>
+    <Fact>
+    Sub PvtUnitChosenOverAnEmptyBoxConvertsTheTypedValue()
+        Pvt("Oilfield", Sub(f)
+                            f.lstUoResT.SelectedIndex = 1
+                            f.txtResT4.Text = "100"
+                            f.lstUoResT.SelectedIndex = 0
+                            Assert.Equal(212.0, CDbl(f.txtResT4.Text), 6)
+                            f.lstRsPb.SelectedIndex = 1
+                            f.txtPb2.Text = "200"
+                            f.lstRsPb.SelectedIndex = 0
+                            Assert.Equal(200 * 14.503795425705976, CDbl(f.txtPb2.Text), 6)
+                        End Sub)
+    End Sub
+
+    ''' <summary>The bubble-point sheet gives the reservoir temperature its own unit, not the separator's.</summary>
+    <Fact>
+    Sub PvtExcelReportGivesReservoirTemperatureItsUnit()
+        Dim xls As String = Path.Combine(Path.GetTempPath(), "ProfileTests", "pvt.xls")
+        Directory.CreateDirectory(Path.GetDirectoryName(xls))
+        If IO.File.Exists(xls) Then IO.File.Delete(xls)
+        Pvt("Oilfield", Sub(f)
+                            f.txtAPIGravity1.Text = "35" : f.txtGasGravity1.Text = "0.75" : f.txtResT1.Text = "200" : f.txtGOR1.Text = "600"
+                            f.lstPbSepT.SelectedIndex = 1
+                            Answer(Sub() Click(f, "btnCalculatePb_Click"))
+                            Assert.Equal({"Microsoft Excel Report saved successfully"}, Answer(Sub() Click(f, "btnExcel_Click"), xls))
+                        End Sub)
+        Using s As New FileStream(xls, FileMode.Open, FileAccess.Read)
+            Dim sheet = New NPOI.HSSF.UserModel.HSSFWorkbook(s).GetSheetAt(1)
+            Assert.Equal(" deg. C", sheet.GetRow(7).GetCell(4).StringCellValue)
+            Assert.Equal(" deg. F", sheet.GetRow(8).GetCell(4).StringCellValue)
+        End Using
+    End Sub
+
+    ''' <summary>On a comma-decimal locale the case file keeps the fractions of the wellhead pressure and rates.</summary>
+    <Fact>
+    Sub QuicklookCaseKeepsCommaDecimals()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "ProfileTests", "comma.ipr")
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        Dim was As Object = Member(Shared_, "curC")
+        SetMember(Shared_, "curC", New Globalization.CultureInfo("de-DE"))
+        Try
+            f.txtWHP.Text = "200,5" : f.txtMaxRate.Text = "3000,5"
+            CallPrivate(f, "SaveData", file)
+        Finally
+            SetMember(Shared_, "curC", was)
+        End Try
+        Dim root = Xml.Linq.XDocument.Load(file).Root
+        Assert.Equal("200.5", root.Element("WHP").Value)
+        Assert.Equal("3000.5", root.Element("MaxRate").Value)
+        f.Close()
+    End Sub
+
 End Class
