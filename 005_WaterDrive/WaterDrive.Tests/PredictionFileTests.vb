@@ -403,6 +403,20 @@ Public Class PredictionFileTests
         Next
     End Sub
 
+    ' A report table row is as tall as its cell text wrapped in its column, not as the captions.
+    <Fact>
+    Sub ReportTableRowTakesTheHeightOfItsWrappedCell()
+        For Each t In {GetType(frmCGMPreds), GetType(frmDPRecPreds)}
+            Dim f As Form = Opened(t)
+            Using font As New Font("Arial", 8)
+                Dim cell As String = " a note long enough to wrap in its column"
+                Dim rc As RectangleF = CallPrivate(f, "RenderTableRow", font, font, New RectangleF(0, 0, 200, 700), New RectangleF(0, 0, 200, 0), {"A", "B"}, "1;" & cell)
+                Assert.Equal(Member(f, "_c1pdf").MeasureString(cell, font, 92).Height, rc.Y, 3)
+            End Using
+            f.Close()
+        Next
+    End Sub
+
     '----------------------------------------------------------------- rules and error paths
 
     <Fact>

@@ -253,9 +253,10 @@ Partial Friend Class frmCGMPreds
         Dim i As Integer
 
         For Each text As String In fields
-            Dim table As String = fields(i)
+            Dim table As String = DataRow.Split(";"c)(i)
             Dim sz As SizeF = _c1pdf.MeasureString(table, font, rcTbl.Width)
             rcTbl.Height = Math.Max(rcTbl.Height, sz.Height)
+            i += 1
         Next
         rcTbl.Inflate(4, 0)
 

@@ -500,8 +500,8 @@ Partial Friend Class frmDPRecPreds
     End Function
 
     ''' <summary>
-    ''' The row height is the tallest column title measured in the body font, 4 points narrower each
-    ''' side. The cell values are not measured.
+    ''' The row height is the tallest cell of the row measured in the body font, 4 points narrower
+    ''' each side.
     ''' </summary>
     Private Function RenderTableRow(ByVal font As Font, ByVal hdrFont As Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF, ByVal fields() As String, ByVal DataRow As String) As RectangleF
         'draw a row of text
@@ -517,8 +517,9 @@ Partial Friend Class frmDPRecPreds
         ' calculate maximum cell height
         Dim text As String
         For Each text In fields
-            Dim sz As SizeF = _c1pdf.MeasureString(text, font, rcCell.Width)
+            Dim sz As SizeF = _c1pdf.MeasureString(DataRow.Split(";")(i), font, rcCell.Width)
             rcCell.Height = Math.Max(rcCell.Height, sz.Height)
+            i += 1
         Next
         rcCell.Inflate(4, 0)
         ' check page overflow

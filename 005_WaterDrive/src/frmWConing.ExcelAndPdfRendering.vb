@@ -380,10 +380,11 @@ Partial Friend Class frmWConing
         rcField.Height = 0
         rcField.Inflate(-4, 0)
         For Each field In fields
-            data = fields(iCol)
+            data = DataRow.Split(","c)(iCol)
             Dim size As SizeF = _c1pdf.MeasureString(data, font, rcField.Width)
             height = size.Height
             rcField.Height = Math.Max(rcField.Height, height)
+            iCol += 1
         Next
         rcField.Inflate(4, 0)
         If rcField.Bottom > rcPage.Bottom Then
