@@ -231,12 +231,17 @@ Public Class InputJobTests
     Public Sub SaveCharts_WriteThePictures()
         Using f = Example()
             f.lstWellName2.SelectedIndex = 0 : f.lstPVTName2.SelectedIndex = 0 : f.lstWellName3.SelectedIndex = 0
+            ' The dialog opens in this test's own folder, not in one another program left pictures in.
+            CType(Field(f, "sdlgTextFile"), FileDialog).InitialDirectory = tmp
             For Each b In {f.btnSaveGraph1, f.btnSaveGraph2, f.btnSaveGraph3}
                 Dim png As String = Path.Combine(tmp, b.Name & ".png")
                 Answer(Sub() Press(b), Typing(png))
                 Using bmp As New Bitmap(png)
                     Assert.True(bmp.Width > 100)
                 End Using
+                ' Mono's file dialog draws thumbnails of the pictures in the folder it opens, and
+                ' closing it meanwhile hangs: no picture stays there for the next dialog.
+                IO.File.Delete(png)
             Next
             Press(f.mbtn2Unzoom) : Press(f.mbtn3Unzoom)
         End Using

@@ -521,6 +521,9 @@ Public Class ProfileTests
         Using img As Image = Image.FromFile(png)
             Assert.True(img.Width > 0)
         End Using
+        ' Mono's file dialog draws thumbnails of the pictures in the folder it opens, and closing it
+        ' meanwhile hangs: no picture stays where a later dialog opens.
+        IO.File.Delete(png)
         f.Close()
     End Sub
 
