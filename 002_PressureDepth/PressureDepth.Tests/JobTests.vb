@@ -117,6 +117,23 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub GasFromComposition_WithH2S_TakesTheSourCorrectionOnce()
+        PVTSelect = 1 : PressureUnits = 0
+        Using g As New frmGasCalc
+            g.Show() : Application.DoEvents()
+            For Each t In All(g).OfType(Of TextBox)()
+                t.Text = ""
+            Next
+            g.txtC1.Text = "90" : g.txtH2S.Text = "10" : g.txtPressure.Text = "3000" : g.txtTemperature.Text = "200"
+            Answer(Sub() Press(g.btnCalculate))
+            ' Wichert-Aziz: Tc' = Tc - e and Pc' = Pc Tc' / (Tc + B(1 - B) e), B the H2S fraction.
+            Dim tc As Double = 0.9 * 343.04 + 0.1 * 672.4, pc As Double = 0.9 * 667.8 + 0.1 * 1306
+            Dim e As Double = 120 * (0.1 ^ 0.9 - 0.1 ^ 1.6) + 15 * (0.1 ^ 0.5 - 0.1 ^ 4)
+            Assert.Equal(3000 / (pc * (tc - e) / (tc + 0.1 * 0.9 * e)), PsPr(1), 4)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DepthUnits_ConvertEveryDepthAndBack()
         Using f = Example()
             Dim d As Double = f.Depth(1, 3), l As Double = f.LDepth(1, 2)

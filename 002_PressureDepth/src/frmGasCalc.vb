@@ -133,7 +133,8 @@ Public Class frmGasCalc
         ' mole-weighted Pc is returned.
         If H2S <> 0 Or (CO2 <> 0) Then
             PseudoPcIncorr = ((120 * ((((CO2 / 100) + (H2S / 100)) ^ 0.9) - (((CO2 / 100) + (H2S / 100)) ^ 1.6))) + (15 * (((H2S / 100) ^ 0.5) - ((H2S / 100) ^ 4))))
-            PseudoPc = (PseudoPc * (PseudoTc(C1, C2, C3, nC4, iC4, nC5, iC5, C6, C7, H2S, CO2, N2) - PseudoPcIncorr)) / (PseudoTc(C1, C2, C3, nC4, iC4, nC5, iC5, C6, C7, H2S, CO2, N2) + (((H2S / 100) * (1 - (H2S / 100))) * PseudoPcIncorr))
+            ' PseudoTc is already the corrected Tc' = Tc - e, so the uncorrected Tc is PseudoTc + e.
+            PseudoPc = (PseudoPc * PseudoTc(C1, C2, C3, nC4, iC4, nC5, iC5, C6, C7, H2S, CO2, N2)) / (PseudoTc(C1, C2, C3, nC4, iC4, nC5, iC5, C6, C7, H2S, CO2, N2) + PseudoPcIncorr + (((H2S / 100) * (1 - (H2S / 100))) * PseudoPcIncorr))
         End If
 
     End Function
