@@ -591,6 +591,26 @@ Public Class InputJobTests
     End Sub
 
     <Fact>
+    Public Sub GradientConverter_ReadsADotDecimalInACommaCultureAndSkipsText()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Using f = Started()
+                f.cboGradientFrom.SelectedIndex = 3 : f.cboGradientTo.SelectedIndex = 2
+                f.txtGradientValueFrom.Text = "0.433"
+                CallPrivate(f, "txtGradientValueFrom_ChangeCommitted", f.txtGradientValueFrom, EventArgs.Empty)
+                Dim shown As String = f.txtGradientValueTo.Text
+                Assert.Equal(0.433 / 0.3048, Double.Parse(shown), 5)
+                f.txtGradientValueFrom.Text = "abc"
+                CallPrivate(f, "txtGradientValueFrom_ChangeCommitted", f.txtGradientValueFrom, EventArgs.Empty)
+                Assert.Equal(shown, f.txtGradientValueTo.Text)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AboutAndHelp_ShowTheProgramsNameAndTheHelpFileMessage()
         Using f = Started()
             Dim seen = Answer(Sub() Press(f.AboutButton))

@@ -122,10 +122,9 @@ Partial Public Class frmMain
 
         Dim doubleValueFrom As Double
 
-        ' Empty input leaves the target text unchanged.
-        If (Not txtGradientValueFrom.Text = "") Then
-            ' Parses with the current culture. Text that does not parse throws FormatException.
-            doubleValueFrom = Double.Parse(txtGradientValueFrom.Text, styles)
+        ' Parses with the en-US provider. Empty input, or text that does not parse, leaves the
+        ' target text unchanged.
+        If Double.TryParse(txtGradientValueFrom.Text, styles, provider, doubleValueFrom) Then
             If (cboGradientTo.SelectedIndex = 0) Then
                 ' bar/m
                 If (cboGradientFrom.SelectedIndex = 0) Then
