@@ -22,10 +22,10 @@ Partial Public Class frmMain
         rcCell.Height = 0
 
         ' Text is measured 4 points narrower on each side, so 100-wide cells wrap text at 92. The
-        ' row height is that of the tallest wrapped field.
+        ' row height is that of the tallest wrapped value of the row.
         rcCell.Inflate(-4, 0)
 
-        For Each field In fields
+        For Each field In DataRow.Split(","c).Take(fields.Length)
             Dim h As Single
             h = _c1pdf.MeasureString(field, font, rcCell.Width).Height
             rcCell.Height = Math.Max(rcCell.Height, h)
