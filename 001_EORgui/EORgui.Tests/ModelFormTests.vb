@@ -202,6 +202,18 @@ Public Class ModelFormTests
         f.Close()
     End Sub
 
+    <Theory>
+    <InlineData(GetType(frmCombustion), "txtSWEEP")>
+    <InlineData(GetType(frmPolymer), "txtCP")>
+    Sub TheExampleClearsABoxItLeavesAtItsDefault(ByVal t As Type, ByVal name As String)
+        Dim f As Form = Opened(t)
+        Dim box As TextBox = CType(Member(f, name), TextBox)
+        box.Text = "0.9"
+        CallPrivate(f, "btnExample_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("", box.Text)
+        f.Close()
+    End Sub
+
     <Fact>
     Sub TheInfillGasGravityDefaultIsTheSeparatorCorrelation()
         Dim f As Form = Opened(GetType(frmInfill))

@@ -238,10 +238,9 @@ Partial Friend Class frmCombustion
     End Sub
 
     ''' <summary>
-    ''' Loads the example case into both the fields and their text boxes. Fields guarded by
-    ''' "&lt;&gt; 0" write their text box only when the value is nonzero. For SGI, ARIN, SWEEP and
-    ''' DTIM-style zero values, that means the variable becomes 0 while the box keeps whatever it
-    ''' showed before. DTIM, TNET, SOI and SWI are written unconditionally.
+    ''' Loads the example case into both the fields and their text boxes. The zero SGI, ARIN and
+    ''' SWEEP leave their boxes empty, so Calculate takes their defaults as on a new form. DTIM,
+    ''' TNET, SOI and SWI are written unconditionally.
     ''' </summary>
     Private Sub btnExample_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExample.Click
         Dim i As Integer
@@ -264,7 +263,7 @@ Partial Friend Class frmCombustion
         SOI = 0.5
         txtSOI.Text = CStr(SOI)
         SGI = 0.0#
-        If SGI <> 0 Then txtSGI.Text = CStr(SGI)
+        txtSGI.Text = If(SGI <> 0, CStr(SGI), "")
         SWI = 0.5
         txtSWI.Text = CStr(SWI)
         API = 25.0#
@@ -278,13 +277,13 @@ Partial Friend Class frmCombustion
         WELLSP = 80.0#
         If WELLSP <> 0 Then txtWELLSP.Text = CStr(WELLSP)
         ARIN = 0.0#
-        If ARIN <> 0 Then txtARIN.Text = CStr(ARIN)
+        txtARIN.Text = If(ARIN <> 0, CStr(ARIN), "")
         ' A nonzero value, so unlike the zero fields it is written to the box even though it is
         ' negative.
         FWA = -1.0#
         If FWA <> 0 Then txtFWA.Text = CStr(FWA)
         SWEEP = 0.0#
-        If SWEEP <> 0 Then txtSWEEP.Text = CStr(SWEEP)
+        txtSWEEP.Text = If(SWEEP <> 0, CStr(SWEEP), "")
         BRNMX = 1.0#
         If BRNMX <> 0 Then txtBRNMX.Text = CStr(BRNMX)
         ' The exact format and invariant culture make the parse independent of the user's regional

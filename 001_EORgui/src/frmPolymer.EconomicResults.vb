@@ -323,11 +323,11 @@ Partial Friend Class frmPolymer
         If AREA <> 0 Then txtArea.Text = AREA
         RW = 0.5
         If RW <> 0 Then txtRW.Text = RW
-        ' Both values are zero, so the CP and QRES boxes keep their previous text.
+        ' Both values are zero, so the CP and QRES boxes are left empty.
         CP = 0#
-        If CP <> 0 Then txtCP.Text = CP
+        txtCP.Text = If(CP <> 0, CStr(CP), "")
         QRES = 0#
-        If QRES <> 0 Then txtQRES.Text = QRES
+        txtQRES.Text = If(QRES <> 0, CStr(QRES), "")
 
         ' The exact format pattern fixes day-month order whatever the culture's own date order is.
         StartDate = DateTime.ParseExact("01/01/2008", "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
@@ -350,9 +350,9 @@ Partial Friend Class frmPolymer
         CSCAP = 0.0 'capital cost of surface facilities
         txtCSCAP.Text = CSCAP
         CWAT = 0.0  ' cost of water
-        If (CWAT <> 0) Then txtCWAT.Text = CWAT
+        txtCWAT.Text = If(CWAT <> 0, CStr(CWAT), "")
         CWCAP = 0.0 'capital cost of water facilities 
-        If (CWCAP <> 0) Then txtCWCAP.Text = CWCAP
+        txtCWCAP.Text = If(CWCAP <> 0, CStr(CWCAP), "")
         WOCOST = 5.103
         txtWOCOST.Text = WOCOST
         WTCOST = 0.03
