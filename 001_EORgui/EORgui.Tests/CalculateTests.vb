@@ -243,4 +243,32 @@ Public Class CalculateTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub AnInfillRatePointShowsTheInfillRateItIsDrawnFor()
+        Dim f As Form = ModelFormTests.Opened(GetType(frmInfill))
+        For Each kv In New Dictionary(Of String, String) From {{"txtArea", "40"}, {"txtVDW100", "500"}, {"txtVCONEC", "0.8"},
+                {"txtVRATE", "500"}, {"txtVCUT", "0.9"}, {"txtVTOP", "3000"}, {"txtAPI", "30"}, {"txtDYKST", "0.5"}}
+            Text(f, kv.Key).Text = kv.Value
+        Next
+        Press(f, "btnResetDefaults1")
+        Press(f, "btnResetDefaults2")
+        Assert.Empty(Run(f))
+        Member(f, "cboPredictionChart").SelectedIndex = 3      ' Infill Oil
+        Dim c As Control = CType(Member(f, "ChartPrediction"), Control)
+        Do While c.Parent IsNot Nothing
+            Dim tab = c.GetType().GetProperty("TabItem")
+            If tab IsNot Nothing Then CObj(c.Parent).SelectedTab = tab.GetValue(c, Nothing)
+            c = c.Parent
+        Loop
+        Application.DoEvents()
+        Dim chart As Object = Member(f, "ChartPrediction")
+        Dim p As Object = chart.Series("Rate").Points(1)
+        Dim x As Integer = CInt(chart.ChartAreas(0).AxisX.ValueToPixelPosition(p.XValue))
+        Dim y As Integer = CInt(chart.ChartAreas(0).AxisY.ValueToPixelPosition(p.YValues(0) / 2))
+        Dim tip As Object = Activator.CreateInstance(chart.GetType().Assembly.GetType("System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs"), x, y, "", chart.HitTest(x, y))
+        CallPrivate(f, "chartPrediction_GetToolTipText", chart, tip)
+        Assert.Contains("Oil Rate: " & Format(p.YValues(0), "0.0") & vbCrLf, CStr(tip.Text))
+        f.Close()
+    End Sub
+
 End Class

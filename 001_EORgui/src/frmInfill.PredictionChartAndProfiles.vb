@@ -271,6 +271,8 @@ Partial Friend Class frmInfill
      ByVal e As DataVisualization.Charting.ToolTipEventArgs)
 
         Dim Ratio As Double, i As Integer
+        ' Chart list positions 3 to 5 draw the infill case, so its points read the infill arrays.
+        Dim inf As Boolean = cboPredictionChart.SelectedIndex > 2
         Dim test As DataVisualization.Charting.HitTestResult
 
         Select Case e.HitTestResult.ChartElementType
@@ -287,36 +289,37 @@ Partial Friend Class frmInfill
                             ' 1, so PointIndex + 1 picks the matching report. Point 0 shows report
                             ' 1.
                             e.Text = "Date : " + Format$(ReportDates(test.PointIndex + 1), "dd-MMM-yyyy") + vbCrLf
-                            e.Text = e.Text + "Oil Rate: " + Format$(ReportOilRate(test.PointIndex + 1), "0.0") + vbCrLf
-                            e.Text = e.Text + "Water Rate : " + Format$(ReportWaterRate(test.PointIndex + 1), "0.0") + vbCrLf
-                            e.Text = e.Text + "Cumulative Oil : " + Format$(ReportOilCum(test.PointIndex + 1), "0.00") + vbCrLf
-                            e.Text = e.Text + "Cumulative Water : " + Format$(ReportWaterCum(test.PointIndex + 1), "0.00") + vbCrLf
-                            e.Text = e.Text + "Oil Recovery Factor: " + Format$(ReportOilRec(test.PointIndex + 1), "0.0000") + vbCrLf
-                            e.Text = e.Text + "Water-Oil Ratio : " + Format$(ReportWOR(test.PointIndex + 1), "0.00") + vbCrLf
+                            e.Text = e.Text + "Oil Rate: " + Format$(If(inf, ReportinfOilRate, ReportOilRate)(test.PointIndex + 1), "0.0") + vbCrLf
+                            e.Text = e.Text + "Water Rate : " + Format$(If(inf, ReportinfWaterRate, ReportWaterRate)(test.PointIndex + 1), "0.0") + vbCrLf
+                            e.Text = e.Text + "Cumulative Oil : " + Format$(If(inf, ReportinfOilCum, ReportOilCum)(test.PointIndex + 1), "0.00") + vbCrLf
+                            e.Text = e.Text + "Cumulative Water : " + Format$(If(inf, ReportinfWaterCum, ReportWaterCum)(test.PointIndex + 1), "0.00") + vbCrLf
+                            e.Text = e.Text + "Oil Recovery Factor: " + Format$(If(inf, ReportinfOilRec, ReportOilRec)(test.PointIndex + 1), "0.0000") + vbCrLf
+                            e.Text = e.Text + "Water-Oil Ratio : " + Format$(If(inf, ReportinfWOR, ReportWOR)(test.PointIndex + 1), "0.00") + vbCrLf
                             ' Watercut is rebuilt from the water-oil ratio as 1/(1+1/WOR), which
                             ' equals water/(water+oil). A WOR of 3 gives 1/(1+0.333) = 0.75. A WOR
                             ' of 0 divides to infinity in Double arithmetic, so the watercut shows
                             ' 0.0000.
-                            e.Text = e.Text + "Watercut : " + Format$(1 / (1 + 1 / ReportWOR(test.PointIndex + 1)), "0.0000")
+                            e.Text = e.Text + "Watercut : " + Format$(1 / (1 + 1 / If(inf, ReportinfWOR, ReportWOR)(test.PointIndex + 1)), "0.0000")
                         End If
                     ElseIf test.Series.Name = "Rate" And test.Series.XValueType <> DataVisualization.Charting.ChartValueType.Date Then
                         ' Without reporting periods no text is set.
                         If NumCalcPeriods > 0 Then
                             ' This branch reads the per-step arrays by point index, so it only
-                            ' lines up with a chart whose points follow TimeDays one for one. Days
-                            ' become years at 365 days per year, so 730 days shows 2.00.
-                            e.Text = "Time (years) : " + Format$(TimeDays(test.PointIndex + 1) / 365, "0.00") + vbCrLf
-                            e.Text = e.Text + "Oil Rate: " + Format$(OilRate(test.PointIndex + 1), "0.0") + vbCrLf
-                            e.Text = e.Text + "Water Rate : " + Format$(WaterRate(test.PointIndex + 1), "0.0") + vbCrLf
+                            ' lines up with a chart whose points follow TimeDays (infTimeDays for
+                            ' the infill case) one for one. Days become years at 365 days per
+                            ' year, so 730 days shows 2.00.
+                            e.Text = "Time (years) : " + Format$(If(inf, infTimeDays, TimeDays)(test.PointIndex + 1) / 365, "0.00") + vbCrLf
+                            e.Text = e.Text + "Oil Rate: " + Format$(If(inf, infOilRate, OilRate)(test.PointIndex + 1), "0.0") + vbCrLf
+                            e.Text = e.Text + "Water Rate : " + Format$(If(inf, infWaterRate, WaterRate)(test.PointIndex + 1), "0.0") + vbCrLf
                             ' With no oil rate the ratio is set to 0 instead of dividing by zero.
                             ' The watercut line below is then left out, and it is also left out
                             ' when the water rate is 0.
-                            If OilRate(test.PointIndex + 1) <> 0 Then
-                                Ratio = WaterRate(test.PointIndex + 1) / OilRate(test.PointIndex + 1)
+                            If If(inf, infOilRate, OilRate)(test.PointIndex + 1) <> 0 Then
+                                Ratio = If(inf, infWaterRate, WaterRate)(test.PointIndex + 1) / If(inf, infOilRate, OilRate)(test.PointIndex + 1)
                             Else
                                 Ratio = 0
                             End If
-                            e.Text = e.Text + "Oil Recovery Factor: " + Format$(OilRec(test.PointIndex + 1), "0.0000") + vbCrLf
+                            e.Text = e.Text + "Oil Recovery Factor: " + Format$(If(inf, infOilRec, OilRec)(test.PointIndex + 1), "0.0000") + vbCrLf
                             e.Text = e.Text + "Water-Oil Ratio : " + Format$(Ratio, "0.00") + vbCrLf
                             If Ratio > 0 Then
                                 e.Text = e.Text + "Watercut : " + Format$(1 / (1 + 1 / Ratio), "0.0000")
