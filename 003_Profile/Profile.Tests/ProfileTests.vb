@@ -126,6 +126,20 @@ Public Class ProfileTests
         f.Close()
     End Sub
 
+    ''' <summary>A build-up that peaks, dips and rises again to a lower plateau is sized on its peak.</summary>
+    <Fact>
+    Sub QuickFacilitySizingTakesThePeakBeforeADip()
+        Dim f As frmProfile = FieldCase(0)
+        f.gridBuildUp(1, 1) = 30
+        f.gridBuildUp(2, 1) = 15
+        f.gridBuildUp(3, 1) = 20
+        f.txtQLFDowntime.Text = "80"
+        Assert.Empty(Answer(Sub() Click(f, "btnQuickFacCalc_Click")))
+        ' The 30 mstb/d of the second year at 80 % uptime, not the 20 mstb/d plateau after the dip.
+        Assert.Equal(37.5, CDbl(f.lblFOilSep2.Text), 1)
+        f.Close()
+    End Sub
+
     <Fact>
     Sub UnitsChangeConvertsTheInputs()
         Dim f As frmProfile = FieldCase(0)

@@ -90,20 +90,20 @@ Partial Class frmProfile
 		' The calculation runs first so the monthly arrays reflect the current inputs before
 		' they are scanned.
 		btnCalculate_Click(btnCalculate, New System.EventArgs)
-		' Month i is compared with month i - 1, so index 0 acts as the baseline and the arrays
-		' need TotalMonths + 1 entries.
+		' Each capacity is sized on the highest monthly rate from month 1 to TotalMonths, so a
+		' later, lower rise after a dip does not replace an earlier peak.
 		For i = 1 To TotalMonths
-			If monthly_WaterProd(i) > monthly_WaterProd(i - 1) Then sumMonthlyWatCyc = monthly_WaterProd(i)
-			If monthly_GIRate(i) > monthly_GIRate(i - 1) Then sumMonthlyGasCyc = monthly_GIRate(i)
+			If monthly_WaterProd(i) > sumMonthlyWatCyc Then sumMonthlyWatCyc = monthly_WaterProd(i)
+			If monthly_GIRate(i) > sumMonthlyGasCyc Then sumMonthlyGasCyc = monthly_GIRate(i)
 			If FieldType = "Oil" Then
-				If monthly_OilProd(i) > monthly_OilProd(i - 1) Then sumMonthlyGasComp = monthly_OilProd(i)
-				If monthly_TotalLiqProd(i) > monthly_TotalLiqProd(i - 1) Then sumMonthlyLiqProd = monthly_TotalLiqProd(i)
-				If monthly_WIRate(i) > monthly_WIRate(i - 1) Then sumMonthlyWIRate = monthly_WIRate(i)
+				If monthly_OilProd(i) > sumMonthlyGasComp Then sumMonthlyGasComp = monthly_OilProd(i)
+				If monthly_TotalLiqProd(i) > sumMonthlyLiqProd Then sumMonthlyLiqProd = monthly_TotalLiqProd(i)
+				If monthly_WIRate(i) > sumMonthlyWIRate Then sumMonthlyWIRate = monthly_WIRate(i)
 				' Gas compression for an oil field is sized on the highest monthly sum of gas
 				' lift and produced gas.
 				If monthly_GasLift(i) + monthly_GasProd(i) > sumGasComBO Then sumGasComBO = monthly_GasLift(i) + monthly_GasProd(i)
 			Else
-				If monthly_OilProd(i) > monthly_OilProd(i - 1) Then sumGasComBO = monthly_OilProd(i)
+				If monthly_OilProd(i) > sumGasComBO Then sumGasComBO = monthly_OilProd(i)
 			End If
 		Next
 		If FieldType = "Oil" Then
