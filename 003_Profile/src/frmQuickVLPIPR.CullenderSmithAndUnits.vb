@@ -56,7 +56,8 @@ Partial Public Class frmQuickVLPIPR
         Pstd = 14.7 'psia
         ' API 40 gives OilSpG = 141.5 / 171.5 ≈ 0.825.
         OilSpG = 141.5 / (CondAPI + 131.5)      'For dead oil
-        WaterGrav = 6084 / (OilSpG - 5.9)
+        ' Condensate molecular weight from its API gravity: API 40 gives 6084 / 34.1 ≈ 178.4.
+        WaterGrav = 6084 / (CondAPI - 5.9)
 
         'Calculate Density of Condensate, kg/m3
         CompLineDens_kgm3 = 350.5 * OilSpG / WaterGrav * (10.73 * Tstd / Pstd)
