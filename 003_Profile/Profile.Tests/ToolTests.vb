@@ -286,6 +286,18 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    ''' <summary>Empty completion days are reported, and no table of zero days is built.</summary>
+    <Fact>
+    Sub WellSchedulerMissingCompletionDays()
+        Dim f = Shown(Of frmWellScheduler)()
+        f.txtNoWells.Text = "3"
+        f.txtDrillFirstWell.Text = "50" : f.txtDrillLastWell.Text = "30"
+        f.txtCompFirstWell.Text = "" : f.txtCompLastWell.Text = "10"
+        Assert.Equal({"Please input First Well Completion Days"}, Answer(Sub() Click(f, "btnCalculate_Click")))
+        Assert.Null(f.gridWellSched(1, 2))
+        f.Close()
+    End Sub
+
     Private Function ImportedHistory() As frmActual
         Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
         Directory.CreateDirectory(dir)

@@ -282,6 +282,10 @@ Public Class frmWellScheduler
         ' the loop below reads. The completion handler runs last, so NoWell takes its value.
         Call cboDrillPerform_SelectedIndexChanged(cboDrillPerform, New System.EventArgs())
         Call cboCompPerform_SelectedIndexChanged(cboCompPerform, New System.EventArgs())
+        ' A handler that stopped at one of its warnings (or skipped an empty well count) leaves its
+        ' days unset, while a filled first well always takes the first-well days, so the table is
+        ' built only when both handlers ran through.
+        If txtNoWells.Text = "" OrElse NoWell = 0 OrElse WellDDays(1) = 0 OrElse WellCDays(1) = 0 Then Exit Sub
 
         ' ReDim without Preserve zeroes the array, so WellOnline(0) = 0 seeds the running sum in
         ' the loop below.
