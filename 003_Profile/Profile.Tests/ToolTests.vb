@@ -472,6 +472,23 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    ''' <summary>A test point cleared from the middle of the grid leaves the fit.</summary>
+    <Fact>
+    Sub IprBackCalculationDropsAClearedRow()
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        f.txtIPRPres.Text = "4500"
+        f.gridRateBHP(1, 0) = 1000 : f.gridRateBHP(1, 1) = 3500
+        f.gridRateBHP(2, 0) = 1000 : f.gridRateBHP(2, 1) = 1000
+        f.gridRateBHP(3, 0) = 2000 : f.gridRateBHP(3, 1) = 2500
+        Click(f, "gridRateBHP_Leave")
+        f.gridRateBHP(2, 0) = Nothing : f.gridRateBHP(2, 1) = Nothing
+        Click(f, "gridRateBHP_Leave")
+        f.lstPIMethod.SelectedIndex = 0
+        Assert.Empty(Answer(Sub() Click(f, "btnIPRBackCalculate_Click")))
+        Assert.Equal(1.0, CDbl(f.txtConstPI.Text), 4)
+        f.Close()
+    End Sub
+
     <Fact>
     Sub ActualProfilePredictsUltimateAndAbandonment()
         Dim f As frmActual = ImportedHistory()

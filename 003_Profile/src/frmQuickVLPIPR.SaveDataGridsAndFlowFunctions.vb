@@ -213,7 +213,7 @@ Partial Public Class frmQuickVLPIPR
             ' Empty cells convert to 0, while non-numeric text makes CDbl throw. The surface row
             ' (MD and TVD of 0) is read like the others; a row without a positive ID is skipped.
             ' NoNodePoints becomes the highest row index read, not a count of valid rows. Rows
-            ' that fail the test keep whatever MD, TVD and ID held before.
+            ' that fail the test are set to 0, so a cleared row keeps no earlier values.
             If CDbl(gridWellInput.Item(il, 0)) >= 0 And CDbl(gridWellInput.Item(il, 1)) >= 0 And CDbl(gridWellInput.Item(il, 2)) > 0 Then
                 If NoNodePoints < il Then
                     NoNodePoints = il
@@ -221,6 +221,8 @@ Partial Public Class frmQuickVLPIPR
                 MD(il) = Val(gridWellInput.Item(il, 0))
                 TVD(il) = Val(gridWellInput.Item(il, 1))
                 ID(il) = Val(gridWellInput.Item(il, 2))
+            Else
+                MD(il) = 0 : TVD(il) = 0 : ID(il) = 0
             End If
         Next
     End Sub
@@ -229,13 +231,15 @@ Partial Public Class frmQuickVLPIPR
         RateBHP_Points = 0
         For il = 1 To gridRateBHP.Rows.Count - 1
             ' Same rule as the well grid: RateBHP_Points is the last row with both values
-            ' positive, and skipped rows keep their old iRate and iBHP values.
+            ' positive, and skipped rows are set to 0.
             If CDbl(gridRateBHP.Item(il, 0)) > 0 And CDbl(gridRateBHP.Item(il, 1)) > 0 Then
                 If RateBHP_Points < il Then
                     RateBHP_Points = il
                 End If
                 iRate(il) = Val(gridRateBHP.Item(il, 0))
                 iBHP(il) = Val(gridRateBHP.Item(il, 1))
+            Else
+                iRate(il) = 0 : iBHP(il) = 0
             End If
         Next
     End Sub
@@ -246,8 +250,7 @@ Partial Public Class frmQuickVLPIPR
         Init_WellsInput()
         If NoNodePoints > 0 Then
             For I = 1 To NoNodePoints
-                ' Rows below the top index that were skipped on read get their stale array values
-                ' written back here.
+                ' Rows below the top index that were skipped on read are written back as 0.
                 gridWellInput.Item(I, 0) = MD(I)
                 gridWellInput.Item(I, 1) = TVD(I)
                 gridWellInput.Item(I, 2) = ID(I)
