@@ -512,6 +512,30 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    ''' <summary>A fit made with the chart option off predicts too; a new file has no fit to predict from.</summary>
+    <Fact>
+    Sub ActualProfilePredictsWithTheChartOff()
+        Dim f As frmActual = ImportedHistory()
+        Dim times(1000) As Double, rates(1000) As Double
+        For i As Integer = 1 To 12
+            times(i) = New Date(2015, 1, 1).ToOADate() + (i - 1) * 30
+            rates(i) = 1000 * Math.Exp(-0.002 * (i - 1) * 30)
+        Next
+        SetMember(f, "SelectTime", times)
+        SetMember(f, "SelectRate", rates)
+        SetMember(f, "SelectNumberPoints", 12)
+        f.chkAnchor.Checked = False
+        f.chkChart.Checked = False
+        f.rdoDecline1.Checked = True
+        Answer(Sub() CallPrivate(f, "Best_Fit"))
+        f.txtDeclQa.Text = "100"
+        Assert.Empty(Answer(Sub() Click(f, "btnPredict_Click")))
+        Assert.Equal(0.45, CDbl(f.txtNpa.Text), 2)
+        Answer(Sub() Click(f, "btnNew_Click"))
+        Assert.Equal({"Please select at least two points for the decline fit"}, Answer(Sub() Click(f, "btnPredict_Click")))
+        f.Close()
+    End Sub
+
     ''' <summary>Semi-annual periods reach the last month, a new case takes months typed into its grid.</summary>
     <Fact>
     Sub ActualProfileSemiAnnualAndTypedHistory()

@@ -184,8 +184,8 @@ Partial Public Class frmActual
                 TimeRate(0) = Val(Me.txtDeclQi.Text)
 
                 For i = 1 To nPoints
-                    ' With 100 points, i = 1 gives the first selected time, which btnPredict uses
-                    ' as the start through TimeFit(1) and DateFit(1).
+                    ' With 100 points, i = 1 gives the first selected time, the fit start that
+                    ' btnPredict also takes from SelectTime(1).
                     TimeFit(i) = TimeFit(0) + (DeltaTime(SelectNumberPoints) * (i - 1) / (nPoints - 1))
 
                     If Method = "Exponential" Then
@@ -245,17 +245,21 @@ Partial Public Class frmActual
             HistTime(i) = HistMonth(i).ToOADate
         Next
 
-        ' TimeFit is filled only by Best_Fit with the chart option on, so that must have run
-        ' before this button is used.
-        LOCATQ(HistTime, NoHistoryPoints, TimeFit(1), k)
+        ' The fit starts at the first selected time, whether or not the fit was charted. A new
+        ' file or a selection of fewer than two points has no fit to predict from.
+        If SelectNumberPoints < 2 Then
+            MsgBox("Please select at least two points for the decline fit", MsgBoxStyle.Critical, "Decline Fit")
+            Exit Sub
+        End If
+        LOCATQ(HistTime, NoHistoryPoints, SelectTime(1), k)
 
         If actFieldType = "Oil" Then
             ' Pro-rata interpolation of cumulative volume at the fit start between history points
             ' k and k+1; k+1 must be within the history and the two times must differ, or the
             ' ratio fails.
-            qt = HistCumOilVolume(k) + ((TimeFit(1) - HistTime(k)) / (HistTime(k + 1) - HistTime(k)) * (HistCumOilVolume(k + 1) - HistCumOilVolume(k))) 'Pro-rata
+            qt = HistCumOilVolume(k) + ((SelectTime(1) - HistTime(k)) / (HistTime(k + 1) - HistTime(k)) * (HistCumOilVolume(k + 1) - HistCumOilVolume(k))) 'Pro-rata
         Else
-            qt = HistCumGasVolume(k) + ((TimeFit(1) - HistTime(k)) / (HistTime(k + 1) - HistTime(k)) * (HistCumGasVolume(k + 1) - HistCumGasVolume(k))) 'Pro-rata
+            qt = HistCumGasVolume(k) + ((SelectTime(1) - HistTime(k)) / (HistTime(k + 1) - HistTime(k)) * (HistCumGasVolume(k + 1) - HistCumGasVolume(k))) 'Pro-rata
         End If
 
         If Method = "Hyperbolic" Then
@@ -281,7 +285,7 @@ Partial Public Class frmActual
         txtNpa.Text = Format((qt + qb) / 1000000.0, "0.00")
         ' A date is written only for a positive time; otherwise txtTa keeps its earlier text.
         If t > 0 Then
-            txtTa.Text = Format(DateAdd(DateInterval.Day, t, DateFit(1)), "dd-MMM-yyyy")
+            txtTa.Text = Format(DateAdd(DateInterval.Day, t, DateTime.FromOADate(SelectTime(1))), "dd-MMM-yyyy")
         End If
     End Sub
 
