@@ -286,6 +286,18 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    ''' <summary>Empty completion days are reported, and no table of zero days is built.</summary>
+    <Fact>
+    Sub WellSchedulerMissingCompletionDays()
+        Dim f = Shown(Of frmWellScheduler)()
+        f.txtNoWells.Text = "3"
+        f.txtDrillFirstWell.Text = "50" : f.txtDrillLastWell.Text = "30"
+        f.txtCompFirstWell.Text = "" : f.txtCompLastWell.Text = "10"
+        Assert.Equal({"Please input First Well Completion Days"}, Answer(Sub() Click(f, "btnCalculate_Click")))
+        Assert.Null(f.gridWellSched(1, 2))
+        f.Close()
+    End Sub
+
     Private Function ImportedHistory() As frmActual
         Dim dir As String = Path.Combine(Path.GetTempPath(), "ProfileTests")
         Directory.CreateDirectory(dir)
@@ -460,6 +472,23 @@ Public Class ToolTests
         f.Close()
     End Sub
 
+    ''' <summary>A test point cleared from the middle of the grid leaves the fit.</summary>
+    <Fact>
+    Sub IprBackCalculationDropsAClearedRow()
+        Dim f = Shown(Of frmQuickVLPIPR)()
+        f.txtIPRPres.Text = "4500"
+        f.gridRateBHP(1, 0) = 1000 : f.gridRateBHP(1, 1) = 3500
+        f.gridRateBHP(2, 0) = 1000 : f.gridRateBHP(2, 1) = 1000
+        f.gridRateBHP(3, 0) = 2000 : f.gridRateBHP(3, 1) = 2500
+        Click(f, "gridRateBHP_Leave")
+        f.gridRateBHP(2, 0) = Nothing : f.gridRateBHP(2, 1) = Nothing
+        Click(f, "gridRateBHP_Leave")
+        f.lstPIMethod.SelectedIndex = 0
+        Assert.Empty(Answer(Sub() Click(f, "btnIPRBackCalculate_Click")))
+        Assert.Equal(1.0, CDbl(f.txtConstPI.Text), 4)
+        f.Close()
+    End Sub
+
     <Fact>
     Sub ActualProfilePredictsUltimateAndAbandonment()
         Dim f As frmActual = ImportedHistory()
@@ -480,6 +509,30 @@ Public Class ToolTests
         ' January's 3100 produced, then (1000 - 100) / 0.002 to abandonment, ln(10) / 0.002 days on.
         Assert.Equal(0.45, CDbl(f.txtNpa.Text), 2)
         Assert.Equal(New Date(2015, 1, 1).AddDays(1151.29).Date, Date.Parse(f.txtTa.Text).Date)
+        f.Close()
+    End Sub
+
+    ''' <summary>A fit made with the chart option off predicts too; a new file has no fit to predict from.</summary>
+    <Fact>
+    Sub ActualProfilePredictsWithTheChartOff()
+        Dim f As frmActual = ImportedHistory()
+        Dim times(1000) As Double, rates(1000) As Double
+        For i As Integer = 1 To 12
+            times(i) = New Date(2015, 1, 1).ToOADate() + (i - 1) * 30
+            rates(i) = 1000 * Math.Exp(-0.002 * (i - 1) * 30)
+        Next
+        SetMember(f, "SelectTime", times)
+        SetMember(f, "SelectRate", rates)
+        SetMember(f, "SelectNumberPoints", 12)
+        f.chkAnchor.Checked = False
+        f.chkChart.Checked = False
+        f.rdoDecline1.Checked = True
+        Answer(Sub() CallPrivate(f, "Best_Fit"))
+        f.txtDeclQa.Text = "100"
+        Assert.Empty(Answer(Sub() Click(f, "btnPredict_Click")))
+        Assert.Equal(0.45, CDbl(f.txtNpa.Text), 2)
+        Answer(Sub() Click(f, "btnNew_Click"))
+        Assert.Equal({"Please select at least two points for the decline fit"}, Answer(Sub() Click(f, "btnPredict_Click")))
         f.Close()
     End Sub
 
