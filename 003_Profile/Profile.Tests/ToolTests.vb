@@ -532,7 +532,9 @@ Public Class ToolTests
         Assert.Empty(Answer(Sub() Click(f, "btnPredict_Click")))
         Assert.Equal(0.45, CDbl(f.txtNpa.Text), 2)
         Answer(Sub() Click(f, "btnNew_Click"))
-        Assert.Equal({"Please select at least two points for the decline fit"}, Answer(Sub() Click(f, "btnPredict_Click")))
+        f.txtNpa.Text = ""
+        Assert.Empty(Answer(Sub() Click(f, "btnPredict_Click")))
+        Assert.Equal("", f.txtNpa.Text)
         f.Close()
     End Sub
 

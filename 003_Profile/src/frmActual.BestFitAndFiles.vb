@@ -247,10 +247,7 @@ Partial Public Class frmActual
 
         ' The fit starts at the first selected time, whether or not the fit was charted. A new
         ' file or a selection of fewer than two points has no fit to predict from.
-        If SelectNumberPoints < 2 Then
-            MsgBox("Please select at least two points for the decline fit", MsgBoxStyle.Critical, "Decline Fit")
-            Exit Sub
-        End If
+        If SelectNumberPoints < 2 Then Exit Sub
         LOCATQ(HistTime, NoHistoryPoints, SelectTime(1), k)
 
         If actFieldType = "Oil" Then
