@@ -380,7 +380,8 @@ Partial Class frmHomoFracFlow
             Qcrit = 0.00049 * Permeability * krwep * ResThickness * ResWidth _
                     * (WaterDensity - OilDensity) * Math.Sin(Dip * (Math.PI / 180.0)) / (Muw * (Mobility - 1.0))
 
-            GravNo = Qcrit / Qwi * (Mobility - 1.0)
+            GravNo = 0.00049 * Permeability * krwep * ResThickness * ResWidth _
+                    * (WaterDensity - OilDensity) * Math.Sin(Dip * (Math.PI / 180.0)) / (Muw * Qwi)
 
             If AppUnits = "Oilfield" Then
                 txtCritRate.Text = Format(Qcrit, "N4")

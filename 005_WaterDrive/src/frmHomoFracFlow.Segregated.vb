@@ -27,9 +27,10 @@ Partial Friend Class frmHomoFracFlow
         ' Dispacement efficiency
         If Dip = 0 Then
             ' Horizontal case, in movable pore volumes. Example: Mobility 4 gives breakthrough at
-            ' 0.25 and the end at 4.
-            Widbt = 1 / Mobility
-            Widmax = Mobility
+            ' 0.25 and the end at 4. A Mobility of 1 or less displaces like a piston: breakthrough
+            ' at 1, with all movable oil out, and the curve then runs flat to 2.
+            Widbt = 1 / Max(Mobility, 1)
+            Widmax = If(Mobility > 1, Mobility, 2)
         Else
             ' Dip is in degrees and is converted to radians for Tan.
             Beta = -Atan((Mobility - 1 - GravNo) / GravNo * Tan(Dip * (Pi / 180)))
@@ -69,7 +70,7 @@ Partial Friend Class frmHomoFracFlow
             If Dip = 0 Then
                 For i = 2 To NoSegPoints
                     Wid(i) = Wid(i - 1) + (Widmax - Widbt) / (NoSegPoints - 1)
-                    Npd(i) = 1 / (Mobility - 1) * (2 * Sqrt(Wid(i) * Mobility) - Wid(i) - 1)
+                    Npd(i) = 1
 
                 Next i
             Else
