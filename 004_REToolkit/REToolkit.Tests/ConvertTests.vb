@@ -29,4 +29,19 @@ Public Class ConvertTests
         f.Close()
     End Sub
 
+    ' One knot is 1852 m an hour, 0.514444 m/s.
+    <Fact>
+    Sub KnotsToMetresPerSecond()
+        Dim f As New frmConvert
+        f.Show()
+        Application.DoEvents()
+        Member(f, "tabConvert").SelectedTabIndex = 5
+        Member(f, "txtVelocity1").Text = (1.0).ToString(CultureInfo.CurrentCulture)
+        Member(f, "lstVelocity1").SelectedIndex = 7
+        Member(f, "lstVelocity2").SelectedIndex = 1
+        Press(f, "btnCalculate")
+        Assert.Equal(0.514444, Double.Parse(Member(f, "txtVelocity2").Text, NumberStyles.Any, CultureInfo.CurrentCulture), 5)
+        f.Close()
+    End Sub
+
 End Class

@@ -14,168 +14,168 @@ Partial Friend Class frmConvert
         ' other than 0 to 6, including negatives, falls to Case Else and is treated as unit 7. The
         ' inner Case Else does the same for ConvertFrom.
         Select Case ConvertTo
-            Case 0 'Feet/Min
+            Case 0 'cm/s
                 Select Case ConvertFrom
-                    Case 0 'Feet/Min
+                    Case 0 'cm/s
                         ' Same-unit cases multiply and divide by the same factor, so the result
                         ' equals the input only up to rounding.
                         [Convert] = (ConvertNum1 * 1.6666666666666667) / 1.6666666666666667
-                    Case 1 'Meter/Sec
+                    Case 1 'm/s
                         [Convert] = (ConvertNum1 * 1.6666666666666667) / 0.016666666666666666
-                    Case 2 'Meter/Min
+                    Case 2 'm/min
                         [Convert] = (ConvertNum1 * 1.6666666666666667) / 1
-                    Case 3 'Desicity Meters
+                    Case 3 'km/hr
                         [Convert] = (ConvertNum1 * 1.6666666666666667) / 0.06
-                    Case 4 'Dozen Miles/Day
+                    Case 4 'ft/s
                         [Convert] = (ConvertNum1 * 1.6666666666666667) / 0.054680664916885384
-                    Case 5  'Knots
+                    Case 5  'ft/min
                         [Convert] = (ConvertNum1 * 1.6666666666666667) / 3.280839895013123
-                    Case 6 'Miles/Day
+                    Case 6 'mph
                         [Convert] = (ConvertNum1 * 1.6666666666666667) / 0.03728227153424003
-                    Case Else 'mile/hr
-                        [Convert] = (ConvertNum1 * 1.6666666666666667) / 0.032375538006977934
+                    Case Else 'knots
+                        [Convert] = (ConvertNum1 * 1.6666666666666667) / 0.032397408207343416
                 End Select
-            Case 1 'Meters/Sec
+            Case 1 'm/s
                 Select Case ConvertFrom
-                    Case 0 'Feet/Min
+                    Case 0 'cm/s
                         [Convert] = (ConvertNum1 * 0.016666666666666666) / 1.6666666666666667
-                    Case 1 'Meter/Sec
+                    Case 1 'm/s
                         [Convert] = (ConvertNum1 * 0.016666666666666666) / 0.016666666666666666
-                    Case 2 'Meter/Min
+                    Case 2 'm/min
                         [Convert] = (ConvertNum1 * 0.016666666666666666) / 1
-                    Case 3 'Desicity Meters
+                    Case 3 'km/hr
                         [Convert] = (ConvertNum1 * 0.016666666666666666) / 0.06
-                    Case 4 'Dozen Miles/Day
+                    Case 4 'ft/s
                         [Convert] = (ConvertNum1 * 0.016666666666666666) / 0.054680664916885384
-                    Case 5  'Knots
+                    Case 5  'ft/min
                         [Convert] = (ConvertNum1 * 0.016666666666666666) / 3.280839895013123
-                    Case 6 'Miles/Day
+                    Case 6 'mph
                         [Convert] = (ConvertNum1 * 0.016666666666666666) / 0.03728227153424003
-                    Case Else 'mile/hr
-                        [Convert] = (ConvertNum1 * 0.016666666666666666) / 0.032375538006977934
+                    Case Else 'knots
+                        [Convert] = (ConvertNum1 * 0.016666666666666666) / 0.032397408207343416
                 End Select
-            Case 2 'Meters/Min
+            Case 2 'm/min
                 Select Case ConvertFrom
-                    Case 0 'Feet/Min
+                    Case 0 'cm/s
                         [Convert] = (ConvertNum1 * 1) / 1.6666666666666667
-                    Case 1 'Meter/Sec
+                    Case 1 'm/s
                         ' Worked example: ConvertFrom 1, ConvertTo 2, ConvertNum1 10 gives 10 * 1
                         ' / 0.016666666666666666 = 600.
                         [Convert] = (ConvertNum1 * 1) / 0.016666666666666666
-                    Case 2 'Meter/Min
+                    Case 2 'm/min
                         [Convert] = (ConvertNum1 * 1) / 1
-                    Case 3 'Desicity Meters
+                    Case 3 'km/hr
                         [Convert] = (ConvertNum1 * 1) / 0.06
-                    Case 4 'Dozen Miles/Day
+                    Case 4 'ft/s
                         [Convert] = (ConvertNum1 * 1) / 0.054680664916885384
-                    Case 5  'Knots
+                    Case 5  'ft/min
                         [Convert] = (ConvertNum1 * 1) / 3.280839895013123
-                    Case 6 'Miles/Day
+                    Case 6 'mph
                         [Convert] = (ConvertNum1 * 1) / 0.03728227153424003
-                    Case Else 'mile/hr
-                        [Convert] = (ConvertNum1 * 1) / 0.032375538006977934
+                    Case Else 'knots
+                        [Convert] = (ConvertNum1 * 1) / 0.032397408207343416
                 End Select
-            Case 3 'Decision meters
+            Case 3 'km/hr
                 Select Case ConvertFrom
-                    Case 0 'Feet/Min
+                    Case 0 'cm/s
                         [Convert] = (ConvertNum1 * 0.06) / 1.6666666666666667
-                    Case 1 'Meter/Sec
+                    Case 1 'm/s
                         [Convert] = (ConvertNum1 * 0.06) / 0.016666666666666666
-                    Case 2 'Meter/Min
+                    Case 2 'm/min
                         [Convert] = (ConvertNum1 * 0.06) / 1
-                    Case 3 'Desicity Meters
+                    Case 3 'km/hr
                         [Convert] = (ConvertNum1 * 0.06) / 0.06
-                    Case 4 'Dozen Miles/Day
+                    Case 4 'ft/s
                         [Convert] = (ConvertNum1 * 0.06) / 0.054680664916885384
-                    Case 5  'Knots
+                    Case 5  'ft/min
                         [Convert] = (ConvertNum1 * 0.06) / 3.280839895013123
-                    Case 6 'Miles/Day
+                    Case 6 'mph
                         [Convert] = (ConvertNum1 * 0.06) / 0.03728227153424003
-                    Case Else 'mile/hr
-                        [Convert] = (ConvertNum1 * 0.06) / 0.032375538006977934
+                    Case Else 'knots
+                        [Convert] = (ConvertNum1 * 0.06) / 0.032397408207343416
                 End Select
-            Case 4 '10 Miles/Day
+            Case 4 'ft/s
                 Select Case ConvertFrom
-                    Case 0 'Feet/Min
+                    Case 0 'cm/s
                         [Convert] = (ConvertNum1 * 0.054680664916885384) / 1.6666666666666667
-                    Case 1 'Meter/Sec
+                    Case 1 'm/s
                         [Convert] = (ConvertNum1 * 0.054680664916885384) / 0.016666666666666666
-                    Case 2 'Meter/Min
+                    Case 2 'm/min
                         [Convert] = (ConvertNum1 * 0.054680664916885384) / 1
-                    Case 3 'Desicity Meters
+                    Case 3 'km/hr
                         [Convert] = (ConvertNum1 * 0.054680664916885384) / 0.06
-                    Case 4 'Dozen Miles/Day
+                    Case 4 'ft/s
                         [Convert] = (ConvertNum1 * 0.054680664916885384) / 0.054680664916885384
-                    Case 5  'Knots
+                    Case 5  'ft/min
                         [Convert] = (ConvertNum1 * 0.054680664916885384) / 3.280839895013123
-                    Case 6 'Miles/Day
+                    Case 6 'mph
                         [Convert] = (ConvertNum1 * 0.054680664916885384) / 0.03728227153424003
-                    Case Else 'mile/hr
-                        [Convert] = (ConvertNum1 * 0.054680664916885384) / 0.032375538006977934
+                    Case Else 'knots
+                        [Convert] = (ConvertNum1 * 0.054680664916885384) / 0.032397408207343416
                 End Select
-            Case 5 'Knots
+            Case 5 'ft/min
                 Select Case ConvertFrom
-                    Case 0 'Feet/Min
+                    Case 0 'cm/s
                         [Convert] = (ConvertNum1 * (3.280839895013123)) / 1.6666666666666667
-                    Case 1 'Meter/Sec
+                    Case 1 'm/s
                         [Convert] = (ConvertNum1 * (3.280839895013123)) / 0.016666666666666666
-                    Case 2 'Meter/Min
+                    Case 2 'm/min
                         [Convert] = (ConvertNum1 * (3.280839895013123)) / 1
-                    Case 3 'Desicity Meters
+                    Case 3 'km/hr
                         [Convert] = (ConvertNum1 * (3.280839895013123)) / 0.06
-                    Case 4 'Dozen Miles/Day
+                    Case 4 'ft/s
                         [Convert] = (ConvertNum1 * (3.280839895013123)) / 0.054680664916885384
-                    Case 5  'Knots
+                    Case 5  'ft/min
                         [Convert] = (ConvertNum1 * (3.280839895013123)) / 3.280839895013123
-                    Case 6 'Miles/Day
+                    Case 6 'mph
                         [Convert] = (ConvertNum1 * (3.280839895013123)) / 0.03728227153424003
-                    Case Else 'mile/hr
-                        [Convert] = (ConvertNum1 * (3.280839895013123)) / 0.032375538006977934
+                    Case Else 'knots
+                        [Convert] = (ConvertNum1 * (3.280839895013123)) / 0.032397408207343416
                 End Select
-            Case 6 'Miles/Day
+            Case 6 'mph
                 Select Case ConvertFrom
-                    Case 0 'Feet/Min
+                    Case 0 'cm/s
                         [Convert] = (ConvertNum1 * (0.03728227153424003)) / 1.6666666666666667
-                    Case 1 'Meter/Sec
+                    Case 1 'm/s
                         [Convert] = (ConvertNum1 * (0.03728227153424003)) / 0.016666666666666666
-                    Case 2 'Meter/Min
+                    Case 2 'm/min
                         [Convert] = (ConvertNum1 * (0.03728227153424003)) / 1
-                    Case 3 'Desicity Meters
+                    Case 3 'km/hr
                         [Convert] = (ConvertNum1 * (0.03728227153424003)) / 0.06
-                    Case 4 'Dozen Miles/Day
+                    Case 4 'ft/s
                         [Convert] = (ConvertNum1 * (0.03728227153424003)) / 0.054680664916885384
-                    Case 5  'Knots
+                    Case 5  'ft/min
                         [Convert] = (ConvertNum1 * (0.03728227153424003)) / 3.280839895013123
-                    Case 6 'Miles/Day
+                    Case 6 'mph
                         [Convert] = (ConvertNum1 * (0.03728227153424003)) / 0.03728227153424003
-                    Case Else 'mile/hr
-                        [Convert] = (ConvertNum1 * (0.03728227153424003)) / 0.032375538006977934
+                    Case Else 'knots
+                        [Convert] = (ConvertNum1 * (0.03728227153424003)) / 0.032397408207343416
                 End Select
-            Case Else 'Mile/Hour
+            Case Else 'knots
 
                 Select Case ConvertFrom
-                    Case 0 'Feet/Min
-                        [Convert] = (ConvertNum1 * (0.032375538006977934)) / 1.6666666666666667
-                    Case 1 'Meter/Sec
-                        [Convert] = (ConvertNum1 * (0.032375538006977934)) / 0.016666666666666666
-                    Case 2 'Meter/Min
-                        [Convert] = (ConvertNum1 * (0.032375538006977934)) / 1
-                    Case 3 'Desicity Meters
-                        [Convert] = (ConvertNum1 * (0.032375538006977934)) / 0.06
-                    Case 4 'Dozen Miles/Day
-                        [Convert] = (ConvertNum1 * (0.032375538006977934)) / 0.054680664916885384
-                    Case 5  'Knots
-                        [Convert] = (ConvertNum1 * (0.032375538006977934)) / 3.280839895013123
-                    Case 6 'Miles/Day
-                        [Convert] = (ConvertNum1 * (0.032375538006977934)) / 0.03728227153424003
-                    Case Else 'mile/hr
-                        [Convert] = (ConvertNum1 * (0.032375538006977934)) / 0.032375538006977934
+                    Case 0 'cm/s
+                        [Convert] = (ConvertNum1 * (0.032397408207343416)) / 1.6666666666666667
+                    Case 1 'm/s
+                        [Convert] = (ConvertNum1 * (0.032397408207343416)) / 0.016666666666666666
+                    Case 2 'm/min
+                        [Convert] = (ConvertNum1 * (0.032397408207343416)) / 1
+                    Case 3 'km/hr
+                        [Convert] = (ConvertNum1 * (0.032397408207343416)) / 0.06
+                    Case 4 'ft/s
+                        [Convert] = (ConvertNum1 * (0.032397408207343416)) / 0.054680664916885384
+                    Case 5  'ft/min
+                        [Convert] = (ConvertNum1 * (0.032397408207343416)) / 3.280839895013123
+                    Case 6 'mph
+                        [Convert] = (ConvertNum1 * (0.032397408207343416)) / 0.03728227153424003
+                    Case Else 'knots
+                        [Convert] = (ConvertNum1 * (0.032397408207343416)) / 0.032397408207343416
                 End Select
         End Select
     End Sub
     'ConvertTo Values
-    '0-Feet/Min, 1-Meters/Sec, 2-Meters/Min, 3-Decision Meters/Hr, 4-10 Miles/Day, 5-Kinots, 6-Miles/Day
-    '7-Mile/Hour
+    '0-cm/s, 1-m/s, 2-m/min, 3-km/hr, 4-ft/s, 5-ft/min, 6-mph
+    '7-knots
     Public Sub Pressure(ByVal ConvertFrom As Integer, ByVal ConvertTo As Integer, ByVal ConvertNum1 As Double, ByRef [Convert] As Double)
         ' Same factor scheme as Velocity, with Hectopascals (case 2) at factor 1. The outer Select
         ' is on ConvertTo and the inner on ConvertFrom. Any ConvertTo or ConvertFrom outside 0 to

@@ -32,7 +32,7 @@ Partial Friend Class frmConvert
                     Case 6
                         Convert = ConvertNum1 * 1.6666666666666667 / 0.03728227153424003
                     Case Else
-                        Convert = ConvertNum1 * 1.6666666666666667 / 0.032375538006977934
+                        Convert = ConvertNum1 * 1.6666666666666667 / 0.032397408207343416
                 End Select
             Case 1
                 Select Case ConvertFrom
@@ -53,7 +53,7 @@ Partial Friend Class frmConvert
                     Case 6
                         Convert = ConvertNum1 * 0.016666666666666666 / 0.03728227153424003
                     Case Else
-                        Convert = ConvertNum1 * 0.016666666666666666 / 0.032375538006977934
+                        Convert = ConvertNum1 * 0.016666666666666666 / 0.032397408207343416
                 End Select
             Case 2
                 Select Case ConvertFrom
@@ -74,7 +74,7 @@ Partial Friend Class frmConvert
                     Case 6
                         Convert = ConvertNum1 * 1 / 0.03728227153424003
                     Case Else
-                        Convert = ConvertNum1 * 1 / 0.032375538006977934
+                        Convert = ConvertNum1 * 1 / 0.032397408207343416
                 End Select
             Case 3
                 Select Case ConvertFrom
@@ -93,7 +93,7 @@ Partial Friend Class frmConvert
                     Case 6
                         Convert = ConvertNum1 * 0.06 / 0.03728227153424003
                     Case Else
-                        Convert = ConvertNum1 * 0.06 / 0.032375538006977934
+                        Convert = ConvertNum1 * 0.06 / 0.032397408207343416
                 End Select
             Case 4
                 Select Case ConvertFrom
@@ -112,7 +112,7 @@ Partial Friend Class frmConvert
                     Case 6
                         Convert = ConvertNum1 * 0.054680664916885384 / 0.03728227153424003
                     Case Else
-                        Convert = ConvertNum1 * 0.054680664916885384 / 0.032375538006977934
+                        Convert = ConvertNum1 * 0.054680664916885384 / 0.032397408207343416
                 End Select
             Case 5
                 Select Case ConvertFrom
@@ -131,7 +131,7 @@ Partial Friend Class frmConvert
                     Case 6
                         Convert = ConvertNum1 * 3.280839895013123 / 0.03728227153424003
                     Case Else
-                        Convert = ConvertNum1 * 3.280839895013123 / 0.032375538006977934
+                        Convert = ConvertNum1 * 3.280839895013123 / 0.032397408207343416
                 End Select
             Case 6
                 Select Case ConvertFrom
@@ -150,26 +150,26 @@ Partial Friend Class frmConvert
                     Case 6
                         Convert = ConvertNum1 * 0.03728227153424003 / 0.03728227153424003
                     Case Else
-                        Convert = ConvertNum1 * 0.03728227153424003 / 0.032375538006977934
+                        Convert = ConvertNum1 * 0.03728227153424003 / 0.032397408207343416
                 End Select
             Case Else
                 Select Case ConvertFrom
                     Case 0
-                        Convert = ConvertNum1 * 0.032375538006977934 / 1.6666666666666667
+                        Convert = ConvertNum1 * 0.032397408207343416 / 1.6666666666666667
                     Case 1
-                        Convert = ConvertNum1 * 0.032375538006977934 / 0.016666666666666666
+                        Convert = ConvertNum1 * 0.032397408207343416 / 0.016666666666666666
                     Case 2
-                        Convert = ConvertNum1 * 0.032375538006977934 / 1
+                        Convert = ConvertNum1 * 0.032397408207343416 / 1
                     Case 3
-                        Convert = ConvertNum1 * 0.032375538006977934 / 0.06
+                        Convert = ConvertNum1 * 0.032397408207343416 / 0.06
                     Case 4
-                        Convert = ConvertNum1 * 0.032375538006977934 / 0.054680664916885384
+                        Convert = ConvertNum1 * 0.032397408207343416 / 0.054680664916885384
                     Case 5
-                        Convert = ConvertNum1 * 0.032375538006977934 / 3.280839895013123
+                        Convert = ConvertNum1 * 0.032397408207343416 / 3.280839895013123
                     Case 6
-                        Convert = ConvertNum1 * 0.032375538006977934 / 0.03728227153424003
+                        Convert = ConvertNum1 * 0.032397408207343416 / 0.03728227153424003
                     Case Else
-                        Convert = ConvertNum1 * 0.032375538006977934 / 0.032375538006977934
+                        Convert = ConvertNum1 * 0.032397408207343416 / 0.032397408207343416
                 End Select
         End Select
     End Sub
