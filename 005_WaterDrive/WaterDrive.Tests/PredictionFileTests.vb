@@ -285,6 +285,24 @@ Public Class PredictionFileTests
         f.Close()
     End Sub
 
+    ' On a machine whose calendar counts Buddhist years (th-TH), a saved case opens with its dates.
+    <Fact>
+    Sub ReverseWelgeCaseFileOnABuddhistCalendarMachine()
+        Dim f As Form = Welge()
+        Dim saved As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("th-TH")
+        Try
+            Dim file As String = TempFile("buddhist.wlg")
+            Answer(f, "sdlgTextFile", file, "btnSave_Click")
+            Assert.Empty(AnswerDialogs(Sub() Click(f, "btnNew_Click")))
+            Answer(f, "odlgTextFile", file, "btnOpen_Click")
+            Assert.Equal(New Date(2005, 1, 1), CType(Member(f, "HistMonth"), Date())(1))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = saved
+        End Try
+        f.Close()
+    End Sub
+
     <Fact>
     Sub ReverseWelgeReportsHoldTheCase()
         Dim f As Form = Welge()

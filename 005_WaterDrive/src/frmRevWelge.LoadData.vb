@@ -194,10 +194,10 @@ Partial Friend Class frmRevWelge
                         ' DateValue("#12:00:00 AM#"), so the checks below keep only a parse that
                         ' succeeded. Either "dd/MM/yyyy" or "dd MMM yyyy" is accepted, and if
                         ' neither matches, StartDate keeps its earlier value. Month names in the
-                        ' second form follow the current culture. "dd/MM/yyyy" is tried with the
-                        ' culture's date separator, then with the slashes SaveData writes.
-                        Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, Test1Day)
-                        If Test1Day = DateValue("#12:00:00 AM#") Then Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, Test1Day)
+                        ' second form follow the current culture. "dd/MM/yyyy" is tried as SaveData
+                        ' writes it (slashes, Gregorian years), then in the current culture.
+                        Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, Test1Day)
+                        If Test1Day = DateValue("#12:00:00 AM#") Then Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, Test1Day)
                         Date.TryParseExact(.Value, "dd MMM yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, Test2Day)
                         If Test1Day <> DateValue("#12:00:00 AM#") Then StartDate = Test1Day
                         If Test2Day <> DateValue("#12:00:00 AM#") Then StartDate = Test2Day
@@ -209,8 +209,8 @@ Partial Friend Class frmRevWelge
 
                         Dim Test1Day As Date
                         Dim Test2Day As Date
-                        Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, Test1Day)
-                        If Test1Day = DateValue("#12:00:00 AM#") Then Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, Test1Day)
+                        Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, Test1Day)
+                        If Test1Day = DateValue("#12:00:00 AM#") Then Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, Test1Day)
                         Date.TryParseExact(.Value, "dd MMM yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, Test2Day)
                         If Test1Day <> DateValue("#12:00:00 AM#") Then EndDate = Test1Day
                         If Test2Day <> DateValue("#12:00:00 AM#") Then EndDate = Test2Day
@@ -285,8 +285,8 @@ Partial Friend Class frmRevWelge
 
 
                 For i As Integer = 1 To NoHistoryPoints
-                    Date.TryParseExact(MonthVal(i - 1), "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, CalcMonth1(i))
-                    If CalcMonth1(i) = DateValue("#12:00:00 AM#") Then Date.TryParseExact(MonthVal(i - 1), "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, CalcMonth1(i))
+                    Date.TryParseExact(MonthVal(i - 1), "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, CalcMonth1(i))
+                    If CalcMonth1(i) = DateValue("#12:00:00 AM#") Then Date.TryParseExact(MonthVal(i - 1), "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, CalcMonth1(i))
                     Date.TryParseExact(MonthVal(i - 1), "dd MMM yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, CalcMonth2(i))
                     If CalcMonth1(i) <> DateValue("#12:00:00 AM#") Then HistMonth(i) = CalcMonth1(i)
                     If CalcMonth2(i) <> DateValue("#12:00:00 AM#") Then HistMonth(i) = CalcMonth2(i)
@@ -383,8 +383,8 @@ Partial Friend Class frmRevWelge
                 ReDim CalcMonth2(NoPredictionPoints)
 
                 For i As Integer = 1 To NoPredictionPoints
-                    Date.TryParseExact(MonthVal(i - 1), "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, CalcMonth1(i))
-                    If CalcMonth1(i) = DateValue("#12:00:00 AM#") Then Date.TryParseExact(MonthVal(i - 1), "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, CalcMonth1(i))
+                    Date.TryParseExact(MonthVal(i - 1), "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, CalcMonth1(i))
+                    If CalcMonth1(i) = DateValue("#12:00:00 AM#") Then Date.TryParseExact(MonthVal(i - 1), "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, CalcMonth1(i))
                     Date.TryParseExact(MonthVal(i - 1), "dd MMM yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, CalcMonth2(i))
                     If CalcMonth1(i) <> DateValue("#12:00:00 AM#") Then PredMonth(i) = CalcMonth1(i)
                     If CalcMonth2(i) <> DateValue("#12:00:00 AM#") Then PredMonth(i) = CalcMonth2(i)
@@ -486,8 +486,8 @@ Partial Friend Class frmRevWelge
                 ReDim CalcMonth2(FacConPoints)
 
                 For i As Integer = 1 To FacConPoints
-                    Date.TryParseExact(DateVal(i - 1), "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, CalcMonth1(i))
-                    If CalcMonth1(i) = DateValue("#12:00:00 AM#") Then Date.TryParseExact(DateVal(i - 1), "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, CalcMonth1(i))
+                    Date.TryParseExact(DateVal(i - 1), "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, CalcMonth1(i))
+                    If CalcMonth1(i) = DateValue("#12:00:00 AM#") Then Date.TryParseExact(DateVal(i - 1), "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, CalcMonth1(i))
                     Date.TryParseExact(DateVal(i - 1), "dd MMM yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, CalcMonth2(i))
                     If CalcMonth1(i) <> DateValue("#12:00:00 AM#") Then FacDate(i) = CalcMonth1(i)
                     If CalcMonth2(i) <> DateValue("#12:00:00 AM#") Then FacDate(i) = CalcMonth2(i)
