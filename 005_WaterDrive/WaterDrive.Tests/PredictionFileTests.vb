@@ -226,6 +226,16 @@ Public Class PredictionFileTests
         f.Close()
     End Sub
 
+    ' A marker size typed as a word leaves the charts at the saved size.
+    <Fact>
+    Sub DykstraParsonsMarkerSizeThatIsNoNumberKeepsTheSize()
+        Dim f As Form = DP()
+        Dim saved As Integer = CInt(WaterDrive.My.MySettings.Default.MarkerSize)
+        MarkerSize(f, "btnMarkerSizeWOR_Click", "big")
+        Assert.Equal(saved, Chart(f, "chartEWORRecovery").Series("WOR").MarkerSize)
+        f.Close()
+    End Sub
+
     '----------------------------------------------------------------- Reverse Welge
 
     ' A waterflood whose watercut climbs over five years of monthly history, a flat prediction,

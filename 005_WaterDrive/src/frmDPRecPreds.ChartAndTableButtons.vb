@@ -25,8 +25,10 @@ Partial Friend Class frmDPRecPreds
             ' user selected no values, so do nothing
             Exit Sub
         End If
-        If Double.Parse(strResp) > 0 Then
-            MarkerSize = CType(Double.Parse(strResp), Single)
+        ' An entry that is not a number, like zero or less, leaves the size as saved.
+        Dim dblResp As Double
+        If Double.TryParse(strResp, dblResp) AndAlso dblResp > 0 Then
+            MarkerSize = CType(dblResp, Single)
             ' CInt rounds half to even, so an entry of 2.5 is stored as 2 and 3.5 as 4.
             My.Settings.MarkerSize = CInt(MarkerSize)
         End If
