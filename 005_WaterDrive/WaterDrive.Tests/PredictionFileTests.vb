@@ -169,6 +169,16 @@ Public Class PredictionFileTests
         f.Close()
     End Sub
 
+    ' A marker size typed as a word leaves the charts at the saved size.
+    <Fact>
+    Sub CraigGeffenMorseMarkerSizeThatIsNoNumberKeepsTheSize()
+        Dim f As Form = CGM()
+        Dim saved As Integer = CInt(WaterDrive.My.MySettings.Default.MarkerSize)
+        MarkerSize(f, "btnMarkerSizeRates_Click", "big")
+        Assert.Equal(saved, Chart(f, "chartBaseWORRecovery").Series("WOR").MarkerSize)
+        f.Close()
+    End Sub
+
     '----------------------------------------------------------------- Dykstra-Parsons
 
     Private Shared Function DP() As Form

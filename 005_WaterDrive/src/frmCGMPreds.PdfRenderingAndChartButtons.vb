@@ -303,11 +303,12 @@ Partial Friend Class frmCGMPreds
     Private Sub btnMarkerSizeRates_Click(sender As Object, e As System.EventArgs) Handles btnMarkerSizeRates.Click, btnMarkerSizeWOR.Click, btnMarkerSizeCRates.Click, btnMarkerSizeCWOR.Click
         MarkerSize = My.Settings.MarkerSize
         Dim aInputVals As String = InputBox("Please input Marker Size", "Change Series Marker Size", CStr(MarkerSize))
+        Dim dblSize As Double
         ' InputBox returns an empty string on Cancel, so nothing changes.
         If aInputVals = "" Then
             Return
-        ElseIf Double.Parse(aInputVals) > 0 Then
-            MarkerSize = CSng(Double.Parse(aInputVals))
+        ElseIf Double.TryParse(aInputVals, dblSize) AndAlso dblSize > 0 Then
+            MarkerSize = CSng(dblSize)
             ' The size is rounded to a whole number for settings and series; CInt rounds 5.5 to 6
             ' and 6.5 to 6.
             My.Settings.MarkerSize = CInt(MarkerSize)
