@@ -179,6 +179,16 @@ Public Class PredictionFileTests
         f.Close()
     End Sub
 
+    ' Choosing a new area unit while the area box is empty leaves it empty.
+    <Fact>
+    Sub CraigGeffenMorseAreaUnitChangedWithTheAreaEmpty()
+        Dim f As Form = CGM()
+        SetText(f, "txtArea", "")
+        Member(f, "cboArea").SelectedIndex = 1
+        Assert.Equal("", Text(f, "txtArea"))
+        f.Close()
+    End Sub
+
     '----------------------------------------------------------------- Dykstra-Parsons
 
     Private Shared Function DP() As Form

@@ -335,13 +335,14 @@ Partial Friend Class frmCGMPreds
     ''' example, 2 acres becomes 2 * 43560 = 87120 sq ft.
     ''' </summary>
     Private Sub cboArea_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboArea.SelectedIndexChanged
-        If cboArea.SelectedIndex = 0 Then 'Acres
+        Dim dblArea As Double
+        If Not Double.TryParse(txtArea.Text, styles, curC, dblArea) Then
+            ' An empty area, or one that is not a number, is left as it is, in the unit now chosen.
+        ElseIf cboArea.SelectedIndex = 0 Then 'Acres
             If OldcboArea = 0 Then 'Acres
                 'Do nothing
                 txtArea.Text = txtArea.Text
             ElseIf OldcboArea = 1 Then 'Sq Ft
-                ' Empty or non-numeric area text makes Double.Parse throw, and nothing in this
-                ' handler catches it.
                 txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / 43560 'Square feet in acre = 43560
             ElseIf OldcboArea = 2 Then 'Hectares
                 txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * 10.76391041670972 / 43560 'meter2 = 10.7639 feet2
