@@ -189,6 +189,16 @@ Public Class PredictionFileTests
         f.Close()
     End Sub
 
+    ' The example's area is in acres, whatever area unit was chosen before it.
+    <Fact>
+    Sub CraigGeffenMorseExampleAfterSquareFeetKeepsItsArea()
+        Dim f As Form = CGM()
+        Member(f, "cboArea").SelectedIndex = 1
+        Click(f, "btnExample_Click")
+        Assert.Equal(40, Number(f, "txtArea"), 6)
+        f.Close()
+    End Sub
+
     '----------------------------------------------------------------- Dykstra-Parsons
 
     Private Shared Function DP() As Form

@@ -44,6 +44,8 @@ Partial Friend Class frmCGMPreds
         AreaUnits = 0
         ' SelectedIndex must be below the combo's item count, or the assignment throws
         ' ArgumentOutOfRangeException. The same rule holds for cboReport below.
+        ' The area above is already in this unit, so the change converts nothing.
+        OldcboArea = AreaUnits
         cboArea.SelectedIndex = AreaUnits
         Sor = 0.3
         If Sor <> 0 Then txtSor.Text = Sor

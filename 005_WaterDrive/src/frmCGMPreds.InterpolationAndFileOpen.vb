@@ -323,6 +323,8 @@ Partial Friend Class frmCGMPreds
                         AreaUnits = .Value
                         ' The stored value goes straight into SelectedIndex, so it must be a valid
                         ' index of cboArea. Anything else throws into the Catch.
+                        ' The area above is already in this unit, so the change converts nothing.
+                        OldcboArea = AreaUnits
                         cboArea.SelectedIndex = AreaUnits
                     ElseIf (.Name.Equals("Sor") AndAlso .IsStartElement()) Then
                         .Read()
