@@ -344,7 +344,7 @@ Partial Friend Class frmCGMPreds
                 txtArea.Text = txtArea.Text
             ElseIf OldcboArea = 1 Then 'Sq Ft
                 txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / 43560 'Square feet in acre = 43560
-            ElseIf OldcboArea = 2 Then 'Hectares
+            ElseIf OldcboArea = 2 Then 'Sq m
                 txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * 10.76391041670972 / 43560 'meter2 = 10.7639 feet2
             End If
         ElseIf cboArea.SelectedIndex = 1 Then ' SQ-FT
@@ -353,15 +353,15 @@ Partial Friend Class frmCGMPreds
             ElseIf OldcboArea = 1 Then 'Sq Ft
                 'Do nothing
                 txtArea.Text = txtArea.Text
-            ElseIf OldcboArea = 2 Then 'Hectares
+            ElseIf OldcboArea = 2 Then 'Sq m
                 txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * 10.76391041670972 'meter2 = 10.7639 feet2
             End If
-        ElseIf cboArea.SelectedIndex = 2 Then 'Hectares
+        ElseIf cboArea.SelectedIndex = 2 Then 'Sq m
             If OldcboArea = 0 Then 'Acres
                 txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * 43560 / 10.76391041670972
             ElseIf OldcboArea = 1 Then 'Sq Ft
                 txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / 10.76391041670972 'meter2 = 10.7639 feet2
-            ElseIf OldcboArea = 2 Then 'Hectares
+            ElseIf OldcboArea = 2 Then 'Sq m
                 txtArea.Text = txtArea.Text
             End If
         End If
