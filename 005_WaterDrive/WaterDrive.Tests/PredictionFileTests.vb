@@ -169,6 +169,16 @@ Public Class PredictionFileTests
         f.Close()
     End Sub
 
+    ' A chart save that is cancelled says nothing of a saved chart.
+    <Fact>
+    Sub CraigGeffenMorseChartSaveCancelledSaysNoneSaved()
+        Dim f As Form = CGM()
+        ' The dialog opens in an empty folder (see AnswerFileDialog).
+        CType(Member(f, "sdlgTextFile"), FileDialog).InitialDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p005dialog")).FullName
+        Assert.DoesNotContain("Saved Chart successfully", AnswerDialogs(Sub() Click(f, "btnSaveChartRates_Click")))
+        f.Close()
+    End Sub
+
     ' A marker size typed as a word leaves the charts at the saved size.
     <Fact>
     Sub CraigGeffenMorseMarkerSizeThatIsNoNumberKeepsTheSize()

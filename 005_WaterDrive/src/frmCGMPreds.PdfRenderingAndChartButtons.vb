@@ -396,12 +396,12 @@ Partial Friend Class frmCGMPreds
                     ElseIf .FileName.EndsWith("jpg", StringComparison.OrdinalIgnoreCase) Then
                         ChartName.SaveImage(.FileName, DataVisualization.Charting.ChartImageFormat.Jpeg)
                     End If
+                    MessageBox.Show("Saved Chart successfully", APP_NAME)
                 End If
                 ' Restores the plain title so later uses of this dialog don't show the chart
                 ' caption.
                 .Title = "Save As ..."
             End With
-            MessageBox.Show("Saved Chart successfully", APP_NAME)
         Catch ex As Exception
             MessageBox.Show(ex.Message, APP_NAME)
         Finally
