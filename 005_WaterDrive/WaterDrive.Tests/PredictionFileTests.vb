@@ -135,6 +135,8 @@ Public Class PredictionFileTests
         Assert.Equal(Text(f, "txtkro"), Cell(b, 0, 4, 3))
         Assert.Equal(Text(f, "txtTimeInterference"), Cell(b, 1, 7, 3))
         Assert.Equal("Composite Layers Results", b.GetSheetAt(2).SheetName)
+        ' The area's unit stands beside the area.
+        Assert.Equal("Acres", Cell(b, 0, 21, 4))
         f.Close()
     End Sub
 

@@ -92,7 +92,7 @@ Partial Friend Class frmCGMPreds
 
             ExcelS1(21, 2).Value = lblArea.Text
             ExcelS1(21, 3).Value = txtArea.Text
-            ExcelS1(19, 4).Value = cboArea.Text
+            ExcelS1(21, 4).Value = cboArea.Text
 
             ExcelS1(23, 2).Value = "Base Layer Properties"
             ExcelS1(23, 2).Style = XLStyleHeader
