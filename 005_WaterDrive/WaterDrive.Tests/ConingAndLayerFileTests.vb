@@ -177,6 +177,21 @@ Public Class ConingAndLayerFileTests
         f.Close()
     End Sub
 
+    ' The chart copy and the screen capture put a picture on the clipboard.
+    <Fact>
+    Sub VerticalConingChartAndScreenCopiesHoldAPicture()
+        Dim f As Form = Opened(GetType(frmWConing))
+        Clipboard.Clear()
+        Assert.Equal({"Copied Chart successfully"}, AnswerDialogs(Sub() Click(f, "btnCopyChart_Click")).ToArray())
+        Assert.True(Clipboard.ContainsImage())
+        ' The capture reads the screen, so the tool goes where none of it lies off the screen.
+        f.Location = Point.Empty
+        Clipboard.Clear()
+        AnswerDialogs(Sub() Click(f, "btnScreen_Click"))
+        Assert.True(Clipboard.ContainsImage())
+        f.Close()
+    End Sub
+
     <Fact>
     Sub VerticalConingHistoryMatchAndItsCaseFile()
         Dim f As Form = Opened(GetType(frmWConing))

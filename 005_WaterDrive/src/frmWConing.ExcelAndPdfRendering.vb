@@ -209,7 +209,8 @@ Partial Friend Class frmWConing
     'BUTTON - Copy Active Screen to Clipboard
     Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         Dim bmp As Bitmap = _Shared.captureForm(Me, _Shared.area.clientRectangle)
-        Clipboard.SetDataObject(bmp, True)
+        ' SetImage: Mono's clipboard holds no image for a Bitmap given to SetDataObject.
+        Clipboard.SetImage(bmp)
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
@@ -473,8 +474,8 @@ Partial Friend Class frmWConing
             ' depends on it.
             ChartName.SaveImage(picStream, DataVisualization.Charting.ChartImageFormat.Bmp)
             bmp = New Bitmap(picStream)
-            ' Passing True keeps the image on the clipboard after the application closes.
-            Clipboard.SetDataObject(bmp, True)
+            ' SetImage: Mono's clipboard holds no image for a Bitmap given to SetDataObject.
+            Clipboard.SetImage(bmp)
             MessageBox.Show("Copied Chart successfully", APP_NAME)
         Catch ex As Exception
             MessageBox.Show(ex.Message, APP_NAME)
