@@ -177,6 +177,18 @@ Public Class ConingAndLayerFileTests
         f.Close()
     End Sub
 
+    ' A time with a thousands separator stays one cell of its report row, whose cells the report
+    ' joins with ", ": the row is as tall as that time wrapped in its narrow column.
+    <Fact>
+    Sub VerticalConingReportRowKeepsAThousandsSeparatorInItsCell()
+        Dim f As Form = Opened(GetType(frmWConing))
+        Using font As New Font("Arial", 8)
+            Dim rc As RectangleF = CallPrivate(f, "RenderTableRow", font, font, New RectangleF(0, 0, 200, 700), New RectangleF(0, 0, 40, 0), {"A", "B"}, "1, 1,472.6")
+            Assert.Equal(Member(f, "_c1pdf").MeasureString("1,472.6", font, 12).Height, rc.Y, 3)
+        End Using
+        f.Close()
+    End Sub
+
     ' The chart copy and the screen capture put a picture on the clipboard.
     <Fact>
     Sub VerticalConingChartAndScreenCopiesHoldAPicture()

@@ -381,7 +381,7 @@ Partial Friend Class frmWConing
         rcField.Height = 0
         rcField.Inflate(-4, 0)
         For Each field In fields
-            data = DataRow.Split(","c)(iCol)
+            data = DataRow.Split({", "}, StringSplitOptions.None)(iCol)
             Dim size As SizeF = _c1pdf.MeasureString(data, font, rcField.Width)
             height = size.Height
             rcField.Height = Math.Max(rcField.Height, height)
@@ -402,9 +402,10 @@ Partial Friend Class frmWConing
         Dim pn As New Pen(Brushes.Gray, 0.1)
 
 
-        ' Each row string is split on commas and must hold at least as many values as there are
-        ' fields, or indexing colData throws. A comma inside a value also splits it.
-        colData = DataRow.Split(","c)
+        ' Each row string is split on ", ", as the report joins its cells, so a thousands separator
+        ' stays inside its value; it must hold at least as many values as there are fields, or
+        ' indexing colData throws.
+        colData = DataRow.Split({", "}, StringSplitOptions.None)
         For i = 0 To fields.Length - 1
             cellData = colData(i)
             ' Cells that parse as numbers in the current culture are right-aligned, and all other
