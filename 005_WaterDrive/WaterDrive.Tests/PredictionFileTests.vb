@@ -135,6 +135,8 @@ Public Class PredictionFileTests
         Assert.Equal(Text(f, "txtkro"), Cell(b, 0, 4, 3))
         Assert.Equal(Text(f, "txtTimeInterference"), Cell(b, 1, 7, 3))
         Assert.Equal("Composite Layers Results", b.GetSheetAt(2).SheetName)
+        ' The area's unit stands beside the area.
+        Assert.Equal("Acres", Cell(b, 0, 21, 4))
         f.Close()
     End Sub
 
@@ -166,6 +168,46 @@ Public Class PredictionFileTests
         Assert.False(Chart(f, "chartWORRecovery").ChartAreas(0).AxisY.IsLogarithmic)
         MarkerSize(f, "btnMarkerSizeRates_Click", "9")
         Assert.Equal(9, Chart(f, "chartBaseWORRecovery").Series("WOR").MarkerSize)
+        f.Close()
+    End Sub
+
+    ' A chart save that is cancelled says nothing of a saved chart.
+    <Fact>
+    Sub CraigGeffenMorseChartSaveCancelledSaysNoneSaved()
+        Dim f As Form = CGM()
+        ' The dialog opens in an empty folder (see AnswerFileDialog).
+        CType(Member(f, "sdlgTextFile"), FileDialog).InitialDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "p005dialog")).FullName
+        Assert.DoesNotContain("Saved Chart successfully", AnswerDialogs(Sub() Click(f, "btnSaveChartRates_Click")))
+        f.Close()
+    End Sub
+
+    ' A marker size typed as a word leaves the charts at the saved size.
+    <Fact>
+    Sub CraigGeffenMorseMarkerSizeThatIsNoNumberKeepsTheSize()
+        Dim f As Form = CGM()
+        Dim saved As Integer = CInt(WaterDrive.My.MySettings.Default.MarkerSize)
+        MarkerSize(f, "btnMarkerSizeRates_Click", "big")
+        Assert.Equal(saved, Chart(f, "chartBaseWORRecovery").Series("WOR").MarkerSize)
+        f.Close()
+    End Sub
+
+    ' Choosing a new area unit while the area box is empty leaves it empty.
+    <Fact>
+    Sub CraigGeffenMorseAreaUnitChangedWithTheAreaEmpty()
+        Dim f As Form = CGM()
+        SetText(f, "txtArea", "")
+        Member(f, "cboArea").SelectedIndex = 1
+        Assert.Equal("", Text(f, "txtArea"))
+        f.Close()
+    End Sub
+
+    ' The example's area is in acres, whatever area unit was chosen before it.
+    <Fact>
+    Sub CraigGeffenMorseExampleAfterSquareFeetKeepsItsArea()
+        Dim f As Form = CGM()
+        Member(f, "cboArea").SelectedIndex = 1
+        Click(f, "btnExample_Click")
+        Assert.Equal(40, Number(f, "txtArea"), 6)
         f.Close()
     End Sub
 
@@ -223,6 +265,16 @@ Public Class PredictionFileTests
         Assert.True(Chart(f, "chartEWORRecovery").ChartAreas(0).AxisY.IsLogarithmic)
         MarkerSize(f, "btnMarkerSizeWOR_Click", "9")
         Assert.Equal(9, Chart(f, "chartEWORRecovery").Series("WOR").MarkerSize)
+        f.Close()
+    End Sub
+
+    ' A marker size typed as a word leaves the charts at the saved size.
+    <Fact>
+    Sub DykstraParsonsMarkerSizeThatIsNoNumberKeepsTheSize()
+        Dim f As Form = DP()
+        Dim saved As Integer = CInt(WaterDrive.My.MySettings.Default.MarkerSize)
+        MarkerSize(f, "btnMarkerSizeWOR_Click", "big")
+        Assert.Equal(saved, Chart(f, "chartEWORRecovery").Series("WOR").MarkerSize)
         f.Close()
     End Sub
 

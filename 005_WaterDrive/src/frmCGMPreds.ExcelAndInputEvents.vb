@@ -92,7 +92,7 @@ Partial Friend Class frmCGMPreds
 
             ExcelS1(21, 2).Value = lblArea.Text
             ExcelS1(21, 3).Value = txtArea.Text
-            ExcelS1(19, 4).Value = cboArea.Text
+            ExcelS1(21, 4).Value = cboArea.Text
 
             ExcelS1(23, 2).Value = "Base Layer Properties"
             ExcelS1(23, 2).Style = XLStyleHeader
@@ -335,15 +335,16 @@ Partial Friend Class frmCGMPreds
     ''' example, 2 acres becomes 2 * 43560 = 87120 sq ft.
     ''' </summary>
     Private Sub cboArea_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboArea.SelectedIndexChanged
-        If cboArea.SelectedIndex = 0 Then 'Acres
+        Dim dblArea As Double
+        If Not Double.TryParse(txtArea.Text, styles, curC, dblArea) Then
+            ' An empty area, or one that is not a number, is left as it is, in the unit now chosen.
+        ElseIf cboArea.SelectedIndex = 0 Then 'Acres
             If OldcboArea = 0 Then 'Acres
                 'Do nothing
                 txtArea.Text = txtArea.Text
             ElseIf OldcboArea = 1 Then 'Sq Ft
-                ' Empty or non-numeric area text makes Double.Parse throw, and nothing in this
-                ' handler catches it.
                 txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / 43560 'Square feet in acre = 43560
-            ElseIf OldcboArea = 2 Then 'Hectares
+            ElseIf OldcboArea = 2 Then 'Sq m
                 txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * 10.76391041670972 / 43560 'meter2 = 10.7639 feet2
             End If
         ElseIf cboArea.SelectedIndex = 1 Then ' SQ-FT
@@ -352,15 +353,15 @@ Partial Friend Class frmCGMPreds
             ElseIf OldcboArea = 1 Then 'Sq Ft
                 'Do nothing
                 txtArea.Text = txtArea.Text
-            ElseIf OldcboArea = 2 Then 'Hectares
+            ElseIf OldcboArea = 2 Then 'Sq m
                 txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * 10.76391041670972 'meter2 = 10.7639 feet2
             End If
-        ElseIf cboArea.SelectedIndex = 2 Then 'Hectares
+        ElseIf cboArea.SelectedIndex = 2 Then 'Sq m
             If OldcboArea = 0 Then 'Acres
                 txtArea.Text = Double.Parse(txtArea.Text, styles, curC) * 43560 / 10.76391041670972
             ElseIf OldcboArea = 1 Then 'Sq Ft
                 txtArea.Text = Double.Parse(txtArea.Text, styles, curC) / 10.76391041670972 'meter2 = 10.7639 feet2
-            ElseIf OldcboArea = 2 Then 'Hectares
+            ElseIf OldcboArea = 2 Then 'Sq m
                 txtArea.Text = txtArea.Text
             End If
         End If

@@ -209,7 +209,8 @@ Partial Friend Class frmWConing
     'BUTTON - Copy Active Screen to Clipboard
     Private Sub btnScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScreen.Click
         Dim bmp As Bitmap = _Shared.captureForm(Me, _Shared.area.clientRectangle)
-        Clipboard.SetDataObject(bmp, True)
+        ' SetImage: Mono's clipboard holds no image for a Bitmap given to SetDataObject.
+        Clipboard.SetImage(bmp)
         MessageBox.Show("Active Screen Successfully Captured to Clipboard", APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
@@ -380,7 +381,7 @@ Partial Friend Class frmWConing
         rcField.Height = 0
         rcField.Inflate(-4, 0)
         For Each field In fields
-            data = DataRow.Split(","c)(iCol)
+            data = DataRow.Split({", "}, StringSplitOptions.None)(iCol)
             Dim size As SizeF = _c1pdf.MeasureString(data, font, rcField.Width)
             height = size.Height
             rcField.Height = Math.Max(rcField.Height, height)
@@ -401,9 +402,10 @@ Partial Friend Class frmWConing
         Dim pn As New Pen(Brushes.Gray, 0.1)
 
 
-        ' Each row string is split on commas and must hold at least as many values as there are
-        ' fields, or indexing colData throws. A comma inside a value also splits it.
-        colData = DataRow.Split(","c)
+        ' Each row string is split on ", ", as the report joins its cells, so a thousands separator
+        ' stays inside its value; it must hold at least as many values as there are fields, or
+        ' indexing colData throws.
+        colData = DataRow.Split({", "}, StringSplitOptions.None)
         For i = 0 To fields.Length - 1
             cellData = colData(i)
             ' Cells that parse as numbers in the current culture are right-aligned, and all other
@@ -473,8 +475,8 @@ Partial Friend Class frmWConing
             ' depends on it.
             ChartName.SaveImage(picStream, DataVisualization.Charting.ChartImageFormat.Bmp)
             bmp = New Bitmap(picStream)
-            ' Passing True keeps the image on the clipboard after the application closes.
-            Clipboard.SetDataObject(bmp, True)
+            ' SetImage: Mono's clipboard holds no image for a Bitmap given to SetDataObject.
+            Clipboard.SetImage(bmp)
             MessageBox.Show("Copied Chart successfully", APP_NAME)
         Catch ex As Exception
             MessageBox.Show(ex.Message, APP_NAME)
