@@ -225,21 +225,9 @@ Public Class CalculateTests
         Run(f)
         Member(f, "lstFrequency").SelectedIndex = 3
         CallPrivate(f, "SaveData", Path.Combine(Path.GetTempPath(), "p001tip." & t.Name))
-        ' The chart's tabs are brought to the front, so that it is laid out as a user sees it.
-        Dim c As Control = CType(Member(f, "ChartPrediction"), Control)
-        Do While c.Parent IsNot Nothing
-            Dim tab = c.GetType().GetProperty("TabItem")
-            If tab IsNot Nothing Then CObj(c.Parent).SelectedTab = tab.GetValue(c, Nothing)
-            c = c.Parent
-        Loop
-        Application.DoEvents()
         Dim chart As Object = Member(f, "ChartPrediction")
         Dim p As Object = chart.Series("Rate").Points(chart.Series("Rate").Points.Count - 2)
-        Dim x As Integer = CInt(chart.ChartAreas(0).AxisX.ValueToPixelPosition(p.XValue))
-        Dim y As Integer = CInt(chart.ChartAreas(0).AxisY.ValueToPixelPosition(p.YValues(0) / 2))
-        Dim tip As Object = Activator.CreateInstance(chart.GetType().Assembly.GetType("System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs"), x, y, "", chart.HitTest(x, y))
-        CallPrivate(f, "chartPrediction_GetToolTipText", chart, tip)
-        Assert.StartsWith("Date : " & Format(Date.FromOADate(p.XValue), "dd-MMM-yyyy"), CStr(tip.Text))
+        Assert.StartsWith("Date : " & Format(Date.FromOADate(p.XValue), "dd-MMM-yyyy"), Hover(f, p))
         f.Close()
     End Sub
 
@@ -254,6 +242,15 @@ Public Class CalculateTests
         Press(f, "btnResetDefaults2")
         Assert.Empty(Run(f))
         Member(f, "cboPredictionChart").SelectedIndex = 3      ' Infill Oil
+        Dim chart As Object = Member(f, "ChartPrediction")
+        Dim p As Object = chart.Series("Rate").Points(1)
+        Assert.Contains("Oil Rate: " & Format(p.YValues(0), "0.0") & vbCrLf, Hover(f, p))
+        f.Close()
+    End Sub
+
+    ''' <summary>The tooltip text of a point of ChartPrediction, hovered halfway up its column.</summary>
+    Private Shared Function Hover(ByVal f As Form, ByVal p As Object) As String
+        ' The chart's tabs are brought to the front, so that it is laid out as a user sees it.
         Dim c As Control = CType(Member(f, "ChartPrediction"), Control)
         Do While c.Parent IsNot Nothing
             Dim tab = c.GetType().GetProperty("TabItem")
@@ -262,13 +259,11 @@ Public Class CalculateTests
         Loop
         Application.DoEvents()
         Dim chart As Object = Member(f, "ChartPrediction")
-        Dim p As Object = chart.Series("Rate").Points(1)
         Dim x As Integer = CInt(chart.ChartAreas(0).AxisX.ValueToPixelPosition(p.XValue))
         Dim y As Integer = CInt(chart.ChartAreas(0).AxisY.ValueToPixelPosition(p.YValues(0) / 2))
         Dim tip As Object = Activator.CreateInstance(chart.GetType().Assembly.GetType("System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs"), x, y, "", chart.HitTest(x, y))
         CallPrivate(f, "chartPrediction_GetToolTipText", chart, tip)
-        Assert.Contains("Oil Rate: " & Format(p.YValues(0), "0.0") & vbCrLf, CStr(tip.Text))
-        f.Close()
-    End Sub
+        Return CStr(tip.Text)
+    End Function
 
 End Class

@@ -113,18 +113,7 @@ Public Class JobTests
             Assert.Equal(16.04 / 28.97, GasGrav(1), 2)
             Dim z As Double = Val(g.lblZfactor.Text)
             Assert.InRange(z, 0.8, 1.0)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub GasFromComposition_WithH2S_TakesTheSourCorrectionOnce()
-        PVTSelect = 1 : PressureUnits = 0
-        Using g As New frmGasCalc
-            g.Show() : Application.DoEvents()
-            For Each t In All(g).OfType(Of TextBox)()
-                t.Text = ""
-            Next
-            g.txtC1.Text = "90" : g.txtH2S.Text = "10" : g.txtPressure.Text = "3000" : g.txtTemperature.Text = "200"
+            g.txtC1.Text = "90" : g.txtH2S.Text = "10"
             Answer(Sub() Press(g.btnCalculate))
             ' Wichert-Aziz: Tc' = Tc - e and Pc' = Pc Tc' / (Tc + B(1 - B) e), B the H2S fraction.
             Dim tc As Double = 0.9 * 343.04 + 0.1 * 672.4, pc As Double = 0.9 * 667.8 + 0.1 * 1306

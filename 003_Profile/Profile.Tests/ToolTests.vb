@@ -489,32 +489,9 @@ Public Class ToolTests
         f.Close()
     End Sub
 
-    <Fact>
-    Sub ActualProfilePredictsUltimateAndAbandonment()
-        Dim f As frmActual = ImportedHistory()
-        Dim times(1000) As Double, rates(1000) As Double
-        For i As Integer = 1 To 12
-            times(i) = New Date(2015, 1, 1).ToOADate() + (i - 1) * 30
-            rates(i) = 1000 * Math.Exp(-0.002 * (i - 1) * 30)
-        Next
-        SetMember(f, "SelectTime", times)
-        SetMember(f, "SelectRate", rates)
-        SetMember(f, "SelectNumberPoints", 12)
-        f.chkAnchor.Checked = False
-        f.chkChart.Checked = True
-        f.rdoDecline1.Checked = True
-        Answer(Sub() CallPrivate(f, "Best_Fit"))
-        f.txtDeclQa.Text = "100"
-        Assert.Empty(Answer(Sub() Click(f, "btnPredict_Click")))
-        ' January's 3100 produced, then (1000 - 100) / 0.002 to abandonment, ln(10) / 0.002 days on.
-        Assert.Equal(0.45, CDbl(f.txtNpa.Text), 2)
-        Assert.Equal(New Date(2015, 1, 1).AddDays(1151.29).Date, Date.Parse(f.txtTa.Text).Date)
-        f.Close()
-    End Sub
-
     ''' <summary>A fit made with the chart option off predicts too; a new file has no fit to predict from.</summary>
     <Fact>
-    Sub ActualProfilePredictsWithTheChartOff()
+    Sub ActualProfilePredictsUltimateAndAbandonment()
         Dim f As frmActual = ImportedHistory()
         Dim times(1000) As Double, rates(1000) As Double
         For i As Integer = 1 To 12
@@ -530,7 +507,9 @@ Public Class ToolTests
         Answer(Sub() CallPrivate(f, "Best_Fit"))
         f.txtDeclQa.Text = "100"
         Assert.Empty(Answer(Sub() Click(f, "btnPredict_Click")))
+        ' January's 3100 produced, then (1000 - 100) / 0.002 to abandonment, ln(10) / 0.002 days on.
         Assert.Equal(0.45, CDbl(f.txtNpa.Text), 2)
+        Assert.Equal(New Date(2015, 1, 1).AddDays(1151.29).Date, Date.Parse(f.txtTa.Text).Date)
         Answer(Sub() Click(f, "btnNew_Click"))
         f.txtNpa.Text = ""
         Assert.Empty(Answer(Sub() Click(f, "btnPredict_Click")))

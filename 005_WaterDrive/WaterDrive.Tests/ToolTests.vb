@@ -225,20 +225,9 @@ Public Class ToolTests
         Assert.InRange(Number(f, "txtFwbt"), 0.01, 1)
         Assert.True(Number(f, "txtNpdbt") > 0)
         Assert.True(Member(f, "chartProductionProfile").Series("Diffuse Y1").Points.Count > 0)
-    End Sub
-
-    ''' <summary>Level bed, mobility ratio 0.5: segregated flow is piston-like, all movable oil at breakthrough.</summary>
-    <Fact>
-    Sub SingleLayerSegregatedFlowOfAStableLevelBed()
-        Dim f As Form = Opened(GetType(frmHomoFracFlow))
-        For Each kv In {"txtThickness=50", "txtLength=2000", "txtWidth=1000", "txtDip=0", "txtPorosity=0.2", "txtPermeability=200",
-                        "txtSwc=0.2", "txtSor=0.25", "txtkro=0.8", "txtkrw=0.4", "txtUo=1", "txtUw=1", "txtBoi=1.2", "txtBo=1.2",
-                        "txtBw=1", "txtOilDens=0.8", "txtWatDens=1.0", "txtQi=1", "txtCoreyNo=2", "txtCoreyNw=2"}
-            SetText(f, kv.Split("="c)(0), kv.Split("="c)(1))
-        Next
-        Member(f, "dtSStartDate").Value = New Date(2020, 1, 1)
-        Member(f, "dtSEndDate").Value = New Date(2030, 1, 1)
-        Dim msgs = AnswerDialogs(Sub() Click(f, "btnCalculate_Click"))
+        ' Mobility ratio 0.5 on a level bed: segregated flow is piston-like, all movable oil at breakthrough.
+        SetText(f, "txtkrw", "0.4") : SetText(f, "txtUo", "1") : SetText(f, "txtUw", "1")
+        msgs = AnswerDialogs(Sub() Click(f, "btnCalculate_Click"))
         Assert.True(msgs.Count = 0, String.Join(" | ", msgs))
         Assert.Equal("Stable", Text(f, "txtDisplacement"))
         Assert.Equal(0.55, Number(f, "txtNpdbtS"), 4)
