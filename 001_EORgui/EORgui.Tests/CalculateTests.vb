@@ -248,7 +248,7 @@ Public Class CalculateTests
         f.Close()
     End Sub
 
-    ''' <summary>The tooltip text of a point of ChartPrediction, hovered halfway up its column.</summary>
+    ''' <summary>The tooltip that ChartPrediction shows with the mouse halfway up a point's column.</summary>
     Private Shared Function Hover(ByVal f As Form, ByVal p As Object) As String
         ' The chart's tabs are brought to the front, so that it is laid out as a user sees it.
         Dim c As Control = CType(Member(f, "ChartPrediction"), Control)
@@ -261,9 +261,8 @@ Public Class CalculateTests
         Dim chart As Object = Member(f, "ChartPrediction")
         Dim x As Integer = CInt(chart.ChartAreas(0).AxisX.ValueToPixelPosition(p.XValue))
         Dim y As Integer = CInt(chart.ChartAreas(0).AxisY.ValueToPixelPosition(p.YValues(0) / 2))
-        Dim tip As Object = Activator.CreateInstance(chart.GetType().Assembly.GetType("System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs"), x, y, "", chart.HitTest(x, y))
-        CallPrivate(f, "chartPrediction_GetToolTipText", chart, tip)
-        Return CStr(tip.Text)
+        CallPrivate(chart, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, x, y, 0))
+        Return CStr(Member(chart, "_tipText"))
     End Function
 
 End Class

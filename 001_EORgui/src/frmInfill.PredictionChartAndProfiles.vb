@@ -268,7 +268,7 @@ Partial Friend Class frmInfill
     ''' also find a data point before any text is set.
     ''' </summary>
     Private Sub chartPrediction_GetToolTipText(ByVal sender As Object, _
-     ByVal e As DataVisualization.Charting.ToolTipEventArgs)
+     ByVal e As DataVisualization.Charting.ToolTipEventArgs) Handles ChartPrediction.GetToolTipText
 
         Dim Ratio As Double, i As Integer
         ' Chart list positions 3 to 5 draw the infill case, so its points read the infill arrays.
