@@ -371,6 +371,10 @@ Public Class FracFlowFileTests
         Member(f, "cboWatDensityRC").SelectedIndex = 4
         Member(f, "cboWatDensityRC").SelectedIndex = 2
         Assert.Equal(1.0, Number(f, "txtWatDens"), 4)
+        ' A density that is not a number is left as it is.
+        SetText(f, "txtOilDens", "abc")
+        Member(f, "cboOilDensityRC").SelectedIndex = 4
+        Assert.Equal("abc", Text(f, "txtOilDens"))
     End Sub
 
     <Fact>

@@ -93,9 +93,9 @@ Partial Friend Class frmHomoFracFlow
     ''' unit.
     ''' </summary>
     Private Sub cboOilDensityRC_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboOilDensityRC.SelectedIndexChanged
-        ' An empty box or an unchanged index leaves the text alone. Non-empty text that is not a
-        ' number makes Double.Parse throw before the index is stored.
-        If txtOilDens.Text <> "" And OLDOilDensity <> cboOilDensityRC.SelectedIndex Then
+        ' An empty box, text that is not a number, or an unchanged index leaves the text alone.
+        Dim dens As Double
+        If Double.TryParse(txtOilDens.Text, _Shared.styles, _Shared.curC, dens) And OLDOilDensity <> cboOilDensityRC.SelectedIndex Then
 
             ' Only indices 0 to 4 convert. Any other index, such as -1 for a cleared selection,
             ' skips conversion but is still stored below.
@@ -168,7 +168,8 @@ Partial Friend Class frmHomoFracFlow
     ''' empty text and index tracking. Changes to one table need the same changes in the other.
     ''' </summary>
     Private Sub cboWatDensityRC_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboWatDensityRC.SelectedIndexChanged
-        If txtWatDens.Text <> "" And OLDWatDensity <> cboWatDensityRC.SelectedIndex Then
+        Dim dens As Double
+        If Double.TryParse(txtWatDens.Text, _Shared.styles, _Shared.curC, dens) And OLDWatDensity <> cboWatDensityRC.SelectedIndex Then
 
             If cboWatDensityRC.SelectedIndex = 0 Then
                 If OLDWatDensity = 1 Then

@@ -13,9 +13,10 @@ Partial Friend Class frmLayeredFracFlow
 
     Private Sub cboOilDensityRC_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboOilDensityRC.SelectedIndexChanged
         ' Converts the text from the unit at index OLDOilDensity to the unit now selected. Empty
-        ' text or an unchanged index skips conversion. Example: 1000 at index 1, switched to index
-        ' 0, becomes 62.428.
-        If txtOilDens.Text <> "" And OLDOilDensity <> cboOilDensityRC.SelectedIndex Then
+        ' text, text that is not a number, or an unchanged index skips conversion. Example: 1000 at
+        ' index 1, switched to index 0, becomes 62.428.
+        Dim dens As Double
+        If Double.TryParse(txtOilDens.Text, styles, curC, dens) And OLDOilDensity <> cboOilDensityRC.SelectedIndex Then
             If cboOilDensityRC.SelectedIndex = 0 Then
                 If OLDOilDensity = 1 Then
                     txtOilDens.Text = Double.Parse(txtOilDens.Text, styles, curC) * 0.062428
@@ -68,14 +69,14 @@ Partial Friend Class frmLayeredFracFlow
                 End If
             End If
         End If
-        ' Stored after conversion, and even when the box is empty, so the next change converts
-        ' from this unit. If Double.Parse throws, this line is not reached and the value stays
-        ' unchanged.
+        ' Stored after conversion, and even when the box is empty or not a number, so the next
+        ' change converts from this unit.
         OLDOilDensity = cboOilDensityRC.SelectedIndex
     End Sub
     Private Sub cboWatDensityRC_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboWatDensityRC.SelectedIndexChanged
         ' Uses the same index-to-index factors as the oil density handler.
-        If txtWatDens.Text <> "" And OLDWatDensity <> cboWatDensityRC.SelectedIndex Then
+        Dim dens As Double
+        If Double.TryParse(txtWatDens.Text, styles, curC, dens) And OLDWatDensity <> cboWatDensityRC.SelectedIndex Then
             If cboWatDensityRC.SelectedIndex = 0 Then
                 If OLDWatDensity = 1 Then
                     txtWatDens.Text = Double.Parse(txtWatDens.Text, styles, curC) * 0.062428
