@@ -123,6 +123,27 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub GasFromComposition_ComesBackWholeWhereTheDecimalSeparatorIsAComma()
+        PVTSelect = 1 : PressureUnits = 0
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            For Each methane In {"84.5", Nothing}
+                Using g As New frmGasCalc
+                    g.Show() : Application.DoEvents()
+                    If methane IsNot Nothing Then g.txtC1.Text = methane : g.txtC2.Text = "15.5" : g.txtTemperature.Text = "200.5"
+                    g.txtPressure.Text = "3000"
+                    Answer(Sub() Press(g.btnCalculate))
+                End Using
+            Next
+            Assert.Equal(84.5, COne(1), 3)
+            Assert.Equal(200.5, TempPVT(1), 3)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DepthUnits_ConvertEveryDepthAndBack()
         Using f = Example()
             Dim d As Double = f.Depth(1, 3), l As Double = f.LDepth(1, 2)

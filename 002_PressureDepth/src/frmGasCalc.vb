@@ -69,45 +69,45 @@ Public Class frmGasCalc
 
         Dim i As Integer = PVTSelect
         ' A stored zero leaves its box blank. This reads back as zero through Val, so zero and
-        ' empty act the same.
+        ' empty act the same. Values are written with a decimal point, which is what Val reads.
         If COne(i) <> 0 Then
-            txtC1.Text = COne(i)
+            txtC1.Text = COne(i).ToString(Globalization.CultureInfo.InvariantCulture)
         End If
         If C2(i) <> 0 Then
-            txtC2.Text = C2(i)
+            txtC2.Text = C2(i).ToString(Globalization.CultureInfo.InvariantCulture)
         End If
         If C3(i) <> 0 Then
-            txtC3.Text = C3(i)
+            txtC3.Text = C3(i).ToString(Globalization.CultureInfo.InvariantCulture)
         End If
         If C4(i) <> 0 Then
-            txtC4.Text = C4(i)
+            txtC4.Text = C4(i).ToString(Globalization.CultureInfo.InvariantCulture)
         End If
         If iC4(i) <> 0 Then
-            txtiC4.Text = iC4(i)
+            txtiC4.Text = iC4(i).ToString(Globalization.CultureInfo.InvariantCulture)
         End If
         If C5(i) <> 0 Then
-            txtC5.Text = C5(i)
+            txtC5.Text = C5(i).ToString(Globalization.CultureInfo.InvariantCulture)
         End If
         If iC5(i) <> 0 Then
-            txtiC5.Text = iC5(i)
+            txtiC5.Text = iC5(i).ToString(Globalization.CultureInfo.InvariantCulture)
         End If
         If C6(i) <> 0 Then
-            txtC6.Text = C6(i)
+            txtC6.Text = C6(i).ToString(Globalization.CultureInfo.InvariantCulture)
         End If
         If C7(i) <> 0 Then
-            txtC7.Text = C7(i)
+            txtC7.Text = C7(i).ToString(Globalization.CultureInfo.InvariantCulture)
         End If
         If N2(i) <> 0 Then
-            txtN2.Text = N2(i)
+            txtN2.Text = N2(i).ToString(Globalization.CultureInfo.InvariantCulture)
         End If
         If H2S(i) <> 0 Then
-            txtH2S.Text = H2S(i)
+            txtH2S.Text = H2S(i).ToString(Globalization.CultureInfo.InvariantCulture)
         End If
         If CO2(i) <> 0 Then
-            txtCO2.Text = CO2(i)
+            txtCO2.Text = CO2(i).ToString(Globalization.CultureInfo.InvariantCulture)
         End If
         If TempPVT(i) <> 0 Then
-            txtTemperature.Text = TempPVT(i)
+            txtTemperature.Text = TempPVT(i).ToString(Globalization.CultureInfo.InvariantCulture)
         End If
         If PsPr(i) <> 0 Then
             lblPsPr.Text = Format(PsPr(i), "0.000000")
@@ -271,18 +271,18 @@ Public Class frmGasCalc
                 CO2(n) = CO2(n) + (RemainMole * (CO2(n) / SumMole))
                 SumMole = COne(n) + C2(n) + C3(n) + C4(n) + iC4(n) + C5(n) + iC5(n) + C6(n) + C7(n) + N2(n) + H2S(n) + CO2(n)
                 RemainMole = 100 - SumMole
-                txtC1.Text = COne(n)
-                txtC2.Text = C2(n)
-                txtC3.Text = C3(n)
-                txtC4.Text = C4(n)
-                txtiC4.Text = iC4(n)
-                txtC5.Text = C5(n)
-                txtiC5.Text = iC5(n)
-                txtC6.Text = C6(n)
-                txtC7.Text = C7(n)
-                txtN2.Text = N2(n)
-                txtH2S.Text = H2S(n)
-                txtCO2.Text = CO2(n)
+                txtC1.Text = COne(n).ToString(Globalization.CultureInfo.InvariantCulture)
+                txtC2.Text = C2(n).ToString(Globalization.CultureInfo.InvariantCulture)
+                txtC3.Text = C3(n).ToString(Globalization.CultureInfo.InvariantCulture)
+                txtC4.Text = C4(n).ToString(Globalization.CultureInfo.InvariantCulture)
+                txtiC4.Text = iC4(n).ToString(Globalization.CultureInfo.InvariantCulture)
+                txtC5.Text = C5(n).ToString(Globalization.CultureInfo.InvariantCulture)
+                txtiC5.Text = iC5(n).ToString(Globalization.CultureInfo.InvariantCulture)
+                txtC6.Text = C6(n).ToString(Globalization.CultureInfo.InvariantCulture)
+                txtC7.Text = C7(n).ToString(Globalization.CultureInfo.InvariantCulture)
+                txtN2.Text = N2(n).ToString(Globalization.CultureInfo.InvariantCulture)
+                txtH2S.Text = H2S(n).ToString(Globalization.CultureInfo.InvariantCulture)
+                txtCO2.Text = CO2(n).ToString(Globalization.CultureInfo.InvariantCulture)
                 lblTotalMole.Text = Format(SumMole)
                 lblRemainder.Text = Format(RemainMole)
             ElseIf response = MsgBoxResult.No Then
