@@ -168,8 +168,9 @@ Public Class JobTests
     <Fact>
     Public Sub PdfReport_TableRowTakesTheHeightOfItsWrappedCell()
         Using f = Started(), font As New Font("Arial", 8)
-            Dim cell As String = "a well name long enough to wrap in its column"
-            Dim rc As RectangleF = CallPrivate(f, "RenderTableRow", font, font, New RectangleF(0, 0, 200, 700), New RectangleF(0, 0, 200, 0), New String() {"A", "B"}, "1," & cell)
+            ' The report joins cells with ", ", so a comma of the cell's own stays in it.
+            Dim cell As String = "a well name,long enough to wrap in its column"
+            Dim rc As RectangleF = CallPrivate(f, "RenderTableRow", font, font, New RectangleF(0, 0, 200, 700), New RectangleF(0, 0, 200, 0), New String() {"A", "B"}, "1, " & cell)
             Assert.Equal(f._c1pdf.MeasureString(cell, font, 92).Height, rc.Y, 3)
         End Using
     End Sub

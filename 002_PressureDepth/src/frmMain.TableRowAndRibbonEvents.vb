@@ -12,9 +12,9 @@ Partial Public Class frmMain
 #Region "Render table row method"
 
     ''' <summary>
-    ''' Draws one table row from a comma-separated line and returns the rectangle where the next row
-    ''' starts. Each cell gets rc.Width / fields.Length; for example, 500 wide with 5 fields gives
-    ''' cells 100 wide.
+    ''' Draws one table row from a line of cells joined with ", " and returns the rectangle where
+    ''' the next row starts. Each cell gets rc.Width / fields.Length; for example, 500 wide with 5
+    ''' fields gives cells 100 wide.
     ''' </summary>
     Private Function RenderTableRow(ByVal font As Font, ByVal hdrFont As Font, ByVal rcPage As RectangleF, ByVal rc As RectangleF, ByVal fields() As String, ByVal DataRow As String) As RectangleF
         Dim rcCell As RectangleF = rc
@@ -25,7 +25,7 @@ Partial Public Class frmMain
         ' row height is that of the tallest wrapped value of the row.
         rcCell.Inflate(-4, 0)
 
-        For Each field In DataRow.Split(","c).Take(fields.Length)
+        For Each field In DataRow.Split({", "}, StringSplitOptions.None).Take(fields.Length)
             Dim h As Single
             h = _c1pdf.MeasureString(field, font, rcCell.Width).Height
             rcCell.Height = Math.Max(rcCell.Height, h)
@@ -53,7 +53,7 @@ Partial Public Class frmMain
         Dim pen As Pen = New Pen(Brushes.Gray, 0.1)
 
         ' numbers are aligned right
-        Dim values() As String = DataRow.Split(","c)
+        Dim values() As String = DataRow.Split({", "}, StringSplitOptions.None)
         Dim val As String
         Dim number As Double
         Dim i As Integer = 0
