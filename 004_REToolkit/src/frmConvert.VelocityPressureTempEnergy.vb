@@ -177,138 +177,138 @@ Partial Friend Class frmConvert
     '0-cm/s, 1-m/s, 2-m/min, 3-km/hr, 4-ft/s, 5-ft/min, 6-mph
     '7-knots
     Public Sub Pressure(ByVal ConvertFrom As Integer, ByVal ConvertTo As Integer, ByVal ConvertNum1 As Double, ByRef [Convert] As Double)
-        ' Same factor scheme as Velocity, with Hectopascals (case 2) at factor 1. The outer Select
+        ' Same factor scheme as Velocity, with kPa (case 2) at factor 1. The outer Select
         ' is on ConvertTo and the inner on ConvertFrom. Any ConvertTo or ConvertFrom outside 0 to
-        ' 5, including negatives, is treated as case 6, MM Hg.
+        ' 5, including negatives, is treated as case 6, tons/ft².
         Select Case ConvertTo
-            Case 0 'Atmospheres
+            Case 0 'Atm
                 Select Case ConvertFrom
-                    Case 0 'Atmospheres
+                    Case 0 'Atm
                         [Convert] = (ConvertNum1 * 0.009869232667160128) / 0.009869232667160128
                     Case 1 'Bar
                         [Convert] = (ConvertNum1 * 0.009869232667160128) / 0.01
-                    Case 2 'Hectopascals
+                    Case 2 'kPa
                         [Convert] = (ConvertNum1 * 0.009869232667160128) / 1
-                    Case 3 'Kg/Cm Sq
+                    Case 3 'kgf/cm²
                         [Convert] = (ConvertNum1 * 0.009869232667160128) / 0.010197162129779282
-                    Case 4 'Pound/Sq inch
+                    Case 4 'psi
                         [Convert] = (ConvertNum1 * 0.009869232667160128) / 0.1450377438972831
-                    Case 5  'Tor
+                    Case 5  'lbf/ft²
                         [Convert] = (ConvertNum1 * 0.009869232667160128) / 20.885434224572595
-                    Case Else 'MM Hg
+                    Case Else 'tons/ft²
                         [Convert] = (ConvertNum1 * 0.009869232667160128) / 0.010442773600668337
                 End Select
             Case 1 'Bar
                 Select Case ConvertFrom
-                    Case 0 'Atmospheres
+                    Case 0 'Atm
                         [Convert] = (ConvertNum1 * 0.01) / 0.009869232667160128
                     Case 1 'Bar
                         [Convert] = (ConvertNum1 * 0.01) / 0.01
-                    Case 2 'Hectopascals
+                    Case 2 'kPa
                         [Convert] = (ConvertNum1 * 0.01) / 1
-                    Case 3 'Kg/Cm Sq
+                    Case 3 'kgf/cm²
                         [Convert] = (ConvertNum1 * 0.01) / 0.010197162129779282
-                    Case 4 'Pound/Sq inch
+                    Case 4 'psi
                         [Convert] = (ConvertNum1 * 0.01) / 0.1450377438972831
-                    Case 5  'Tor
+                    Case 5  'lbf/ft²
                         [Convert] = (ConvertNum1 * 0.01) / 20.885434224572595
-                    Case Else 'MM Hg
+                    Case Else 'tons/ft²
                         [Convert] = (ConvertNum1 * 0.01) / 0.010442773600668337
                 End Select
-            Case 2 'Hectopascals
+            Case 2 'kPa
                 Select Case ConvertFrom
-                    Case 0 'Atmospheres
+                    Case 0 'Atm
                         ' Worked example: ConvertNum1 1 gives 1 * 1 / 0.009869232667160128, about
                         ' 101.325.
                         [Convert] = (ConvertNum1 * 1) / 0.009869232667160128
                     Case 1 'Bar
                         [Convert] = (ConvertNum1 * 1) / 0.01
-                    Case 2 'Hectopascals
+                    Case 2 'kPa
                         [Convert] = (ConvertNum1 * 1) / 1
-                    Case 3 'Kg/Cm Sq
+                    Case 3 'kgf/cm²
                         [Convert] = (ConvertNum1 * 1) / 0.010197162129779282
-                    Case 4 'Pound/Sq inch
+                    Case 4 'psi
                         [Convert] = (ConvertNum1 * 1) / 0.1450377438972831
-                    Case 5  'Tor
+                    Case 5  'lbf/ft²
                         [Convert] = (ConvertNum1 * 1) / 20.885434224572595
-                    Case Else 'MM Hg
+                    Case Else 'tons/ft²
                         [Convert] = (ConvertNum1 * 1) / 0.010442773600668337
                 End Select
-            Case 3 'Kg/Cm Sq
+            Case 3 'kgf/cm²
                 Select Case ConvertFrom
-                    Case 0 'Atmospheres
+                    Case 0 'Atm
                         [Convert] = (ConvertNum1 * 0.010197162129779282) / 0.009869232667160128
                     Case 1 'Bar
                         [Convert] = (ConvertNum1 * 0.010197162129779282) / 0.01
-                    Case 2 'Hectopascals
+                    Case 2 'kPa
                         [Convert] = (ConvertNum1 * 0.010197162129779282) / 1
-                    Case 3 'Kg/Cm Sq
+                    Case 3 'kgf/cm²
                         [Convert] = (ConvertNum1 * 0.010197162129779282) / 0.010197162129779282
-                    Case 4 'Pound/Sq inch
+                    Case 4 'psi
                         [Convert] = (ConvertNum1 * 0.010197162129779282) / 0.1450377438972831
-                    Case 5  'Tor
+                    Case 5  'lbf/ft²
                         [Convert] = (ConvertNum1 * 0.010197162129779282) / 20.885434224572595
-                    Case Else 'MM Hg
+                    Case Else 'tons/ft²
                         [Convert] = (ConvertNum1 * 0.010197162129779282) / 0.010442773600668337
                 End Select
             Case 4 'Lbs/Sq Inch
                 Select Case ConvertFrom
-                    Case 0 'Atmospheres
+                    Case 0 'Atm
                         [Convert] = (ConvertNum1 * 0.1450377438972831) / 0.009869232667160128
                     Case 1 'Bar
                         [Convert] = (ConvertNum1 * 0.1450377438972831) / 0.01
-                    Case 2 'Hectopascals
+                    Case 2 'kPa
                         [Convert] = (ConvertNum1 * 0.1450377438972831) / 1
-                    Case 3 'Kg/Cm Sq
+                    Case 3 'kgf/cm²
                         [Convert] = (ConvertNum1 * 0.1450377438972831) / 0.010197162129779282
-                    Case 4 'Pound/Sq inch
+                    Case 4 'psi
                         [Convert] = (ConvertNum1 * 0.1450377438972831) / 0.1450377438972831
-                    Case 5  'Tor
+                    Case 5  'lbf/ft²
                         [Convert] = (ConvertNum1 * 0.1450377438972831) / 20.885434224572595
-                    Case Else 'MM Hg
+                    Case Else 'tons/ft²
                         [Convert] = (ConvertNum1 * 0.1450377438972831) / 0.010442773600668337
                 End Select
-            Case 5 'Tor
+            Case 5 'lbf/ft²
                 Select Case ConvertFrom
-                    Case 0 'Atmospheres
+                    Case 0 'Atm
                         [Convert] = (ConvertNum1 * 20.885434224572595) / 0.009869232667160128
                     Case 1 'Bar
                         [Convert] = (ConvertNum1 * 20.885434224572595) / 0.01
-                    Case 2 'Hectopascals
+                    Case 2 'kPa
                         [Convert] = (ConvertNum1 * 20.885434224572595) / 1
-                    Case 3 'Kg/Cm Sq
+                    Case 3 'kgf/cm²
                         [Convert] = (ConvertNum1 * 20.885434224572595) / 0.010197162129779282
-                    Case 4 'Pound/Sq inch
+                    Case 4 'psi
                         [Convert] = (ConvertNum1 * 20.885434224572595) / 0.1450377438972831
-                    Case 5  'Tor
+                    Case 5  'lbf/ft²
                         [Convert] = (ConvertNum1 * 20.885434224572595) / 20.885434224572595
-                    Case Else 'MM Hg
+                    Case Else 'tons/ft²
                         [Convert] = (ConvertNum1 * 20.885434224572595) / 0.010442773600668337
                 End Select
-            Case Else 'MM Hg
+            Case Else 'tons/ft²
                 Select Case ConvertFrom
-                    Case 0 'Atmospheres
+                    Case 0 'Atm
                         [Convert] = (ConvertNum1 * 0.010442773600668337) / 0.009869232667160128
                     Case 1 'Bar
                         [Convert] = (ConvertNum1 * 0.010442773600668337) / 0.01
-                    Case 2 'Hectopascals
+                    Case 2 'kPa
                         [Convert] = (ConvertNum1 * 0.010442773600668337) / 1
-                    Case 3 'Kg/Cm Sq
+                    Case 3 'kgf/cm²
                         [Convert] = (ConvertNum1 * 0.010442773600668337) / 0.010197162129779282
-                    Case 4 'Pound/Sq inch
+                    Case 4 'psi
                         [Convert] = (ConvertNum1 * 0.010442773600668337) / 0.1450377438972831
-                    Case 5  'Tor
+                    Case 5  'lbf/ft²
                         [Convert] = (ConvertNum1 * 0.010442773600668337) / 20.885434224572595
-                    Case Else 'MM Hg
+                    Case Else 'tons/ft²
                         [Convert] = (ConvertNum1 * 0.010442773600668337) / 0.010442773600668337
                 End Select
 
         End Select
     End Sub
     'ConvertFrom
-    '0-Atmosphere, 1-Bar, 2-Hectopascals/Millibar 3-kg/cm2, 4-Pound/Sq inch, 5-Torr, 6-mm Hg
+    '0-Atm, 1-Bar, 2-kPa, 3-kgf/cm², 4-psi, 5-lbf/ft², 6-tons/ft²
     'convertTo
-    '0-Atmosphere, 1-Bar, 2-Hectopascals/Millibar 3-kg/cm2, 4-Pound/Sq inch, 5-Torr
+    '0-Atm, 1-Bar, 2-kPa, 3-kgf/cm², 4-psi, 5-lbf/ft², 6-tons/ft²
     Public Sub Temperature(ByVal ConvertFrom As Integer, ByVal ConvertTo As Integer, ByVal ConvertNum1 As Double, ByRef [Convert] As Double)
         ' Unlike the other three methods, the outer Select here is on ConvertFrom and the inner on
         ' ConvertTo, so keep that order when adding a scale. These scales have offsets, so one
@@ -377,7 +377,7 @@ Partial Friend Class frmConvert
     '0-Celcius, 1-Fahrenheit, 2-Kelvin/Desicity, 3-Rankine
     Public Sub Energy(ByVal ConvertFrom As Integer, ByVal ConvertTo As Integer, ByVal ConvertNum1 As Double, ByRef [Convert] As Double)
 
-        ' Same factor scheme as Velocity, with Joules (case 2) at factor 1. Case Is < 1, Is > 3
+        ' Same factor scheme as Velocity, with Joule (case 2) at factor 1. Case Is < 1, Is > 3
         ' sends 0, every negative value and anything above 3 to the BTU target.
         Select Case ConvertTo
             Case Is < 1, Is > 3 'BtU
@@ -387,60 +387,60 @@ Partial Friend Class frmConvert
                 Select Case ConvertFrom
                     Case 0 'BtU
                         [Convert] = (ConvertNum1 * 0.0009478169879134378) / 0.0009478169879134378
-                    Case 1 'Calories
+                    Case 1 'therm
                         [Convert] = (ConvertNum1 * 0.0009478169879134378) / 9.478169879134377E-09
-                    Case 2 'Joules
+                    Case 2 'Joule
                         [Convert] = (ConvertNum1 * 0.0009478169879134378) / 1
-                    Case 3 'Watt Hour
+                    Case 3 'kW.h
                         [Convert] = (ConvertNum1 * 0.0009478169879134378) / 2.7777777777777776E-07
                 End Select
-            Case 1 'Calories
+            Case 1 'therm
                 Select Case ConvertFrom
                     Case 0 'BtU
                         [Convert] = (ConvertNum1 * 9.478169879134377E-09) / 0.0009478169879134378
-                    Case 1 'Calories
+                    Case 1 'therm
                         [Convert] = (ConvertNum1 * 9.478169879134377E-09) / 9.478169879134377E-09
-                    Case 2 'Joules
+                    Case 2 'Joule
                         [Convert] = (ConvertNum1 * 9.478169879134377E-09) / 1
-                    Case 3 'Watt Hour
+                    Case 3 'kW.h
                         [Convert] = (ConvertNum1 * 9.478169879134377E-09) / 2.7777777777777776E-07
                 End Select
-            Case 2 'Joules
+            Case 2 'Joule
                 Select Case ConvertFrom
                     Case 0 'BtU
                         [Convert] = (ConvertNum1 * 1) / 0.0009478169879134378
-                    Case 1 'Calories
+                    Case 1 'therm
                         ' Dividing by 9.478169879134377E-09 multiplies by about 1.06E+08. Inputs
                         ' above roughly 1.7E+300 overflow to Infinity rather than throwing.
                         [Convert] = (ConvertNum1 * 1) / 9.478169879134377E-09
-                    Case 2 'Joules
+                    Case 2 'Joule
                         [Convert] = (ConvertNum1 * 1) / 1
-                    Case 3 'Watt Hour
+                    Case 3 'kW.h
                         ' Worked example: ConvertNum1 1 gives 1 * 1 / 2.7777777777777776E-07 =
-                        ' 3600.
+                        ' 3600000.
                         [Convert] = (ConvertNum1 * 1) / 2.7777777777777776E-07
                 End Select
-            Case 3 'Watt Hour
+            Case 3 'kW.h
                 Select Case ConvertFrom
                     Case 0 'BtU
                         [Convert] = (ConvertNum1 * 2.7777777777777776E-07) / 0.0009478169879134378
-                    Case 1 'Calories
+                    Case 1 'therm
                         ' Worked example: ConvertNum1 1 gives 2.7777777777777776E-07 /
                         ' 9.478169879134377E-09, about 29.31.
                         [Convert] = (ConvertNum1 * 2.7777777777777776E-07) / 9.478169879134377E-09
-                    Case 2 'Joules
+                    Case 2 'Joule
                         [Convert] = (ConvertNum1 * 2.7777777777777776E-07) / 1
-                    Case 3 'Watt Hour
+                    Case 3 'kW.h
                         [Convert] = (ConvertNum1 * 2.7777777777777776E-07) / 2.7777777777777776E-07
                 End Select
         End Select
 
     End Sub
     'ConvertFrom
-    '0=BTU, 1-Meter Cal, 2-Joules/Kilowatt Hr, 3-Watt Hours
+    '0-Btu, 1-therm, 2-Joule, 3-kW.h
 
     'ConvertTo
-    '0=BTU, 1-Meter Cal, 2-Joules/Kilowatt Hr, 3-Watt Hours
+    '0-Btu, 1-therm, 2-Joule, 3-kW.h
 #End Region
 
 End Class
