@@ -84,7 +84,14 @@ Public Class ProfileTests
         ' What Save As does once its dialog has named the file.
         SetMember(f, "documentPath", dir)
         SetMember(f, "documentName", "case.ppd")
-        Assert.Empty(Answer(Sub() CallPrivate(f, "SaveDocumentAs")))
+        ' Saved where the date separator is a dot, opened where it is a slash.
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Empty(Answer(Sub() CallPrivate(f, "SaveDocumentAs")))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         Assert.True(IO.File.Exists(file))
         Assert.Contains(New FileInfo(file).FullName, Profile.My.MySettings.Default.RecentDocuments.Cast(Of String))
         f.Close()
@@ -98,6 +105,7 @@ Public Class ProfileTests
         Assert.Equal("5", g.txtPlateauDuration.Text)
         Assert.Equal(20.0, CDbl(g.gridBuildUp(1, 1)))
         Assert.Equal(0.4, CDbl(g.txtRF.Text))
+        Assert.Equal(New Date(2020, 1, 1), g.dtStart.Value)
         ' The case opened is saved over its own file (the reader has let it go).
         g.txtRecovery.Text = "110"
         SetMember(g, "documentPath", dir)

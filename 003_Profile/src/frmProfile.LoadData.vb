@@ -152,11 +152,11 @@ Partial Public Class frmProfile
                     .Read()
                     Dim Date1 As Date
                     Dim Date2 As Date
-                    ' Both patterns parse with CurrentCulture. In the first, the slash stands for
-                    ' the culture's date separator; in the second, the month abbreviation must be
-                    ' in the user's language. A file written under one culture may match neither
-                    ' pattern under another. A match on the second pattern overrides the first.
-                    Date.TryParseExact(.Value, "dd/MM/yyyy", CurrentCulture, DateTimeStyles.AssumeLocal, Date1)
+                    ' The first pattern is tried as SaveData writes it (slashes, Gregorian years),
+                    ' then in the current culture; in the second, the month abbreviation must be
+                    ' in the user's language. A match on the second pattern overrides the first.
+                    Date.TryParseExact(.Value, "dd/MM/yyyy", InvariantCulture, DateTimeStyles.AssumeLocal, Date1)
+                    If Date1 = DateValue("#12:00:00 AM#") Then Date.TryParseExact(.Value, "dd/MM/yyyy", CurrentCulture, DateTimeStyles.AssumeLocal, Date1)
                     Date.TryParseExact(.Value, "dd MMM yyyy", CurrentCulture, DateTimeStyles.AssumeLocal, Date2)
                     If Date1 <> DateValue("#12:00:00 AM#") Then StartDate = Date1
                     If Date2 <> DateValue("#12:00:00 AM#") Then StartDate = Date2
@@ -223,7 +223,8 @@ Partial Public Class frmProfile
                     .Read()
                     Dim F1 As Date
                     Dim F2 As Date
-                    Date.TryParseExact(.Value, "dd/MM/yyyy", CurrentCulture, DateTimeStyles.AssumeLocal, F1)
+                    Date.TryParseExact(.Value, "dd/MM/yyyy", InvariantCulture, DateTimeStyles.AssumeLocal, F1)
+                    If F1 = DateValue("#12:00:00 AM#") Then Date.TryParseExact(.Value, "dd/MM/yyyy", CurrentCulture, DateTimeStyles.AssumeLocal, F1)
                     Date.TryParseExact(.Value, "dd MMM yyyy", CurrentCulture, DateTimeStyles.AssumeLocal, F2)
                     If F1 <> DateValue("#12:00:00 AM#") Then FieldFacAbandDate = F1
                     If F2 <> DateValue("#12:00:00 AM#") Then FieldFacAbandDate = F2
@@ -369,7 +370,8 @@ Partial Public Class frmProfile
                     .Read()
                     Dim W1 As Date
                     Dim W2 As Date
-                    Date.TryParseExact(.Value, "dd/MM/yyyy", CurrentCulture, DateTimeStyles.AssumeLocal, W1)
+                    Date.TryParseExact(.Value, "dd/MM/yyyy", InvariantCulture, DateTimeStyles.AssumeLocal, W1)
+                    If W1 = DateValue("#12:00:00 AM#") Then Date.TryParseExact(.Value, "dd/MM/yyyy", CurrentCulture, DateTimeStyles.AssumeLocal, W1)
                     Date.TryParseExact(.Value, "dd MMM yyyy", CurrentCulture, DateTimeStyles.AssumeLocal, W2)
                     If W1 <> DateValue("#12:00:00 AM#") Then WellsFacAbandDate = W1
                     If W2 <> DateValue("#12:00:00 AM#") Then WellsFacAbandDate = W2
@@ -777,7 +779,8 @@ Partial Public Class frmProfile
             If SchedEnableString <> "" And calcDateString <> "" And calcWellNameString <> "" And calcNoWellsString <> "" Then
                 For i = 1 To NoWellSched
                     SchedEnable(i) = SchedEnableArr(i - 1)
-                    Date.TryParseExact(calcDateArr(i - 1), "dd/MM/yyyy", CurrentCulture, DateTimeStyles.AssumeLocal, schedDate(i))
+                    Date.TryParseExact(calcDateArr(i - 1), "dd/MM/yyyy", InvariantCulture, DateTimeStyles.AssumeLocal, schedDate(i))
+                    If schedDate(i) = DateValue("#12:00:00 AM#") Then Date.TryParseExact(calcDateArr(i - 1), "dd/MM/yyyy", CurrentCulture, DateTimeStyles.AssumeLocal, schedDate(i))
                     Date.TryParseExact(calcDateArr(i - 1), "dd MMM yyyy", CurrentCulture, DateTimeStyles.AssumeLocal, schedDate1(i))
                     If schedDate(i) <> DateValue("#12:00:00 AM#") Then calcDate(i) = schedDate(i)
                     ' When both patterns match, the dd MMM yyyy result is the one kept.

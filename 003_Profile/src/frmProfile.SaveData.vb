@@ -82,9 +82,9 @@ Partial Public Class frmProfile
                     .WriteElementString("Reserve", Reserve.ToString(invC))
                     'Start Date
                     StartDate = dtStart.Value
-                    ' A '/' in a custom date format is replaced by the current culture's date
-                    ' separator, so the text written for dates depends on the machine's culture.
-                    .WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy"))
+                    ' Dates are written with the invariant culture, as the numbers are, so the text
+                    ' is the same on every machine: slashes and Gregorian years.
+                    .WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy", invC))
                     'Plateau
                     Double.TryParse(txtPlateauDuration.Text, AllNumberStyles, curC, Plateau_Duration)
                     .WriteElementString("Plateau_Duration", Plateau_Duration.ToString(invC))
@@ -121,7 +121,7 @@ Partial Public Class frmProfile
                     .WriteElementString("FieldFacAband", FieldFacAband.ToString(invC))
                     'Field Facilities Abandonment Date
                     FieldFacAbandDate = Date.Parse(FindSOCM(dtFacAbandDateF.Value))
-                    .WriteElementString("FieldFacAbandDate", FieldFacAbandDate.ToString("dd/MM/yyyy"))
+                    .WriteElementString("FieldFacAbandDate", FieldFacAbandDate.ToString("dd/MM/yyyy", invC))
                     'Calculate Assoc Well Hydrocarcon Production
                     .WriteElementString("CalcAssocWells", CalcAssocWells.ToString(invC))
                     'Qi
@@ -146,7 +146,7 @@ Partial Public Class frmProfile
                     TabChange_Wells2()
                     ' StartDate is not read from dtStart in this branch, so the value already held
                     ' is what gets written.
-                    .WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy"))
+                    .WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy", invC))
                     .WriteElementString("NoWell", NoWell.ToString(invC))
                     .WriteElementString("NoWellSched", NoWellSched.ToString(invC))
                     ' These strings start as Nothing. Appending to Nothing yields the appended
@@ -183,7 +183,7 @@ Partial Public Class frmProfile
                     .WriteElementString("WQaString", WQaString)
                     .WriteElementString("WellsQiSched", WellsQiSched.ToString(invC))
                     .WriteElementString("WellsFacAband", WellsFacAband.ToString(invC))
-                    .WriteElementString("WellsFacAbandDate", Format(FindSOCM(dtFacAbandDate.Value), "dd/MM/yyyy"))
+                    .WriteElementString("WellsFacAbandDate", FindSOCM(dtFacAbandDate.Value).ToString("dd/MM/yyyy", invC))
                     .WriteElementString("WellsFacAbandRate", WellsFacAbandRate.ToString(invC))
                     'Now write the sorted information
                     Dim SchedEnableString, calcDateString, calcWellNameString, calcNoWellsString As String
@@ -192,12 +192,12 @@ Partial Public Class frmProfile
                     For i = 1 To NoWellSched
                         If i < NoWellSched Then
                             SchedEnableString += SchedEnable(i) & ","
-                            calcDateString += calcDate(i).ToString("dd/MM/yyyy") & ","
+                            calcDateString += calcDate(i).ToString("dd/MM/yyyy", invC) & ","
                             calcWellNameString += calcWellName(i) & ","
                             calcNoWellsString += calcNoWells(i) & ","
                         ElseIf i = NoWellSched Then
                             SchedEnableString &= SchedEnable(i)
-                            calcDateString += calcDate(i).ToString("dd/MM/yyyy")
+                            calcDateString += calcDate(i).ToString("dd/MM/yyyy", invC)
                             calcWellNameString += calcWellName(i)
                             calcNoWellsString &= calcNoWells(i)
                         End If

@@ -128,6 +128,21 @@ Public Class PredictionFileTests
         f.Close()
     End Sub
 
+    ''' <summary>A case saved where the date separator is a dot opens with its dates where it is a slash.</summary>
+    <Fact>
+    Sub CaseDatesSavedWithADotSeparatorOpenElsewhere()
+        For Each f As Form In {CGM(), DP()}
+            Dim file As String = TempFile("dates." & If(TypeOf f Is frmCGMPreds, "cgm", "dpr"))
+            SaveWithDotDates(f, file, "btnSave_Click")
+            Dim other As Form = Opened(f.GetType())
+            Answer(other, "odlgTextFile", file, "btnOpen_Click")
+            Assert.Equal(Member(f, "StartDate"), Member(other, "StartDate"))
+            Assert.Equal(Member(f, "EndDate"), Member(other, "EndDate"))
+            other.Close()
+            f.Close()
+        Next
+    End Sub
+
     <Fact>
     Sub CraigGeffenMorseReportsHoldTheCase()
         Dim f As Form = CGM()

@@ -111,6 +111,17 @@ Friend Module Ui
         Return AnswerFileDialog(CType(Member(f, dialog), FileDialog), file, Sub() Click(f, handler))
     End Function
 
+    ''' <summary>Saves a case as a machine whose date separator is a dot (de-DE) does.</summary>
+    Sub SaveWithDotDates(ByVal f As Form, ByVal file As String, ByVal handler As String)
+        Dim saved As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Answer(f, "sdlgTextFile", file, handler)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = saved
+        End Try
+    End Sub
+
     ''' <summary>An .xls file read back.</summary>
     Function Book(ByVal file As String) As NPOI.HSSF.UserModel.HSSFWorkbook
         Using s As New IO.FileStream(file, IO.FileMode.Open, IO.FileAccess.Read)

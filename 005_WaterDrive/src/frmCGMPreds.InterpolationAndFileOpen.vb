@@ -408,8 +408,10 @@ Partial Friend Class frmCGMPreds
                         Dim dDateLong As Date
                         ' Both formats are tried, and the long form is assigned last, so it takes
                         ' precedence when both succeed. "MMM" matches month abbreviations of the
-                        ' current culture, not a fixed language.
-                        Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, dDateShort)
+                        ' current culture, not a fixed language. "dd/MM/yyyy" is tried as SaveData
+                        ' writes it (slashes, Gregorian years), then in the current culture.
+                        Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, dDateShort)
+                        If dDateShort = DateValue("#12:00:00 AM#") Then Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, dDateShort)
                         Date.TryParseExact(.Value, "dd MMM yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, dDateLong)
                         If dDateShort <> DateValue("#12:00:00 AM#") Then
                             StartDate = dDateShort
@@ -422,7 +424,8 @@ Partial Friend Class frmCGMPreds
                         .Read()
                         Dim dDateShort As Date
                         Dim dDateLong As Date
-                        Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, dDateShort)
+                        Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, dDateShort)
+                        If dDateShort = DateValue("#12:00:00 AM#") Then Date.TryParseExact(.Value, "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, dDateShort)
                         Date.TryParseExact(.Value, "dd MMM yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, dDateLong)
                         If dDateShort <> DateValue("#12:00:00 AM#") Then
                             EndDate = dDateShort

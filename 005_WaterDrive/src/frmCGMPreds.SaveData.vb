@@ -154,13 +154,13 @@ Partial Class frmCGMPreds
             ' The saved StartDate is one day after what FindEOPM returns for the picked date, not
             ' the picked date itself.
             StartDate = DateAdd(DateInterval.Day, 1, FindEOPM(dtSStartDate.Value))
-            ' The pattern puts the day first. The "/" in a custom format is replaced by the
-            ' current culture's date separator, so the text depends on the machine's settings.
-            m_xmlWriter.WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture))
+            ' The pattern puts the day first. It is written with the invariant culture, so the
+            ' text is the same on every machine: slashes and Gregorian years.
+            m_xmlWriter.WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture))
 
             ' Save EndDate
             EndDate = FindEOCM(dtSEndDate.Value)
-            m_xmlWriter.WriteElementString("EndDate", EndDate.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture))
+            m_xmlWriter.WriteElementString("EndDate", EndDate.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture))
 
             ' Save ReportFrequency
             ReportFrequency = cboReport.SelectedIndex

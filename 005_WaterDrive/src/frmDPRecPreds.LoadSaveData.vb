@@ -157,14 +157,14 @@ Partial Class frmDPRecPreds
                     Dim d1 As Date
 
                     ' Both formats are tried against the same text: "dd/MM/yyyy" is what SaveData
-                    ' writes, and "dd MMM yyyy" accepts a month name. The "/" stands for the
-                    ' current culture's date separator here and in SaveData, so a file reads back
-                    ' only where that separator matches. If both formats match, d1 is applied last
-                    ' and wins.
+                    ' writes, and "dd MMM yyyy" accepts a month name. "dd/MM/yyyy" is tried as
+                    ' SaveData writes it (slashes, Gregorian years), then in the current culture.
+                    ' If both formats match, d1 is applied last and wins.
                     Date.TryParseExact(xml_reader.Value, "dd/MM/yyyy", _
-                        System.Globalization.CultureInfo.CurrentCulture, _
+                        System.Globalization.CultureInfo.InvariantCulture, _
                         System.Globalization.DateTimeStyles.AssumeLocal, _
                         d)
+                    If d = DateValue("#12:00:00 AM#") Then Date.TryParseExact(xml_reader.Value, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture, System.Globalization.DateTimeStyles.AssumeLocal, d)
                     Date.TryParseExact(xml_reader.Value, "dd MMM yyyy", _
                     System.Globalization.CultureInfo.CurrentCulture, _
                     System.Globalization.DateTimeStyles.AssumeLocal, _
@@ -189,9 +189,10 @@ Partial Class frmDPRecPreds
                     Dim d3 As Date
 
                     Date.TryParseExact(xml_reader.Value, "dd/MM/yyyy", _
-                        System.Globalization.CultureInfo.CurrentCulture, _
+                        System.Globalization.CultureInfo.InvariantCulture, _
                         System.Globalization.DateTimeStyles.AssumeLocal, _
                         d2)
+                    If d2 = DateValue("#12:00:00 AM#") Then Date.TryParseExact(xml_reader.Value, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture, System.Globalization.DateTimeStyles.AssumeLocal, d2)
 
 
                     Date.TryParseExact(xml_reader.Value, "dd MMM yyyy", _
@@ -344,9 +345,9 @@ Partial Class frmDPRecPreds
             ' The saved date is derived from the picker value rather than copied. The picker
             ' itself is not changed, while StartDate and EndDate take the derived values.
             StartDate = DateAdd(DateInterval.Day, 1, FindEOPM(Me.dtSStartDate.Value))
-            xml_writer.WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy"))
+            xml_writer.WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy", invC))
             EndDate = FindEOCM(Me.dtSEndDate.Value)
-            xml_writer.WriteElementString("EndDate", EndDate.ToString("dd/MM/yyyy"))
+            xml_writer.WriteElementString("EndDate", EndDate.ToString("dd/MM/yyyy", invC))
             ' This saves the raw SelectedIndex, which LoadData applies unchanged.
             ReportFrequency = CInt(Me.cboReport.SelectedIndex)
             xml_writer.WriteElementString("ReportFrequency", ReportFrequency)

@@ -202,9 +202,10 @@ Partial Friend Class frmHomoFracFlow
                         Dim SD2 As Date
                         Dim SD3 As Date
                         ' Each TryParseExact leaves Date.MinValue when its pattern does not match.
-                        ' Both use the current culture, so "/" stands for that culture's date
-                        ' separator, as it does where SaveData writes the date.
-                        Date.TryParseExact(.Value, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.AssumeLocal, SD2)
+                        ' "dd/MM/yyyy" is tried as SaveData writes it (slashes, Gregorian years),
+                        ' then in the current culture; the month name follows the current culture.
+                        Date.TryParseExact(.Value, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.AssumeLocal, SD2)
+                        If SD2 = DateValue("#12:00:00 AM#") Then Date.TryParseExact(.Value, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.AssumeLocal, SD2)
                         Date.TryParseExact(.Value, "dd MMM yyyy", System.Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.AssumeLocal, SD3)
                         If SD2 <> DateValue("#12:00:00 AM#") Then
                             StartDate = SD2
@@ -221,7 +222,8 @@ Partial Friend Class frmHomoFracFlow
 
                         Dim ED2 As Date
                         Dim ED3 As Date
-                        Date.TryParseExact(.Value, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.AssumeLocal, ED2)
+                        Date.TryParseExact(.Value, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.AssumeLocal, ED2)
+                        If ED2 = DateValue("#12:00:00 AM#") Then Date.TryParseExact(.Value, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.AssumeLocal, ED2)
                         Date.TryParseExact(.Value, "dd MMM yyyy", System.Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.AssumeLocal, ED3)
 
                         If ED2 <> DateValue("#12:00:00 AM#") Then
@@ -395,10 +397,10 @@ Partial Friend Class frmHomoFracFlow
                 ' The file holds derived dates, not the picker values: the start is one day after
                 ' what FindEOPM returns for the picked date, and the end is what FindEOCM returns.
                 StartDate = DateAdd(DateInterval.Day, 1, FindEOPM(dtSStartDate.Value))
-                .WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy"))
+                .WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy", invC))
 
                 EndDate = FindEOCM(dtSEndDate.Value)
-                .WriteElementString("EndDate", EndDate.ToString("dd/MM/yyyy"))
+                .WriteElementString("EndDate", EndDate.ToString("dd/MM/yyyy", invC))
 
                 ReportFrequency = cboReport.SelectedIndex
                 .WriteElementString("ReportFrequency", CStr(ReportFrequency))

@@ -166,10 +166,11 @@ Partial Friend Class frmLayeredFracFlow
                     xtr.Read()
                     Dim sDate1, sDate2 As Date
                     ' Dates may be stored as "dd/MM/yyyy" or "dd MMM yyyy"; each format is tried
-                    ' separately, and the second one wins when both succeed. CurrentCulture is
-                    ' used, so the month abbreviation must match the current culture's month
-                    ' names.
-                    Date.TryParseExact(xtr.Value, "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, sDate1)
+                    ' separately, and the second one wins when both succeed. "dd/MM/yyyy" is tried
+                    ' as SaveData writes it (slashes, Gregorian years), then in the current
+                    ' culture. The month abbreviation must match the current culture's month names.
+                    Date.TryParseExact(xtr.Value, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, sDate1)
+                    If sDate1 = DateValue("#12:00:00 AM#") Then Date.TryParseExact(xtr.Value, "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, sDate1)
                     Date.TryParseExact(xtr.Value, "dd MMM yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, sDate2)
                     ' A format that fails leaves its Date at the default value, and only dates
                     ' differing from this DateValue are taken. If both fail, StartDate keeps
@@ -180,7 +181,8 @@ Partial Friend Class frmLayeredFracFlow
                 ElseIf (xtr.Name.Equals("EndDate") AndAlso xtr.IsStartElement()) Then
                     xtr.Read()
                     Dim eDate1, eDate2 As Date
-                    Date.TryParseExact(xtr.Value, "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, eDate1)
+                    Date.TryParseExact(xtr.Value, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, eDate1)
+                    If eDate1 = DateValue("#12:00:00 AM#") Then Date.TryParseExact(xtr.Value, "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, eDate1)
                     Date.TryParseExact(xtr.Value, "dd MMM yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, eDate2)
                     If eDate1 <> DateValue("#12:00:00 AM#") Then EndDate = eDate1
                     If eDate2 <> DateValue("#12:00:00 AM#") Then EndDate = eDate2
@@ -266,7 +268,8 @@ Partial Friend Class frmLayeredFracFlow
                 ReDim HistFirstArray(NoHistoryPoints)
                 ReDim HistMonthArray(NoHistoryPoints)
                 For i = 1 To NoHistoryPoints
-                    Date.TryParseExact(HistArray(i - 1), "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, HistFirstArray(i))
+                    Date.TryParseExact(HistArray(i - 1), "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, HistFirstArray(i))
+                    If HistFirstArray(i) = DateValue("#12:00:00 AM#") Then Date.TryParseExact(HistArray(i - 1), "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, HistFirstArray(i))
                     Date.TryParseExact(HistArray(i - 1), "dd MMM yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, HistMonthArray(i))
                     If HistFirstArray(i) <> DateValue("#12:00:00 AM#") Then HistMonth(i) = HistFirstArray(i)
                     If HistMonthArray(i) <> DateValue("#12:00:00 AM#") Then HistMonth(i) = HistMonthArray(i)
@@ -318,7 +321,8 @@ Partial Friend Class frmLayeredFracFlow
                 ReDim FacFirstArray(FacConPoints)
                 ReDim FacDateArray(FacConPoints)
                 For i = 1 To FacConPoints
-                    Date.TryParseExact(DateArray(i - 1), "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, FacFirstArray(i))
+                    Date.TryParseExact(DateArray(i - 1), "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.AssumeLocal, FacFirstArray(i))
+                    If FacFirstArray(i) = DateValue("#12:00:00 AM#") Then Date.TryParseExact(DateArray(i - 1), "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, FacFirstArray(i))
                     Date.TryParseExact(DateArray(i - 1), "dd MMM yyyy", CultureInfo.CurrentCulture, DateTimeStyles.AssumeLocal, FacDateArray(i))
                     If FacFirstArray(i) <> DateValue("#12:00:00 AM#") Then FacDate(i) = FacFirstArray(i)
                     If FacDateArray(i) <> DateValue("#12:00:00 AM#") Then FacDate(i) = FacDateArray(i)

@@ -163,19 +163,19 @@ Partial Friend Class frmLayeredFracFlow
             If NoHistoryPoints > 0 Then
                 For index = 1 To NoHistoryPoints
                     If index = 1 And index < NoHistoryPoints Then
-                        sMonthHString = HistMonth(index).ToString("dd/MM/yyyy") & ","
+                        sMonthHString = HistMonth(index).ToString("dd/MM/yyyy", invC) & ","
                         sOilHString = HistOilVolume(index).ToString(invC) & ","
                         sWaterHString = HistWaterVolume(index).ToString(invC) & ","
                         sWIHString = HistWIVolume(index).ToString(invC) & ","
                     Else
                         If index > 1 And index < NoHistoryPoints Then
-                            sMonthHString = sMonthHString & HistMonth(index).ToString("dd/MM/yyyy") & ","
+                            sMonthHString = sMonthHString & HistMonth(index).ToString("dd/MM/yyyy", invC) & ","
                             sOilHString = sOilHString & HistOilVolume(index).ToString(invC) & ","
                             sWaterHString = sWaterHString & HistWaterVolume(index).ToString(invC) & ","
                             sWIHString = sWIHString & HistWIVolume(index).ToString(invC) & ","
                         Else
                             If index = NoHistoryPoints Then
-                                sMonthHString = sMonthHString & HistMonth(index).ToString("dd/MM/yyyy")
+                                sMonthHString = sMonthHString & HistMonth(index).ToString("dd/MM/yyyy", invC)
                                 sOilHString = sOilHString & HistOilVolume(index).ToString(invC)
                                 sWaterHString = sWaterHString & HistWaterVolume(index).ToString(invC)
                                 sWIHString = sWIHString & HistWIVolume(index).ToString(invC)
@@ -197,11 +197,11 @@ Partial Friend Class frmLayeredFracFlow
             ' returns for the picked date, not the picked date itself.
             If dtSStartDate.Text.Length > 0 Then
                 StartDate = DateAdd(DateInterval.Day, 1, FindEOPM(dtSStartDate.Value))
-                writer.WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy"))
+                writer.WriteElementString("StartDate", StartDate.ToString("dd/MM/yyyy", invC))
             End If
             If dtSEndDate.Text.Length > 0 Then
                 EndDate = FindEOCM(dtSEndDate.Value)
-                writer.WriteElementString("EndDate", EndDate.ToString("dd/MM/yyyy"))
+                writer.WriteElementString("EndDate", EndDate.ToString("dd/MM/yyyy", invC))
             End If
             writer.WriteElementString("CalcFrequency", CalcFrequency)
             writer.WriteElementString("FacConPoints", FacConPoints)
@@ -209,21 +209,21 @@ Partial Friend Class frmLayeredFracFlow
             If FacConPoints > 0 Then
                 For fac = 1 To FacConPoints
                     If fac = 1 And fac < FacConPoints Then
-                        sDateString = FacDate(fac).ToString("dd/MM/yyyy") & ","
+                        sDateString = FacDate(fac).ToString("dd/MM/yyyy", invC) & ","
                         sOilString = FacOil(fac).ToString(invC) & ","
                         sWaterString = FacWater(fac).ToString(invC) & ","
                         sLiquidString = FacLiquid(fac).ToString(invC) & ","
                         sWaterInjString = FacWaterInj(fac).ToString(invC) & ","
                     Else
                         If fac > 1 And fac < FacConPoints Then
-                            sDateString = sDateString & FacDate(fac).ToString("dd/MM/yyyy") & ","
+                            sDateString = sDateString & FacDate(fac).ToString("dd/MM/yyyy", invC) & ","
                             sOilString = sOilString & FacOil(fac).ToString(invC) & ","
                             sWaterString = sWaterString & FacWater(fac).ToString(invC) & ","
                             sLiquidString = sLiquidString & FacLiquid(fac).ToString(invC) & ","
                             sWaterInjString = sWaterInjString & FacWaterInj(fac).ToString(invC) & ","
                         Else
                             If fac = FacConPoints Then
-                                sDateString = sDateString & FacDate(fac).ToString("dd/MM/yyyy")
+                                sDateString = sDateString & FacDate(fac).ToString("dd/MM/yyyy", invC)
                                 sOilString = sOilString & FacOil(fac).ToString(invC)
                                 sWaterString = sWaterString & FacWater(fac).ToString(invC)
                                 sLiquidString = sLiquidString & FacLiquid(fac).ToString(invC)
